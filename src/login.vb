@@ -1,0 +1,171 @@
+Option Strict Off
+Option Explicit On
+Imports System.IO.IsolatedStorage
+Imports System.Security.Cryptography
+Imports System.Net.Mail
+Imports System.Security.Cryptography.X509Certificates
+Imports System.Net.Security
+Imports Newtonsoft.Json
+
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class login
+    Inherits System.Windows.Forms.Form
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents txtuser As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents txtnamareseller As System.Windows.Forms.TextBox
+    Friend WithEvents txtsaldo As System.Windows.Forms.TextBox
+    Friend WithEvents txtsatus As System.Windows.Forms.TextBox
+    Friend WithEvents txtpesan As System.Windows.Forms.TextBox
+    Friend WithEvents txtpassword As System.Windows.Forms.TextBox
+    ''' <summary>
+    ''' DoWork runs off the UI thread, so controls may only be touched from ProgressChanged,
+    ''' RunWorkerCompleted or through Invoke.
+    ''' </summary>
+    Friend WithEvents BackgroundWorker3 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents StatusStrip2 As System.Windows.Forms.StatusStrip
+    Friend WithEvents tangaglkolot As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents status As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents txthardisk As System.Windows.Forms.TextBox
+    Friend WithEvents txthas1 As System.Windows.Forms.TextBox
+    Friend WithEvents txthas2 As System.Windows.Forms.TextBox
+    Friend WithEvents toolkey As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents txtaktive As System.Windows.Forms.TextBox
+    Friend WithEvents TXTAKTIVE1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtkey As System.Windows.Forms.TextBox
+    Friend WithEvents txtruningtex As System.Windows.Forms.TextBox
+    Friend WithEvents txtadmin As System.Windows.Forms.TextBox
+    Friend WithEvents txttglserver1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtidreseller As System.Windows.Forms.TextBox
+    Friend WithEvents txtsw As System.Windows.Forms.TextBox
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtjamserver As System.Windows.Forms.TextBox
+    Friend WithEvents txtbatasjam As System.Windows.Forms.TextBox
+    Friend WithEvents txtjamlog As System.Windows.Forms.TextBox
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents txttlp As System.Windows.Forms.TextBox
+    Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents txtref As System.Windows.Forms.TextBox
+    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents txtnamaserver As System.Windows.Forms.TextBox
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents txtnamaserverbayangan As System.Windows.Forms.TextBox
+    Friend WithEvents txtrc As System.Windows.Forms.TextBox
+    Friend WithEvents txttoken As System.Windows.Forms.TextBox
+    ''' <summary>
+    ''' The tray icon stays visible until it is hidden or disposed.
+    ''' </summary>
+    Friend WithEvents NotifyIcon1 As System.Windows.Forms.NotifyIcon
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents txttls As System.Windows.Forms.TextBox
+    Friend WithEvents txttlsbayangan As System.Windows.Forms.TextBox
+    Friend WithEvents txthttps As System.Windows.Forms.TextBox
+    ''' <summary>
+    ''' A Windows Forms Timer raises Tick on the UI thread, so a slow handler freezes the window.
+    ''' </summary>
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents BackgroundWorker2 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents cbshowpassword As System.Windows.Forms.CheckBox
+    Friend WithEvents Panelloading As System.Windows.Forms.Panel
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents lstMain As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader8 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents loading As System.Windows.Forms.Label
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents txttglserver2 As System.Windows.Forms.TextBox
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents txtswnona As System.Windows.Forms.TextBox
+    Friend WithEvents tztswtoken As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Button11 As System.Windows.Forms.Button
+    Friend WithEvents txtswtrf As System.Windows.Forms.TextBox
+    Friend WithEvents txtkontakmd As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtswbpjs As System.Windows.Forms.TextBox
+    ''' <summary>
+    ''' Declared as a Label, not a TextBox, despite the prefix.
+    ''' </summary>
+    Friend WithEvents txtswtelkom As System.Windows.Forms.Label
+    Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpilihadmin As System.Windows.Forms.TextBox
+    Friend WithEvents txtos As System.Windows.Forms.TextBox
+    Friend WithEvents txtserial As System.Windows.Forms.TextBox
+    Friend WithEvents txtcepoy As System.Windows.Forms.TextBox
+    Friend WithEvents txtaes01 As System.Windows.Forms.TextBox
+    Friend WithEvents txtcounter As System.Windows.Forms.TextBox
+
+    ''' <summary>
+    ''' Holds DateTime.MinValue until assigned.
+    ''' </summary>
+    Dim dt As DateTime
+
+    Private flag1 As Boolean
+    Private flag2 As Boolean
+    ''' <summary>
+    ''' Byte ranges 0 to 255; going outside that range raises OverflowException under default
+    ''' integer checks.
+    ''' </summary>
+    Private stateByte As Byte
+    Private Const Digits As String = "0123456789"
+    ''' <summary>
+    ''' Holds 24 letters; X and Y do not appear, so nothing drawn from this string can contain them.
+    ''' </summary>
+    Private Const Letters As String = "ABCDEFGHIJKLMNOPQRSTUVWZ"
+    ''' <summary>
+    ''' System.Random is not safe for concurrent use, so calls on the shared generator from more
+    ''' than one thread should hold this lock.
+    ''' </summary>
+    Private Shared ReadOnly randomLock As Object = New Object()
+    ''' <summary>
+    ''' One Shared instance serves all login windows, which keeps it from being re-seeded with the
+    ''' same clock value. Typed As Object under Option Strict Off, so its members are bound at run
+    ''' time and a misspelt call fails only then.
+    ''' </summary>
+    Private Shared ReadOnly randomGenerator As Object = New Random()
+
+    ''' <summary>
+    ''' Every WithEvents control field is Nothing until InitializeComponent runs, so nothing may
+    ''' touch a control before this call.
+    ''' </summary>
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        ' Try/Finally makes the base Form dispose its window handle even if disposing a child
+        ' component throws.
+        Try
+            ' components stays Nothing when no designer component was added to it, hence the
+            ' check.
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+End Class
