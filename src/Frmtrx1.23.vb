@@ -251,7 +251,7 @@ Partial Public Class Frmtrx1
                                   System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + Me.fgw.Text +
                                   System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + Me.fma.Text + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
                     Me.fgq.Text = v2urltestaa
-                    fgq.Text = v2salttestaa.SsNmW6VKfGjkAScGIsgbzcA1hLaFw25EHmaQSCn6QtEvu90XBFg5VNAgrlELwPOMafdNhWoGFJVG7F7IkMDrlzitm(fgq.Text)
+                    fgq.Text = v2salttestaa.DecryptData(fgq.Text)
                 ElseIf (Me.flw.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("Mg=="))) Then
                     Dim httpDravavan As String = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
                     Dim hostDravavan As String = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
@@ -269,7 +269,7 @@ Partial Public Class Frmtrx1
                     Dim httpReader2 As New System.IO.StreamReader(httpResponse2.GetResponseStream())
                     Dim webcontent2 As String = httpReader2.ReadToEnd()
                     fgq.Text = webcontent2
-                    fgq.Text = v2salttestaa.SsNmW6VKfGjkAScGIsgbzcA1hLaFw25EHmaQSCn6QtEvu90XBFg5VNAgrlELwPOMafdNhWoGFJVG7F7IkMDrlzitm(fgq.Text)
+                    fgq.Text = v2salttestaa.DecryptData(fgq.Text)
                 End If
             End If
         Catch ex As Exception
