@@ -173,6 +173,8 @@ Partial Public Class Form1
     End Class
 
     Public Class JSON_resultpsypaya
+        Public rcm As String
+        Public rcx As String
         Public IDPEL1 As String
         Public NAMA_PELANGGAN As String
         Public IDPEL2 As String
