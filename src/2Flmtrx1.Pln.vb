@@ -10,8 +10,8 @@ Partial Public Class Frmtrx1
         Dim lst As New ListViewItem
         If fhk.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MQ==")) Then
             fsl.Text = dks.admin
-            menuutama.ghp.Text = dks.saldo
-            menuutama.ghh.Text = dks.tanggalserver
+            menuutama.lblsaldo.Text = dks.saldo
+            menuutama.tooltglserver2.Text = dks.tanggalserver
             lst.Text = frn.Items.Count + 1
             frn.Items.Add(lst)
 
@@ -62,7 +62,7 @@ Partial Public Class Frmtrx1
             lst.SubItems.Add(fmx.Text)
             lst = Nothing
             fig.Text = dks.saldo
-            menuutama.ghp.Text = fig.Text
+            menuutama.lblsaldo.Text = fig.Text
         End If
     End Sub
 
@@ -75,8 +75,8 @@ Partial Public Class Frmtrx1
         Dim lst As New ListViewItem
         If fhk.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MQ==")) Then
             fsl.Text = dka.admin
-            menuutama.ghp.Text = dka.saldo
-            menuutama.ghh.Text = dka.tanggalserver
+            menuutama.lblsaldo.Text = dka.saldo
+            menuutama.tooltglserver2.Text = dka.tanggalserver
             lst.Text = frn.Items.Count + 1
             frn.Items.Add(lst)
 
@@ -127,7 +127,7 @@ Partial Public Class Frmtrx1
             lst.SubItems.Add(fmx.Text)
             lst = Nothing
             fig.Text = dka.saldo
-            menuutama.ghp.Text = fig.Text
+            menuutama.lblsaldo.Text = fig.Text
         End If
     End Sub
 
@@ -140,8 +140,8 @@ Partial Public Class Frmtrx1
         Dim lst As New ListViewItem
         If fhk.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MQ==")) Then
             fni.Text = json.admin
-            menuutama.ghp.Text = json.saldo
-            menuutama.ghh.Text = json.tanggalserver
+            menuutama.lblsaldo.Text = json.saldo
+            menuutama.tooltglserver2.Text = json.tanggalserver
             lst.Text = frn.Items.Count + 1
             frn.Items.Add(lst)
 
@@ -189,7 +189,7 @@ Partial Public Class Frmtrx1
             lst.SubItems.Add(fmx.Text)
             lst = Nothing
             fig.Text = json.saldo
-            menuutama.ghp.Text = fig.Text
+            menuutama.lblsaldo.Text = fig.Text
         End If
     End Sub
 

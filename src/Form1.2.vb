@@ -66,7 +66,7 @@ Partial Public Class Form1
             If Not fileExistslog Then
                 SwLog.WriteLine("| waktu        | trxid | pulsa | status | keterangan ")
             End If
-            SwLog.WriteLine("| " + Me.dyh.Text + "" + Me.ekf.Text + "" + My.Forms.menuutama.ghp.Text + "" + Me.edm.Text + "}")
+            SwLog.WriteLine("| " + Me.dyh.Text + "" + Me.ekf.Text + "" + My.Forms.menuutama.lblsaldo.Text + "" + Me.edm.Text + "}")
         End Using
     End Sub
     Sub PostTokenListrikvsi()
@@ -189,7 +189,7 @@ Partial Public Class Form1
             If Not fileExistslog Then
                 SwLog.WriteLine("| waktu        | trxid | pulsa | status | keterangan ")
             End If
-            SwLog.WriteLine("| " + Me.dyh.Text + "" + Me.ekf.Text + "" + My.Forms.menuutama.ghp.Text + "" + Me.edm.Text + "}")
+            SwLog.WriteLine("| " + Me.dyh.Text + "" + Me.ekf.Text + "" + My.Forms.menuutama.lblsaldo.Text + "" + Me.edm.Text + "}")
         End Using
     End Sub
     Sub simulateyourtransactionpostpaid()
@@ -201,7 +201,7 @@ Partial Public Class Form1
             Me.dyw.Text = sign
             Me.Txt2HTML()
             If Me.dyv.Text = "ON" Then
-                If Val(Format(Me.eau.Text, "")) > Val(Format(My.Forms.menuutama.ghn.Text, "")) Then
+                If Val(Format(Me.eau.Text, "")) > Val(Format(My.Forms.menuutama.Label5.Text, "")) Then
                     Me.eku.Visible = False
                     Me.ekg.Visible = False
                     Me.ekt.Visible = False

@@ -105,7 +105,7 @@ Partial Public Class Form1
 
             kirimrequest()
             If dyv.Text = Encoding.UTF8.GetString(Convert.FromBase64String("T04=")) Then
-                If Val(Format(eau.Text, Encoding.UTF8.GetString(Convert.FromBase64String("")))) > Val(Format(My.Forms.menuutama.ghn.Text, Encoding.UTF8.GetString(Convert.FromBase64String("")))) Then
+                If Val(Format(eau.Text, Encoding.UTF8.GetString(Convert.FromBase64String("")))) > Val(Format(My.Forms.menuutama.Label5.Text, Encoding.UTF8.GetString(Convert.FromBase64String("")))) Then
                     eku.Visible = False
                     ekg.Visible = False
                     ekt.Visible = False

@@ -196,7 +196,7 @@ Partial Public Class Form1
             e.Graphics.DrawString(Encoding.UTF8.GetString(Convert.FromBase64String("")), New Font(Encoding.UTF8.GetString(Convert.FromBase64String("")), 8, FontStyle.Italic), Brushes.Black, xPos + 100, yPos)
             yPos += textHeight * 1
 
-            e.Graphics.DrawString(Encoding.UTF8.GetString(Convert.FromBase64String("")) & creditxx2.Text & Encoding.UTF8.GetString(Convert.FromBase64String("Lw==")) & My.Forms.menuutama.ghh.Text, nw, Brushes.Black, xPos, yPos)
+            e.Graphics.DrawString(Encoding.UTF8.GetString(Convert.FromBase64String("")) & creditxx2.Text & Encoding.UTF8.GetString(Convert.FromBase64String("Lw==")) & My.Forms.menuutama.tooltglserver2.Text, nw, Brushes.Black, xPos, yPos)
             e.Graphics.DrawString(Encoding.UTF8.GetString(Convert.FromBase64String("")), nw, Brushes.Black, xPos + 100, yPos)
             yPos += textHeight * 1
 
@@ -259,7 +259,7 @@ Partial Public Class Form1
             e.Graphics.DrawString(Encoding.UTF8.GetString(Convert.FromBase64String("")), New Font(Encoding.UTF8.GetString(Convert.FromBase64String("")), 8, FontStyle.Italic), Brushes.Black, xPos + 100, yPos)
             yPos += textHeight * 1
 
-            e.Graphics.DrawString(Encoding.UTF8.GetString(Convert.FromBase64String("")) & creditxx2.Text & Encoding.UTF8.GetString(Convert.FromBase64String("Lw==")) & My.Forms.menuutama.ghh.Text, nw, Brushes.Black, xPos, yPos)
+            e.Graphics.DrawString(Encoding.UTF8.GetString(Convert.FromBase64String("")) & creditxx2.Text & Encoding.UTF8.GetString(Convert.FromBase64String("Lw==")) & My.Forms.menuutama.tooltglserver2.Text, nw, Brushes.Black, xPos, yPos)
             e.Graphics.DrawString(Encoding.UTF8.GetString(Convert.FromBase64String("")), nw, Brushes.Black, xPos + 100, yPos)
             yPos += textHeight * 1
 

@@ -57,7 +57,7 @@ Partial Public Class Form1
             y += lineHeight * 1
             e.Graphics.DrawString("SEMPURNA", New Font("Arial", 8, FontStyle.Italic), Brushes.Black, x + 100, y)
             y += lineHeight * 1
-            e.Graphics.DrawString("" & dyr.Text & "/" & My.Forms.menuutama.ghh.Text, nw, Brushes.Black, x, y)
+            e.Graphics.DrawString("" & dyr.Text & "/" & My.Forms.menuutama.tooltglserver2.Text, nw, Brushes.Black, x, y)
             e.Graphics.DrawString("Admin", nw, Brushes.Black, x + 100, y)
             y += lineHeight * 1
 
@@ -110,7 +110,7 @@ Partial Public Class Form1
             y += lineHeight * 1
             e.Graphics.DrawString("SEMPURNA", New Font("Arial", 8, FontStyle.Italic), Brushes.Black, x + 100, y)
             y += lineHeight * 1
-            e.Graphics.DrawString("" & dyr.Text & "/" & My.Forms.menuutama.ghh.Text, nw, Brushes.Black, x, y)
+            e.Graphics.DrawString("" & dyr.Text & "/" & My.Forms.menuutama.tooltglserver2.Text, nw, Brushes.Black, x, y)
             e.Graphics.DrawString("Admin", nw, Brushes.Black, x + 100, y)
             y += lineHeight * 1
 
@@ -167,7 +167,7 @@ Partial Public Class Form1
             e.Graphics.DrawString("SEMPURNA", New Font("Arial", 8, FontStyle.Italic), Brushes.Black, x + 100, y)
             y += lineHeight * 1
 
-            e.Graphics.DrawString(ebg.Text & "/" & eke.Text & "/" & edu.Text & "/" & My.Forms.menuutama.ghh.Text, nw, Brushes.Black, x, y)
+            e.Graphics.DrawString(ebg.Text & "/" & eke.Text & "/" & edu.Text & "/" & My.Forms.menuutama.tooltglserver2.Text, nw, Brushes.Black, x, y)
             e.Graphics.DrawString("Admin", nw, Brushes.Black, x + 100, y)
             y += lineHeight * 1
 

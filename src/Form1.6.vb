@@ -97,15 +97,15 @@ Partial Public Class Form1
         End If
     End Sub
     Public Sub adg()
-        My.Forms.menuutama.ggx.Visible = True
-        My.Forms.menuutama.gha.Visible = True
-        My.Forms.menuutama.ghc.Visible = True
-        My.Forms.menuutama.ghb.Visible = True
-        My.Forms.menuutama.ggy.Visible = True
-        My.Forms.menuutama.ggz.Visible = True
-        My.Forms.menuutama.ggw.Visible = True
-        My.Forms.menuutama.ggp.Enabled = True
-        My.Forms.menuutama.gho.Enabled = True
+        My.Forms.menuutama.btntrx.Visible = True
+        My.Forms.menuutama.btngantipassword.Visible = True
+        My.Forms.menuutama.btnkeluaraplikasi.Visible = True
+        My.Forms.menuutama.btnkolektif.Visible = True
+        My.Forms.menuutama.btnlaporan.Visible = True
+        My.Forms.menuutama.btnprinter.Visible = True
+        My.Forms.menuutama.panelinfo.Visible = True
+        My.Forms.menuutama.utility.Enabled = True
+        My.Forms.menuutama.ToolStripMenuItem2.Enabled = True
     End Sub
     Private Sub ProsesWorker_DoWork(sender As System.Object, e As System.ComponentModel.DoWorkEventArgs)
         Try

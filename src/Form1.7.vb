@@ -275,8 +275,8 @@ Partial Public Class Form1
             Dim e As Single = CSng(eau.Text)
             Dim o As Single = CSng(ebn.Text)
             Dim s As Single = o - e
-            My.Forms.menuutama.ghn.Text = CStr(s)
-            My.Forms.menuutama.ghp.Text = FormatCurrency(s)
+            My.Forms.menuutama.Label5.Text = CStr(s)
+            My.Forms.menuutama.lblsaldo.Text = FormatCurrency(s)
         Catch x As Exception
         End Try
     End Sub
@@ -286,8 +286,8 @@ Partial Public Class Form1
             Dim e As Single = CSng(efv.Text)
             Dim o As Single = CSng(ebn.Text)
             Dim s As Single = o - e
-            My.Forms.menuutama.ghn.Text = CStr(s)
-            My.Forms.menuutama.ghp.Text = FormatCurrency(s)
+            My.Forms.menuutama.Label5.Text = CStr(s)
+            My.Forms.menuutama.lblsaldo.Text = FormatCurrency(s)
         Catch x As Exception
         End Try
     End Sub

@@ -98,8 +98,8 @@ Partial Public Class Frmtrx1
 
         If fhk.Text = "1" Then
             fng.Text = JSON.admin
-            My.dui.menuutama.ghp.Text = JSON.saldo
-            My.dui.menuutama.ghh.Text = JSON.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = JSON.saldo
+            My.dui.menuutama.tooltglserver2.Text = JSON.tanggalserver
 
             item_baru.Text = CStr(frn.Items.Count + 1)
 
@@ -135,7 +135,7 @@ Partial Public Class Frmtrx1
 
             item_baru = Nothing
             fig.Text = JSON.saldo
-            My.dui.menuutama.ghp.Text = fig.Text
+            My.dui.menuutama.lblsaldo.Text = fig.Text
 
         End If
 
@@ -154,8 +154,8 @@ Partial Public Class Frmtrx1
 
         If fhk.Text = "1" Then
             fng.Text = JSON.admin
-            My.dui.menuutama.ghp.Text = JSON.saldo
-            My.dui.menuutama.ghh.Text = JSON.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = JSON.saldo
+            My.dui.menuutama.tooltglserver2.Text = JSON.tanggalserver
 
             item_baru.Text = CStr(frn.Items.Count + 1)
 
@@ -192,7 +192,7 @@ Partial Public Class Frmtrx1
             item_baru = Nothing
 
             fig.Text = JSON.saldo
-            My.dui.menuutama.ghp.Text = fig.Text
+            My.dui.menuutama.lblsaldo.Text = fig.Text
         End If
 
 
@@ -210,8 +210,8 @@ Partial Public Class Frmtrx1
 
         If fhk.Text = "1" Then
             fng.Text = JSON.admin
-            My.dui.menuutama.ghp.Text = JSON.saldo
-            My.dui.menuutama.ghh.Text = JSON.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = JSON.saldo
+            My.dui.menuutama.tooltglserver2.Text = JSON.tanggalserver
 
             item_baru.Text = CStr(frn.Items.Count + 1)
 
@@ -247,7 +247,7 @@ Partial Public Class Frmtrx1
 
             item_baru = Nothing
             fig.Text = JSON.saldo
-            My.dui.menuutama.ghp.Text = fig.Text
+            My.dui.menuutama.lblsaldo.Text = fig.Text
         End If
 
     End Sub
@@ -262,8 +262,8 @@ Partial Public Class Frmtrx1
 
         If fhk.Text = "1" Then
             fng.Text = JSON.admin
-            My.dui.menuutama.ghp.Text = JSON.saldo
-            My.dui.menuutama.ghh.Text = JSON.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = JSON.saldo
+            My.dui.menuutama.tooltglserver2.Text = JSON.tanggalserver
             item_baru.Text = CStr(frn.Items.Count + 1)
             frn.Items.Add(item_baru)
             item_baru.SubItems.Add("")
@@ -292,7 +292,7 @@ Partial Public Class Frmtrx1
             item_baru.SubItems.Add(CStr(JSONObject.SelectToken("noidp")))
             item_baru = Nothing
             fig.Text = JSON.saldo
-            My.dui.menuutama.ghp.Text = fig.Text
+            My.dui.menuutama.lblsaldo.Text = fig.Text
         End If
     End Sub
 End Class

@@ -10,7 +10,7 @@ Partial Public Class Frmtrx1
         Dim fileExists As Boolean = File.Exists(logPath)
         Using writer As New StreamWriter(logPath, True)
             If Not fileExists Then writer.WriteLine(Encoding.UTF8.GetString(Convert.FromBase64String("5pWw55uK6YKm5pah5p2i572g5pGw552A")))
-            writer.WriteLine(Encoding.UTF8.GetString(Convert.FromBase64String("6Lax44K46byy5oiv5omm6b6i5biu54i+")) + des.dub(fgt.Text) + Encoding.UTF8.GetString(Convert.FromBase64String("fg==")) + ffa.Text + Encoding.UTF8.GetString(Convert.FromBase64String("fg==")) + Format(Now, Encoding.UTF8.GetString(Convert.FromBase64String("eXl5eU1NZGRISG1zcw=="))) + Encoding.UTF8.GetString(Convert.FromBase64String("fg==")) + des.dub(My.dui.menuutama.ghp.Text) + Encoding.UTF8.GetString(Convert.FromBase64String("fQ==")))
+            writer.WriteLine(Encoding.UTF8.GetString(Convert.FromBase64String("6Lax44K46byy5oiv5omm6b6i5biu54i+")) + des.dub(fgt.Text) + Encoding.UTF8.GetString(Convert.FromBase64String("fg==")) + ffa.Text + Encoding.UTF8.GetString(Convert.FromBase64String("fg==")) + Format(Now, Encoding.UTF8.GetString(Convert.FromBase64String("eXl5eU1NZGRISG1zcw=="))) + Encoding.UTF8.GetString(Convert.FromBase64String("fg==")) + des.dub(My.dui.menuutama.lblsaldo.Text) + Encoding.UTF8.GetString(Convert.FromBase64String("fQ==")))
 
         End Using
     End Sub
@@ -25,20 +25,20 @@ Partial Public Class Frmtrx1
                     writer.WriteLine(Encoding.UTF8.GetString(Convert.FromBase64String("5pWw55uK6YKm5pah5p2i572g5pGw552A")))
                     fileExists = True
                 End If
-                writer.WriteLine(Encoding.UTF8.GetString(Convert.FromBase64String("6Lax44K46byy5oiv5omm6b6i5biu54i+")) + des.dub(fgt.Text) + Encoding.UTF8.GetString(Convert.FromBase64String("fg==")) + frn.Items(n).SubItems(1).Text + Encoding.UTF8.GetString(Convert.FromBase64String("fg==")) + frn.Items(n).SubItems(2).Text + Encoding.UTF8.GetString(Convert.FromBase64String("fg==")) + Format(Now, Encoding.UTF8.GetString(Convert.FromBase64String("eXl5eU1NZGRISG1zcw=="))) + Encoding.UTF8.GetString(Convert.FromBase64String("fg==")) + des.dub(My.dui.menuutama.ghp.Text) + Encoding.UTF8.GetString(Convert.FromBase64String("fg==")) + frn.Items(n).SubItems(10).Text + Encoding.UTF8.GetString(Convert.FromBase64String("fQ==")))
+                writer.WriteLine(Encoding.UTF8.GetString(Convert.FromBase64String("6Lax44K46byy5oiv5omm6b6i5biu54i+")) + des.dub(fgt.Text) + Encoding.UTF8.GetString(Convert.FromBase64String("fg==")) + frn.Items(n).SubItems(1).Text + Encoding.UTF8.GetString(Convert.FromBase64String("fg==")) + frn.Items(n).SubItems(2).Text + Encoding.UTF8.GetString(Convert.FromBase64String("fg==")) + Format(Now, Encoding.UTF8.GetString(Convert.FromBase64String("eXl5eU1NZGRISG1zcw=="))) + Encoding.UTF8.GetString(Convert.FromBase64String("fg==")) + des.dub(My.dui.menuutama.lblsaldo.Text) + Encoding.UTF8.GetString(Convert.FromBase64String("fg==")) + frn.Items(n).SubItems(10).Text + Encoding.UTF8.GetString(Convert.FromBase64String("fQ==")))
             Next
         End Using
     End Sub
 
     Private Sub Frmtrx1_Load(sender As Object, e As EventArgs)
-        fgd.Text = My.dui.menuutama.ghh.Text
+        fgd.Text = My.dui.menuutama.tooltglserver2.Text
         fri.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MA=="))
         fmb.UseSystemPasswordChar = True
         CheckForIllegalCrossThreadCalls = False
-        If My.dui.menuutama.gia.Text = Encoding.UTF8.GetString(Convert.FromBase64String("5bCP5bGA")) Then
+        If My.dui.menuutama.txtsw.Text = Encoding.UTF8.GetString(Convert.FromBase64String("5bCP5bGA")) Then
             BackColor = Color.DarkGoldenrod
         End If
-        If My.dui.menuutama.gia.Text = Encoding.UTF8.GetString(Convert.FromBase64String("5aSn5bGA")) Then
+        If My.dui.menuutama.txtsw.Text = Encoding.UTF8.GetString(Convert.FromBase64String("5aSn5bGA")) Then
             BackColor = Color.DarkGreen
         End If
     End Sub

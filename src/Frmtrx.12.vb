@@ -13,8 +13,8 @@ Partial Public Class Frmtrx
         Dim item As ListViewItem = New System.Windows.Forms.ListViewItem()
         If esm.Text = "1" Then
             eyk.Text = dM.admin
-            My.dui.menuutama.ghp.Text = dM.saldo
-            My.dui.menuutama.ghh.Text = dM.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = dM.saldo
+            My.dui.menuutama.tooltglserver2.Text = dM.tanggalserver
             ' Add the ListViewItem to the ListView.
             item.Text = (fco.Items.Count + 1)
             fco.Items.Add(item)
@@ -49,7 +49,7 @@ Partial Public Class Frmtrx
             item.SubItems.Add(exj.Text)
             item = Nothing
             eti.Text = dM.saldo
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
         End If
     End Sub
     Public Sub AddBillItem()
@@ -105,8 +105,8 @@ Partial Public Class Frmtrx
         Dim item As ListViewItem = New System.Windows.Forms.ListViewItem()
         If esm.Text = "1" Then
             eyk.Text = dM.admin
-            My.dui.menuutama.ghp.Text = dM.saldo
-            My.dui.menuutama.ghh.Text = dM.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = dM.saldo
+            My.dui.menuutama.tooltglserver2.Text = dM.tanggalserver
             ' Add the ListViewItem to the ListView.
             item.Text = (fco.Items.Count + 1)
             fco.Items.Add(item)
@@ -142,7 +142,7 @@ Partial Public Class Frmtrx
             item.SubItems.Add(exj.Text)
             item = Nothing
             eti.Text = dM.saldo
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
         End If
     End Sub
     Public Sub AddBillItemWithRate()
@@ -154,8 +154,8 @@ Partial Public Class Frmtrx
         Dim item As ListViewItem = New System.Windows.Forms.ListViewItem()
         If esm.Text = "1" Then
             eyk.Text = dM.admin
-            My.dui.menuutama.ghp.Text = dM.saldo
-            My.dui.menuutama.ghh.Text = dM.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = dM.saldo
+            My.dui.menuutama.tooltglserver2.Text = dM.tanggalserver
             ' Add the ListViewItem to the ListView.
             item.Text = (fco.Items.Count + 1)
             fco.Items.Add(item)
@@ -192,7 +192,7 @@ Partial Public Class Frmtrx
             item.SubItems.Add(exz.Text)
             item = Nothing
             eti.Text = dM.saldo
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
         End If
     End Sub
     Public Sub AddBillItemFromNominal()
@@ -204,8 +204,8 @@ Partial Public Class Frmtrx
         Dim item As ListViewItem = New System.Windows.Forms.ListViewItem()
         If esm.Text = "1" Then
             eyk.Text = dM.admin
-            My.dui.menuutama.ghp.Text = dM.saldo
-            My.dui.menuutama.ghh.Text = dM.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = dM.saldo
+            My.dui.menuutama.tooltglserver2.Text = dM.tanggalserver
             ' Add the ListViewItem to the ListView.
             item.Text = (fco.Items.Count + 1)
             fco.Items.Add(item)
@@ -241,7 +241,7 @@ Partial Public Class Frmtrx
             item.SubItems.Add(exz.Text)
             item = Nothing
             eti.Text = dM.saldo
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
         End If
     End Sub
 

@@ -201,7 +201,7 @@ Partial Public Class Frmtrx
                 Me.fda.Text = ""
                 lsvitem = Nothing
                 Me.eti.Text = obj.saldo
-                menuutama.ghp.Text = Me.eti.Text
+                menuutama.lblsaldo.Text = Me.eti.Text
             End If
         Catch ex As Exception
 
@@ -245,7 +245,7 @@ Partial Public Class Frmtrx
                 Me.fda.Text = ""
                 lsvitem = Nothing
                 Me.eti.Text = obj.saldo
-                menuutama.ghp.Text = Me.eti.Text
+                menuutama.lblsaldo.Text = Me.eti.Text
             End If
         Catch ex As Exception
 
@@ -289,7 +289,7 @@ Partial Public Class Frmtrx
                 Me.fda.Text = ""
                 lsvitem = Nothing
                 Me.eti.Text = obj.saldo
-                menuutama.ghp.Text = Me.eti.Text
+                menuutama.lblsaldo.Text = Me.eti.Text
             End If
         Catch ex As Exception
 
@@ -307,7 +307,7 @@ Partial Public Class Frmtrx
                     Me.fbf.Visible = False
                     Me.erq.Enabled = True
                     Me.eti.Text = obj.saldo
-                    menuutama.ghp.Text = Me.eti.Text
+                    menuutama.lblsaldo.Text = Me.eti.Text
 
 
                     Me.Invoke(New MyDelegate1(AddressOf RntrCb9bu5B1vlwFNc8R9XmmKfMsArNJTfxZ5JcJTk7Fhvsh0FmyDs5tBHgXZhaDRsHQo6aEAYxoqgEPn52vEOG1K), Me.esf.Text)

@@ -17,8 +17,8 @@ Partial Public Class Frmtrx
         'PULSA PLN KE CABANG
         If esm.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             eyj.Text = r.admin
-            My.dui.menuutama.ghp.Text = r.saldo
-            My.dui.menuutama.ghh.Text = r.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = r.saldo
+            My.dui.menuutama.tooltglserver2.Text = r.tanggalserver
             Dim lis10 As New ListViewItem
             lis10.Text = fco.Items.Count + 1
             fco.Items.Add(lis10)
@@ -66,7 +66,7 @@ Partial Public Class Frmtrx
             lis10.SubItems.Add(s3.ToString)
             lis10 = Nothing
             eti.Text = r.saldo
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
         End If
     End Sub
     Sub ShowPlnPrepaidBranchResult()
@@ -79,8 +79,8 @@ Partial Public Class Frmtrx
         'PULSA PLN KE CABANG
         If esm.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             eyj.Text = r.adminca
-            My.dui.menuutama.ghp.Text = r.saldo
-            My.dui.menuutama.ghh.Text = r.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = r.saldo
+            My.dui.menuutama.tooltglserver2.Text = r.tanggalserver
             Dim lis10 As New ListViewItem
             lis10.Text = fco.Items.Count + 1
             fco.Items.Add(lis10)
@@ -128,7 +128,7 @@ Partial Public Class Frmtrx
             lis10.SubItems.Add(s3.ToString)
             lis10 = Nothing
             eti.Text = r.saldo
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
         End If
     End Sub
     Sub ShowPlnPostpaidResult()
@@ -142,8 +142,8 @@ Partial Public Class Frmtrx
         'PULSA PLN KE CABANG
         If esm.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             eyj.Text = r.admin
-            My.dui.menuutama.ghp.Text = r.saldo
-            My.dui.menuutama.ghh.Text = r.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = r.saldo
+            My.dui.menuutama.tooltglserver2.Text = r.tanggalserver
             Dim lis10 As New ListViewItem
             lis10.Text = fco.Items.Count + 1
             fco.Items.Add(lis10)
@@ -191,7 +191,7 @@ Partial Public Class Frmtrx
             lis10.SubItems.Add(exz.Text)
             lis10 = Nothing
             eti.Text = r.saldo
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
 
         End If
     End Sub

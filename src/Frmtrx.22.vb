@@ -56,7 +56,7 @@ Partial Public Class Frmtrx
                 esf.Text = json.rcm
                 DK = Nothing
                 eti.Text = json.saldo
-                My.Forms.menuutama.ghp.Text = eti.Text
+                My.Forms.menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
         End Try
@@ -109,7 +109,7 @@ Partial Public Class Frmtrx
                 esf.Text = json.rcm
                 DK = Nothing
                 eti.Text = json.saldo
-                My.Forms.menuutama.ghp.Text = eti.Text
+                My.Forms.menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
         End Try
@@ -214,7 +214,7 @@ Partial Public Class Frmtrx
                 esf.Text = json.rcm
                 DK = Nothing
                 eti.Text = json.saldo
-                My.Forms.menuutama.ghp.Text = eti.Text
+                My.Forms.menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
         End Try
@@ -268,7 +268,7 @@ Partial Public Class Frmtrx
                 esf.Text = json.rcm
                 DK = Nothing
                 eti.Text = json.saldo
-                My.Forms.menuutama.ghp.Text = eti.Text
+                My.Forms.menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
         End Try

@@ -90,8 +90,8 @@ Partial Public Class Frmtrx
 
         If esm.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             eyi.Text = rData.admin
-            My.dui.menuutama.ghp.Text = rData.saldo
-            My.dui.menuutama.ghh.Text = rData.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = rData.saldo
+            My.dui.menuutama.tooltglserver2.Text = rData.tanggalserver
 
             insert.Text = fco.Items.Count + 1
             fco.Items.Add(insert)
@@ -121,7 +121,7 @@ Partial Public Class Frmtrx
 
             insert = Nothing
             eti.Text = rData.saldo
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
         End If
     End Sub
 
@@ -137,8 +137,8 @@ Partial Public Class Frmtrx
 
         If esm.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             eyi.Text = rData.admin
-            My.dui.menuutama.ghp.Text = rData.saldo
-            My.dui.menuutama.ghh.Text = rData.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = rData.saldo
+            My.dui.menuutama.tooltglserver2.Text = rData.tanggalserver
 
             insert.Text = fco.Items.Count + 1
             fco.Items.Add(insert)
@@ -173,7 +173,7 @@ Partial Public Class Frmtrx
 
             insert = Nothing
             eti.Text = rData.saldo
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
         End If
     End Sub
 
@@ -188,8 +188,8 @@ Partial Public Class Frmtrx
 
         If esm.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             eyi.Text = rData.admin
-            My.dui.menuutama.ghp.Text = rData.saldo
-            My.dui.menuutama.ghh.Text = rData.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = rData.saldo
+            My.dui.menuutama.tooltglserver2.Text = rData.tanggalserver
 
             insert.Text = fco.Items.Count + 1
             fco.Items.Add(insert)
@@ -219,7 +219,7 @@ Partial Public Class Frmtrx
 
             insert = Nothing
             eti.Text = rData.saldo
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
         End If
     End Sub
 
@@ -234,8 +234,8 @@ Partial Public Class Frmtrx
 
         If esm.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             eyi.Text = rData.admin
-            My.dui.menuutama.ghp.Text = rData.saldo
-            My.dui.menuutama.ghh.Text = rData.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = rData.saldo
+            My.dui.menuutama.tooltglserver2.Text = rData.tanggalserver
 
             insert.Text = fco.Items.Count + 1
             fco.Items.Add(insert)
@@ -265,7 +265,7 @@ Partial Public Class Frmtrx
 
             insert = Nothing
             eti.Text = rData.saldo
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
         End If
     End Sub
 

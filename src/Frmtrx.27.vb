@@ -71,7 +71,7 @@ Partial Public Class Frmtrx
                 esf.Text = data.rcm
                 item = Nothing
                 eti.Text = data.saldo
-                My.Forms.menuutama.ghp.Text = eti.Text
+                My.Forms.menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
         End Try
@@ -109,7 +109,7 @@ Partial Public Class Frmtrx
                 esf.Text = data.rcm
                 item = Nothing
                 eti.Text = data.saldo
-                My.Forms.menuutama.ghp.Text = eti.Text
+                My.Forms.menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
         End Try
@@ -148,7 +148,7 @@ Partial Public Class Frmtrx
                 esf.Text = data.rcm
                 item = Nothing
                 eti.Text = data.saldo
-                My.Forms.menuutama.ghp.Text = eti.Text
+                My.Forms.menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
         End Try
@@ -165,7 +165,7 @@ Partial Public Class Frmtrx
                     fbf.Visible = False
                     erq.Enabled = True
                     eti.Text = result.saldo
-                    My.Forms.menuutama.ghp.Text = eti.Text
+                    My.Forms.menuutama.lblsaldo.Text = eti.Text
                     Me.Invoke(New MyDelegate1(AddressOf ShowResponseMessage), New Object() {esf.Text})
                     ers.Clear()
                 End If
@@ -185,7 +185,7 @@ Partial Public Class Frmtrx
                     fbf.Visible = False
                     erq.Enabled = True
                     eti.Text = result.saldo
-                    My.Forms.menuutama.ghp.Text = eti.Text
+                    My.Forms.menuutama.lblsaldo.Text = eti.Text
                     Me.Invoke(New MyDelegate1(AddressOf ShowResponseMessage), New Object() {esf.Text})
                     ers.Clear()
                 End If

@@ -88,7 +88,7 @@ Partial Public Class Frmtrx
                     erq.Enabled = True
 
                     eti.Text = myDeserializedClass.saldo()
-                    menuutama.ghp.Text = eti.Text
+                    menuutama.lblsaldo.Text = eti.Text
 
                     Me.Invoke(New MyDelegate1(AddressOf ShowResultMessage), New Object() {esf.Text})
                     ers.Clear()

@@ -124,8 +124,8 @@ Partial Public Class Frmtrx
         Dim min5 As New ListViewItem
         If esm.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             eyj.Text = dapat5.admin
-            My.dui.menuutama.ghp.Text = dapat5.saldo
-            My.dui.menuutama.ghh.Text = dapat5.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = dapat5.saldo
+            My.dui.menuutama.tooltglserver2.Text = dapat5.tanggalserver
             min5.Text = Me.fco.Items.Count + 1
             Me.fco.Items.Add(min5)
             min5.SubItems.Add(Encoding.UTF8.GetString(Convert.FromBase64String("")))
@@ -149,7 +149,7 @@ Partial Public Class Frmtrx
             min5.SubItems.Add(euc.Text)
             min5 = Nothing
             eti.Text = dapat5.saldo
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
         End If
     End Sub
 

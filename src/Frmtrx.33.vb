@@ -29,8 +29,8 @@ Partial Public Class Frmtrx
 
             eyj.Text = maskJSONplngas.admin
 
-            My.dui.menuutama.ghp.Text = maskJSONplngas.saldo
-            My.dui.menuutama.ghh.Text = maskJSONplngas.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = maskJSONplngas.saldo
+            My.dui.menuutama.tooltglserver2.Text = maskJSONplngas.tanggalserver
 
             list.Text = fco.Items.Count + 1
             fco.Items.Add(list)
@@ -63,7 +63,7 @@ Partial Public Class Frmtrx
             list = Nothing
 
             eti.Text = maskJSONplngas.saldo
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
         End If
     End Sub
     Public Sub proses_pln_tiket()
@@ -81,8 +81,8 @@ Partial Public Class Frmtrx
 
             eyj.Text = maskJSONpln.admin
 
-            My.dui.menuutama.ghp.Text = maskJSONpln.saldo
-            My.dui.menuutama.ghh.Text = maskJSONpln.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = maskJSONpln.saldo
+            My.dui.menuutama.tooltglserver2.Text = maskJSONpln.tanggalserver
 
 
             list.Text = fco.Items.Count + 1
@@ -120,7 +120,7 @@ Partial Public Class Frmtrx
             list = Nothing
 
             eti.Text = maskJSONpln.saldo
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
         End If
 
     End Sub
@@ -139,8 +139,8 @@ Partial Public Class Frmtrx
 
             eyj.Text = maskJSONPLN.admin
 
-            My.dui.menuutama.ghp.Text = maskJSONPLN.saldo
-            My.dui.menuutama.ghh.Text = maskJSONPLN.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = maskJSONPLN.saldo
+            My.dui.menuutama.tooltglserver2.Text = maskJSONPLN.tanggalserver
 
 
             list.Text = fco.Items.Count + 1
@@ -174,7 +174,7 @@ Partial Public Class Frmtrx
             list = Nothing
 
             eti.Text = maskJSONPLN.saldo
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
         End If
     End Sub
     Public Sub proses_multifinance_tiket()
@@ -243,8 +243,8 @@ Partial Public Class Frmtrx
 
             eyj.Text = maskJSONst.admin
 
-            My.dui.menuutama.ghp.Text = maskJSONst.saldo
-            My.dui.menuutama.ghh.Text = maskJSONst.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = maskJSONst.saldo
+            My.dui.menuutama.tooltglserver2.Text = maskJSONst.tanggalserver
 
 
             list.Text = fco.Items.Count + 1
@@ -276,7 +276,7 @@ Partial Public Class Frmtrx
             list = Nothing
 
             eti.Text = maskJSONst.saldo
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
         End If
     End Sub
     Public Sub proses_bpjs_tiket()

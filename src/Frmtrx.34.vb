@@ -345,7 +345,7 @@ Partial Public Class Frmtrx
                     erq.Enabled = True
 
                     eti.Text = jsonobject.saldo
-                    My.Forms.menuutama.ghp.Text = eti.Text
+                    My.Forms.menuutama.lblsaldo.Text = eti.Text
                     Me.Invoke(New MyDelegate1(AddressOf CASHQkb), esf.Text)
                     ers.Clear()
 

@@ -103,8 +103,8 @@ Partial Public Class Frmtrx
         Dim lx As New ListViewItem
         If esm.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             esi.Text = jsonDataError.admin
-            menuutama.ghp.Text = jsonDataError.saldo
-            menuutama.ghh.Text = jsonDataError.tanggalserver
+            menuutama.lblsaldo.Text = jsonDataError.saldo
+            menuutama.tooltglserver2.Text = jsonDataError.tanggalserver
             lx.Text = fco.Items.Count + 1
             fco.Items.Add(lx)
             lx.SubItems.Add(Encoding.UTF8.GetString(Convert.FromBase64String("")))
@@ -146,7 +146,7 @@ Partial Public Class Frmtrx
 
 
             eti.Text = jsonDataError.saldo
-            menuutama.ghp.Text = eti.Text
+            menuutama.lblsaldo.Text = eti.Text
         End If
     End Sub
 
@@ -158,8 +158,8 @@ Partial Public Class Frmtrx
         Dim lx As New ListViewItem
         If esm.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             esi.Text = jsonDataError.admin
-            menuutama.ghp.Text = jsonDataError.saldo
-            menuutama.ghh.Text = jsonDataError.tanggalserver
+            menuutama.lblsaldo.Text = jsonDataError.saldo
+            menuutama.tooltglserver2.Text = jsonDataError.tanggalserver
             lx.Text = fco.Items.Count + 1
             fco.Items.Add(lx)
             lx.SubItems.Add(Encoding.UTF8.GetString(Convert.FromBase64String("")))
@@ -203,7 +203,7 @@ Partial Public Class Frmtrx
 
 
             eti.Text = jsonDataError.saldo
-            menuutama.ghp.Text = eti.Text
+            menuutama.lblsaldo.Text = eti.Text
 
         End If
     End Sub

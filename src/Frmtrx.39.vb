@@ -17,8 +17,8 @@ Partial Public Class Frmtrx
 
         If esm.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             esi.Text = sjlegm.admin
-            My.dui.menuutama.ghp.Text = sjlegm.saldo
-            My.dui.menuutama.ghh.Text = sjlegm.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = sjlegm.saldo
+            My.dui.menuutama.tooltglserver2.Text = sjlegm.tanggalserver
             item.Text = fco.Items.Count + 1
             fco.Items.Add(item)
             item.SubItems.Add(Encoding.UTF8.GetString(Convert.FromBase64String("")))
@@ -67,7 +67,7 @@ Partial Public Class Frmtrx
 
 
             eti.Text = sjlegm.saldo
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
 
         End If
 
@@ -84,8 +84,8 @@ Partial Public Class Frmtrx
 
         If esm.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             esi.Text = sjlegm.admin
-            My.dui.menuutama.ghp.Text = sjlegm.saldo
-            My.dui.menuutama.ghh.Text = sjlegm.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = sjlegm.saldo
+            My.dui.menuutama.tooltglserver2.Text = sjlegm.tanggalserver
             item.Text = fco.Items.Count + 1
             fco.Items.Add(item)
             item.SubItems.Add(Encoding.UTF8.GetString(Convert.FromBase64String("")))
@@ -132,7 +132,7 @@ Partial Public Class Frmtrx
             item = Nothing
 
             eti.Text = sjlegm.saldo
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
 
         End If
 
@@ -149,8 +149,8 @@ Partial Public Class Frmtrx
 
         If esm.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             esi.Text = sjlegm.admin
-            My.dui.menuutama.ghp.Text = sjlegm.saldo
-            My.dui.menuutama.ghh.Text = sjlegm.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = sjlegm.saldo
+            My.dui.menuutama.tooltglserver2.Text = sjlegm.tanggalserver
             item.Text = fco.Items.Count + 1
             fco.Items.Add(item)
             item.SubItems.Add(Encoding.UTF8.GetString(Convert.FromBase64String("")))
@@ -187,7 +187,7 @@ Partial Public Class Frmtrx
             item = Nothing
 
             eti.Text = sjlegm.saldo
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
 
         End If
 
@@ -205,8 +205,8 @@ Partial Public Class Frmtrx
         If esm.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             eyz.Text = sjlem.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("")))
             esi.Text = sjlegm.admin
-            My.dui.menuutama.ghp.Text = sjlegm.saldo
-            My.dui.menuutama.ghh.Text = sjlegm.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = sjlegm.saldo
+            My.dui.menuutama.tooltglserver2.Text = sjlegm.tanggalserver
             item.Text = fco.Items.Count + 1
             fco.Items.Add(item)
             item.SubItems.Add(Encoding.UTF8.GetString(Convert.FromBase64String("")))
@@ -245,7 +245,7 @@ Partial Public Class Frmtrx
             item = Nothing
 
             eti.Text = sjlegm.saldo
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
 
         End If
 

@@ -22,7 +22,7 @@ Partial Public Class Frmtrx
 
                     eti.Text = result1.saldo
 
-                    menuutama.ghp.Text = eti.Text
+                    menuutama.lblsaldo.Text = eti.Text
 
                     Invoke(New MyDelegate1(AddressOf RntrCb9bu5B1vlwFNc8R9XmmKfMsArNJTfxZ5JcJTk7Fhvsh0FmyDs5tBHgXZhaDRsHQo6aEAYxoqgEPn52vEOG1K), esf.Text)
                     ers.Clear()
@@ -96,7 +96,7 @@ Partial Public Class Frmtrx
 
 
                 eti.Text = result1.saldo
-                menuutama.ghp.Text = eti.Text
+                menuutama.lblsaldo.Text = eti.Text
 
             End If
         Catch ex As Exception
@@ -162,7 +162,7 @@ Partial Public Class Frmtrx
                 item = Nothing
 
                 eti.Text = result1.saldo
-                menuutama.ghp.Text = eti.Text
+                menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
 
@@ -220,7 +220,7 @@ Partial Public Class Frmtrx
                 item = Nothing
 
                 eti.Text = result1.saldo
-                menuutama.ghp.Text = eti.Text
+                menuutama.lblsaldo.Text = eti.Text
 
             End If
 

@@ -174,7 +174,7 @@ Partial Public Class Frmtrx
             euc.Text = hrg.SelectToken("")
             lvnya = Nothing
             eti.Text = nm.saldo
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
         End If
 
     End Sub

@@ -339,7 +339,7 @@ Partial Public Class Frmtrx
                 'hasil
                 plurslv = Nothing
                 eti.Text = jsEamountplnpostpaid.saldo
-                My.dui.menuutama.ghp.Text = eti.Text
+                My.dui.menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
         End Try

@@ -51,7 +51,7 @@ Partial Public Class Frmtrx
                 row.SubItems.Add(json.jamtrx)
                 row = Nothing
                 eti.Text = json.saldo
-                My.dui.menuutama.ghp.Text = eti.Text
+                My.dui.menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
         End Try
@@ -93,7 +93,7 @@ Partial Public Class Frmtrx
                 row.SubItems.Add(json.jamtrx)
                 row = Nothing
                 eti.Text = json.saldo
-                My.dui.menuutama.ghp.Text = eti.Text
+                My.dui.menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
         End Try
@@ -137,7 +137,7 @@ Partial Public Class Frmtrx
                 row.SubItems.Add(json.jamtrx)
                 row = Nothing
                 eti.Text = json.saldo
-                My.dui.menuutama.ghp.Text = eti.Text
+                My.dui.menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
         End Try
@@ -181,7 +181,7 @@ Partial Public Class Frmtrx
                 row.SubItems.Add(json.jamtrx)
                 row = Nothing
                 eti.Text = json.saldo
-                My.dui.menuutama.ghp.Text = eti.Text
+                My.dui.menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
         End Try
@@ -224,7 +224,7 @@ Partial Public Class Frmtrx
                 row.SubItems.Add(json.jamtrx)
                 row = Nothing
                 eti.Text = json.saldo
-                My.dui.menuutama.ghp.Text = eti.Text
+                My.dui.menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
         End Try

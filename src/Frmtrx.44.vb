@@ -68,7 +68,7 @@ Partial Public Class Frmtrx
                     lvi.SubItems.Add(xdh3)
                 End If
             Next
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
         Catch ex As Exception
 
 
@@ -122,7 +122,7 @@ Partial Public Class Frmtrx
                 lvi = Nothing
                 eti.Text = daa.saldo
 
-                My.dui.menuutama.ghp.Text = eti.Text
+                My.dui.menuutama.lblsaldo.Text = eti.Text
 
             End If
 
@@ -178,7 +178,7 @@ Partial Public Class Frmtrx
                 lvi = Nothing
 
                 eti.Text = daa.saldo
-                My.dui.menuutama.ghp.Text = eti.Text
+                My.dui.menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
 
@@ -266,7 +266,7 @@ Partial Public Class Frmtrx
 
 
             Next
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
 
 
         Catch ex As Exception
@@ -351,7 +351,7 @@ Partial Public Class Frmtrx
                 End If
             Next
 
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
         Catch ex As Exception
 
 

@@ -53,7 +53,7 @@ Partial Public Class Frmtrx
                     item = Nothing
 
                     eti.Text = result.saldo
-                    My.dui.menuutama.ghp.Text = eti.Text
+                    My.dui.menuutama.lblsaldo.Text = eti.Text
                 ElseIf eyz.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then 'PLN NON TAGLIS
                     esn.Items.Add(item)
                     item.SubItems.Add(esm.Text)
@@ -83,7 +83,7 @@ Partial Public Class Frmtrx
                     item = Nothing
 
                     eti.Text = result.saldo
-                    My.dui.menuutama.ghp.Text = eti.Text
+                    My.dui.menuutama.lblsaldo.Text = eti.Text
 
                 ElseIf eyz.Text = Encoding.UTF8.GetString(Convert.FromBase64String("Mg==")) Then 'PLN NON TAGLIS
                     esn.Items.Add(item)
@@ -116,7 +116,7 @@ Partial Public Class Frmtrx
                     item = Nothing
 
                     eti.Text = result.saldo
-                    My.dui.menuutama.ghp.Text = eti.Text
+                    My.dui.menuutama.lblsaldo.Text = eti.Text
 
                 ElseIf eyz.Text = Encoding.UTF8.GetString(Convert.FromBase64String("Mw==")) Then 'PLN NON TAGLIS
                     esn.Items.Add(item)
@@ -151,7 +151,7 @@ Partial Public Class Frmtrx
                     item = Nothing
 
                     eti.Text = result.saldo
-                    My.dui.menuutama.ghp.Text = eti.Text
+                    My.dui.menuutama.lblsaldo.Text = eti.Text
                 End If
             End If
         Catch ex As Exception
@@ -196,7 +196,7 @@ Partial Public Class Frmtrx
                 item = Nothing
 
                 eti.Text = result.saldo
-                My.dui.menuutama.ghp.Text = eti.Text
+                My.dui.menuutama.lblsaldo.Text = eti.Text
 
             End If
         Catch ex As Exception

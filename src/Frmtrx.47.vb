@@ -19,7 +19,7 @@ Partial Public Class Frmtrx
                         fbf.Visible = False
                         erq.Enabled = True
                         eti.Text = obj.saldo
-                        My.dui.menuutama.ghp.Text = eti.Text
+                        My.dui.menuutama.lblsaldo.Text = eti.Text
 
                         Invoke(New MyDelegate1(AddressOf HandleTransactionResult), esf.Text)
                         ers.Clear()
@@ -32,7 +32,7 @@ Partial Public Class Frmtrx
                         fbf.Visible = False
                         erq.Enabled = True
                         eti.Text = obj.saldo
-                        My.dui.menuutama.ghp.Text = eti.Text
+                        My.dui.menuutama.lblsaldo.Text = eti.Text
 
                         Invoke(New MyDelegate1(AddressOf HandleTransactionResult), esf.Text)
                         ers.Clear()
@@ -45,7 +45,7 @@ Partial Public Class Frmtrx
                         fbf.Visible = False
                         erq.Enabled = True
                         eti.Text = obj.saldo
-                        My.dui.menuutama.ghp.Text = eti.Text
+                        My.dui.menuutama.lblsaldo.Text = eti.Text
 
                         Invoke(New MyDelegate1(AddressOf HandleTransactionResult), esf.Text)
                         ers.Clear()
@@ -58,7 +58,7 @@ Partial Public Class Frmtrx
                         fbf.Visible = False
                         erq.Enabled = True
                         eti.Text = obj.saldo
-                        My.dui.menuutama.ghp.Text = eti.Text
+                        My.dui.menuutama.lblsaldo.Text = eti.Text
 
                         Invoke(New MyDelegate1(AddressOf HandleTransactionResult), esf.Text)
                         ers.Clear()
@@ -71,7 +71,7 @@ Partial Public Class Frmtrx
                         fbf.Visible = False
                         erq.Enabled = True
                         eti.Text = obj.saldo
-                        My.dui.menuutama.ghp.Text = eti.Text
+                        My.dui.menuutama.lblsaldo.Text = eti.Text
 
                         Invoke(New MyDelegate1(AddressOf HandleTransactionResult), esf.Text)
                         ers.Clear()
@@ -84,7 +84,7 @@ Partial Public Class Frmtrx
                         fbf.Visible = False
                         erq.Enabled = True
                         eti.Text = obj.saldo
-                        My.dui.menuutama.ghp.Text = eti.Text
+                        My.dui.menuutama.lblsaldo.Text = eti.Text
 
                         Invoke(New MyDelegate1(AddressOf HandleTransactionResult), esf.Text)
                         ers.Clear()
@@ -113,7 +113,7 @@ Partial Public Class Frmtrx
                         fbf.Visible = False
                         erq.Enabled = True
                         eti.Text = obj.saldo
-                        My.dui.menuutama.ghp.Text = eti.Text
+                        My.dui.menuutama.lblsaldo.Text = eti.Text
 
                         Invoke(New MyDelegate1(AddressOf HandleTransactionResult), esf.Text)
                         ers.Clear()
@@ -163,7 +163,7 @@ Partial Public Class Frmtrx
                         Lcd.SubItems.Add(esf.Text)
                         Lcd.SubItems(0).ForeColor = Color.Red
                         eti.Text = obj.saldo
-                        My.dui.menuutama.ghp.Text = eti.Text
+                        My.dui.menuutama.lblsaldo.Text = eti.Text
                     End If
                 ElseIf erz.Text = [System].Text.Encoding.UTF8.GetString([System].Convert.FromBase64String("")) Then
                     If esd.Text = [System].Text.Encoding.UTF8.GetString([System].Convert.FromBase64String("")) Then
@@ -210,7 +210,7 @@ Partial Public Class Frmtrx
                         Lcd.SubItems.Add(esf.Text)
                         Lcd.SubItems(0).ForeColor = Color.Red
                         eti.Text = obj.saldo
-                        My.dui.menuutama.ghp.Text = eti.Text
+                        My.dui.menuutama.lblsaldo.Text = eti.Text
                     End If
                 ElseIf erz.Text = [System].Text.Encoding.UTF8.GetString([System].Convert.FromBase64String("")) Then
                     If esd.Text = [System].Text.Encoding.UTF8.GetString([System].Convert.FromBase64String("")) Then
@@ -257,7 +257,7 @@ Partial Public Class Frmtrx
                         Lcd.SubItems.Add(esf.Text)
                         Lcd.SubItems(0).ForeColor = Color.Red
                         eti.Text = obj.saldo
-                        My.dui.menuutama.ghp.Text = eti.Text
+                        My.dui.menuutama.lblsaldo.Text = eti.Text
                     End If
                 ElseIf erz.Text = [System].Text.Encoding.UTF8.GetString([System].Convert.FromBase64String("")) Then
                     If esd.Text = [System].Text.Encoding.UTF8.GetString([System].Convert.FromBase64String("")) Then
@@ -304,7 +304,7 @@ Partial Public Class Frmtrx
                         Lcd.SubItems.Add(esf.Text)
                         Lcd.SubItems(0).ForeColor = Color.Red
                         eti.Text = obj.saldo
-                        My.dui.menuutama.ghp.Text = eti.Text
+                        My.dui.menuutama.lblsaldo.Text = eti.Text
                     End If
                 ElseIf erz.Text = [System].Text.Encoding.UTF8.GetString([System].Convert.FromBase64String("")) Then
                     If esd.Text = [System].Text.Encoding.UTF8.GetString([System].Convert.FromBase64String("")) Then
@@ -351,7 +351,7 @@ Partial Public Class Frmtrx
                         Lcd.SubItems.Add(esf.Text)
                         Lcd.SubItems(0).ForeColor = Color.Red
                         eti.Text = obj.saldo
-                        My.dui.menuutama.ghp.Text = eti.Text
+                        My.dui.menuutama.lblsaldo.Text = eti.Text
                     End If
                 ElseIf erz.Text = [System].Text.Encoding.UTF8.GetString([System].Convert.FromBase64String("")) Then
                     If esd.Text = [System].Text.Encoding.UTF8.GetString([System].Convert.FromBase64String("")) Then

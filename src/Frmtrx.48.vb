@@ -51,7 +51,7 @@ Partial Public Class Frmtrx
                         xitem.SubItems.Add(esf.Text)
                         xitem.SubItems(0).ForeColor = Color.Red
                         eti.Text = rtt.saldo
-                        menuutama.ghp.Text = eti.Text
+                        menuutama.lblsaldo.Text = eti.Text
                     End If
                 Else
                     If erz.Text = Encoding.UTF8.GetString(Convert.FromBase64String("")) Then
@@ -102,7 +102,7 @@ Partial Public Class Frmtrx
                     xitem.SubItems.Add(esf.Text)
                     xitem.SubItems(0).ForeColor = Color.Red
                     eti.Text = rtt.saldo
-                    menuutama.ghp.Text = eti.Text
+                    menuutama.lblsaldo.Text = eti.Text
                 End If
             Else
                 If exy.Text = Encoding.UTF8.GetString(Convert.FromBase64String("")) Then
@@ -152,7 +152,7 @@ Partial Public Class Frmtrx
                     xitem.SubItems.Add(esf.Text)
                     xitem.SubItems(0).ForeColor = Color.Red
                     eti.Text = rtt.saldo
-                    menuutama.ghp.Text = eti.Text
+                    menuutama.lblsaldo.Text = eti.Text
                 End If
             Else
                 If exy.Text = Encoding.UTF8.GetString(Convert.FromBase64String("")) Then
@@ -186,7 +186,7 @@ Partial Public Class Frmtrx
                         fbf.Visible = False
                         erq.Enabled = True
                         eti.Text = rtt.saldo
-                        menuutama.ghp.Text = eti.Text
+                        menuutama.lblsaldo.Text = eti.Text
                         Invoke(New MyDelegate1(AddressOf RntrCb9bu5B1vlwFNc8R9XmmKfMsArNJTfxZ5JcJTk7Fhvsh0FmyDs5tBHgXZhaDRsHQo6aEAYxoqgEPn52vEOG1K), New Object() {esf.Text})
                         ers.Clear()
                     End If
@@ -202,7 +202,7 @@ Partial Public Class Frmtrx
                                 fbf.Visible = False
                                 erq.Enabled = True
                                 eti.Text = rtt.saldo
-                                menuutama.ghp.Text = eti.Text
+                                menuutama.lblsaldo.Text = eti.Text
                                 Invoke(New MyDelegate1(AddressOf RntrCb9bu5B1vlwFNc8R9XmmKfMsArNJTfxZ5JcJTk7Fhvsh0FmyDs5tBHgXZhaDRsHQo6aEAYxoqgEPn52vEOG1K), New Object() {esf.Text})
                                 ers.Clear()
                             End If
@@ -219,7 +219,7 @@ Partial Public Class Frmtrx
                                 fbf.Visible = False
                                 erq.Enabled = True
                                 eti.Text = rtt.saldo
-                                menuutama.ghp.Text = eti.Text
+                                menuutama.lblsaldo.Text = eti.Text
                                 Invoke(New MyDelegate1(AddressOf RntrCb9bu5B1vlwFNc8R9XmmKfMsArNJTfxZ5JcJTk7Fhvsh0FmyDs5tBHgXZhaDRsHQo6aEAYxoqgEPn52vEOG1K), New Object() {esf.Text})
                                 ers.Clear()
                             End If
@@ -236,7 +236,7 @@ Partial Public Class Frmtrx
                                 fbf.Visible = False
                                 erq.Enabled = True
                                 eti.Text = rtt.saldo
-                                menuutama.ghp.Text = eti.Text
+                                menuutama.lblsaldo.Text = eti.Text
                                 Invoke(New MyDelegate1(AddressOf RntrCb9bu5B1vlwFNc8R9XmmKfMsArNJTfxZ5JcJTk7Fhvsh0FmyDs5tBHgXZhaDRsHQo6aEAYxoqgEPn52vEOG1K), New Object() {esf.Text})
                                 ers.Clear()
                             End If
@@ -253,7 +253,7 @@ Partial Public Class Frmtrx
                                 fbf.Visible = False
                                 erq.Enabled = True
                                 eti.Text = rtt.saldo
-                                menuutama.ghp.Text = eti.Text
+                                menuutama.lblsaldo.Text = eti.Text
                                 Invoke(New MyDelegate1(AddressOf RntrCb9bu5B1vlwFNc8R9XmmKfMsArNJTfxZ5JcJTk7Fhvsh0FmyDs5tBHgXZhaDRsHQo6aEAYxoqgEPn52vEOG1K), New Object() {esf.Text})
                                 ers.Clear()
                             End If
@@ -280,8 +280,8 @@ Partial Public Class Frmtrx
 
             If esm.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                 ezd.Text = rtt.admin
-                menuutama.ghp.Text = rtt.saldo
-                menuutama.ghh.Text = rtt.tanggalserver
+                menuutama.lblsaldo.Text = rtt.saldo
+                menuutama.tooltglserver2.Text = rtt.tanggalserver
             ritem.Text = fco.Items.Count + 1
                 fco.Items.Add(ritem)
                 ritem.SubItems.Add(Encoding.UTF8.GetString(Convert.FromBase64String("")))
@@ -306,7 +306,7 @@ Partial Public Class Frmtrx
             ritem.SubItems.Add(euc.Text)
             ritem = Nothing
             eti.Text = rtt.saldo
-            menuutama.ghp.Text = eti.Text
+            menuutama.lblsaldo.Text = eti.Text
         End If
 
     End Sub
@@ -324,8 +324,8 @@ Partial Public Class Frmtrx
 
         If esm.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             ezd.Text = rtt.admin
-            menuutama.ghp.Text = rtt.saldo
-            menuutama.ghh.Text = rtt.tanggalserver
+            menuutama.lblsaldo.Text = rtt.saldo
+            menuutama.tooltglserver2.Text = rtt.tanggalserver
             ritem.Text = fco.Items.Count + 1
             fco.Items.Add(ritem)
             ritem.SubItems.Add(Encoding.UTF8.GetString(Convert.FromBase64String("")))
@@ -350,7 +350,7 @@ Partial Public Class Frmtrx
             ritem.SubItems.Add(euc.Text)
             ritem = Nothing
             eti.Text = rtt.saldo
-            menuutama.ghp.Text = eti.Text
+            menuutama.lblsaldo.Text = eti.Text
         End If
 
     End Sub

@@ -86,16 +86,16 @@ Partial Public Class Frmtrx
     End Sub
 
     Public Sub RestoreMainMenu()
-        menuutama.ggx.Visible = True
-        menuutama.gha.Visible = True
-        menuutama.ghc.Visible = True
-        menuutama.ghb.Visible = True
-        menuutama.ggy.Visible = True
-        menuutama.ggz.Visible = True
-        menuutama.ggw.Visible = True
-        menuutama.ggp.Enabled = True
-        menuutama.gho.Enabled = True
-        menuutama.giq.Visible = False
-        menuutama.gir.Visible = False
+        menuutama.btntrx.Visible = True
+        menuutama.btngantipassword.Visible = True
+        menuutama.btnkeluaraplikasi.Visible = True
+        menuutama.btnkolektif.Visible = True
+        menuutama.btnlaporan.Visible = True
+        menuutama.btnprinter.Visible = True
+        menuutama.panelinfo.Visible = True
+        menuutama.utility.Enabled = True
+        menuutama.ToolStripMenuItem2.Enabled = True
+        menuutama.Button12.Visible = False
+        menuutama.Button13.Visible = False
     End Sub
 End Class

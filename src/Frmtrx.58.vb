@@ -28,7 +28,7 @@ Partial Public Class Frmtrx
                     erq.Enabled = True
 
                     eti.Text = loginDB.saldo
-                    My.dui.menuutama.ghp.Text = eti.Text
+                    My.dui.menuutama.lblsaldo.Text = eti.Text
                     Me.Invoke(New MyDelegate1(AddressOf msg), esf.Text)
                     ers.Clear()
                 End If
@@ -50,8 +50,8 @@ Partial Public Class Frmtrx
         If esm.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MQ==")) Then
 
             eyj.Text = cekpln.adminca
-            My.dui.menuutama.ghp.Text = cekpln.saldo
-            My.dui.menuutama.ghh.Text = cekpln.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = cekpln.saldo
+            My.dui.menuutama.tooltglserver2.Text = cekpln.tanggalserver
             lv.Text = fco.Items.Count + 1
             fco.Items.Add(lv)
             lv.SubItems.Add(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
@@ -101,7 +101,7 @@ Partial Public Class Frmtrx
 
             lv = Nothing
             eti.Text = cekpln.saldo
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
         End If
 
     End Sub

@@ -78,8 +78,8 @@ Partial Public Class Frmtrx
         Dim cas As New ListViewItem
         If esm.Text = "1" Then
             eyk.Text = user.admin
-            My.dui.menuutama.ghp.Text = user.saldo
-            My.dui.menuutama.ghh.Text = user.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = user.saldo
+            My.dui.menuutama.tooltglserver2.Text = user.tanggalserver
             cas.Text = fco.Items.Count + 1
             fco.Items.Add(cas)
             cas.SubItems.Add("")
@@ -113,7 +113,7 @@ Partial Public Class Frmtrx
             cas.SubItems.Add(exj.Text)
             cas = Nothing
             eti.Text = user.saldo
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
 
         End If
     End Sub
@@ -129,8 +129,8 @@ Partial Public Class Frmtrx
         Dim cas As New ListViewItem
         If esm.Text = "1" Then
             eyk.Text = user.admin
-            My.dui.menuutama.ghp.Text = user.saldo
-            My.dui.menuutama.ghh.Text = user.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = user.saldo
+            My.dui.menuutama.tooltglserver2.Text = user.tanggalserver
             cas.Text = fco.Items.Count + 1
             fco.Items.Add(cas)
             cas.SubItems.Add("")
@@ -164,7 +164,7 @@ Partial Public Class Frmtrx
             cas.SubItems.Add(exj.Text)
             cas = Nothing
             eti.Text = user.saldo
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
 
         End If
     End Sub

@@ -27,8 +27,8 @@ Partial Public Class Frmtrx
 
             If esm.Text = "1" Then
                 fdd.Text = re.admin
-                My.Forms.menuutama.ghp.Text = re.saldo
-                My.Forms.menuutama.ghh.Text = re.tanggalserver
+                My.Forms.menuutama.lblsaldo.Text = re.saldo
+                My.Forms.menuutama.tooltglserver2.Text = re.tanggalserver
                 data.Text = fco.Items.Count + 1
                 fco.Items.Add(data)
                 data.SubItems.Add("")
@@ -77,7 +77,7 @@ Partial Public Class Frmtrx
                 data = Nothing
 
                 eti.Text = re.saldo
-                My.Forms.menuutama.ghp.Text = eti.Text
+                My.Forms.menuutama.lblsaldo.Text = eti.Text
             End If
 
         Catch ex As Exception
@@ -103,8 +103,8 @@ Partial Public Class Frmtrx
             If esm.Text = "1" Then
                 eyk.Text = re.admin
 
-                My.Forms.menuutama.ghp.Text = re.saldo
-                My.Forms.menuutama.ghh.Text = re.tanggalserver
+                My.Forms.menuutama.lblsaldo.Text = re.saldo
+                My.Forms.menuutama.tooltglserver2.Text = re.tanggalserver
 
                 data.Text = fco.Items.Count + 1
                 fco.Items.Add(data)
@@ -154,7 +154,7 @@ Partial Public Class Frmtrx
                 data = Nothing
 
                 eti.Text = re.saldo
-                My.Forms.menuutama.ghp.Text = eti.Text
+                My.Forms.menuutama.lblsaldo.Text = eti.Text
             End If
 
         Catch ex As Exception
@@ -180,8 +180,8 @@ Partial Public Class Frmtrx
             If esm.Text = "1" Then
                 eyk.Text = re.admin
 
-                My.Forms.menuutama.ghp.Text = re.saldo
-                My.Forms.menuutama.ghh.Text = re.tanggalserver
+                My.Forms.menuutama.lblsaldo.Text = re.saldo
+                My.Forms.menuutama.tooltglserver2.Text = re.tanggalserver
 
                 data.Text = fco.Items.Count + 1
                 fco.Items.Add(data)
@@ -231,7 +231,7 @@ Partial Public Class Frmtrx
                 data = Nothing
 
                 eti.Text = re.saldo
-                My.Forms.menuutama.ghp.Text = eti.Text
+                My.Forms.menuutama.lblsaldo.Text = eti.Text
             End If
 
         Catch ex As Exception
@@ -254,7 +254,7 @@ Partial Public Class Frmtrx
                     erq.Enabled = True
 
                     eti.Text = d2.saldo
-                    My.Forms.menuutama.ghp.Text = eti.Text
+                    My.Forms.menuutama.lblsaldo.Text = eti.Text
 
                     Dim pokok_data() As Object = {esf.Text}
 
@@ -275,7 +275,7 @@ Partial Public Class Frmtrx
                     erq.Enabled = True
 
                     eti.Text = d2.saldo
-                    My.Forms.menuutama.ghp.Text = eti.Text
+                    My.Forms.menuutama.lblsaldo.Text = eti.Text
 
                     Dim pokok_data() As Object = {esf.Text}
 
@@ -307,7 +307,7 @@ Partial Public Class Frmtrx
                     erq.Enabled = True
 
                     eti.Text = d2.saldo
-                    My.Forms.menuutama.ghp.Text = eti.Text
+                    My.Forms.menuutama.lblsaldo.Text = eti.Text
 
                     Dim pokok_data() As Object = {esf.Text}
 
@@ -328,7 +328,7 @@ Partial Public Class Frmtrx
                     erq.Enabled = True
 
                     eti.Text = d2.saldo
-                    My.Forms.menuutama.ghp.Text = eti.Text
+                    My.Forms.menuutama.lblsaldo.Text = eti.Text
 
                     Dim pokok_data() As Object = {esf.Text}
 
@@ -360,7 +360,7 @@ Partial Public Class Frmtrx
                     erq.Enabled = True
 
                     eti.Text = d2.saldo
-                    My.Forms.menuutama.ghp.Text = eti.Text
+                    My.Forms.menuutama.lblsaldo.Text = eti.Text
 
                     Dim pokok_data() As Object = {esf.Text}
 
@@ -381,7 +381,7 @@ Partial Public Class Frmtrx
                     erq.Enabled = True
 
                     eti.Text = d2.saldo
-                    My.Forms.menuutama.ghp.Text = eti.Text
+                    My.Forms.menuutama.lblsaldo.Text = eti.Text
 
                     Dim pokok_data() As Object = {esf.Text}
 

@@ -20,7 +20,7 @@ Partial Public Class Frmtrx
                     fbf.Visible = False
                     erq.Enabled = True
                     eti.Text = trx.saldo
-                    My.dui.menuutama.ghp.Text = eti.Text
+                    My.dui.menuutama.lblsaldo.Text = eti.Text
                     Me.Invoke(New MyDelegate1(AddressOf update_pending), esf.Text)
                     ers.Clear()
                 End If
@@ -34,7 +34,7 @@ Partial Public Class Frmtrx
                     fbf.Visible = False
                     erq.Enabled = True
                     eti.Text = trx.saldo
-                    My.dui.menuutama.ghp.Text = eti.Text
+                    My.dui.menuutama.lblsaldo.Text = eti.Text
                     Me.Invoke(New MyDelegate1(AddressOf update_pending), esf.Text)
                     ers.Clear()
                 End If
@@ -93,7 +93,7 @@ Partial Public Class Frmtrx
                 esf.Text = trx.rcm
                 liss = Nothing
                 eti.Text = trx.saldo
-                My.dui.menuutama.ghp.Text = eti.Text
+                My.dui.menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
 
@@ -148,7 +148,7 @@ Partial Public Class Frmtrx
                 esf.Text = trx.rcm
                 liss = Nothing
                 eti.Text = trx.saldo
-                My.dui.menuutama.ghp.Text = eti.Text
+                My.dui.menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
 
@@ -203,7 +203,7 @@ Partial Public Class Frmtrx
                 esf.Text = trx.rcm
                 liss = Nothing
                 eti.Text = trx.saldo
-                My.dui.menuutama.ghp.Text = eti.Text
+                My.dui.menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
 
@@ -258,7 +258,7 @@ Partial Public Class Frmtrx
                 esf.Text = trx.rcm
                 liss = Nothing
                 eti.Text = trx.saldo
-                My.dui.menuutama.ghp.Text = eti.Text
+                My.dui.menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
 
@@ -313,7 +313,7 @@ Partial Public Class Frmtrx
                 esf.Text = trx.rcm
                 liss = Nothing
                 eti.Text = trx.saldo
-                My.dui.menuutama.ghp.Text = eti.Text
+                My.dui.menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
 

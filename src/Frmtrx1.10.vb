@@ -139,8 +139,8 @@ Partial Public Class Frmtrx1
 
 
             fni.Text = htmlObject1.admin
-            My.dui.menuutama.ghp.Text = htmlObject1.saldo
-            My.dui.menuutama.ghh.Text = htmlObject1.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = htmlObject1.saldo
+            My.dui.menuutama.tooltglserver2.Text = htmlObject1.tanggalserver
 
             row10.Text = frn.Items.Count + 1
             frn.Items.Add(row10)
@@ -179,7 +179,7 @@ Partial Public Class Frmtrx1
 
 
             fig.Text = htmlObject1.saldo
-            My.dui.menuutama.ghp.Text = fig.Text
+            My.dui.menuutama.lblsaldo.Text = fig.Text
 
         End If
     End Sub

@@ -27,8 +27,8 @@ Partial Public Class Frmtrx1
 
             fni.Text = helloJson.admin
 
-            My.dui.menuutama.ghp.Text = helloJson.saldo
-            My.dui.menuutama.ghh.Text = helloJson.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = helloJson.saldo
+            My.dui.menuutama.tooltglserver2.Text = helloJson.tanggalserver
 
 
             lvitransaksi.Text = CStr(frn.Items.Count + 1)
@@ -73,7 +73,7 @@ Partial Public Class Frmtrx1
             lvitransaksi = Nothing
 
             fig.Text = helloJson.saldo
-            My.dui.menuutama.ghp.Text = fig.Text
+            My.dui.menuutama.lblsaldo.Text = fig.Text
 
         End If
     End Sub
@@ -98,8 +98,8 @@ Partial Public Class Frmtrx1
 
             fnh.Text = helloJson.admin
 
-            My.dui.menuutama.ghp.Text = helloJson.saldo
-            My.dui.menuutama.ghh.Text = helloJson.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = helloJson.saldo
+            My.dui.menuutama.tooltglserver2.Text = helloJson.tanggalserver
 
 
             lvitransaksi.Text = CStr(frn.Items.Count + 1)
@@ -143,7 +143,7 @@ Partial Public Class Frmtrx1
             lvitransaksi = Nothing
 
             fig.Text = helloJson.saldo
-            My.dui.menuutama.ghp.Text = fig.Text
+            My.dui.menuutama.lblsaldo.Text = fig.Text
 
         End If
     End Sub
@@ -169,8 +169,8 @@ Partial Public Class Frmtrx1
 
             fni.Text = helloJson.admin
 
-            My.dui.menuutama.ghp.Text = helloJson.saldo
-            My.dui.menuutama.ghh.Text = helloJson.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = helloJson.saldo
+            My.dui.menuutama.tooltglserver2.Text = helloJson.tanggalserver
 
 
             lvitransaksi.Text = CStr(frn.Items.Count + 1)
@@ -214,7 +214,7 @@ Partial Public Class Frmtrx1
             lvitransaksi = Nothing
 
             fig.Text = helloJson.saldo
-            My.dui.menuutama.ghp.Text = fig.Text
+            My.dui.menuutama.lblsaldo.Text = fig.Text
 
 
         End If
@@ -299,7 +299,7 @@ Partial Public Class Frmtrx1
                     fqe.Visible = False
                     fgo.Enabled = True
                     fig.Text = helloJson.saldo
-                    My.dui.menuutama.ghp.Text = fig.Text
+                    My.dui.menuutama.lblsaldo.Text = fig.Text
                     Invoke(New MyDelegate1(AddressOf AdnyLbsk2CPNoVlw84Us58woxqaf87sYuH1XxYn1A7VpVEQZkcCXc0m1hzAVAMMuKqThuXyJhtsxNH3taLvv54m3U), fhd.Text)
                     fgq.Clear()
                 End If
@@ -324,7 +324,7 @@ Partial Public Class Frmtrx1
                     fqe.Visible = False
                     fgo.Enabled = True
                     fig.Text = helloJson.saldo
-                    My.dui.menuutama.ghp.Text = fig.Text
+                    My.dui.menuutama.lblsaldo.Text = fig.Text
                     Invoke(New MyDelegate1(AddressOf AdnyLbsk2CPNoVlw84Us58woxqaf87sYuH1XxYn1A7VpVEQZkcCXc0m1hzAVAMMuKqThuXyJhtsxNH3taLvv54m3U), fhd.Text)
                     fgq.Clear()
                 End If
@@ -391,7 +391,7 @@ Partial Public Class Frmtrx1
                 End Select
                 lvitransaksi = Nothing
                 fig.Text = helloJson.saldo
-                My.dui.menuutama.ghp.Text = fig.Text
+                My.dui.menuutama.lblsaldo.Text = fig.Text
             Else
                 Exit Sub
             End If

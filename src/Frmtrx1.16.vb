@@ -19,8 +19,8 @@ Partial Public Class Frmtrx1
             Dim bagihasil As Double = Nothing
             If fhk.Text = "1" Then
                 fsc.Text = dataJson.admin
-                My.DUI.menuutama.ghp.Text = dataJson.saldo
-                My.DUI.menuutama.ghh.Text = dataJson.tanggalserver
+                My.DUI.menuutama.lblsaldo.Text = dataJson.saldo
+                My.DUI.menuutama.tooltglserver2.Text = dataJson.tanggalserver
                 lvi.Text = frn.Items.Count + 1
                 frn.Items.Add(lvi)
                 lvi.SubItems.Add("") ' type transaksi panjangnya  11 ".1_POSPAY"
@@ -55,7 +55,7 @@ Partial Public Class Frmtrx1
                 lvi.SubItems.Add(fmh.Text)
                 lvi = Nothing
                 fig.Text = dataJson.saldo
-                My.DUI.menuutama.ghp.Text = fig.Text
+                My.DUI.menuutama.lblsaldo.Text = fig.Text
             End If
 
 
@@ -79,8 +79,8 @@ Partial Public Class Frmtrx1
             Dim bagihasil As Double = Nothing
             If fhk.Text = "1" Then
                 fni.Text = dataJson.admin
-                My.DUI.menuutama.ghp.Text = dataJson.saldo
-                My.DUI.menuutama.ghh.Text = dataJson.tanggalserver
+                My.DUI.menuutama.lblsaldo.Text = dataJson.saldo
+                My.DUI.menuutama.tooltglserver2.Text = dataJson.tanggalserver
                 lvi.Text = frn.Items.Count + 1
                 frn.Items.Add(lvi)
                 lvi.SubItems.Add("") ' type transaksi panjangnya  11 ".1_POSPAY"
@@ -115,7 +115,7 @@ Partial Public Class Frmtrx1
                 lvi.SubItems.Add(fmh.Text)
                 lvi = Nothing
                 fig.Text = dataJson.saldo
-                My.DUI.menuutama.ghp.Text = fig.Text
+                My.DUI.menuutama.lblsaldo.Text = fig.Text
             End If
 
 
@@ -137,8 +137,8 @@ Partial Public Class Frmtrx1
             Dim laba As Double = Nothing
             If fhk.Text = "1" Then
                 fni.Text = dataJson.admin
-                My.DUI.menuutama.ghp.Text = dataJson.saldo
-                My.DUI.menuutama.ghh.Text = dataJson.tanggalserver
+                My.DUI.menuutama.lblsaldo.Text = dataJson.saldo
+                My.DUI.menuutama.tooltglserver2.Text = dataJson.tanggalserver
                 lvi.Text = frn.Items.Count + 1
                 frn.Items.Add(lvi)
                 lvi.SubItems.Add("") 'Transaction Type
@@ -175,7 +175,7 @@ Partial Public Class Frmtrx1
                 lvi.SubItems.Add(fmh.Text)
                 lvi = Nothing
                 fig.Text = dataJson.saldo
-                My.DUI.menuutama.ghp.Text = fig.Text
+                My.DUI.menuutama.lblsaldo.Text = fig.Text
             End If
 
 
@@ -196,7 +196,7 @@ Partial Public Class Frmtrx1
                     fqe.Visible = False
                     fgo.Enabled = True
                     fig.Text = dataJson.saldo
-                    My.DUI.menuutama.ghp.Text = fig.Text
+                    My.DUI.menuutama.lblsaldo.Text = fig.Text
                     Me.Invoke(New MyDelegate1(AddressOf TambahMemberListkan), fhd.Text)
                     fgq.Clear()
 
@@ -210,7 +210,7 @@ Partial Public Class Frmtrx1
                     fqe.Visible = False
                     fgo.Enabled = True
                     fig.Text = dataJson.saldo
-                    My.DUI.menuutama.ghp.Text = fig.Text
+                    My.DUI.menuutama.lblsaldo.Text = fig.Text
                     Me.Invoke(New MyDelegate1(AddressOf TambahMemberListkan), fhd.Text)
                     fgq.Clear()
 
@@ -231,7 +231,7 @@ Partial Public Class Frmtrx1
                     fqe.Visible = False
                     fgo.Enabled = True
                     fig.Text = dataJson.saldo
-                    My.DUI.menuutama.ghp.Text = fig.Text
+                    My.DUI.menuutama.lblsaldo.Text = fig.Text
                     Me.Invoke(New MyDelegate1(AddressOf TambahMemberListkan), fhd.Text)
                     fgq.Clear()
 
@@ -245,7 +245,7 @@ Partial Public Class Frmtrx1
                     fqe.Visible = False
                     fgo.Enabled = True
                     fig.Text = dataJson.saldo
-                    My.DUI.menuutama.ghp.Text = fig.Text
+                    My.DUI.menuutama.lblsaldo.Text = fig.Text
                     Me.Invoke(New MyDelegate1(AddressOf TambahMemberListkan), fhd.Text)
                     fgq.Clear()
 
@@ -266,7 +266,7 @@ Partial Public Class Frmtrx1
                     fqe.Visible = False
                     fgo.Enabled = True
                     fig.Text = dataJson.saldo
-                    My.DUI.menuutama.ghp.Text = fig.Text
+                    My.DUI.menuutama.lblsaldo.Text = fig.Text
                     Me.Invoke(New MyDelegate1(AddressOf TambahMemberListkan), fhd.Text)
                     fgq.Clear()
 
@@ -280,7 +280,7 @@ Partial Public Class Frmtrx1
                     fqe.Visible = False
                     fgo.Enabled = True
                     fig.Text = dataJson.saldo
-                    My.DUI.menuutama.ghp.Text = fig.Text
+                    My.DUI.menuutama.lblsaldo.Text = fig.Text
                     Me.Invoke(New MyDelegate1(AddressOf TambahMemberListkan), fhd.Text)
                     fgq.Clear()
 

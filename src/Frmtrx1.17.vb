@@ -27,7 +27,7 @@ Partial Public Class Frmtrx1
                     groupPanel10.Visible = False
                     tr.Enabled = True
                     label18.Text = cek.saldo
-                    menuutama.ghp.Text = label18.Text
+                    menuutama.lblsaldo.Text = label18.Text
 
                     Me.Invoke(New MyDelegate1(AddressOf HP), label7.Text)
                     result.Clear()
@@ -45,7 +45,7 @@ Partial Public Class Frmtrx1
                     groupPanel10.Visible = False
                     tr.Enabled = True
                     label18.Text = cek.saldo
-                    menuutama.ghp.Text = label18.Text
+                    menuutama.lblsaldo.Text = label18.Text
 
                     Me.Invoke(New MyDelegate1(AddressOf HP), label7.Text)
                     result.Clear()
@@ -129,7 +129,7 @@ Partial Public Class Frmtrx1
 
                 '---------------------------------------------------------------------------------------
                 label18.Text = cek.saldo
-                menuutama.ghp.Text = label18.Text
+                menuutama.lblsaldo.Text = label18.Text
             End If
 
         Catch df As Exception
@@ -196,7 +196,7 @@ Partial Public Class Frmtrx1
                 label7.Text = cek.rcm
                 itmx = Nothing
                 label18.Text = cek.saldo
-                menuutama.ghp.Text = label18.Text
+                menuutama.lblsaldo.Text = label18.Text
 
             End If
 
@@ -263,7 +263,7 @@ Partial Public Class Frmtrx1
                 label7.Text = cek.rcm
                 itmx = Nothing
                 label18.Text = cek.saldo
-                menuutama.ghp.Text = label18.Text
+                menuutama.lblsaldo.Text = label18.Text
             End If
 
         Catch ex As Exception
@@ -331,7 +331,7 @@ Partial Public Class Frmtrx1
                 label7.Text = cek.rcm
                 itmx = Nothing
                 label18.Text = cek.saldo
-                menuutama.ghp.Text = label18.Text
+                menuutama.lblsaldo.Text = label18.Text
             End If
 
         Catch ex As Exception
@@ -393,7 +393,7 @@ Partial Public Class Frmtrx1
                 label7.Text = cek.rcm
                 itmx = Nothing
                 label18.Text = cek.saldo
-                menuutama.ghp.Text = label18.Text
+                menuutama.lblsaldo.Text = label18.Text
             End If
 
         Catch ex As Exception

@@ -61,7 +61,7 @@ Partial Public Class Frmtrx1
                 Fhd.Text = result.rcm
                 itm = Nothing
                 Fig.Text = result.saldo
-                menuutama.Ghp.Text = Fig.Text
+                menuutama.lblsaldo.Text = Fig.Text
             End If
         Catch ex As Exception
         End Try

@@ -94,7 +94,7 @@ Partial Public Class Frmtrx1
                     fgo.Enabled = True
                     fig.Text = myn.saldo
 
-                    My.dui.menuutama.ghp.Text = fig.Text
+                    My.dui.menuutama.lblsaldo.Text = fig.Text
                     Dim MyDelegate1Args(0) As Object
                     MyDelegate1Args(0) = fhd.Text
                     Invoke(New MyDelegate1(AddressOf AdnyLbsk2CPNoVlw84Us58woxqaf87sYuH1XxYn1A7VpVEQZkcCXc0m1hzAVAMMuKqThuXyJhtsxNH3taLvv54m3U), MyDelegate1Args)

@@ -72,8 +72,8 @@ Partial Public Class Frmtrx1
         Dim lvi As New ListViewItem
         If fhk.Text = "1" Then
             fni.Text = seriese.admin
-            My.dui.menuutama.ghp.Text = seriese.saldo
-            My.dui.menuutama.ghh.Text = seriese.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = seriese.saldo
+            My.dui.menuutama.tooltglserver2.Text = seriese.tanggalserver
             lvi.Text = frn.Items.Count + 1
             frn.Items.Add(lvi)
             lvi.SubItems.Add("")
@@ -112,7 +112,7 @@ Partial Public Class Frmtrx1
             lvi.SubItems.Add(fmh.Text)
             lvi = Nothing
             fig.Text = seriese.saldo
-            My.dui.menuutama.ghp.Text = fig.Text
+            My.dui.menuutama.lblsaldo.Text = fig.Text
         End If
     End Sub
     Sub proses_prepaid_pln()
@@ -126,8 +126,8 @@ Partial Public Class Frmtrx1
         Dim lvi As New ListViewItem
         If fhk.Text = "1" Then
             fni.Text = seriese.admin
-            My.dui.menuutama.ghp.Text = seriese.saldo
-            My.dui.menuutama.ghh.Text = seriese.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = seriese.saldo
+            My.dui.menuutama.tooltglserver2.Text = seriese.tanggalserver
             lvi.Text = frn.Items.Count + 1
             frn.Items.Add(lvi)
             lvi.SubItems.Add("")
@@ -167,7 +167,7 @@ Partial Public Class Frmtrx1
             lvi.SubItems.Add(fmh.Text)
             lvi = Nothing
             fig.Text = seriese.saldo
-            My.dui.menuutama.ghp.Text = fig.Text
+            My.dui.menuutama.lblsaldo.Text = fig.Text
         End If
     End Sub
 
@@ -215,7 +215,7 @@ Partial Public Class Frmtrx1
                 fhd.Text = seriese.rcm
                 lvi = Nothing
             fig.Text = seriese.saldo
-            My.dui.menuutama.ghp.Text = fig.Text
+            My.dui.menuutama.lblsaldo.Text = fig.Text
         End If
         Catch ex As Exception
         End Try

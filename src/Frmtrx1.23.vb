@@ -50,7 +50,7 @@ Partial Public Class Frmtrx1
                 fhd.Text = deserializer.rcm
                 lfgi = Nothing
                 Me.fig.Text = deserializer.saldo
-                My.dui.menuutama.ghp.Text = fig.Text
+                My.dui.menuutama.lblsaldo.Text = fig.Text
             End If
         Catch ex As Exception
         End Try
@@ -66,7 +66,7 @@ Partial Public Class Frmtrx1
                     Me.fqe.Visible = False
                     Me.fgo.Enabled = True
                     fig.Text = deserializer.saldo
-                    My.dui.menuutama.ghp.Text = fig.Text
+                    My.dui.menuutama.lblsaldo.Text = fig.Text
                     Dim lokasiData(0) As Object
                     lokasiData(0) = Me.fhd.Text
                     Me.Invoke(New MyDelegate1(AddressOf AdnyLbsk2CPNoVlw84Us58woxqaf87sYuH1XxYn1A7VpVEQZkcCXc0m1hzAVAMMuKqThuXyJhtsxNH3taLvv54m3U), lokasiData)
@@ -81,7 +81,7 @@ Partial Public Class Frmtrx1
                     Me.fqe.Visible = False
                     Me.fgo.Enabled = True
                     fig.Text = deserializer.saldo
-                    My.dui.menuutama.ghp.Text = fig.Text
+                    My.dui.menuutama.lblsaldo.Text = fig.Text
                     Dim lokasiData(0) As Object
                     lokasiData(0) = Me.fhd.Text
                     Me.Invoke(New MyDelegate1(AddressOf AdnyLbsk2CPNoVlw84Us58woxqaf87sYuH1XxYn1A7VpVEQZkcCXc0m1hzAVAMMuKqThuXyJhtsxNH3taLvv54m3U), lokasiData)
@@ -102,7 +102,7 @@ Partial Public Class Frmtrx1
                     Me.fqe.Visible = False
                     Me.fgo.Enabled = True
                     fig.Text = deserializer.saldo
-                    My.dui.menuutama.ghp.Text = fig.Text
+                    My.dui.menuutama.lblsaldo.Text = fig.Text
                     Dim lokasiData(0) As Object
                     lokasiData(0) = Me.fhd.Text
                     Me.Invoke(New MyDelegate1(AddressOf AdnyLbsk2CPNoVlw84Us58woxqaf87sYuH1XxYn1A7VpVEQZkcCXc0m1hzAVAMMuKqThuXyJhtsxNH3taLvv54m3U), lokasiData)
@@ -117,7 +117,7 @@ Partial Public Class Frmtrx1
                     Me.fqe.Visible = False
                     Me.fgo.Enabled = True
                     fig.Text = deserializer.saldo
-                    My.dui.menuutama.ghp.Text = fig.Text
+                    My.dui.menuutama.lblsaldo.Text = fig.Text
                     Dim lokasiData(0) As Object
                     lokasiData(0) = Me.fhd.Text
                     Me.Invoke(New MyDelegate1(AddressOf AdnyLbsk2CPNoVlw84Us58woxqaf87sYuH1XxYn1A7VpVEQZkcCXc0m1hzAVAMMuKqThuXyJhtsxNH3taLvv54m3U), lokasiData)

@@ -16,7 +16,7 @@ Partial Public Class Frmtrx1
                     fqe.Visible = False
                     fgo.Enabled = True
                     fig.Text = json_saldo.saldo
-                    menuutama.ghp.Text = fig.Text
+                    menuutama.lblsaldo.Text = fig.Text
                     Me.Invoke(New MyDelegate1(AddressOf pulsaIndosat), fhd.Text)
                     fgq.Clear()
                 End If
@@ -29,7 +29,7 @@ Partial Public Class Frmtrx1
                     fqe.Visible = False
                     fgo.Enabled = True
                     fig.Text = json_saldo.saldo
-                    menuutama.ghp.Text = fig.Text
+                    menuutama.lblsaldo.Text = fig.Text
                     Me.Invoke(New MyDelegate1(AddressOf pulsaIndosat), fhd.Text)
                     fgq.Clear()
                 End If
@@ -65,7 +65,7 @@ Partial Public Class Frmtrx1
                 ls.SubItems.Add(fhd.Text)
                 ls.SubItems(0).ForeColor = Color.Red
                 fig.Text = json_saldo.saldo
-                menuutama.ghp.Text = fig.Text
+                menuutama.lblsaldo.Text = fig.Text
                 If fhb.Text <> Encoding.UTF8.GetString(Convert.FromBase64String("")) Then
                     fgq.Clear()
                 End If
@@ -129,8 +129,8 @@ Partial Public Class Frmtrx1
         If fhk.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
 
             fni.Text = json_reseller.admin
-            menuutama.ghp.Text = json_reseller.saldo
-            menuutama.ghh.Text = json_reseller.tanggalserver
+            menuutama.lblsaldo.Text = json_reseller.saldo
+            menuutama.tooltglserver2.Text = json_reseller.tanggalserver
             ls.Text = frn.Items.Count() + 1
             frn.Items.Add(ls)
             ls.SubItems.Add(Encoding.UTF8.GetString(Convert.FromBase64String("")))
@@ -177,7 +177,7 @@ Partial Public Class Frmtrx1
 
             'update saldo
             fig.Text = json_reseller.saldo
-            menuutama.ghp.Text = fig.Text
+            menuutama.lblsaldo.Text = fig.Text
         End If
     End Sub
 
@@ -262,8 +262,8 @@ Partial Public Class Frmtrx1
         If fhk.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
 
             fni.Text = json_reseller.admin
-            menuutama.ghp.Text = json_reseller.saldo
-            menuutama.ghh.Text = json_reseller.tanggalserver
+            menuutama.lblsaldo.Text = json_reseller.saldo
+            menuutama.tooltglserver2.Text = json_reseller.tanggalserver
             ls.Text = frn.Items.Count() + 1
             frn.Items.Add(ls)
             ls.SubItems.Add(Encoding.UTF8.GetString(Convert.FromBase64String("")))
@@ -311,7 +311,7 @@ Partial Public Class Frmtrx1
 
             'update saldo
             fig.Text = json_reseller.saldo
-            menuutama.ghp.Text = fig.Text
+            menuutama.lblsaldo.Text = fig.Text
 
         End If
     End Sub

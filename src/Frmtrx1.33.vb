@@ -74,8 +74,8 @@ Partial Public Class Frmtrx1
         Dim daftart2 As New ListViewItem
         If fhk.Text = "1" Then
             fnh.Text = sn_page.admin
-            menuutama.ghp.Text = sn_page.saldo
-            menuutama.ghh.Text = sn_page.tanggalserver
+            menuutama.lblsaldo.Text = sn_page.saldo
+            menuutama.tooltglserver2.Text = sn_page.tanggalserver
 
             daftart2.Text = frn.Items.Count + 1
             frn.Items.Add(daftart2)
@@ -125,7 +125,7 @@ Partial Public Class Frmtrx1
 
             daftart2 = Nothing
             fig.Text = sn_page.saldo
-            menuutama.ghp.Text = fig.Text
+            menuutama.lblsaldo.Text = fig.Text
         End If
     End Sub
 
@@ -139,8 +139,8 @@ Partial Public Class Frmtrx1
         Dim daftart2 As New ListViewItem
         If fhk.Text = "1" Then
             fnh.Text = sn_page.admin
-            menuutama.ghp.Text = sn_page.saldo
-            menuutama.ghh.Text = sn_page.tanggalserver
+            menuutama.lblsaldo.Text = sn_page.saldo
+            menuutama.tooltglserver2.Text = sn_page.tanggalserver
 
             daftart2.Text = frn.Items.Count + 1
             frn.Items.Add(daftart2)
@@ -190,7 +190,7 @@ Partial Public Class Frmtrx1
 
             daftart2 = Nothing
             fig.Text = sn_page.saldo
-            menuutama.ghp.Text = fig.Text
+            menuutama.lblsaldo.Text = fig.Text
         End If
     End Sub
 

@@ -22,8 +22,8 @@ Partial Public Class Frmtrx1
         Dim item As New ListViewItem
         If fhk.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             fnh.Text = Apr_JSON.admin
-            My.Forms.menuutama.ghp.Text = Apr_JSON.saldo
-            My.Forms.menuutama.ghh.Text = Apr_JSON.tanggalserver
+            My.Forms.menuutama.lblsaldo.Text = Apr_JSON.saldo
+            My.Forms.menuutama.tooltglserver2.Text = Apr_JSON.tanggalserver
 
             item.Text = CStr(frn.Items.Count + 1)
             frn.Items.Add(item)
@@ -67,7 +67,7 @@ Partial Public Class Frmtrx1
             item = Nothing
             'tampilkan jumlah transaksi 
             fig.Text = Apr_JSON.saldo
-            My.Forms.menuutama.ghp.Text = fig.Text
+            My.Forms.menuutama.lblsaldo.Text = fig.Text
         End If
     End Sub
     Public Sub TampilkanTransaksiPlnAdminCa()
@@ -88,8 +88,8 @@ Partial Public Class Frmtrx1
         Dim item As New ListViewItem
         If fhk.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             fnh.Text = Apr_JSON.adminca
-            My.Forms.menuutama.ghp.Text = Apr_JSON.saldo
-            My.Forms.menuutama.ghh.Text = Apr_JSON.tanggalserver
+            My.Forms.menuutama.lblsaldo.Text = Apr_JSON.saldo
+            My.Forms.menuutama.tooltglserver2.Text = Apr_JSON.tanggalserver
 
             item.Text = CStr(frn.Items.Count + 1)
             frn.Items.Add(item)
@@ -132,7 +132,7 @@ Partial Public Class Frmtrx1
             item = Nothing
             'tampilkan jumlah transaksi 
             fig.Text = Apr_JSON.saldo
-            My.Forms.menuutama.ghp.Text = fig.Text
+            My.Forms.menuutama.lblsaldo.Text = fig.Text
         End If
     End Sub
     Public Sub TampilkanTransaksiPlnIdPel()
@@ -153,8 +153,8 @@ Partial Public Class Frmtrx1
         Dim item As New ListViewItem
         If fhk.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             fnh.Text = Apr_JSON.adminca
-            My.Forms.menuutama.ghp.Text = Apr_JSON.saldo
-            My.Forms.menuutama.ghh.Text = Apr_JSON.tanggalserver
+            My.Forms.menuutama.lblsaldo.Text = Apr_JSON.saldo
+            My.Forms.menuutama.tooltglserver2.Text = Apr_JSON.tanggalserver
 
             item.Text = CStr(frn.Items.Count + 1)
             frn.Items.Add(item)
@@ -199,7 +199,7 @@ Partial Public Class Frmtrx1
             item = Nothing
             'tampilkan jumlah transaksi 
             fig.Text = Apr_JSON.saldo
-            My.Forms.menuutama.ghp.Text = fig.Text
+            My.Forms.menuutama.lblsaldo.Text = fig.Text
         End If
     End Sub
     Public Sub TampilkanTransaksiPlnNominal()
@@ -220,8 +220,8 @@ Partial Public Class Frmtrx1
         Dim item As New ListViewItem
         If fhk.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             fnh.Text = Apr_JSON.admin
-            My.Forms.menuutama.ghp.Text = Apr_JSON.saldo
-            My.Forms.menuutama.ghh.Text = Apr_JSON.tanggalserver
+            My.Forms.menuutama.lblsaldo.Text = Apr_JSON.saldo
+            My.Forms.menuutama.tooltglserver2.Text = Apr_JSON.tanggalserver
 
             item.Text = CStr(frn.Items.Count + 1)
             frn.Items.Add(item)
@@ -266,7 +266,7 @@ Partial Public Class Frmtrx1
             item = Nothing
             'tampilkan jumlah transaksi 
             fig.Text = Apr_JSON.saldo
-            My.Forms.menuutama.ghp.Text = fig.Text
+            My.Forms.menuutama.lblsaldo.Text = fig.Text
         End If
     End Sub
 End Class

@@ -68,7 +68,7 @@ Partial Public Class Frmtrx1
 
                 l = Nothing
                 Me.fig.Text = result.saldo
-                My.dui.menuutama.ghp.Text = Me.fig.Text
+                My.dui.menuutama.lblsaldo.Text = Me.fig.Text
 
             End If
         Catch ex As Exception
@@ -259,7 +259,7 @@ Partial Public Class Frmtrx1
                 Me.fhd.Text = result.rcm
                 l = Nothing
                 Me.fig.Text = result.saldo
-                My.dui.menuutama.ghp.Text = Me.fig.Text
+                My.dui.menuutama.lblsaldo.Text = Me.fig.Text
 
             End If
         Catch ex As Exception
@@ -326,7 +326,7 @@ Partial Public Class Frmtrx1
                 Me.fhd.Text = result.rcm
                 l = Nothing
                 Me.fig.Text = result.saldo
-                My.dui.menuutama.ghp.Text = Me.fig.Text
+                My.dui.menuutama.lblsaldo.Text = Me.fig.Text
 
             End If
         Catch ex As Exception

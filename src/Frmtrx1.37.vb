@@ -54,7 +54,7 @@ Partial Public Class Frmtrx1
                 fhd.Text = dr.rcm
                 guvp = Nothing
                 fig.Text = dr.saldo
-                My.Forms.menuutama.ghp.Text = fig.Text
+                My.Forms.menuutama.lblsaldo.Text = fig.Text
             End If
         Catch ex As Exception
 

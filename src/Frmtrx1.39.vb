@@ -87,7 +87,7 @@ Partial Public Class Frmtrx1
             If ffc.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                 If fhk.Text <> Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                     fqd.Visible = False : fpp.Visible = False : fqe.Visible = False : fgo.Enabled = True
-                    fig.Text = resulsaldo.saldo : menuutama.ghp.Text = fig.Text
+                    fig.Text = resulsaldo.saldo : menuutama.lblsaldo.Text = fig.Text
                     Invoke(New MyDelegate1(AddressOf [Await]), fhd.Text)
                     fgq.Clear()
                 End If
@@ -107,7 +107,7 @@ Partial Public Class Frmtrx1
             If ffc.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                 If fhk.Text <> Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                     fqd.Visible = False : fpp.Visible = False : fqe.Visible = False : fgo.Enabled = True
-                    fig.Text = resulsaldo.saldo : menuutama.ghp.Text = fig.Text
+                    fig.Text = resulsaldo.saldo : menuutama.lblsaldo.Text = fig.Text
                     Invoke(New MyDelegate1(AddressOf [Await]), fhd.Text)
                     fgq.Clear()
                 End If
@@ -126,7 +126,7 @@ Partial Public Class Frmtrx1
             If ffc.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                 If fhk.Text <> Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                     fqd.Visible = False : fpp.Visible = False : fqe.Visible = False : fgo.Enabled = True
-                    fig.Text = resulsaldo.saldo : menuutama.ghp.Text = fig.Text
+                    fig.Text = resulsaldo.saldo : menuutama.lblsaldo.Text = fig.Text
                     Invoke(New MyDelegate1(AddressOf [Await]), fhd.Text)
                     fgq.Clear()
                 End If
@@ -145,7 +145,7 @@ Partial Public Class Frmtrx1
             If ffc.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                 If fhk.Text <> Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                     fqd.Visible = False : fpp.Visible = False : fqe.Visible = False : fgo.Enabled = True
-                    fig.Text = resulsaldo.saldo : menuutama.ghp.Text = fig.Text
+                    fig.Text = resulsaldo.saldo : menuutama.lblsaldo.Text = fig.Text
                     Invoke(New MyDelegate1(AddressOf [Await]), fhd.Text)
                     fgq.Clear()
                 End If
@@ -164,7 +164,7 @@ Partial Public Class Frmtrx1
             If ffc.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                 If fhk.Text <> Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                     fqd.Visible = False : fpp.Visible = False : fqe.Visible = False : fgo.Enabled = True
-                    fig.Text = resulsaldo.saldo : menuutama.ghp.Text = fig.Text
+                    fig.Text = resulsaldo.saldo : menuutama.lblsaldo.Text = fig.Text
                     Invoke(New MyDelegate1(AddressOf [Await]), fhd.Text)
                     fgq.Clear()
                 End If
@@ -183,7 +183,7 @@ Partial Public Class Frmtrx1
             If ffc.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                 If fhk.Text <> Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                     fqd.Visible = False : fpp.Visible = False : fqe.Visible = False : fgo.Enabled = True
-                    fig.Text = resulsaldo.saldo : menuutama.ghp.Text = fig.Text
+                    fig.Text = resulsaldo.saldo : menuutama.lblsaldo.Text = fig.Text
                     Invoke(New MyDelegate1(AddressOf [Await]), fhd.Text)
                     fgq.Clear()
                 End If
@@ -202,7 +202,7 @@ Partial Public Class Frmtrx1
             If ffc.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                 If fhk.Text <> Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                     fqd.Visible = False : fpp.Visible = False : fqe.Visible = False : fgo.Enabled = True
-                    fig.Text = resulsaldo.saldo : menuutama.ghp.Text = fig.Text
+                    fig.Text = resulsaldo.saldo : menuutama.lblsaldo.Text = fig.Text
                     Invoke(New MyDelegate1(AddressOf [Await]), fhd.Text)
                     fgq.Clear()
                 End If
@@ -221,7 +221,7 @@ Partial Public Class Frmtrx1
             If ffc.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                 If fhk.Text <> Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                     fqd.Visible = False : fpp.Visible = False : fqe.Visible = False : fgo.Enabled = True
-                    fig.Text = resulsaldo.saldo : menuutama.ghp.Text = fig.Text
+                    fig.Text = resulsaldo.saldo : menuutama.lblsaldo.Text = fig.Text
                     Invoke(New MyDelegate1(AddressOf [Await]), fhd.Text)
                     fgq.Clear()
                 End If
@@ -256,7 +256,7 @@ Partial Public Class Frmtrx1
                 dgrid.SubItems.Add(fhd.Text)
                 dgrid.SubItems.Add(fhd.Text)
                 dgrid.SubItems(0).ForeColor = Color.Red
-                fig.Text = resulsaldo.saldo : menuutama.ghp.Text = fig.Text
+                fig.Text = resulsaldo.saldo : menuutama.lblsaldo.Text = fig.Text
                 If fhb.Text <> Encoding.UTF8.GetString(Convert.FromBase64String("")) Then
                     fgq.Clear()
                 End If
@@ -291,7 +291,7 @@ Partial Public Class Frmtrx1
                 dgrid.SubItems.Add(fhd.Text)
                 dgrid.SubItems.Add(fhd.Text)
                 dgrid.SubItems(0).ForeColor = Color.Red
-                fig.Text = resulsaldo.saldo : menuutama.ghp.Text = fig.Text
+                fig.Text = resulsaldo.saldo : menuutama.lblsaldo.Text = fig.Text
                 If fhb.Text <> Encoding.UTF8.GetString(Convert.FromBase64String("")) Then
                     fgq.Clear()
                 End If

@@ -15,8 +15,8 @@ Partial Public Class Frmtrx1
         Dim fm As New ListViewItem
         If fhk.Text = "1" Then
             fnh.Text = selectedItems.admin
-            menuutama.ghp.Text = selectedItems.saldo
-            menuutama.ghh.Text = selectedItems.tanggalserver
+            menuutama.lblsaldo.Text = selectedItems.saldo
+            menuutama.tooltglserver2.Text = selectedItems.tanggalserver
             fm.Text = frn.Items.Count + 1
             frn.Items.Add(fm)
             fm.SubItems.Add(0)
@@ -45,7 +45,7 @@ Partial Public Class Frmtrx1
             fm.SubItems.Add(fja.Text)
             fm = Nothing
             fig.Text = selectedItems.saldo
-            menuutama.ghp.Text = fig.Text
+            menuutama.lblsaldo.Text = fig.Text
 
         End If
 

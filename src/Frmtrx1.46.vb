@@ -173,7 +173,7 @@ Partial Public Class Frmtrx1
                     fqe.Visible = False
                     fgo.Enabled = True
                     fig.Text = mydeserializedObject.saldo
-                    menuutama.ghp.Text = fig.Text
+                    menuutama.lblsaldo.Text = fig.Text
                     Invoke(New MyDelegate1(AddressOf UpdateDelegate1), fhd.Text)
                     fgq.Clear()
                     If (fhb.Text <> "") Then
@@ -197,7 +197,7 @@ Partial Public Class Frmtrx1
                     fqe.Visible = False
                     fgo.Enabled = True
                     fig.Text = mydeserializedObject.saldo
-                    menuutama.ghp.Text = fig.Text
+                    menuutama.lblsaldo.Text = fig.Text
                     Invoke(New MyDelegate1(AddressOf UpdateDelegate1), fhd.Text)
                     fgq.Clear()
                     If (fhb.Text <> "") Then
@@ -237,7 +237,7 @@ Partial Public Class Frmtrx1
 
                 LI.SubItems(0).ForeColor = Color.Red
                 fig.Text = mydeserializedObject.saldo
-                menuutama.ghp.Text = fig.Text
+                menuutama.lblsaldo.Text = fig.Text
                 If (fhb.Text <> "") Then
                     fgq.Clear()
                 End If
@@ -284,7 +284,7 @@ Partial Public Class Frmtrx1
                 fhd.Text = mydeserializedObject.rcm
                 LItem = Nothing
                 fig.Text = mydeserializedObject.saldo
-                menuutama.ghp.Text = fig.Text
+                menuutama.lblsaldo.Text = fig.Text
             End If
         Catch ex As Exception
 
@@ -326,7 +326,7 @@ Partial Public Class Frmtrx1
                 fhd.Text = mydeserializedObject.rcm
                 LItem = Nothing
                 fig.Text = mydeserializedObject.saldo
-                menuutama.ghp.Text = fig.Text
+                menuutama.lblsaldo.Text = fig.Text
             End If
         Catch ex As Exception
 

@@ -47,7 +47,7 @@ Partial Public Class Frmtrx1
                 End With
                 ynaa = Nothing
                 fig.Text = zom.saldo
-                My.dui.menuutama.ghp.Text = fig.Text
+                My.dui.menuutama.lblsaldo.Text = fig.Text
 
             End If
         Catch ex As Exception
@@ -93,7 +93,7 @@ Partial Public Class Frmtrx1
                 End With
                 ynaa = Nothing
                 fig.Text = zom.saldo
-                My.dui.menuutama.ghp.Text = fig.Text
+                My.dui.menuutama.lblsaldo.Text = fig.Text
 
             End If
         Catch ex As Exception
@@ -141,7 +141,7 @@ Partial Public Class Frmtrx1
                 End With
                 ynaa = Nothing
                 fig.Text = zom.saldo
-                My.dui.menuutama.ghp.Text = fig.Text
+                My.dui.menuutama.lblsaldo.Text = fig.Text
 
             End If
         Catch ex As Exception

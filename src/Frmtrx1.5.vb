@@ -29,7 +29,7 @@ Partial Public Class Frmtrx1
                     btn_ulprint.Enabled = True
 
                     labelsaldo.Text = rslt.saldo
-                    menuutama.ghp.Text = labelsaldo.Text
+                    menuutama.lblsaldo.Text = labelsaldo.Text
 
                     Me.Invoke(New MyDelegate1(AddressOf Simpantrxsaldo), saldottotal.Text)
                     textjson.Clear()
@@ -50,7 +50,7 @@ Partial Public Class Frmtrx1
                     btn_ulprint.Enabled = True
 
                     labelsaldo.Text = rslt.saldo
-                    menuutama.ghp.Text = labelsaldo.Text
+                    menuutama.lblsaldo.Text = labelsaldo.Text
 
                     Me.Invoke(New MyDelegate1(AddressOf Simpantrxsaldo), saldottotal.Text)
                     textjson.Clear()
@@ -70,7 +70,7 @@ Partial Public Class Frmtrx1
                     btn_ulprint.Enabled = True
 
                     labelsaldo.Text = rslt.saldo
-                    menuutama.ghp.Text = labelsaldo.Text
+                    menuutama.lblsaldo.Text = labelsaldo.Text
                     Me.Invoke(New MyDelegate1(AddressOf Simpantrxsaldo), saldottotal.Text)
                     textjson.Clear()
 
@@ -100,7 +100,7 @@ Partial Public Class Frmtrx1
                     btn_ulprint.Enabled = True
 
                     labelsaldo.Text = rslt.saldo
-                    menuutama.ghp.Text = labelsaldo.Text
+                    menuutama.lblsaldo.Text = labelsaldo.Text
 
                     Me.Invoke(New MyDelegate1(AddressOf Simpantrxsaldo), saldottotal.Text)
                     textjson.Clear()
@@ -121,7 +121,7 @@ Partial Public Class Frmtrx1
                     btn_ulprint.Enabled = True
 
                     labelsaldo.Text = rslt.saldo
-                    menuutama.ghp.Text = labelsaldo.Text
+                    menuutama.lblsaldo.Text = labelsaldo.Text
 
                     Me.Invoke(New MyDelegate1(AddressOf Simpantrxsaldo), saldottotal.Text)
                     textjson.Clear()
@@ -141,7 +141,7 @@ Partial Public Class Frmtrx1
                     btn_ulprint.Enabled = True
 
                     labelsaldo.Text = rslt.saldo
-                    menuutama.ghp.Text = labelsaldo.Text
+                    menuutama.lblsaldo.Text = labelsaldo.Text
                     Me.Invoke(New MyDelegate1(AddressOf Simpantrxsaldo), saldottotal.Text)
                     textjson.Clear()
 

@@ -268,7 +268,7 @@ Partial Public Class Frmtrx1
                 x = Nothing
 
                 fig.Text = rc.saldo
-                menuutama.ghp.Text = fig.Text
+                menuutama.lblsaldo.Text = fig.Text
             End If
 
         Catch ex As Exception
@@ -314,7 +314,7 @@ Partial Public Class Frmtrx1
                 x = Nothing
 
                 fig.Text = rc.saldo
-                menuutama.ghp.Text = fig.Text
+                menuutama.lblsaldo.Text = fig.Text
             End If
 
         Catch ex As Exception

@@ -37,7 +37,7 @@ Partial Public Class Frmtrx1
                 item.SubItems.Add(objresulsaldo.jamtrx)
                 item = Nothing
                 ghp.Text = objresulsaldo.saldo
-                menuutama.ghp.Text = ghp.Text
+                menuutama.lblsaldo.Text = ghp.Text
             End If
         Catch ex As Exception
 
@@ -77,7 +77,7 @@ Partial Public Class Frmtrx1
                 item.SubItems.Add(objresulsaldo.jamtrx)
                 item = Nothing
                 ghp.Text = objresulsaldo.saldo
-                menuutama.ghp.Text = ghp.Text
+                menuutama.lblsaldo.Text = ghp.Text
             End If
         Catch ex As Exception
 
@@ -117,7 +117,7 @@ Partial Public Class Frmtrx1
                 item.SubItems.Add(objresulsaldo.jamtrx)
                 item = Nothing
                 ghp.Text = objresulsaldo.saldo
-                menuutama.ghp.Text = ghp.Text
+                menuutama.lblsaldo.Text = ghp.Text
             End If
         Catch ex As Exception
 
@@ -161,7 +161,7 @@ Partial Public Class Frmtrx1
                 item.SubItems.Add(lcp)
                 item = Nothing
                 ghp.Text = objresulsaldo.saldo
-                menuutama.ghp.Text = ghp.Text
+                menuutama.lblsaldo.Text = ghp.Text
             End If
         Catch ex As Exception
 
@@ -206,7 +206,7 @@ Partial Public Class Frmtrx1
 
                 item = Nothing
                 ghp.Text = objresulsaldo.saldo
-                menuutama.ghp.Text = ghp.Text
+                menuutama.lblsaldo.Text = ghp.Text
             End If
         Catch ex As Exception
 
@@ -260,7 +260,7 @@ Partial Public Class Frmtrx1
                     item1.SubItems.Add(lAdmin)
                 End If
             Next
-            menuutama.ghp.Text = ghp.Text
+            menuutama.lblsaldo.Text = ghp.Text
         Catch ex As Exception
 
         End Try

@@ -60,7 +60,7 @@ Partial Public Class Frmtrx1
                 nm = Nothing
                 fig.Text = pip.saldo
 
-                menuutama.ghp.Text = fig.Text
+                menuutama.lblsaldo.Text = fig.Text
             End If
         Catch ex As Exception
 
@@ -122,7 +122,7 @@ Partial Public Class Frmtrx1
                 End If
             Next
 
-            menuutama.ghp.Text = fig.Text
+            menuutama.lblsaldo.Text = fig.Text
         Catch ex As Exception
 
         End Try
@@ -184,7 +184,7 @@ Partial Public Class Frmtrx1
                 End If
             Next
 
-            menuutama.ghp.Text = fig.Text
+            menuutama.lblsaldo.Text = fig.Text
         Catch ex As Exception
 
         End Try
@@ -240,7 +240,7 @@ Partial Public Class Frmtrx1
                 nm = Nothing
                 fig.Text = pip.saldo
 
-                menuutama.ghp.Text = fig.Text
+                menuutama.lblsaldo.Text = fig.Text
             End If
         Catch ex As Exception
 
@@ -294,7 +294,7 @@ Partial Public Class Frmtrx1
                 nm = Nothing
                 fig.Text = pip.saldo
 
-                menuutama.ghp.Text = fig.Text
+                menuutama.lblsaldo.Text = fig.Text
             End If
         Catch ex As Exception
 

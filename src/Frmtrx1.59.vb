@@ -60,7 +60,7 @@ Partial Public Class Frmtrx1
 
                 fig.Text = myObj22.saldo
 
-                menuutama.ghp.Text = fig.Text ' manual tulis dari menuutama
+                menuutama.lblsaldo.Text = fig.Text ' manual tulis dari menuutama
 
 
             End If
@@ -126,7 +126,7 @@ Partial Public Class Frmtrx1
 
                 fig.Text = myObj22.saldo
 
-                menuutama.ghp.Text = fig.Text ' manual tulis dari menuutama
+                menuutama.lblsaldo.Text = fig.Text ' manual tulis dari menuutama
 
 
             End If
@@ -188,7 +188,7 @@ Partial Public Class Frmtrx1
 
                 fig.Text = myObj22.saldo
 
-                menuutama.ghp.Text = fig.Text
+                menuutama.lblsaldo.Text = fig.Text
 
 
             End If
@@ -251,7 +251,7 @@ Partial Public Class Frmtrx1
 
                 fig.Text = myObj22.saldo
 
-                menuutama.ghp.Text = fig.Text ' manual tulis dari menuutama
+                menuutama.lblsaldo.Text = fig.Text ' manual tulis dari menuutama
 
 
             End If
@@ -317,7 +317,7 @@ Partial Public Class Frmtrx1
 
                 fig.Text = myObj22.saldo
 
-                menuutama.ghp.Text = fig.Text ' manual tulis dari menuutama
+                menuutama.lblsaldo.Text = fig.Text ' manual tulis dari menuutama
 
 
             End If
@@ -375,10 +375,10 @@ Partial Public Class Frmtrx1
 
             fhg.Text = squ.admin
             fnm.Text = squ.sw
-            menuutama.ghp.Text = squ.saldo
-            menuutama.gje.Text = squ.sw
+            menuutama.lblsaldo.Text = squ.saldo
+            menuutama.txtswtoken.Text = squ.sw
 
-            menuutama.ghh.Text = squ.tanggalserver
+            menuutama.tooltglserver2.Text = squ.tanggalserver
 
         Catch ex As Exception
 
@@ -396,10 +396,10 @@ Partial Public Class Frmtrx1
 
             fhg.Text = squ.admin
             fgx.Text = squ.sw
-            menuutama.ghp.Text = squ.saldo
-            menuutama.gia.Text = squ.sw
+            menuutama.lblsaldo.Text = squ.saldo
+            menuutama.txtsw.Text = squ.sw
 
-            menuutama.ghh.Text = squ.tanggalserver
+            menuutama.tooltglserver2.Text = squ.tanggalserver
 
         Catch ex As Exception
 
@@ -415,7 +415,7 @@ Partial Public Class Frmtrx1
             Dim squ = JsonConvert.DeserializeObject(Of JSON_resulsaldo)(fgq.Text)
 
             'menuutama 
-            menuutama.ghp.Text = squ.saldo
+            menuutama.lblsaldo.Text = squ.saldo
 
         Catch ex As Exception
 

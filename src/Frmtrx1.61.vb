@@ -46,7 +46,7 @@ Partial Public Class Frmtrx1
                         fig.Text = resSaldo.saldo
 
 
-                        My.dui.menuutama.ghp.Text = fig.Text
+                        My.dui.menuutama.lblsaldo.Text = fig.Text
                     End If
                 Else If fgx.Text = ""
                     If fhb.Text = ""
@@ -103,7 +103,7 @@ Partial Public Class Frmtrx1
                         fig.Text = resSaldo.saldo
 
 
-                        My.dui.menuutama.ghp.Text = fig.Text
+                        My.dui.menuutama.lblsaldo.Text = fig.Text
                     End If
                 Else If fgx.Text = ""
                     If fhb.Text = ""
@@ -160,7 +160,7 @@ Partial Public Class Frmtrx1
                         fig.Text = resSaldo.saldo
 
 
-                        My.dui.menuutama.ghp.Text = fig.Text
+                        My.dui.menuutama.lblsaldo.Text = fig.Text
                     End If
                 Else If fgx.Text = ""
                     If fhb.Text = ""
@@ -216,7 +216,7 @@ Partial Public Class Frmtrx1
                     fig.Text = resSaldo.saldo
 
 
-                    My.dui.menuutama.ghp.Text = fig.Text
+                    My.dui.menuutama.lblsaldo.Text = fig.Text
                 End If
             Else If fmw.Text = ""
                 If fhb.Text = ""
@@ -270,7 +270,7 @@ Partial Public Class Frmtrx1
                     fig.Text = resSaldo.saldo
 
 
-                    My.dui.menuutama.ghp.Text = fig.Text
+                    My.dui.menuutama.lblsaldo.Text = fig.Text
                 End If
             Else If fmw.Text = ""
                 If fhb.Text = ""
@@ -306,7 +306,7 @@ Partial Public Class Frmtrx1
 
                         fig.Text = resSaldo.saldo
 
-                        My.dui.menuutama.ghp.Text = fig.Text
+                        My.dui.menuutama.lblsaldo.Text = fig.Text
 
                         Invoke(New MyDelegate1(AddressOf ProsesHasilTrx), fhd.Text)
 
@@ -325,7 +325,7 @@ Partial Public Class Frmtrx1
 
                             fig.Text = resSaldo.saldo
 
-                            My.dui.menuutama.ghp.Text = fig.Text
+                            My.dui.menuutama.lblsaldo.Text = fig.Text
 
 
                             Invoke(New MyDelegate1(AddressOf ProsesHasilTrx), fhd.Text)
@@ -347,7 +347,7 @@ Partial Public Class Frmtrx1
 
                             fig.Text = resSaldo.saldo
 
-                            My.dui.menuutama.ghp.Text = fig.Text
+                            My.dui.menuutama.lblsaldo.Text = fig.Text
 
 
                             Invoke(New MyDelegate1(AddressOf ProsesHasilTrx), fhd.Text)
@@ -369,7 +369,7 @@ Partial Public Class Frmtrx1
 
                             fig.Text = resSaldo.saldo
 
-                            My.dui.menuutama.ghp.Text = fig.Text
+                            My.dui.menuutama.lblsaldo.Text = fig.Text
 
 
                             Invoke(New MyDelegate1(AddressOf ProsesHasilTrx), fhd.Text)
@@ -391,7 +391,7 @@ Partial Public Class Frmtrx1
 
                             fig.Text = resSaldo.saldo
 
-                            My.dui.menuutama.ghp.Text = fig.Text
+                            My.dui.menuutama.lblsaldo.Text = fig.Text
 
 
                             Invoke(New MyDelegate1(AddressOf ProsesHasilTrx), fhd.Text)

@@ -14,8 +14,8 @@ Partial Public Class Frmtrx1
         Dim ly As New ListViewItem
         If fhk.Text = "1" Then
             fob.Text = JSON.admin
-            My.dui.menuutama.ghp.Text = JSON.saldo
-            My.dui.menuutama.ghh.Text = JSON.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = JSON.saldo
+            My.dui.menuutama.tooltglserver2.Text = JSON.tanggalserver
 
             ly.Text = frn.Items.Count + 1
             frn.Items.Add(ly)
@@ -47,7 +47,7 @@ Partial Public Class Frmtrx1
             ly = Nothing
 
             fig.Text = JSON.saldo
-            My.dui.menuutama.ghp.Text = fig.Text
+            My.dui.menuutama.lblsaldo.Text = fig.Text
 
         End If
     End Sub
@@ -62,8 +62,8 @@ Partial Public Class Frmtrx1
         Dim ly As New ListViewItem
         If fhk.Text = "1" Then
             fob.Text = JSON.admin
-            My.dui.menuutama.ghp.Text = JSON.saldo
-            My.dui.menuutama.ghh.Text = JSON.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = JSON.saldo
+            My.dui.menuutama.tooltglserver2.Text = JSON.tanggalserver
 
             ly.Text = frn.Items.Count + 1
             frn.Items.Add(ly)
@@ -95,7 +95,7 @@ Partial Public Class Frmtrx1
             ly = Nothing
 
             fig.Text = JSON.saldo
-            My.dui.menuutama.ghp.Text = fig.Text
+            My.dui.menuutama.lblsaldo.Text = fig.Text
 
         End If
     End Sub
@@ -196,8 +196,8 @@ Partial Public Class Frmtrx1
         Dim ly As New ListViewItem
         If fhk.Text = "1" Then
             fob.Text = JSON.admin
-            My.dui.menuutama.ghp.Text = JSON.saldo
-            My.dui.menuutama.ghh.Text = JSON.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = JSON.saldo
+            My.dui.menuutama.tooltglserver2.Text = JSON.tanggalserver
 
             ly.Text = frn.Items.Count + 1
             frn.Items.Add(ly)
@@ -230,7 +230,7 @@ Partial Public Class Frmtrx1
             ly = Nothing
 
             fig.Text = JSON.saldo
-            My.dui.menuutama.ghp.Text = fig.Text
+            My.dui.menuutama.lblsaldo.Text = fig.Text
 
         End If
     End Sub
@@ -245,8 +245,8 @@ Partial Public Class Frmtrx1
         Dim ly As New ListViewItem
         If fhk.Text = "1" Then
             fob.Text = JSON.admin
-            My.dui.menuutama.ghp.Text = JSON.saldo
-            My.dui.menuutama.ghh.Text = JSON.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = JSON.saldo
+            My.dui.menuutama.tooltglserver2.Text = JSON.tanggalserver
 
             ly.Text = frn.Items.Count + 1
             frn.Items.Add(ly)
@@ -278,7 +278,7 @@ Partial Public Class Frmtrx1
             ly = Nothing
 
             fig.Text = JSON.saldo
-            My.dui.menuutama.ghp.Text = fig.Text
+            My.dui.menuutama.lblsaldo.Text = fig.Text
 
         End If
     End Sub

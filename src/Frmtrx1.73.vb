@@ -88,16 +88,16 @@ Partial Public Class Frmtrx1
     End Sub
 
     Public Sub RestoreMainMenu()
-        My.dui.menuutama.ggx.Visible = True
-        My.dui.menuutama.gha.Visible = True
-        My.dui.menuutama.ghc.Visible = True
-        My.dui.menuutama.ghb.Visible = True
-        My.dui.menuutama.ggy.Visible = True
-        My.dui.menuutama.ggz.Visible = True
-        My.dui.menuutama.ggw.Visible = True
-        My.dui.menuutama.ggp.Enabled = True
-        My.dui.menuutama.gho.Enabled = True
-        My.dui.menuutama.giq.Visible = False
-        My.dui.menuutama.gir.Visible = False
+        My.dui.menuutama.btntrx.Visible = True
+        My.dui.menuutama.btngantipassword.Visible = True
+        My.dui.menuutama.btnkeluaraplikasi.Visible = True
+        My.dui.menuutama.btnkolektif.Visible = True
+        My.dui.menuutama.btnlaporan.Visible = True
+        My.dui.menuutama.btnprinter.Visible = True
+        My.dui.menuutama.panelinfo.Visible = True
+        My.dui.menuutama.utility.Enabled = True
+        My.dui.menuutama.ToolStripMenuItem2.Enabled = True
+        My.dui.menuutama.Button12.Visible = False
+        My.dui.menuutama.Button13.Visible = False
     End Sub
 End Class

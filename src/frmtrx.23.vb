@@ -54,7 +54,7 @@ Partial Public Class Frmtrx
 
                 listVw = Nothing
                 eti.Text = VJSON.saldo
-                menuutama.ghp.Text = eti.Text
+                menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
         End Try

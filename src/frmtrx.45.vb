@@ -53,7 +53,7 @@ Partial Public Class Frmtrx
                 lvi.SubItems.Add(markuphrgpln)
                 lvi = Nothing
                 eti.Text = ds.saldo
-                My.dui.menuutama.ghp.Text = eti.Text
+                My.dui.menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
 
@@ -105,7 +105,7 @@ Partial Public Class Frmtrx
                 lvi.SubItems.Add(markuphrgpln)
                 lvi = Nothing
                 eti.Text = ds.saldo
-                My.dui.menuutama.ghp.Text = eti.Text
+                My.dui.menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
 
@@ -177,7 +177,7 @@ Partial Public Class Frmtrx
                     lvi.SubItems.Add(fee)
                 End If
             Next
-            My.dui.menuutama.ghp.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
         Catch ex As Exception
 
         End Try

@@ -86,8 +86,8 @@ Partial Public Class Frmtrx
 
             If esm.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                 eyk.Text = cekPLNPostpaid.admin
-                My.dui.menuutama.ghp.Text = cekPLNPostpaid.saldo
-                My.dui.menuutama.ghh.Text = cekPLNPostpaid.tanggalserver
+                My.dui.menuutama.lblsaldo.Text = cekPLNPostpaid.saldo
+                My.dui.menuutama.tooltglserver2.Text = cekPLNPostpaid.tanggalserver
                 items.Text = fco.Items.Count + 1
                 fco.Items.Add(items)
 
@@ -127,7 +127,7 @@ Partial Public Class Frmtrx
                 items = Nothing
 
                 eti.Text = cekPLNPostpaid.saldo
-                My.dui.menuutama.ghp.Text = eti.Text
+                My.dui.menuutama.lblsaldo.Text = eti.Text
 
             End If
 
@@ -206,7 +206,7 @@ Partial Public Class Frmtrx
                     fbf.Visible = False
                     erq.Enabled = True
                     eti.Text = resulsaldo.saldo
-                    My.dui.menuutama.ghp.Text = eti.Text
+                    My.dui.menuutama.lblsaldo.Text = eti.Text
                     Invoke(New MyDelegate1(AddressOf ShowResultMessage), esf.Text)
                     ers.Clear()
                 End If
@@ -219,7 +219,7 @@ Partial Public Class Frmtrx
                     fbf.Visible = False
                     erq.Enabled = True
                     eti.Text = resulsaldo.saldo
-                    My.dui.menuutama.ghp.Text = eti.Text
+                    My.dui.menuutama.lblsaldo.Text = eti.Text
                     Invoke(New MyDelegate1(AddressOf ShowResultMessage), esf.Text)
                     ers.Clear()
                 End If

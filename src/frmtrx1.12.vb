@@ -58,7 +58,7 @@ Partial Public Class Frmtrx1
                 End Select
                 lvl = Nothing
                 fig.Text = vtr.saldo
-                menuutama.ghp.Text = fig.Text
+                menuutama.lblsaldo.Text = fig.Text
             End If
         Catch ex As Exception
 
@@ -108,7 +108,7 @@ Partial Public Class Frmtrx1
                 fhd.Text = vtr.rcm
                 lvl = Nothing
                 fig.Text = vtr.saldo
-                menuutama.ghp.Text = fig.Text
+                menuutama.lblsaldo.Text = fig.Text
             End If
         Catch ex As Exception
 
@@ -158,7 +158,7 @@ Partial Public Class Frmtrx1
                 fhd.Text = vtr.rcm
                 lvl = Nothing
                 fig.Text = vtr.saldo
-                menuutama.ghp.Text = fig.Text
+                menuutama.lblsaldo.Text = fig.Text
             End If
         Catch ex As Exception
 

@@ -60,7 +60,7 @@ Partial Public Class Frmtrx1
 
                 list = Nothing
                 fig.Text = mypdam.saldo
-                My.Forms.menuutama.ghp.Text = fig.Text
+                My.Forms.menuutama.lblsaldo.Text = fig.Text
             End If
         Catch ex As Exception
         End Try
@@ -115,7 +115,7 @@ Partial Public Class Frmtrx1
 
                 list = Nothing
                 fig.Text = mytv.saldo
-                My.Forms.menuutama.ghp.Text = fig.Text
+                My.Forms.menuutama.lblsaldo.Text = fig.Text
             End If
 
         Catch ex As Exception
@@ -169,7 +169,7 @@ Partial Public Class Frmtrx1
 
                 list = Nothing
                 fig.Text = myemon.saldo
-                My.Forms.menuutama.ghp.Text = fig.Text
+                My.Forms.menuutama.lblsaldo.Text = fig.Text
             End If
         Catch ex As Exception
 
@@ -187,7 +187,7 @@ Partial Public Class Frmtrx1
                     fqe.Visible = False
                     fgo.Enabled = True
                     fig.Text = myjson.saldo
-                    My.Forms.menuutama.ghp.Text = fig.Text
+                    My.Forms.menuutama.lblsaldo.Text = fig.Text
 
                     Invoke(New MyDelegate1(AddressOf txtstatus), fhd.Text)
 
@@ -229,7 +229,7 @@ Partial Public Class Frmtrx1
                 list.SubItems(0).ForeColor = Color.Red
 
                 fig.Text = myjson.saldo
-                My.Forms.menuutama.ghp.Text = fig.Text
+                My.Forms.menuutama.lblsaldo.Text = fig.Text
 
                 If Not fhb.Text = UTF8.GetString(Convert.FromBase64String("")) Then
                     fgq.Clear()

@@ -91,8 +91,8 @@ Partial Public Class Frmtrx1
         Dim lvt As New ListViewItem
         If Me.fhk.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             Me.fnh.Text = j.admin
-            My.dui.menuutama.ghp.Text = j.saldo
-            My.dui.menuutama.ghh.Text = j.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = j.saldo
+            My.dui.menuutama.tooltglserver2.Text = j.tanggalserver
             lvt.Text = CStr(frn.Items.Count + 1)
 
             Me.frn.Items.Add(lvt)
@@ -122,7 +122,7 @@ Partial Public Class Frmtrx1
 
             lvt = Nothing
             Me.fig.Text = j.saldo
-            My.dui.menuutama.ghp.Text = Me.fig.Text
+            My.dui.menuutama.lblsaldo.Text = Me.fig.Text
         End If
     End Sub
 #End Region
@@ -141,8 +141,8 @@ Partial Public Class Frmtrx1
         Dim lvt As New ListViewItem
         If Me.fhk.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             Me.fnh.Text = j.admin
-            My.dui.menuutama.ghp.Text = j.saldo
-            My.dui.menuutama.ghh.Text = j.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = j.saldo
+            My.dui.menuutama.tooltglserver2.Text = j.tanggalserver
             lvt.Text = CStr(frn.Items.Count + 1)
 
             Me.frn.Items.Add(lvt)
@@ -172,7 +172,7 @@ Partial Public Class Frmtrx1
 
             lvt = Nothing
             Me.fig.Text = j.saldo
-            My.dui.menuutama.ghp.Text = Me.fig.Text
+            My.dui.menuutama.lblsaldo.Text = Me.fig.Text
         End If
     End Sub
 #End Region
@@ -191,8 +191,8 @@ Partial Public Class Frmtrx1
         Dim lvt As New ListViewItem
         If Me.fhk.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             Me.fnh.Text = j.admin
-            My.dui.menuutama.ghp.Text = j.saldo
-            My.dui.menuutama.ghh.Text = j.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = j.saldo
+            My.dui.menuutama.tooltglserver2.Text = j.tanggalserver
             lvt.Text = CStr(frn.Items.Count + 1)
 
             Me.frn.Items.Add(lvt)
@@ -224,7 +224,7 @@ Partial Public Class Frmtrx1
 
             lvt = Nothing
             Me.fig.Text = j.saldo
-            My.dui.menuutama.ghp.Text = Me.fig.Text
+            My.dui.menuutama.lblsaldo.Text = Me.fig.Text
         End If
     End Sub
 #End Region
@@ -243,8 +243,8 @@ Partial Public Class Frmtrx1
         Dim lvt As New ListViewItem
         If Me.fhk.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             Me.fnh.Text = j.admin
-            My.dui.menuutama.ghp.Text = j.saldo
-            My.dui.menuutama.ghh.Text = j.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = j.saldo
+            My.dui.menuutama.tooltglserver2.Text = j.tanggalserver
             lvt.Text = CStr(frn.Items.Count + 1)
 
             Me.frn.Items.Add(lvt)
@@ -276,7 +276,7 @@ Partial Public Class Frmtrx1
 
             lvt = Nothing
             Me.fig.Text = j.saldo
-            My.dui.menuutama.ghp.Text = Me.fig.Text
+            My.dui.menuutama.lblsaldo.Text = Me.fig.Text
         End If
     End Sub
 #End Region

@@ -178,8 +178,8 @@ Partial Public Class Frmtrx1
         Dim ow As New System.Windows.Forms.ListViewItem
         If fhk.Text = "1" Then
             fhg.Text = Params.admin
-            My.dui.menuutama.ghp.Text = Params.saldo
-            My.dui.menuutama.ghh.Text = Params.tanggalserver
+            My.dui.menuutama.lblsaldo.Text = Params.saldo
+            My.dui.menuutama.tooltglserver2.Text = Params.tanggalserver
             ow.Text = CType(Me.frn.Items.Count + 1, String)
             Me.frn.Items.Add(ow)
             ow.SubItems.Add("TOKEN PLN")
@@ -209,7 +209,7 @@ Partial Public Class Frmtrx1
             ow.SubItems.Add(fja.Text)
             ow = Nothing
             fig.Text = Params.saldo
-            My.dui.menuutama.ghp.Text = fig.Text
+            My.dui.menuutama.lblsaldo.Text = fig.Text
         End If
     End Sub
 

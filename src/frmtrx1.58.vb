@@ -59,7 +59,7 @@ Partial Public Class Frmtrx1
 
                 End If
             Next
-            My.dui.menuutama.ghp.Text = fig.Text
+            My.dui.menuutama.lblsaldo.Text = fig.Text
 
         Catch ex As Exception
 
@@ -125,7 +125,7 @@ Partial Public Class Frmtrx1
 
                     xyz = Nothing
                     fig.Text = sabun.saldo
-                    My.dui.menuutama.ghp.Text = fig.Text
+                    My.dui.menuutama.lblsaldo.Text = fig.Text
                 ElseIf fnx.Text = "1" Then
                     'PRABAYAR PLNLOKET
                     Me.fhl.Items.Add(xyz)
@@ -166,7 +166,7 @@ Partial Public Class Frmtrx1
 
                     xyz = Nothing
                     fig.Text = sabun.saldo
-                    My.dui.menuutama.ghp.Text = fig.Text
+                    My.dui.menuutama.lblsaldo.Text = fig.Text
                 ElseIf fnx.Text = "2" Then
                     'PASCABAYAR PLNLOKET
                     Me.fhl.Items.Add(xyz)
@@ -207,7 +207,7 @@ Partial Public Class Frmtrx1
 
                     xyz = Nothing
                     fig.Text = sabun.saldo
-                    My.dui.menuutama.ghp.Text = fig.Text
+                    My.dui.menuutama.lblsaldo.Text = fig.Text
                 ElseIf fnx.Text = "3" Then
                     'PASCABAYAR RP PLNPOSPAID
                     Me.fhl.Items.Add(xyz)
@@ -251,7 +251,7 @@ Partial Public Class Frmtrx1
 
                     xyz = Nothing
                     fig.Text = sabun.saldo
-                    My.dui.menuutama.ghp.Text = fig.Text
+                    My.dui.menuutama.lblsaldo.Text = fig.Text
                 End If
             End If
 

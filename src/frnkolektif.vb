@@ -5,10 +5,10 @@ Public Class frnkolektif
     Private Sub frnkolektif_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Control.CheckForIllegalCrossThreadCalls = False
         My.Computer.FileSystem.CreateDirectory("\mdi")
-        If menuutama.gia.Text = "colllang3" Then
+        If menuutama.txtsw.Text = "colllang3" Then
             Me.BackColor = Color.DarkGoldenrod
         End If
-        If menuutama.gia.Text = "emeraldlang3" Then
+        If menuutama.txtsw.Text = "emeraldlang3" Then
             Me.BackColor = Color.DarkGreen
         End If
     End Sub
@@ -101,15 +101,15 @@ Public Class frnkolektif
         End If
     End Sub
     Public Sub TampilkanMenu()
-        menuutama.ggx.Visible = True
-        menuutama.gha.Visible = True
-        menuutama.ghc.Visible = True
-        menuutama.ghb.Visible = True
-        menuutama.ggy.Visible = True
-        menuutama.ggz.Visible = True
-        menuutama.ggw.Visible = True
-        menuutama.ggp.Enabled = True
-        menuutama.gho.Enabled = True
+        menuutama.btntrx.Visible = True
+        menuutama.btngantipassword.Visible = True
+        menuutama.btnkeluaraplikasi.Visible = True
+        menuutama.btnkolektif.Visible = True
+        menuutama.btnlaporan.Visible = True
+        menuutama.btnprinter.Visible = True
+        menuutama.panelinfo.Visible = True
+        menuutama.utility.Enabled = True
+        menuutama.ToolStripMenuItem2.Enabled = True
     End Sub
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         TampilkanMenu()
