@@ -36,7 +36,8 @@
 '   ref3, ref_id, ref_id2, refnumber, refnumber1, refca, refnum, trxid, jamtrx, tgl_trx, nama_trx,
 '   token, notoken, rptoken, info, reserve1, reserve6, status, ket, msn, idpel1, idpel2,
 '   nama_pelanggan, success}. Postpaid bills (kinds not in "prepaid") are paid once; prepaid kinds
-'   get a fresh 20-digit token with each payment.
+'   get a fresh 20-digit token with each payment. An inquiry is answered with this one object, not
+'   with the JSON array some list readers parse (their keys are hidden literals).
 ' rc: 00 done; 05 unknown user or request; 14 unknown customer; 51 balance too low; 55 wrong
 ' password/PIN; 88 bill already paid. Every refusal carries its message in rcm/pesan/message.
 Imports System.Globalization
