@@ -30,7 +30,7 @@ Partial Public Class Frmtrx1
             Fhk.Text = result.rc
             Fhd.Text = result.rcm
             If Fhk.Text = ("00") Then
-                lstprevhis.Items.Add(itm)
+                fhl.Items.Add(itm)
                 itm.SubItems.Add(result.rc)
                 itm.SubItems.Add(result.idpel)
                 itm.SubItems.Add(result.nama)
@@ -69,6 +69,7 @@ Partial Public Class Frmtrx1
 
     End Sub
 
+#If False Then
     Sub PrintPrev()
 
         Dim prwi As New PrintPreviewDialog
@@ -114,19 +115,21 @@ Partial Public Class Frmtrx1
 
         prwi.ShowDialog()
     End Sub
+#End If
 
 
     Sub PrinttV()
         Dim prwi As New PrintPreviewDialog
-        pdChicken2.DocumentName = ("")
-        pdChicken2.DefaultPageSettings.PaperSize = paperSize
+        ftu.DocumentName = ("")
+        ftu.DefaultPageSettings.PaperSize = bzg
 
         Dim mg As New Margins(0, 0, 0, 0)
-        pdChicken2.DefaultPageSettings.Margins = mg
+        ftu.DefaultPageSettings.Margins = mg
 
-        pdChicken2.Print()
+        ftu.Print()
     End Sub
 
+#If False Then
     Private Sub pdChicken_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles pdChicken.PrintPage
         Try
             lstprevhis.Select()
@@ -175,56 +178,57 @@ Partial Public Class Frmtrx1
         Catch ex As Exception
         End Try
     End Sub
+#End If
 
-    Private Sub pdChicken2_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles pdChicken2.PrintPage
+    Private Sub pdChicken2_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ftu.PrintPage
         Try
-            FindAndCreate.Select()
-            FindAndCreate.Items(0).Selected = True
+            fjv.Select()
+            fjv.Items(0).Selected = True
 
-            If FindAndCreate.SelectedItems.Count > 0 Then
+            If fjv.SelectedItems.Count > 0 Then
 
                 Dim font1 As New Font(("Courier"), (9))
-                Dim lineHeight As Single = printFont.GetHeight(e.Graphics)
+                Dim lineHeight As Single = bzf.GetHeight(e.Graphics)
                 Dim topMargin As Single = e.MarginBounds.Left
                 Dim yPos As Single = e.MarginBounds.Top
 
-                e.Graphics.DrawString(("Name : ") + Fjc.Text + ("/") + Fgt.Text + ("/") + FindAndCreate.SelectedItems(0).SubItems(1).Text + (" ") + FindAndCreate.SelectedItems(0).SubItems(2).Text, printFont, Brushes.Black, topMargin, yPos)
+                e.Graphics.DrawString(("Name : ") + Fjc.Text + ("/") + Fgt.Text + ("/") + fjv.SelectedItems(0).SubItems(1).Text + (" ") + fjv.SelectedItems(0).SubItems(2).Text, bzf, Brushes.Black, topMargin, yPos)
                 yPos += (lineHeight * 2)
                 e.Graphics.DrawString(("voucher Listrik PLN"), New Font(("Courier").ToString, (12), FontStyle.Bold), Brushes.Black, topMargin + (100), yPos)
                 yPos += (lineHeight * 1)
                 e.Graphics.DrawString(("STRUK"), New Font(("Courier").ToString, (12), FontStyle.Bold), Brushes.Black, topMargin + (100), yPos)
                 yPos += (lineHeight * 1)
 
-                e.Graphics.DrawString(("No Meter: ") + FindAndCreate.SelectedItems(0).SubItems(4).Text, printFont, Brushes.Black, topMargin, yPos)
-                e.Graphics.DrawString(("IDPEL: ") + FindAndCreate.SelectedItems(0).SubItems(19).Text, printFont, Brushes.Black, topMargin + (100), yPos)
+                e.Graphics.DrawString(("No Meter: ") + fjv.SelectedItems(0).SubItems(4).Text, bzf, Brushes.Black, topMargin, yPos)
+                e.Graphics.DrawString(("IDPEL: ") + fjv.SelectedItems(0).SubItems(19).Text, bzf, Brushes.Black, topMargin + (100), yPos)
                 yPos += lineHeight
-                e.Graphics.DrawString(("Merchant ID: ") + FindAndCreate.SelectedItems(0).SubItems(8).Text, printFont, Brushes.Black, topMargin, yPos)
-                e.Graphics.DrawString(("REFF ID: ") + FindAndCreate.SelectedItems(0).SubItems(11).Text, printFont, Brushes.Black, topMargin + (100), yPos)
+                e.Graphics.DrawString(("Merchant ID: ") + fjv.SelectedItems(0).SubItems(8).Text, bzf, Brushes.Black, topMargin, yPos)
+                e.Graphics.DrawString(("REFF ID: ") + fjv.SelectedItems(0).SubItems(11).Text, bzf, Brushes.Black, topMargin + (100), yPos)
                 yPos += lineHeight
-                e.Graphics.DrawString(("Harga : ") + FormatCurrency(FindAndCreate.SelectedItems(0).SubItems(6).Text), printFont, Brushes.Black, topMargin, yPos)
+                e.Graphics.DrawString(("Harga : ") + FormatCurrency(fjv.SelectedItems(0).SubItems(6).Text), bzf, Brushes.Black, topMargin, yPos)
                 yPos += (lineHeight * 2)
-                e.Graphics.DrawString(FindAndCreate.SelectedItems(0).SubItems(19).Text + ("Repeat"), printFont, Brushes.Black, topMargin, yPos)
+                e.Graphics.DrawString(fjv.SelectedItems(0).SubItems(19).Text + ("Repeat"), bzf, Brushes.Black, topMargin, yPos)
                 yPos += (lineHeight * 2)
-                e.Graphics.DrawString(("Admin Bank: ") + FormatCurrency(FindAndCreate.SelectedItems(0).SubItems(13).Text), printFont, Brushes.Black, topMargin, yPos)
+                e.Graphics.DrawString(("Admin Bank: ") + FormatCurrency(fjv.SelectedItems(0).SubItems(13).Text), bzf, Brushes.Black, topMargin, yPos)
                 yPos += (lineHeight * 2)
-                e.Graphics.DrawString(("TOTAL BAYAR: ") + FormatCurrency(FindAndCreate.SelectedItems(0).SubItems(16).Text), New Font(("Courier").ToString, (10), FontStyle.Bold), Brushes.Black, topMargin, yPos)
+                e.Graphics.DrawString(("TOTAL BAYAR: ") + FormatCurrency(fjv.SelectedItems(0).SubItems(16).Text), New Font(("Courier").ToString, (10), FontStyle.Bold), Brushes.Black, topMargin, yPos)
                 yPos += (lineHeight * 1)
-                e.Graphics.DrawString(("BILLING PLN"), printFont, Brushes.Black, topMargin, yPos)
+                e.Graphics.DrawString(("BILLING PLN"), bzf, Brushes.Black, topMargin, yPos)
                 yPos += (lineHeight * 1)
-                e.Graphics.DrawString(Fgu.Text + ("/") + Fgt.Text + ("/") + FindAndCreate.SelectedItems(0).SubItems(10).Text + (" /AO "), printFont, Brushes.Black, topMargin, yPos)
+                e.Graphics.DrawString(Fgu.Text + ("/") + Fgt.Text + ("/") + fjv.SelectedItems(0).SubItems(10).Text + (" /AO "), bzf, Brushes.Black, topMargin, yPos)
 
-                e.Graphics.DrawString(("ET"), printFont, Brushes.Black, topMargin + (100), yPos)
+                e.Graphics.DrawString(("ET"), bzf, Brushes.Black, topMargin + (100), yPos)
                 yPos += (lineHeight * 1)
             End If
 
-            FindAndCreate.Items.Remove(FindAndCreate.SelectedItems(0))
+            fjv.Items.Remove(fjv.SelectedItems(0))
 
         Catch ex As Exception
         End Try
     End Sub
 
     Sub Metode_Mdr_TOKEN_PLN()
-        If lstprevhis.Items(0).SubItems(1).Text = ("00") Then
+        If fhl.Items(0).SubItems(1).Text = ("00") Then
             If MDR_print.Text = ("") Then
                 PrintPrev()
 
@@ -257,7 +261,7 @@ Partial Public Class Frmtrx1
     End Sub
     Public Sub MultiPage_Mdr_TOKEN_PLNPRINT()
 
-        For i As Integer = 0 To lstprevhis.Items.Count - 1
+        For i As Integer = 0 To fhl.Items.Count - 1
             If Fqo.Text = ("4") Then
                 Dim pd As New PrintDialog
 
@@ -282,7 +286,7 @@ Partial Public Class Frmtrx1
 
 
     Public Sub MultiPage_Mdr_TOKEN_PLNPRINT_1()
-        For i As Integer = 0 To lstprevhis.Items.Count - 1
+        For i As Integer = 0 To fhl.Items.Count - 1
             If Fqo.Text = ("1") Then
                 Dim pd As New PrintDialog
 
@@ -300,7 +304,7 @@ Partial Public Class Frmtrx1
     End Sub
 
     Public Sub MultiPage_Mdr_TOKEN_PLNPRINT_2()
-        For i As Integer = 0 To lstprevhis.Items.Count - 1
+        For i As Integer = 0 To fhl.Items.Count - 1
             If Fqo.Text = ("1") Then
                 Dim pd As New PrintDialog
 
@@ -319,7 +323,7 @@ Partial Public Class Frmtrx1
 
     Public Sub Metode_Standar_TOKEN_PLN()
 
-        For i As Integer = 0 To lstprevhis.Items.Count - 1
+        For i As Integer = 0 To fhl.Items.Count - 1
             prtname = printerSetting.PrinterName
             PrintTOKEN_PLN_5(Fjn.Checked)
         Next

@@ -77,6 +77,7 @@ Partial Public Class Frmtrx1
 
 
     End Sub
+#If False Then
     Public Sub PerbaruiSaldo()
 
         Try
@@ -106,6 +107,7 @@ Partial Public Class Frmtrx1
 
         End Try
     End Sub
+#End If
 
     Public Sub CetakStruk()
         If fhl.Items(0).SubItems(1).Text = "00" Then

@@ -5,6 +5,7 @@ Imports Newtonsoft.Json
 Partial Public Class Frmtrx1
     Inherits System.Windows.Forms.Form
 
+#If False Then
     Public Sub cekplnpospsy()
         Dim dfss As Double
         Dim ao As Double
@@ -37,6 +38,7 @@ Partial Public Class Frmtrx1
         End If
 
     End Sub
+#End If
 
     Public Sub pasca2()
         Dim dfss As Double

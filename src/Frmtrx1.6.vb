@@ -7,6 +7,7 @@ Partial Public Class Frmtrx1
     Dim bzf As Font
     Dim cac As String
 
+#If False Then
     Private Sub PrintDocument2_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument2.PrintPage
         Try
             Me.lvwCustomers.Select()
@@ -238,4 +239,5 @@ Partial Public Class Frmtrx1
         cac = bwz.PrinterName
         printspoolerEnt(Me.txtisuue1.Checked)
     End Sub
+#End If
 End Class

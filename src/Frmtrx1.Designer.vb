@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Frmtrx1
     Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -8,80 +24,80 @@ Partial Class Frmtrx1
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frmtrx1))
-        Me.Label7 = New System.Windows.Forms.Label
-        Me.txtfind = New System.Windows.Forms.TextBox
-        Me.cbomode = New System.Windows.Forms.ComboBox
-        Me.Label6 = New System.Windows.Forms.Label
-        Me.cbosearch = New System.Windows.Forms.ComboBox
-        Me.Label5 = New System.Windows.Forms.Label
-        Me.TabControl1 = New System.Windows.Forms.TabControl
-        Me.TabPage1 = New System.Windows.Forms.TabPage
-        Me.Label40 = New System.Windows.Forms.Label
+        Me.fey = New System.Windows.Forms.Label
+        Me.fez = New System.Windows.Forms.TextBox
+        Me.ffa = New System.Windows.Forms.ComboBox
+        Me.ffb = New System.Windows.Forms.Label
+        Me.ffc = New System.Windows.Forms.ComboBox
+        Me.ffd = New System.Windows.Forms.Label
+        Me.ffe = New System.Windows.Forms.TabControl
+        Me.fff = New System.Windows.Forms.TabPage
+        Me.fhb = New System.Windows.Forms.Label
         Me.Label39 = New System.Windows.Forms.Label
         Me.Label38 = New System.Windows.Forms.Label
-        Me.txtcashrec = New System.Windows.Forms.TextBox
-        Me.txtpos = New System.Windows.Forms.TextBox
-        Me.txtcheckrec = New System.Windows.Forms.TextBox
-        Me.txtamex = New System.Windows.Forms.TextBox
-        Me.txtmasterrec = New System.Windows.Forms.TextBox
-        Me.txtnotvisarec = New System.Windows.Forms.TextBox
-        Me.txtvisarec = New System.Windows.Forms.TextBox
-        Me.txtvanrec = New System.Windows.Forms.TextBox
-        Me.txtchangerec = New System.Windows.Forms.TextBox
+        Me.fhd = New System.Windows.Forms.TextBox
+        Me.fhg = New System.Windows.Forms.TextBox
+        Me.fhk = New System.Windows.Forms.TextBox
+        Me.fig = New System.Windows.Forms.TextBox
+        Me.fik = New System.Windows.Forms.TextBox
+        Me.fiz = New System.Windows.Forms.TextBox
+        Me.fja = New System.Windows.Forms.TextBox
+        Me.fjb = New System.Windows.Forms.TextBox
+        Me.fjc = New System.Windows.Forms.TextBox
         Me.cmdtopup = New System.Windows.Forms.Button
-        Me.txttotalntx = New System.Windows.Forms.TextBox
-        Me.txtempname = New System.Windows.Forms.TextBox
-        Me.txtgratuity = New System.Windows.Forms.TextBox
-        Me.txtdepositrec = New System.Windows.Forms.TextBox
-        Me.Label23 = New System.Windows.Forms.Label
-        Me.Label3 = New System.Windows.Forms.Label
-        Me.btnSearch = New System.Windows.Forms.TextBox
-        Me.txtcashpvis = New System.Windows.Forms.TextBox
-        Me.txtcashpmast = New System.Windows.Forms.TextBox
-        Me.txtcashpamex = New System.Windows.Forms.TextBox
-        Me.txtdeposit = New System.Windows.Forms.TextBox
-        Me.txtchange = New System.Windows.Forms.TextBox
+        Me.fjd = New System.Windows.Forms.TextBox
+        Me.fjj = New System.Windows.Forms.TextBox
+        Me.fjl = New System.Windows.Forms.TextBox
+        Me.fjm = New System.Windows.Forms.TextBox
+        Me.fqo = New System.Windows.Forms.Label
+        Me.fri = New System.Windows.Forms.Label
+        Me.fjs = New System.Windows.Forms.TextBox
+        Me.flv = New System.Windows.Forms.TextBox
+        Me.flw = New System.Windows.Forms.TextBox
+        Me.fly = New System.Windows.Forms.TextBox
+        Me.fma = New System.Windows.Forms.TextBox
+        Me.fmg = New System.Windows.Forms.TextBox
         Me.txtvan = New System.Windows.Forms.Button
-        Me.txtcshp = New System.Windows.Forms.TextBox
-        Me.txtcash = New System.Windows.Forms.TextBox
-        Me.txtviscard = New System.Windows.Forms.TextBox
-        Me.txtother = New System.Windows.Forms.TextBox
-        Me.txtothers = New System.Windows.Forms.TextBox
-        Me.txtcheck = New System.Windows.Forms.TextBox
+        Me.fmh = New System.Windows.Forms.TextBox
+        Me.fmi = New System.Windows.Forms.TextBox
+        Me.fmm = New System.Windows.Forms.TextBox
+        Me.fmn = New System.Windows.Forms.TextBox
+        Me.fmo = New System.Windows.Forms.TextBox
+        Me.fmp = New System.Windows.Forms.TextBox
         Me.Button32 = New System.Windows.Forms.Button
-        Me.txtmastercard = New System.Windows.Forms.TextBox
+        Me.fmq = New System.Windows.Forms.TextBox
         Me.Label44 = New System.Windows.Forms.Label
-        Me.txtta = New System.Windows.Forms.Label
-        Me.TextBox32 = New System.Windows.Forms.TextBox
-        Me.TextBox33 = New System.Windows.Forms.TextBox
-        Me.TextBox34 = New System.Windows.Forms.TextBox
-        Me.TextBox35 = New System.Windows.Forms.TextBox
-        Me.TextBox36 = New System.Windows.Forms.TextBox
-        Me.TextBox37 = New System.Windows.Forms.TextBox
-        Me.TextBox38 = New System.Windows.Forms.TextBox
-        Me.TextBox39 = New System.Windows.Forms.TextBox
-        Me.TextBox40 = New System.Windows.Forms.TextBox
+        Me.fsl = New System.Windows.Forms.Label
+        Me.fmr = New System.Windows.Forms.TextBox
+        Me.fms = New System.Windows.Forms.TextBox
+        Me.fmt = New System.Windows.Forms.TextBox
+        Me.fmu = New System.Windows.Forms.TextBox
+        Me.fmw = New System.Windows.Forms.TextBox
+        Me.fmx = New System.Windows.Forms.TextBox
+        Me.fmz = New System.Windows.Forms.TextBox
+        Me.fna = New System.Windows.Forms.TextBox
+        Me.fnb = New System.Windows.Forms.TextBox
         Me.TextBox41 = New System.Windows.Forms.TextBox
-        Me.TextBox42 = New System.Windows.Forms.TextBox
-        Me.TextBox43 = New System.Windows.Forms.TextBox
-        Me.TextBox44 = New System.Windows.Forms.TextBox
-        Me.TextBox45 = New System.Windows.Forms.TextBox
-        Me.TextBox46 = New System.Windows.Forms.TextBox
-        Me.TextBox47 = New System.Windows.Forms.TextBox
-        Me.TextBox48 = New System.Windows.Forms.TextBox
-        Me.TextBox49 = New System.Windows.Forms.TextBox
-        Me.TextBox50 = New System.Windows.Forms.TextBox
-        Me.TextBox51 = New System.Windows.Forms.TextBox
-        Me.TextBox52 = New System.Windows.Forms.TextBox
+        Me.fnc = New System.Windows.Forms.TextBox
+        Me.fnd = New System.Windows.Forms.TextBox
+        Me.fne = New System.Windows.Forms.TextBox
+        Me.fng = New System.Windows.Forms.TextBox
+        Me.fnh = New System.Windows.Forms.TextBox
+        Me.fni = New System.Windows.Forms.TextBox
+        Me.fnm = New System.Windows.Forms.TextBox
+        Me.fnr = New System.Windows.Forms.TextBox
+        Me.fns = New System.Windows.Forms.TextBox
+        Me.fnt = New System.Windows.Forms.TextBox
+        Me.fnu = New System.Windows.Forms.TextBox
         Me.ListView2 = New System.Windows.Forms.ListView
         Me.ColumnHeader21 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader22 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader23 = New System.Windows.Forms.ColumnHeader
-        Me.TextBox53 = New System.Windows.Forms.TextBox
-        Me.TextBox54 = New System.Windows.Forms.TextBox
-        Me.TextBox55 = New System.Windows.Forms.TextBox
-        Me.txtcheckchange = New System.Windows.Forms.TextBox
-        Me.ListView1 = New System.Windows.Forms.ListView
+        Me.fnv = New System.Windows.Forms.TextBox
+        Me.fnw = New System.Windows.Forms.TextBox
+        Me.fnx = New System.Windows.Forms.TextBox
+        Me.foa = New System.Windows.Forms.TextBox
+        Me.fhl = New System.Windows.Forms.ListView
         Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader3 = New System.Windows.Forms.ColumnHeader
@@ -105,8 +121,8 @@ Partial Class Frmtrx1
         Me.cmsitems = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
         Me.Label36 = New System.Windows.Forms.Label
-        Me.txtuternorecs = New System.Windows.Forms.TextBox
-        Me.ListView4 = New System.Windows.Forms.ListView
+        Me.fob = New System.Windows.Forms.TextBox
+        Me.fjv = New System.Windows.Forms.ListView
         Me.ColumnHeader24 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader25 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader26 = New System.Windows.Forms.ColumnHeader
@@ -132,18 +148,18 @@ Partial Class Frmtrx1
         Me.ColumnHeader46 = New System.Windows.Forms.ColumnHeader
         Me.Label35 = New System.Windows.Forms.Label
         Me.txtpclose = New System.Windows.Forms.Button
-        Me.TextBox56 = New System.Windows.Forms.TextBox
+        Me.fqq = New System.Windows.Forms.TextBox
         Me.Label76 = New System.Windows.Forms.Label
         Me.Label34 = New System.Windows.Forms.Label
-        Me.TextBox57 = New System.Windows.Forms.TextBox
-        Me.TextBox58 = New System.Windows.Forms.TextBox
-        Me.TextBox59 = New System.Windows.Forms.TextBox
-        Me.TextBox60 = New System.Windows.Forms.TextBox
-        Me.TextBox61 = New System.Windows.Forms.TextBox
-        Me.TextBox62 = New System.Windows.Forms.TextBox
-        Me.TextBox63 = New System.Windows.Forms.TextBox
-        Me.TextBox64 = New System.Windows.Forms.TextBox
-        Me.TextBox65 = New System.Windows.Forms.TextBox
+        Me.frb = New System.Windows.Forms.TextBox
+        Me.frj = New System.Windows.Forms.TextBox
+        Me.frk = New System.Windows.Forms.TextBox
+        Me.frm = New System.Windows.Forms.TextBox
+        Me.frt = New System.Windows.Forms.TextBox
+        Me.fru = New System.Windows.Forms.TextBox
+        Me.frx = New System.Windows.Forms.TextBox
+        Me.fry = New System.Windows.Forms.TextBox
+        Me.frz = New System.Windows.Forms.TextBox
         Me.Button4 = New System.Windows.Forms.Button
         Me.chkSaveColumn = New System.Windows.Forms.Button
         Me.txttotalc = New System.Windows.Forms.Button
@@ -151,23 +167,23 @@ Partial Class Frmtrx1
         Me.txttotalv = New System.Windows.Forms.Button
         Me.txttotaltcashp = New System.Windows.Forms.Button
         Me.txttotalm = New System.Windows.Forms.Button
-        Me.txttotalchng = New System.Windows.Forms.Label
-        Me.txttotalpd = New System.Windows.Forms.TextBox
-        Me.txttotalg = New System.Windows.Forms.TextBox
-        Me.txttotald = New System.Windows.Forms.Label
-        Me.txttotalchk = New System.Windows.Forms.Button
-        Me.txttotalngtx = New System.Windows.Forms.Label
-        Me.txttotalucv = New System.Windows.Forms.Label
-        Me.txttotalmastercharge = New System.Windows.Forms.Button
-        Me.txttotalamex = New System.Windows.Forms.Button
-        Me.txttotalucm = New System.Windows.Forms.Button
-        Me.txttotalucam = New System.Windows.Forms.Label
-        Me.txtucashn = New System.Windows.Forms.Label
-        Me.txtucheckn = New System.Windows.Forms.Button
-        Me.txtucardn = New System.Windows.Forms.Button
-        Me.txtucamexn = New System.Windows.Forms.Label
-        Me.txtucashp = New System.Windows.Forms.Label
-        Me.TabPage2 = New System.Windows.Forms.TabPage
+        Me.ffg = New System.Windows.Forms.Label
+        Me.ffh = New System.Windows.Forms.TextBox
+        Me.ffi = New System.Windows.Forms.TextBox
+        Me.ffj = New System.Windows.Forms.Label
+        Me.ffk = New System.Windows.Forms.Button
+        Me.ffl = New System.Windows.Forms.Label
+        Me.ffm = New System.Windows.Forms.Label
+        Me.ffn = New System.Windows.Forms.Button
+        Me.ffo = New System.Windows.Forms.Button
+        Me.ffp = New System.Windows.Forms.Button
+        Me.ffq = New System.Windows.Forms.Label
+        Me.ffr = New System.Windows.Forms.Label
+        Me.ffs = New System.Windows.Forms.Button
+        Me.fft = New System.Windows.Forms.Button
+        Me.ffu = New System.Windows.Forms.Label
+        Me.ffv = New System.Windows.Forms.Label
+        Me.ffw = New System.Windows.Forms.TabPage
         Me.txtucheckp = New System.Windows.Forms.TextBox
         Me.Button5 = New System.Windows.Forms.TextBox
         Me.txtsplitdt = New System.Windows.Forms.Button
@@ -198,7 +214,7 @@ Partial Class Frmtrx1
         Me.ColumnHeader104 = New System.Windows.Forms.ColumnHeader
         Me.cmscheck = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ListView8 = New System.Windows.Forms.ListView
+        Me.fkt = New System.Windows.Forms.ListView
         Me.ColumnHeader105 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader106 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader107 = New System.Windows.Forms.ColumnHeader
@@ -225,13 +241,13 @@ Partial Class Frmtrx1
         Me.ComboBox9 = New System.Windows.Forms.ComboBox
         Me.Label43 = New System.Windows.Forms.Label
         Me.Label42 = New System.Windows.Forms.Label
-        Me.Button10 = New System.Windows.Forms.Button
-        Me.txtdseq = New System.Windows.Forms.Button
-        Me.Label41 = New System.Windows.Forms.Label
-        Me.Button34 = New System.Windows.Forms.Button
-        Me.TextBox66 = New System.Windows.Forms.TextBox
-        Me.Label77 = New System.Windows.Forms.Label
-        Me.dtpdt = New System.Windows.Forms.DateTimePicker
+        Me.ffx = New System.Windows.Forms.Button
+        Me.ffy = New System.Windows.Forms.Button
+        Me.ffz = New System.Windows.Forms.Label
+        Me.fga = New System.Windows.Forms.Button
+        Me.fgb = New System.Windows.Forms.TextBox
+        Me.fgc = New System.Windows.Forms.Label
+        Me.fgd = New System.Windows.Forms.DateTimePicker
         Me.TabPage3 = New System.Windows.Forms.TabPage
         Me.Button14 = New System.Windows.Forms.Button
         Me.txtpaynouternor = New System.Windows.Forms.TextBox
@@ -239,9 +255,9 @@ Partial Class Frmtrx1
         Me.txtpayingt = New System.Windows.Forms.TextBox
         Me.txtpayingnotxt = New System.Windows.Forms.TextBox
         Me.txtpayingno = New System.Windows.Forms.TextBox
-        Me.txtpayingno2 = New System.Windows.Forms.Button
-        Me.txtpayingid = New System.Windows.Forms.Button
-        Me.ListView9 = New System.Windows.Forms.ListView
+        Me.fgo = New System.Windows.Forms.Button
+        Me.fgp = New System.Windows.Forms.Button
+        Me.frn = New System.Windows.Forms.ListView
         Me.ColumnHeader128 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader129 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader130 = New System.Windows.Forms.ColumnHeader
@@ -269,7 +285,7 @@ Partial Class Frmtrx1
         Me.Label10 = New System.Windows.Forms.Label
         Me.TextBox67 = New System.Windows.Forms.TextBox
         Me.Label8 = New System.Windows.Forms.Label
-        Me.panvwtrx = New System.Windows.Forms.Panel
+        Me.fge = New System.Windows.Forms.Panel
         Me.Button35 = New System.Windows.Forms.Button
         Me.TextBox68 = New System.Windows.Forms.TextBox
         Me.TextBox69 = New System.Windows.Forms.TextBox
@@ -277,45 +293,45 @@ Partial Class Frmtrx1
         Me.TextBox71 = New System.Windows.Forms.TextBox
         Me.TextBox72 = New System.Windows.Forms.TextBox
         Me.TextBox73 = New System.Windows.Forms.TextBox
-        Me.Button36 = New System.Windows.Forms.Button
-        Me.Label78 = New System.Windows.Forms.Label
-        Me.Label79 = New System.Windows.Forms.Label
+        Me.fgf = New System.Windows.Forms.Button
+        Me.fgg = New System.Windows.Forms.Label
+        Me.fgh = New System.Windows.Forms.Label
         Me.Button15 = New System.Windows.Forms.Button
         Me.cmdshow = New System.Windows.Forms.Button
-        Me.Cmdpaymode = New System.Windows.Forms.TextBox
-        Me.BackgroundWorker1 = New System.ComponentModel.BackgroundWorker
+        Me.fgq = New System.Windows.Forms.TextBox
+        Me.fgy = New System.ComponentModel.BackgroundWorker
         Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
         Me.BackgroundWorker2 = New System.ComponentModel.BackgroundWorker
         Me.BackgroundWorker3 = New System.ComponentModel.BackgroundWorker
         Me.Button31 = New System.Windows.Forms.Button
-        Me.chkautomodepay = New System.Windows.Forms.CheckBox
-        Me.TextBox5 = New System.Windows.Forms.TextBox
-        Me.TextBox7 = New System.Windows.Forms.TextBox
-        Me.TextBox3 = New System.Windows.Forms.TextBox
+        Me.fjn = New System.Windows.Forms.CheckBox
+        Me.fsc = New System.Windows.Forms.TextBox
+        Me.fsd = New System.Windows.Forms.TextBox
+        Me.fse = New System.Windows.Forms.TextBox
         Me.BackgroundWorker4 = New System.ComponentModel.BackgroundWorker
-        Me.Label47 = New System.Windows.Forms.Label
+        Me.flr = New System.Windows.Forms.Label
         Me.ComboBox7 = New System.Windows.Forms.ComboBox
-        Me.Passwd = New System.Windows.Forms.TextBox
-        Me.TextBox11 = New System.Windows.Forms.TextBox
-        Me.TextBox13 = New System.Windows.Forms.TextBox
-        Me.TextBox14 = New System.Windows.Forms.TextBox
-        Me.TextBox2 = New System.Windows.Forms.TextBox
-        Me.Label72 = New System.Windows.Forms.Label
+        Me.fls = New System.Windows.Forms.TextBox
+        Me.fsf = New System.Windows.Forms.TextBox
+        Me.flz = New System.Windows.Forms.TextBox
+        Me.fmb = New System.Windows.Forms.TextBox
+        Me.fmd = New System.Windows.Forms.TextBox
+        Me.fmc = New System.Windows.Forms.Label
         Me.CheckBox1 = New System.Windows.Forms.CheckBox
         Me.Label70 = New System.Windows.Forms.Button
         Me.Button18 = New System.Windows.Forms.TextBox
-        Me.TextBox15 = New System.Windows.Forms.TextBox
+        Me.fgr = New System.Windows.Forms.TextBox
         Me.TextBox16 = New System.Windows.Forms.TextBox
-        Me.TextBox17 = New System.Windows.Forms.TextBox
-        Me.TextBox18 = New System.Windows.Forms.TextBox
-        Me.TextBox19 = New System.Windows.Forms.TextBox
-        Me.TextBox20 = New System.Windows.Forms.TextBox
-        Me.TextBox21 = New System.Windows.Forms.TextBox
-        Me.TextBox22 = New System.Windows.Forms.TextBox
-        Me.TextBox23 = New System.Windows.Forms.TextBox
-        Me.TextBox24 = New System.Windows.Forms.TextBox
-        Me.TextBox25 = New System.Windows.Forms.TextBox
-        Me.TextBox26 = New System.Windows.Forms.TextBox
+        Me.fgt = New System.Windows.Forms.TextBox
+        Me.fgu = New System.Windows.Forms.TextBox
+        Me.fgv = New System.Windows.Forms.TextBox
+        Me.fgw = New System.Windows.Forms.TextBox
+        Me.fgx = New System.Windows.Forms.TextBox
+        Me.fgz = New System.Windows.Forms.TextBox
+        Me.fha = New System.Windows.Forms.TextBox
+        Me.fnj = New System.Windows.Forms.TextBox
+        Me.fnl = New System.Windows.Forms.TextBox
+        Me.frl = New System.Windows.Forms.TextBox
         Me.TextBox27 = New System.Windows.Forms.TextBox
         Me.TextBox28 = New System.Windows.Forms.TextBox
         Me.TextBox29 = New System.Windows.Forms.TextBox
@@ -325,11 +341,11 @@ Partial Class Frmtrx1
         Me.TextBox75 = New System.Windows.Forms.TextBox
         Me.TextBox76 = New System.Windows.Forms.TextBox
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
-        Me.cmbcheckupdate = New System.Windows.Forms.ComboBox
-        Me.Label48 = New System.Windows.Forms.Label
+        Me.fnz = New System.Windows.Forms.ComboBox
+        Me.fny = New System.Windows.Forms.Label
         Me.txragno = New System.Windows.Forms.TextBox
         Me.BackgroundWorker5 = New System.ComponentModel.BackgroundWorker
-        Me.Panel2 = New System.Windows.Forms.Panel
+        Me.fpp = New System.Windows.Forms.Panel
         Me.Label51 = New System.Windows.Forms.Label
         Me.Label53 = New System.Windows.Forms.Label
         Me.Button19 = New System.Windows.Forms.Button
@@ -343,16 +359,16 @@ Partial Class Frmtrx1
         Me.ColumnHeader188 = New System.Windows.Forms.ColumnHeader
         Me.Label54 = New System.Windows.Forms.Label
         Me.ProgressBar1 = New System.Windows.Forms.ProgressBar
-        Me.Label55 = New System.Windows.Forms.Label
-        Me.PictureBox2 = New System.Windows.Forms.PictureBox
-        Me.ListView13 = New System.Windows.Forms.ListView
+        Me.fqd = New System.Windows.Forms.Label
+        Me.fqe = New System.Windows.Forms.PictureBox
+        Me.fqf = New System.Windows.Forms.ListView
         Me.ColumnHeader189 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader190 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader191 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader192 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader193 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader194 = New System.Windows.Forms.ColumnHeader
-        Me.PanCbalan = New System.Windows.Forms.Panel
+        Me.frp = New System.Windows.Forms.Panel
         Me.Button23 = New System.Windows.Forms.Button
         Me.Button22 = New System.Windows.Forms.Button
         Me.Button21 = New System.Windows.Forms.Button
@@ -362,244 +378,281 @@ Partial Class Frmtrx1
         Me.TextBox12 = New System.Windows.Forms.TextBox
         Me.Button27 = New System.Windows.Forms.Button
         Me.Button28 = New System.Windows.Forms.Button
-        Me.Label56 = New System.Windows.Forms.Label
-        Me.ComboBox10 = New System.Windows.Forms.ComboBox
-        Me.TabControl1.SuspendLayout()
-        Me.TabPage1.SuspendLayout()
+        Me.fsq = New System.Windows.Forms.Label
+        Me.fsp = New System.Windows.Forms.ComboBox
+        Me.fsr = New System.Drawing.Printing.PrintDocument
+        Me.fss = New System.Drawing.Printing.PrintDocument
+        Me.fst = New System.Drawing.Printing.PrintDocument
+        Me.fsu = New System.Drawing.Printing.PrintDocument
+        Me.fsv = New System.Drawing.Printing.PrintDocument
+        Me.fsw = New System.Drawing.Printing.PrintDocument
+        Me.fsx = New System.Drawing.Printing.PrintDocument
+        Me.fsy = New System.Drawing.Printing.PrintDocument
+        Me.fsz = New System.Drawing.Printing.PrintDocument
+        Me.fta = New System.Drawing.Printing.PrintDocument
+        Me.ftb = New System.Drawing.Printing.PrintDocument
+        Me.ftc = New System.Drawing.Printing.PrintDocument
+        Me.ftd = New System.Drawing.Printing.PrintDocument
+        Me.fte = New System.Drawing.Printing.PrintDocument
+        Me.ftf = New System.Drawing.Printing.PrintDocument
+        Me.ftg = New System.Drawing.Printing.PrintDocument
+        Me.fth = New System.Drawing.Printing.PrintDocument
+        Me.fti = New System.Drawing.Printing.PrintDocument
+        Me.ftj = New System.Drawing.Printing.PrintDocument
+        Me.ftk = New System.Drawing.Printing.PrintDocument
+        Me.ftl = New System.Drawing.Printing.PrintDocument
+        Me.ftm = New System.Drawing.Printing.PrintDocument
+        Me.ftn = New System.Drawing.Printing.PrintDocument
+        Me.fto = New System.Drawing.Printing.PrintDocument
+        Me.ftp = New System.Drawing.Printing.PrintDocument
+        Me.ftq = New System.Drawing.Printing.PrintDocument
+        Me.ftr = New System.Drawing.Printing.PrintDocument
+        Me.fts = New System.Drawing.Printing.PrintDocument
+        Me.ftt = New System.Drawing.Printing.PrintDocument
+        Me.ftu = New System.Drawing.Printing.PrintDocument
+        Me.ftv = New System.Drawing.Printing.PrintDocument
+        Me.ftw = New System.Drawing.Printing.PrintDocument
+        Me.ftx = New System.Drawing.Printing.PrintDocument
+        Me.fty = New System.Drawing.Printing.PrintDocument
+        Me.ftz = New System.Drawing.Printing.PrintDocument
+        Me.fua = New System.Drawing.Printing.PrintDocument
+        Me.fub = New System.Drawing.Printing.PrintDocument
+        Me.ffe.SuspendLayout()
+        Me.fff.SuspendLayout()
         Me.cmsitems.SuspendLayout()
-        Me.TabPage2.SuspendLayout()
+        Me.ffw.SuspendLayout()
         Me.cmscheck.SuspendLayout()
         Me.TabPage3.SuspendLayout()
-        Me.panvwtrx.SuspendLayout()
-        Me.Panel2.SuspendLayout()
+        Me.fge.SuspendLayout()
+        Me.fpp.SuspendLayout()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.PanCbalan.SuspendLayout()
+        CType(Me.fqe, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.frp.SuspendLayout()
         CType(Me.ErrorProvider1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'Label7
+        'fey
         '
-        Me.Label7.AutoSize = True
-        Me.Label7.BackColor = System.Drawing.Color.Green
-        Me.Label7.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Label7.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label7.ForeColor = System.Drawing.Color.White
-        Me.Label7.Location = New System.Drawing.Point(17, 130)
-        Me.Label7.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label7.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Label7.Size = New System.Drawing.Size(141, 27)
-        Me.Label7.TabIndex = 414
-        Me.Label7.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fey.AutoSize = True
+        Me.fey.BackColor = System.Drawing.Color.Green
+        Me.fey.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.fey.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fey.ForeColor = System.Drawing.Color.White
+        Me.fey.Location = New System.Drawing.Point(17, 130)
+        Me.fey.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.fey.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fey.Size = New System.Drawing.Size(141, 27)
+        Me.fey.TabIndex = 414
+        Me.fey.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         '
-        'txtfind
+        'fez
         '
-        Me.txtfind.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtfind.Location = New System.Drawing.Point(168, 170)
-        Me.txtfind.Margin = New System.Windows.Forms.Padding(4)
-        Me.txtfind.MaxLength = 20
-        Me.txtfind.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtfind.Size = New System.Drawing.Size(304, 30)
-        Me.txtfind.TabIndex = 413
+        Me.fez.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fez.Location = New System.Drawing.Point(168, 170)
+        Me.fez.Margin = New System.Windows.Forms.Padding(4)
+        Me.fez.MaxLength = 20
+        Me.fez.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fez.Size = New System.Drawing.Size(304, 30)
+        Me.fez.TabIndex = 413
         '
-        'cbomode
+        'ffa
         '
-        Me.cbomode.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
-        Me.cbomode.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
-        Me.cbomode.DropDownHeight = 350
-        Me.cbomode.DropDownWidth = 300
-        Me.cbomode.Enabled = False
-        Me.cbomode.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me.cbomode.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cbomode.FormattingEnabled = True
-        Me.cbomode.IntegralHeight = False
-        Me.cbomode.ItemHeight = 25
-        Me.cbomode.Location = New System.Drawing.Point(169, 128)
-        Me.cbomode.Margin = New System.Windows.Forms.Padding(4)
-        Me.cbomode.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.cbomode.Size = New System.Drawing.Size(303, 33)
-        Me.cbomode.TabIndex = 412
+        Me.ffa.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
+        Me.ffa.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
+        Me.ffa.DropDownHeight = 350
+        Me.ffa.DropDownWidth = 300
+        Me.ffa.Enabled = False
+        Me.ffa.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.ffa.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ffa.FormattingEnabled = True
+        Me.ffa.IntegralHeight = False
+        Me.ffa.ItemHeight = 25
+        Me.ffa.Location = New System.Drawing.Point(169, 128)
+        Me.ffa.Margin = New System.Windows.Forms.Padding(4)
+        Me.ffa.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffa.Size = New System.Drawing.Size(303, 33)
+        Me.ffa.TabIndex = 412
         '
-        'Label6
+        'ffb
         '
-        Me.Label6.AutoSize = True
-        Me.Label6.BackColor = System.Drawing.Color.Green
-        Me.Label6.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Label6.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label6.ForeColor = System.Drawing.Color.White
-        Me.Label6.Location = New System.Drawing.Point(17, 172)
-        Me.Label6.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label6.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Label6.Size = New System.Drawing.Size(139, 27)
-        Me.Label6.TabIndex = 411
-        Me.Label6.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffb.AutoSize = True
+        Me.ffb.BackColor = System.Drawing.Color.Green
+        Me.ffb.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.ffb.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ffb.ForeColor = System.Drawing.Color.White
+        Me.ffb.Location = New System.Drawing.Point(17, 172)
+        Me.ffb.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.ffb.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffb.Size = New System.Drawing.Size(139, 27)
+        Me.ffb.TabIndex = 411
+        Me.ffb.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         '
-        'cbosearch
+        'ffc
         '
-        Me.cbosearch.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
-        Me.cbosearch.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
-        Me.cbosearch.DropDownHeight = 400
-        Me.cbosearch.DropDownWidth = 240
-        Me.cbosearch.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me.cbosearch.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cbosearch.FormattingEnabled = True
-        Me.cbosearch.IntegralHeight = False
-        Me.cbosearch.Items.AddRange(New Object() {System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))})
-        Me.cbosearch.Location = New System.Drawing.Point(168, 85)
-        Me.cbosearch.Margin = New System.Windows.Forms.Padding(4)
-        Me.cbosearch.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.cbosearch.Size = New System.Drawing.Size(304, 33)
-        Me.cbosearch.TabIndex = 410
+        Me.ffc.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
+        Me.ffc.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
+        Me.ffc.DropDownHeight = 400
+        Me.ffc.DropDownWidth = 240
+        Me.ffc.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.ffc.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ffc.FormattingEnabled = True
+        Me.ffc.IntegralHeight = False
+        Me.ffc.Items.AddRange(New Object() {System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))})
+        Me.ffc.Location = New System.Drawing.Point(168, 85)
+        Me.ffc.Margin = New System.Windows.Forms.Padding(4)
+        Me.ffc.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffc.Size = New System.Drawing.Size(304, 33)
+        Me.ffc.TabIndex = 410
         '
-        'Label5
+        'ffd
         '
-        Me.Label5.AutoSize = True
-        Me.Label5.BackColor = System.Drawing.Color.Green
-        Me.Label5.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Label5.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label5.ForeColor = System.Drawing.Color.White
-        Me.Label5.Location = New System.Drawing.Point(16, 90)
-        Me.Label5.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label5.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Label5.Size = New System.Drawing.Size(141, 27)
-        Me.Label5.TabIndex = 409
-        Me.Label5.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffd.AutoSize = True
+        Me.ffd.BackColor = System.Drawing.Color.Green
+        Me.ffd.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.ffd.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ffd.ForeColor = System.Drawing.Color.White
+        Me.ffd.Location = New System.Drawing.Point(16, 90)
+        Me.ffd.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.ffd.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffd.Size = New System.Drawing.Size(141, 27)
+        Me.ffd.TabIndex = 409
+        Me.ffd.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         '
-        'TabControl1
+        'ffe
         '
-        Me.TabControl1.Controls.Add(Me.TabPage1)
-        Me.TabControl1.Controls.Add(Me.TabPage2)
-        Me.TabControl1.Controls.Add(Me.TabPage3)
-        Me.TabControl1.Location = New System.Drawing.Point(3, 265)
-        Me.TabControl1.Margin = New System.Windows.Forms.Padding(4)
-        Me.TabControl1.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TabControl1.SelectedIndex = 0
-        Me.TabControl1.Size = New System.Drawing.Size(1381, 448)
-        Me.TabControl1.TabIndex = 450
+        Me.ffe.Controls.Add(Me.fff)
+        Me.ffe.Controls.Add(Me.ffw)
+        Me.ffe.Controls.Add(Me.TabPage3)
+        Me.ffe.Location = New System.Drawing.Point(3, 265)
+        Me.ffe.Margin = New System.Windows.Forms.Padding(4)
+        Me.ffe.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffe.SelectedIndex = 0
+        Me.ffe.Size = New System.Drawing.Size(1381, 448)
+        Me.ffe.TabIndex = 450
         '
-        'TabPage1
+        'fff
         '
-        Me.TabPage1.Controls.Add(Me.Label40)
-        Me.TabPage1.Controls.Add(Me.Label39)
-        Me.TabPage1.Controls.Add(Me.Label38)
-        Me.TabPage1.Controls.Add(Me.txtcashrec)
-        Me.TabPage1.Controls.Add(Me.txtpos)
-        Me.TabPage1.Controls.Add(Me.txtcheckrec)
-        Me.TabPage1.Controls.Add(Me.txtamex)
-        Me.TabPage1.Controls.Add(Me.txtmasterrec)
-        Me.TabPage1.Controls.Add(Me.txtnotvisarec)
-        Me.TabPage1.Controls.Add(Me.txtvisarec)
-        Me.TabPage1.Controls.Add(Me.txtvanrec)
-        Me.TabPage1.Controls.Add(Me.txtchangerec)
-        Me.TabPage1.Controls.Add(Me.cmdtopup)
-        Me.TabPage1.Controls.Add(Me.txttotalntx)
-        Me.TabPage1.Controls.Add(Me.txtempname)
-        Me.TabPage1.Controls.Add(Me.txtgratuity)
-        Me.TabPage1.Controls.Add(Me.txtdepositrec)
-        Me.TabPage1.Controls.Add(Me.Label23)
-        Me.TabPage1.Controls.Add(Me.Label3)
-        Me.TabPage1.Controls.Add(Me.btnSearch)
-        Me.TabPage1.Controls.Add(Me.txtcashpvis)
-        Me.TabPage1.Controls.Add(Me.txtcashpmast)
-        Me.TabPage1.Controls.Add(Me.txtcashpamex)
-        Me.TabPage1.Controls.Add(Me.txtdeposit)
-        Me.TabPage1.Controls.Add(Me.txtchange)
-        Me.TabPage1.Controls.Add(Me.txtvan)
-        Me.TabPage1.Controls.Add(Me.txtcshp)
-        Me.TabPage1.Controls.Add(Me.txtcash)
-        Me.TabPage1.Controls.Add(Me.txtviscard)
-        Me.TabPage1.Controls.Add(Me.txtother)
-        Me.TabPage1.Controls.Add(Me.txtothers)
-        Me.TabPage1.Controls.Add(Me.txtcheck)
-        Me.TabPage1.Controls.Add(Me.Button32)
-        Me.TabPage1.Controls.Add(Me.txtmastercard)
-        Me.TabPage1.Controls.Add(Me.Label44)
-        Me.TabPage1.Controls.Add(Me.txtta)
-        Me.TabPage1.Controls.Add(Me.TextBox32)
-        Me.TabPage1.Controls.Add(Me.TextBox33)
-        Me.TabPage1.Controls.Add(Me.TextBox34)
-        Me.TabPage1.Controls.Add(Me.TextBox35)
-        Me.TabPage1.Controls.Add(Me.TextBox36)
-        Me.TabPage1.Controls.Add(Me.TextBox37)
-        Me.TabPage1.Controls.Add(Me.TextBox38)
-        Me.TabPage1.Controls.Add(Me.TextBox39)
-        Me.TabPage1.Controls.Add(Me.TextBox40)
-        Me.TabPage1.Controls.Add(Me.TextBox41)
-        Me.TabPage1.Controls.Add(Me.TextBox42)
-        Me.TabPage1.Controls.Add(Me.TextBox43)
-        Me.TabPage1.Controls.Add(Me.TextBox44)
-        Me.TabPage1.Controls.Add(Me.TextBox45)
-        Me.TabPage1.Controls.Add(Me.TextBox46)
-        Me.TabPage1.Controls.Add(Me.TextBox47)
-        Me.TabPage1.Controls.Add(Me.TextBox48)
-        Me.TabPage1.Controls.Add(Me.TextBox49)
-        Me.TabPage1.Controls.Add(Me.TextBox50)
-        Me.TabPage1.Controls.Add(Me.TextBox51)
-        Me.TabPage1.Controls.Add(Me.TextBox52)
-        Me.TabPage1.Controls.Add(Me.ListView2)
-        Me.TabPage1.Controls.Add(Me.TextBox53)
-        Me.TabPage1.Controls.Add(Me.TextBox54)
-        Me.TabPage1.Controls.Add(Me.TextBox55)
-        Me.TabPage1.Controls.Add(Me.txtcheckchange)
-        Me.TabPage1.Controls.Add(Me.ListView1)
-        Me.TabPage1.Controls.Add(Me.Label36)
-        Me.TabPage1.Controls.Add(Me.txtuternorecs)
-        Me.TabPage1.Controls.Add(Me.ListView4)
-        Me.TabPage1.Controls.Add(Me.Label35)
-        Me.TabPage1.Controls.Add(Me.txtpclose)
-        Me.TabPage1.Controls.Add(Me.TextBox56)
-        Me.TabPage1.Controls.Add(Me.Label76)
-        Me.TabPage1.Controls.Add(Me.Label34)
-        Me.TabPage1.Controls.Add(Me.TextBox57)
-        Me.TabPage1.Controls.Add(Me.TextBox58)
-        Me.TabPage1.Controls.Add(Me.TextBox59)
-        Me.TabPage1.Controls.Add(Me.TextBox60)
-        Me.TabPage1.Controls.Add(Me.TextBox61)
-        Me.TabPage1.Controls.Add(Me.TextBox62)
-        Me.TabPage1.Controls.Add(Me.TextBox63)
-        Me.TabPage1.Controls.Add(Me.TextBox64)
-        Me.TabPage1.Controls.Add(Me.TextBox65)
-        Me.TabPage1.Controls.Add(Me.Button4)
-        Me.TabPage1.Controls.Add(Me.chkSaveColumn)
-        Me.TabPage1.Controls.Add(Me.txttotalc)
-        Me.TabPage1.Controls.Add(Me.txttotaltcash)
-        Me.TabPage1.Controls.Add(Me.txttotalv)
-        Me.TabPage1.Controls.Add(Me.txttotaltcashp)
-        Me.TabPage1.Controls.Add(Me.txttotalm)
-        Me.TabPage1.Controls.Add(Me.txttotalchng)
-        Me.TabPage1.Controls.Add(Me.txttotalpd)
-        Me.TabPage1.Controls.Add(Me.txttotalg)
-        Me.TabPage1.Controls.Add(Me.txttotald)
-        Me.TabPage1.Controls.Add(Me.txttotalchk)
-        Me.TabPage1.Controls.Add(Me.txttotalngtx)
-        Me.TabPage1.Controls.Add(Me.txttotalucv)
-        Me.TabPage1.Controls.Add(Me.txttotalmastercharge)
-        Me.TabPage1.Controls.Add(Me.txttotalamex)
-        Me.TabPage1.Controls.Add(Me.txttotalucm)
-        Me.TabPage1.Controls.Add(Me.txttotalucam)
-        Me.TabPage1.Controls.Add(Me.txtucashn)
-        Me.TabPage1.Controls.Add(Me.txtucheckn)
-        Me.TabPage1.Controls.Add(Me.txtucardn)
-        Me.TabPage1.Controls.Add(Me.txtucamexn)
-        Me.TabPage1.Controls.Add(Me.txtucashp)
-        Me.TabPage1.Location = New System.Drawing.Point(4, 25)
-        Me.TabPage1.Margin = New System.Windows.Forms.Padding(4)
-        Me.TabPage1.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TabPage1.Padding = New System.Windows.Forms.Padding(4)
-        Me.TabPage1.Size = New System.Drawing.Size(1373, 419)
-        Me.TabPage1.TabIndex = 0
-        Me.TabPage1.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TabPage1.UseVisualStyleBackColor = True
+        Me.fff.Controls.Add(Me.fhb)
+        Me.fff.Controls.Add(Me.Label39)
+        Me.fff.Controls.Add(Me.Label38)
+        Me.fff.Controls.Add(Me.fhd)
+        Me.fff.Controls.Add(Me.fhg)
+        Me.fff.Controls.Add(Me.fhk)
+        Me.fff.Controls.Add(Me.fig)
+        Me.fff.Controls.Add(Me.fik)
+        Me.fff.Controls.Add(Me.fiz)
+        Me.fff.Controls.Add(Me.fja)
+        Me.fff.Controls.Add(Me.fjb)
+        Me.fff.Controls.Add(Me.fjc)
+        Me.fff.Controls.Add(Me.cmdtopup)
+        Me.fff.Controls.Add(Me.fjd)
+        Me.fff.Controls.Add(Me.fjj)
+        Me.fff.Controls.Add(Me.fjl)
+        Me.fff.Controls.Add(Me.fjm)
+        Me.fff.Controls.Add(Me.fqo)
+        Me.fff.Controls.Add(Me.fri)
+        Me.fff.Controls.Add(Me.fjs)
+        Me.fff.Controls.Add(Me.flv)
+        Me.fff.Controls.Add(Me.flw)
+        Me.fff.Controls.Add(Me.fly)
+        Me.fff.Controls.Add(Me.fma)
+        Me.fff.Controls.Add(Me.fmg)
+        Me.fff.Controls.Add(Me.txtvan)
+        Me.fff.Controls.Add(Me.fmh)
+        Me.fff.Controls.Add(Me.fmi)
+        Me.fff.Controls.Add(Me.fmm)
+        Me.fff.Controls.Add(Me.fmn)
+        Me.fff.Controls.Add(Me.fmo)
+        Me.fff.Controls.Add(Me.fmp)
+        Me.fff.Controls.Add(Me.Button32)
+        Me.fff.Controls.Add(Me.fmq)
+        Me.fff.Controls.Add(Me.Label44)
+        Me.fff.Controls.Add(Me.fsl)
+        Me.fff.Controls.Add(Me.fmr)
+        Me.fff.Controls.Add(Me.fms)
+        Me.fff.Controls.Add(Me.fmt)
+        Me.fff.Controls.Add(Me.fmu)
+        Me.fff.Controls.Add(Me.fmw)
+        Me.fff.Controls.Add(Me.fmx)
+        Me.fff.Controls.Add(Me.fmz)
+        Me.fff.Controls.Add(Me.fna)
+        Me.fff.Controls.Add(Me.fnb)
+        Me.fff.Controls.Add(Me.TextBox41)
+        Me.fff.Controls.Add(Me.fnc)
+        Me.fff.Controls.Add(Me.fnd)
+        Me.fff.Controls.Add(Me.fne)
+        Me.fff.Controls.Add(Me.fng)
+        Me.fff.Controls.Add(Me.fnh)
+        Me.fff.Controls.Add(Me.fni)
+        Me.fff.Controls.Add(Me.fnm)
+        Me.fff.Controls.Add(Me.fnr)
+        Me.fff.Controls.Add(Me.fns)
+        Me.fff.Controls.Add(Me.fnt)
+        Me.fff.Controls.Add(Me.fnu)
+        Me.fff.Controls.Add(Me.ListView2)
+        Me.fff.Controls.Add(Me.fnv)
+        Me.fff.Controls.Add(Me.fnw)
+        Me.fff.Controls.Add(Me.fnx)
+        Me.fff.Controls.Add(Me.foa)
+        Me.fff.Controls.Add(Me.fhl)
+        Me.fff.Controls.Add(Me.Label36)
+        Me.fff.Controls.Add(Me.fob)
+        Me.fff.Controls.Add(Me.fjv)
+        Me.fff.Controls.Add(Me.Label35)
+        Me.fff.Controls.Add(Me.txtpclose)
+        Me.fff.Controls.Add(Me.fqq)
+        Me.fff.Controls.Add(Me.Label76)
+        Me.fff.Controls.Add(Me.Label34)
+        Me.fff.Controls.Add(Me.frb)
+        Me.fff.Controls.Add(Me.frj)
+        Me.fff.Controls.Add(Me.frk)
+        Me.fff.Controls.Add(Me.frm)
+        Me.fff.Controls.Add(Me.frt)
+        Me.fff.Controls.Add(Me.fru)
+        Me.fff.Controls.Add(Me.frx)
+        Me.fff.Controls.Add(Me.fry)
+        Me.fff.Controls.Add(Me.frz)
+        Me.fff.Controls.Add(Me.Button4)
+        Me.fff.Controls.Add(Me.chkSaveColumn)
+        Me.fff.Controls.Add(Me.txttotalc)
+        Me.fff.Controls.Add(Me.txttotaltcash)
+        Me.fff.Controls.Add(Me.txttotalv)
+        Me.fff.Controls.Add(Me.txttotaltcashp)
+        Me.fff.Controls.Add(Me.txttotalm)
+        Me.fff.Controls.Add(Me.ffg)
+        Me.fff.Controls.Add(Me.ffh)
+        Me.fff.Controls.Add(Me.ffi)
+        Me.fff.Controls.Add(Me.ffj)
+        Me.fff.Controls.Add(Me.ffk)
+        Me.fff.Controls.Add(Me.ffl)
+        Me.fff.Controls.Add(Me.ffm)
+        Me.fff.Controls.Add(Me.ffn)
+        Me.fff.Controls.Add(Me.ffo)
+        Me.fff.Controls.Add(Me.ffp)
+        Me.fff.Controls.Add(Me.ffq)
+        Me.fff.Controls.Add(Me.ffr)
+        Me.fff.Controls.Add(Me.ffs)
+        Me.fff.Controls.Add(Me.fft)
+        Me.fff.Controls.Add(Me.ffu)
+        Me.fff.Controls.Add(Me.ffv)
+        Me.fff.Location = New System.Drawing.Point(4, 25)
+        Me.fff.Margin = New System.Windows.Forms.Padding(4)
+        Me.fff.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fff.Padding = New System.Windows.Forms.Padding(4)
+        Me.fff.Size = New System.Drawing.Size(1373, 419)
+        Me.fff.TabIndex = 0
+        Me.fff.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fff.UseVisualStyleBackColor = True
         '
-        'Label40
+        'fhb
         '
-        Me.Label40.AutoSize = True
-        Me.Label40.Location = New System.Drawing.Point(146, 390)
-        Me.Label40.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Label40.Size = New System.Drawing.Size(60, 17)
-        Me.Label40.TabIndex = 536
-        Me.Label40.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Label40.Visible = False
+        Me.fhb.AutoSize = True
+        Me.fhb.Location = New System.Drawing.Point(146, 390)
+        Me.fhb.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fhb.Size = New System.Drawing.Size(60, 17)
+        Me.fhb.TabIndex = 536
+        Me.fhb.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fhb.Visible = False
         '
         'Label39
         '
@@ -621,84 +674,84 @@ Partial Class Frmtrx1
         Me.Label38.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.Label38.Visible = False
         '
-        'txtcashrec
+        'fhd
         '
-        Me.txtcashrec.Location = New System.Drawing.Point(728, 260)
-        Me.txtcashrec.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtcashrec.Size = New System.Drawing.Size(100, 22)
-        Me.txtcashrec.TabIndex = 533
-        Me.txtcashrec.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtcashrec.Visible = False
+        Me.fhd.Location = New System.Drawing.Point(728, 260)
+        Me.fhd.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fhd.Size = New System.Drawing.Size(100, 22)
+        Me.fhd.TabIndex = 533
+        Me.fhd.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fhd.Visible = False
         '
-        'txtpos
+        'fhg
         '
-        Me.txtpos.Location = New System.Drawing.Point(345, 46)
-        Me.txtpos.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtpos.Size = New System.Drawing.Size(100, 22)
-        Me.txtpos.TabIndex = 532
-        Me.txtpos.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtpos.Visible = False
+        Me.fhg.Location = New System.Drawing.Point(345, 46)
+        Me.fhg.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fhg.Size = New System.Drawing.Size(100, 22)
+        Me.fhg.TabIndex = 532
+        Me.fhg.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fhg.Visible = False
         '
-        'txtcheckrec
+        'fhk
         '
-        Me.txtcheckrec.Location = New System.Drawing.Point(185, 78)
-        Me.txtcheckrec.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtcheckrec.Size = New System.Drawing.Size(100, 22)
-        Me.txtcheckrec.TabIndex = 531
-        Me.txtcheckrec.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtcheckrec.Visible = False
+        Me.fhk.Location = New System.Drawing.Point(185, 78)
+        Me.fhk.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fhk.Size = New System.Drawing.Size(100, 22)
+        Me.fhk.TabIndex = 531
+        Me.fhk.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fhk.Visible = False
         '
-        'txtamex
+        'fig
         '
-        Me.txtamex.Location = New System.Drawing.Point(345, 203)
-        Me.txtamex.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtamex.Size = New System.Drawing.Size(100, 22)
-        Me.txtamex.TabIndex = 530
-        Me.txtamex.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtamex.Visible = False
+        Me.fig.Location = New System.Drawing.Point(345, 203)
+        Me.fig.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fig.Size = New System.Drawing.Size(100, 22)
+        Me.fig.TabIndex = 530
+        Me.fig.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fig.Visible = False
         '
-        'txtmasterrec
+        'fik
         '
-        Me.txtmasterrec.Location = New System.Drawing.Point(373, 88)
-        Me.txtmasterrec.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtmasterrec.Size = New System.Drawing.Size(100, 22)
-        Me.txtmasterrec.TabIndex = 529
-        Me.txtmasterrec.Visible = False
+        Me.fik.Location = New System.Drawing.Point(373, 88)
+        Me.fik.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fik.Size = New System.Drawing.Size(100, 22)
+        Me.fik.TabIndex = 529
+        Me.fik.Visible = False
         '
-        'txtnotvisarec
+        'fiz
         '
-        Me.txtnotvisarec.Location = New System.Drawing.Point(322, 106)
-        Me.txtnotvisarec.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtnotvisarec.Size = New System.Drawing.Size(100, 22)
-        Me.txtnotvisarec.TabIndex = 528
-        Me.txtnotvisarec.Visible = False
+        Me.fiz.Location = New System.Drawing.Point(322, 106)
+        Me.fiz.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fiz.Size = New System.Drawing.Size(100, 22)
+        Me.fiz.TabIndex = 528
+        Me.fiz.Visible = False
         '
-        'txtvisarec
+        'fja
         '
-        Me.txtvisarec.Location = New System.Drawing.Point(173, 162)
-        Me.txtvisarec.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtvisarec.Size = New System.Drawing.Size(100, 22)
-        Me.txtvisarec.TabIndex = 527
-        Me.txtvisarec.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtvisarec.Visible = False
+        Me.fja.Location = New System.Drawing.Point(173, 162)
+        Me.fja.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fja.Size = New System.Drawing.Size(100, 22)
+        Me.fja.TabIndex = 527
+        Me.fja.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fja.Visible = False
         '
-        'txtvanrec
+        'fjb
         '
-        Me.txtvanrec.Location = New System.Drawing.Point(195, 106)
-        Me.txtvanrec.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtvanrec.Size = New System.Drawing.Size(100, 22)
-        Me.txtvanrec.TabIndex = 526
-        Me.txtvanrec.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtvanrec.Visible = False
+        Me.fjb.Location = New System.Drawing.Point(195, 106)
+        Me.fjb.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fjb.Size = New System.Drawing.Size(100, 22)
+        Me.fjb.TabIndex = 526
+        Me.fjb.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fjb.Visible = False
         '
-        'txtchangerec
+        'fjc
         '
-        Me.txtchangerec.Location = New System.Drawing.Point(173, 134)
-        Me.txtchangerec.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtchangerec.Size = New System.Drawing.Size(100, 22)
-        Me.txtchangerec.TabIndex = 525
-        Me.txtchangerec.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtchangerec.Visible = False
+        Me.fjc.Location = New System.Drawing.Point(173, 134)
+        Me.fjc.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fjc.Size = New System.Drawing.Size(100, 22)
+        Me.fjc.TabIndex = 525
+        Me.fjc.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fjc.Visible = False
         '
         'cmdtopup
         '
@@ -712,126 +765,126 @@ Partial Class Frmtrx1
         Me.cmdtopup.UseVisualStyleBackColor = False
         Me.cmdtopup.Visible = False
         '
-        'txttotalntx
+        'fjd
         '
-        Me.txttotalntx.Location = New System.Drawing.Point(1133, 398)
-        Me.txttotalntx.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
-        Me.txttotalntx.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txttotalntx.Size = New System.Drawing.Size(100, 22)
-        Me.txttotalntx.TabIndex = 524
-        Me.txttotalntx.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txttotalntx.Visible = False
+        Me.fjd.Location = New System.Drawing.Point(1133, 398)
+        Me.fjd.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
+        Me.fjd.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fjd.Size = New System.Drawing.Size(100, 22)
+        Me.fjd.TabIndex = 524
+        Me.fjd.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fjd.Visible = False
         '
-        'txtempname
+        'fjj
         '
-        Me.txtempname.Location = New System.Drawing.Point(989, 78)
-        Me.txtempname.Margin = New System.Windows.Forms.Padding(4)
-        Me.txtempname.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtempname.Size = New System.Drawing.Size(132, 22)
-        Me.txtempname.TabIndex = 523
-        Me.txtempname.Visible = False
+        Me.fjj.Location = New System.Drawing.Point(989, 78)
+        Me.fjj.Margin = New System.Windows.Forms.Padding(4)
+        Me.fjj.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fjj.Size = New System.Drawing.Size(132, 22)
+        Me.fjj.TabIndex = 523
+        Me.fjj.Visible = False
         '
-        'txtgratuity
+        'fjl
         '
-        Me.txtgratuity.Location = New System.Drawing.Point(1193, 81)
-        Me.txtgratuity.Margin = New System.Windows.Forms.Padding(4)
-        Me.txtgratuity.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtgratuity.Size = New System.Drawing.Size(132, 22)
-        Me.txtgratuity.TabIndex = 522
-        Me.txtgratuity.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtgratuity.Visible = False
+        Me.fjl.Location = New System.Drawing.Point(1193, 81)
+        Me.fjl.Margin = New System.Windows.Forms.Padding(4)
+        Me.fjl.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fjl.Size = New System.Drawing.Size(132, 22)
+        Me.fjl.TabIndex = 522
+        Me.fjl.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fjl.Visible = False
         '
-        'txtdepositrec
+        'fjm
         '
-        Me.txtdepositrec.Location = New System.Drawing.Point(1123, 46)
-        Me.txtdepositrec.Margin = New System.Windows.Forms.Padding(4)
-        Me.txtdepositrec.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtdepositrec.Size = New System.Drawing.Size(132, 22)
-        Me.txtdepositrec.TabIndex = 521
-        Me.txtdepositrec.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtdepositrec.Visible = False
+        Me.fjm.Location = New System.Drawing.Point(1123, 46)
+        Me.fjm.Margin = New System.Windows.Forms.Padding(4)
+        Me.fjm.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fjm.Size = New System.Drawing.Size(132, 22)
+        Me.fjm.TabIndex = 521
+        Me.fjm.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fjm.Visible = False
         '
-        'Label23
+        'fqo
         '
-        Me.Label23.AutoSize = True
-        Me.Label23.Location = New System.Drawing.Point(639, 201)
-        Me.Label23.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label23.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Label23.Size = New System.Drawing.Size(16, 17)
-        Me.Label23.TabIndex = 520
-        Me.Label23.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
-        Me.Label23.Visible = False
+        Me.fqo.AutoSize = True
+        Me.fqo.Location = New System.Drawing.Point(639, 201)
+        Me.fqo.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.fqo.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fqo.Size = New System.Drawing.Size(16, 17)
+        Me.fqo.TabIndex = 520
+        Me.fqo.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
+        Me.fqo.Visible = False
         '
-        'Label3
+        'fri
         '
-        Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(504, 206)
-        Me.Label3.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label3.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Label3.Size = New System.Drawing.Size(16, 17)
-        Me.Label3.TabIndex = 519
-        Me.Label3.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
-        Me.Label3.Visible = False
+        Me.fri.AutoSize = True
+        Me.fri.Location = New System.Drawing.Point(504, 206)
+        Me.fri.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.fri.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fri.Size = New System.Drawing.Size(16, 17)
+        Me.fri.TabIndex = 519
+        Me.fri.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
+        Me.fri.Visible = False
         '
-        'btnSearch
+        'fjs
         '
-        Me.btnSearch.Location = New System.Drawing.Point(1123, 68)
-        Me.btnSearch.Margin = New System.Windows.Forms.Padding(4)
-        Me.btnSearch.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.btnSearch.Size = New System.Drawing.Size(132, 22)
-        Me.btnSearch.TabIndex = 518
-        Me.btnSearch.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.btnSearch.Visible = False
+        Me.fjs.Location = New System.Drawing.Point(1123, 68)
+        Me.fjs.Margin = New System.Windows.Forms.Padding(4)
+        Me.fjs.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fjs.Size = New System.Drawing.Size(132, 22)
+        Me.fjs.TabIndex = 518
+        Me.fjs.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fjs.Visible = False
         '
-        'txtcashpvis
+        'flv
         '
-        Me.txtcashpvis.Location = New System.Drawing.Point(1015, 302)
-        Me.txtcashpvis.Margin = New System.Windows.Forms.Padding(4)
-        Me.txtcashpvis.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtcashpvis.Size = New System.Drawing.Size(132, 22)
-        Me.txtcashpvis.TabIndex = 517
-        Me.txtcashpvis.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtcashpvis.Visible = False
+        Me.flv.Location = New System.Drawing.Point(1015, 302)
+        Me.flv.Margin = New System.Windows.Forms.Padding(4)
+        Me.flv.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.flv.Size = New System.Drawing.Size(132, 22)
+        Me.flv.TabIndex = 517
+        Me.flv.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.flv.Visible = False
         '
-        'txtcashpmast
+        'flw
         '
-        Me.txtcashpmast.Location = New System.Drawing.Point(185, 199)
-        Me.txtcashpmast.Margin = New System.Windows.Forms.Padding(4)
-        Me.txtcashpmast.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtcashpmast.Size = New System.Drawing.Size(132, 22)
-        Me.txtcashpmast.TabIndex = 516
-        Me.txtcashpmast.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtcashpmast.Visible = False
-        Me.txtcashpmast.WordWrap = False
+        Me.flw.Location = New System.Drawing.Point(185, 199)
+        Me.flw.Margin = New System.Windows.Forms.Padding(4)
+        Me.flw.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.flw.Size = New System.Drawing.Size(132, 22)
+        Me.flw.TabIndex = 516
+        Me.flw.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.flw.Visible = False
+        Me.flw.WordWrap = False
         '
-        'txtcashpamex
+        'fly
         '
-        Me.txtcashpamex.Location = New System.Drawing.Point(13, 190)
-        Me.txtcashpamex.Margin = New System.Windows.Forms.Padding(4)
-        Me.txtcashpamex.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtcashpamex.Size = New System.Drawing.Size(132, 22)
-        Me.txtcashpamex.TabIndex = 515
-        Me.txtcashpamex.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtcashpamex.Visible = False
+        Me.fly.Location = New System.Drawing.Point(13, 190)
+        Me.fly.Margin = New System.Windows.Forms.Padding(4)
+        Me.fly.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fly.Size = New System.Drawing.Size(132, 22)
+        Me.fly.TabIndex = 515
+        Me.fly.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fly.Visible = False
         '
-        'txtdeposit
+        'fma
         '
-        Me.txtdeposit.Location = New System.Drawing.Point(17, 158)
-        Me.txtdeposit.Margin = New System.Windows.Forms.Padding(4)
-        Me.txtdeposit.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtdeposit.Size = New System.Drawing.Size(132, 22)
-        Me.txtdeposit.TabIndex = 514
-        Me.txtdeposit.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtdeposit.Visible = False
+        Me.fma.Location = New System.Drawing.Point(17, 158)
+        Me.fma.Margin = New System.Windows.Forms.Padding(4)
+        Me.fma.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fma.Size = New System.Drawing.Size(132, 22)
+        Me.fma.TabIndex = 514
+        Me.fma.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fma.Visible = False
         '
-        'txtchange
+        'fmg
         '
-        Me.txtchange.Location = New System.Drawing.Point(173, 49)
-        Me.txtchange.Margin = New System.Windows.Forms.Padding(4)
-        Me.txtchange.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtchange.Size = New System.Drawing.Size(132, 22)
-        Me.txtchange.TabIndex = 513
-        Me.txtchange.Visible = False
+        Me.fmg.Location = New System.Drawing.Point(173, 49)
+        Me.fmg.Margin = New System.Windows.Forms.Padding(4)
+        Me.fmg.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmg.Size = New System.Drawing.Size(132, 22)
+        Me.fmg.TabIndex = 513
+        Me.fmg.Visible = False
         '
         'txtvan
         '
@@ -844,65 +897,65 @@ Partial Class Frmtrx1
         Me.txtvan.UseVisualStyleBackColor = True
         Me.txtvan.Visible = False
         '
-        'txtcshp
+        'fmh
         '
-        Me.txtcshp.Location = New System.Drawing.Point(1123, 271)
-        Me.txtcshp.Margin = New System.Windows.Forms.Padding(4)
-        Me.txtcshp.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtcshp.Size = New System.Drawing.Size(132, 22)
-        Me.txtcshp.TabIndex = 511
-        Me.txtcshp.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtcshp.Visible = False
+        Me.fmh.Location = New System.Drawing.Point(1123, 271)
+        Me.fmh.Margin = New System.Windows.Forms.Padding(4)
+        Me.fmh.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmh.Size = New System.Drawing.Size(132, 22)
+        Me.fmh.TabIndex = 511
+        Me.fmh.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmh.Visible = False
         '
-        'txtcash
+        'fmi
         '
-        Me.txtcash.Location = New System.Drawing.Point(989, 271)
-        Me.txtcash.Margin = New System.Windows.Forms.Padding(4)
-        Me.txtcash.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtcash.Size = New System.Drawing.Size(132, 22)
-        Me.txtcash.TabIndex = 510
-        Me.txtcash.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtcash.Visible = False
+        Me.fmi.Location = New System.Drawing.Point(989, 271)
+        Me.fmi.Margin = New System.Windows.Forms.Padding(4)
+        Me.fmi.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmi.Size = New System.Drawing.Size(132, 22)
+        Me.fmi.TabIndex = 510
+        Me.fmi.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmi.Visible = False
         '
-        'txtviscard
+        'fmm
         '
-        Me.txtviscard.Location = New System.Drawing.Point(1055, 241)
-        Me.txtviscard.Margin = New System.Windows.Forms.Padding(4)
-        Me.txtviscard.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtviscard.Size = New System.Drawing.Size(132, 22)
-        Me.txtviscard.TabIndex = 509
-        Me.txtviscard.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtviscard.Visible = False
+        Me.fmm.Location = New System.Drawing.Point(1055, 241)
+        Me.fmm.Margin = New System.Windows.Forms.Padding(4)
+        Me.fmm.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmm.Size = New System.Drawing.Size(132, 22)
+        Me.fmm.TabIndex = 509
+        Me.fmm.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmm.Visible = False
         '
-        'txtother
+        'fmn
         '
-        Me.txtother.Location = New System.Drawing.Point(921, 241)
-        Me.txtother.Margin = New System.Windows.Forms.Padding(4)
-        Me.txtother.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtother.Size = New System.Drawing.Size(132, 22)
-        Me.txtother.TabIndex = 508
-        Me.txtother.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtother.Visible = False
+        Me.fmn.Location = New System.Drawing.Point(921, 241)
+        Me.fmn.Margin = New System.Windows.Forms.Padding(4)
+        Me.fmn.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmn.Size = New System.Drawing.Size(132, 22)
+        Me.fmn.TabIndex = 508
+        Me.fmn.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmn.Visible = False
         '
-        'txtothers
+        'fmo
         '
-        Me.txtothers.Location = New System.Drawing.Point(1055, 206)
-        Me.txtothers.Margin = New System.Windows.Forms.Padding(4)
-        Me.txtothers.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtothers.Size = New System.Drawing.Size(132, 22)
-        Me.txtothers.TabIndex = 507
-        Me.txtothers.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtothers.Visible = False
+        Me.fmo.Location = New System.Drawing.Point(1055, 206)
+        Me.fmo.Margin = New System.Windows.Forms.Padding(4)
+        Me.fmo.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmo.Size = New System.Drawing.Size(132, 22)
+        Me.fmo.TabIndex = 507
+        Me.fmo.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmo.Visible = False
         '
-        'txtcheck
+        'fmp
         '
-        Me.txtcheck.Location = New System.Drawing.Point(921, 206)
-        Me.txtcheck.Margin = New System.Windows.Forms.Padding(4)
-        Me.txtcheck.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtcheck.Size = New System.Drawing.Size(132, 22)
-        Me.txtcheck.TabIndex = 506
-        Me.txtcheck.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtcheck.Visible = False
+        Me.fmp.Location = New System.Drawing.Point(921, 206)
+        Me.fmp.Margin = New System.Windows.Forms.Padding(4)
+        Me.fmp.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmp.Size = New System.Drawing.Size(132, 22)
+        Me.fmp.TabIndex = 506
+        Me.fmp.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmp.Visible = False
         '
         'Button32
         '
@@ -915,15 +968,15 @@ Partial Class Frmtrx1
         Me.Button32.UseVisualStyleBackColor = True
         Me.Button32.Visible = False
         '
-        'txtmastercard
+        'fmq
         '
-        Me.txtmastercard.Location = New System.Drawing.Point(32, 65)
-        Me.txtmastercard.Margin = New System.Windows.Forms.Padding(4)
-        Me.txtmastercard.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtmastercard.Size = New System.Drawing.Size(132, 22)
-        Me.txtmastercard.TabIndex = 503
-        Me.txtmastercard.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtmastercard.Visible = False
+        Me.fmq.Location = New System.Drawing.Point(32, 65)
+        Me.fmq.Margin = New System.Windows.Forms.Padding(4)
+        Me.fmq.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmq.Size = New System.Drawing.Size(132, 22)
+        Me.fmq.TabIndex = 503
+        Me.fmq.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmq.Visible = False
         '
         'Label44
         '
@@ -936,105 +989,105 @@ Partial Class Frmtrx1
         Me.Label44.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MQ=="))
         Me.Label44.Visible = False
         '
-        'txtta
+        'fsl
         '
-        Me.txtta.AutoSize = True
-        Me.txtta.Location = New System.Drawing.Point(888, 363)
-        Me.txtta.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.txtta.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtta.Size = New System.Drawing.Size(16, 17)
-        Me.txtta.TabIndex = 500
-        Me.txtta.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
-        Me.txtta.Visible = False
+        Me.fsl.AutoSize = True
+        Me.fsl.Location = New System.Drawing.Point(888, 363)
+        Me.fsl.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.fsl.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fsl.Size = New System.Drawing.Size(16, 17)
+        Me.fsl.TabIndex = 500
+        Me.fsl.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
+        Me.fsl.Visible = False
         '
-        'TextBox32
+        'fmr
         '
-        Me.TextBox32.Location = New System.Drawing.Point(101, 325)
-        Me.TextBox32.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox32.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox32.Size = New System.Drawing.Size(87, 22)
-        Me.TextBox32.TabIndex = 494
-        Me.TextBox32.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox32.Visible = False
+        Me.fmr.Location = New System.Drawing.Point(101, 325)
+        Me.fmr.Margin = New System.Windows.Forms.Padding(4)
+        Me.fmr.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmr.Size = New System.Drawing.Size(87, 22)
+        Me.fmr.TabIndex = 494
+        Me.fmr.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmr.Visible = False
         '
-        'TextBox33
+        'fms
         '
-        Me.TextBox33.Location = New System.Drawing.Point(1196, 129)
-        Me.TextBox33.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox33.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox33.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox33.TabIndex = 493
-        Me.TextBox33.Visible = False
+        Me.fms.Location = New System.Drawing.Point(1196, 129)
+        Me.fms.Margin = New System.Windows.Forms.Padding(4)
+        Me.fms.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fms.Size = New System.Drawing.Size(132, 22)
+        Me.fms.TabIndex = 493
+        Me.fms.Visible = False
         '
-        'TextBox34
+        'fmt
         '
-        Me.TextBox34.Location = New System.Drawing.Point(1149, 198)
-        Me.TextBox34.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox34.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox34.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox34.TabIndex = 492
-        Me.TextBox34.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox34.Visible = False
+        Me.fmt.Location = New System.Drawing.Point(1149, 198)
+        Me.fmt.Margin = New System.Windows.Forms.Padding(4)
+        Me.fmt.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmt.Size = New System.Drawing.Size(132, 22)
+        Me.fmt.TabIndex = 492
+        Me.fmt.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmt.Visible = False
         '
-        'TextBox35
+        'fmu
         '
-        Me.TextBox35.Location = New System.Drawing.Point(921, 174)
-        Me.TextBox35.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox35.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox35.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox35.TabIndex = 491
-        Me.TextBox35.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox35.Visible = False
+        Me.fmu.Location = New System.Drawing.Point(921, 174)
+        Me.fmu.Margin = New System.Windows.Forms.Padding(4)
+        Me.fmu.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmu.Size = New System.Drawing.Size(132, 22)
+        Me.fmu.TabIndex = 491
+        Me.fmu.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmu.Visible = False
         '
-        'TextBox36
+        'fmw
         '
-        Me.TextBox36.Location = New System.Drawing.Point(921, 143)
-        Me.TextBox36.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox36.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox36.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox36.TabIndex = 490
-        Me.TextBox36.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox36.Visible = False
+        Me.fmw.Location = New System.Drawing.Point(921, 143)
+        Me.fmw.Margin = New System.Windows.Forms.Padding(4)
+        Me.fmw.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmw.Size = New System.Drawing.Size(132, 22)
+        Me.fmw.TabIndex = 490
+        Me.fmw.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmw.Visible = False
         '
-        'TextBox37
+        'fmx
         '
-        Me.TextBox37.Location = New System.Drawing.Point(921, 106)
-        Me.TextBox37.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox37.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox37.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox37.TabIndex = 489
-        Me.TextBox37.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox37.Visible = False
+        Me.fmx.Location = New System.Drawing.Point(921, 106)
+        Me.fmx.Margin = New System.Windows.Forms.Padding(4)
+        Me.fmx.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmx.Size = New System.Drawing.Size(132, 22)
+        Me.fmx.TabIndex = 489
+        Me.fmx.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmx.Visible = False
         '
-        'TextBox38
+        'fmz
         '
-        Me.TextBox38.Location = New System.Drawing.Point(1072, 178)
-        Me.TextBox38.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox38.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox38.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox38.TabIndex = 488
-        Me.TextBox38.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox38.Visible = False
+        Me.fmz.Location = New System.Drawing.Point(1072, 178)
+        Me.fmz.Margin = New System.Windows.Forms.Padding(4)
+        Me.fmz.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmz.Size = New System.Drawing.Size(132, 22)
+        Me.fmz.TabIndex = 488
+        Me.fmz.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmz.Visible = False
         '
-        'TextBox39
+        'fna
         '
-        Me.TextBox39.Location = New System.Drawing.Point(1072, 143)
-        Me.TextBox39.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox39.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox39.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox39.TabIndex = 487
-        Me.TextBox39.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox39.Visible = False
+        Me.fna.Location = New System.Drawing.Point(1072, 143)
+        Me.fna.Margin = New System.Windows.Forms.Padding(4)
+        Me.fna.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fna.Size = New System.Drawing.Size(132, 22)
+        Me.fna.TabIndex = 487
+        Me.fna.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fna.Visible = False
         '
-        'TextBox40
+        'fnb
         '
-        Me.TextBox40.Location = New System.Drawing.Point(1072, 106)
-        Me.TextBox40.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox40.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox40.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox40.TabIndex = 486
-        Me.TextBox40.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox40.Visible = False
+        Me.fnb.Location = New System.Drawing.Point(1072, 106)
+        Me.fnb.Margin = New System.Windows.Forms.Padding(4)
+        Me.fnb.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fnb.Size = New System.Drawing.Size(132, 22)
+        Me.fnb.TabIndex = 486
+        Me.fnb.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fnb.Visible = False
         '
         'TextBox41
         '
@@ -1046,113 +1099,113 @@ Partial Class Frmtrx1
         Me.TextBox41.TabIndex = 485
         Me.TextBox41.Visible = False
         '
-        'TextBox42
+        'fnc
         '
-        Me.TextBox42.Location = New System.Drawing.Point(147, 302)
-        Me.TextBox42.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox42.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox42.Size = New System.Drawing.Size(87, 22)
-        Me.TextBox42.TabIndex = 484
-        Me.TextBox42.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox42.Visible = False
+        Me.fnc.Location = New System.Drawing.Point(147, 302)
+        Me.fnc.Margin = New System.Windows.Forms.Padding(4)
+        Me.fnc.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fnc.Size = New System.Drawing.Size(87, 22)
+        Me.fnc.TabIndex = 484
+        Me.fnc.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fnc.Visible = False
         '
-        'TextBox43
+        'fnd
         '
-        Me.TextBox43.Location = New System.Drawing.Point(32, 106)
-        Me.TextBox43.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox43.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox43.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox43.TabIndex = 483
-        Me.TextBox43.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox43.Visible = False
+        Me.fnd.Location = New System.Drawing.Point(32, 106)
+        Me.fnd.Margin = New System.Windows.Forms.Padding(4)
+        Me.fnd.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fnd.Size = New System.Drawing.Size(132, 22)
+        Me.fnd.TabIndex = 483
+        Me.fnd.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fnd.Visible = False
         '
-        'TextBox44
+        'fne
         '
-        Me.TextBox44.Location = New System.Drawing.Point(995, 391)
-        Me.TextBox44.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox44.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox44.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox44.TabIndex = 481
-        Me.TextBox44.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox44.Visible = False
+        Me.fne.Location = New System.Drawing.Point(995, 391)
+        Me.fne.Margin = New System.Windows.Forms.Padding(4)
+        Me.fne.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fne.Size = New System.Drawing.Size(132, 22)
+        Me.fne.TabIndex = 481
+        Me.fne.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fne.Visible = False
         '
-        'TextBox45
+        'fng
         '
-        Me.TextBox45.Location = New System.Drawing.Point(1223, 334)
-        Me.TextBox45.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox45.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox45.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox45.TabIndex = 480
-        Me.TextBox45.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox45.Visible = False
+        Me.fng.Location = New System.Drawing.Point(1223, 334)
+        Me.fng.Margin = New System.Windows.Forms.Padding(4)
+        Me.fng.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fng.Size = New System.Drawing.Size(132, 22)
+        Me.fng.TabIndex = 480
+        Me.fng.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fng.Visible = False
         '
-        'TextBox46
+        'fnh
         '
-        Me.TextBox46.Location = New System.Drawing.Point(1216, 378)
-        Me.TextBox46.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox46.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox46.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox46.TabIndex = 479
-        Me.TextBox46.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox46.Visible = False
+        Me.fnh.Location = New System.Drawing.Point(1216, 378)
+        Me.fnh.Margin = New System.Windows.Forms.Padding(4)
+        Me.fnh.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fnh.Size = New System.Drawing.Size(132, 22)
+        Me.fnh.TabIndex = 479
+        Me.fnh.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fnh.Visible = False
         '
-        'TextBox47
+        'fni
         '
-        Me.TextBox47.Location = New System.Drawing.Point(1216, 350)
-        Me.TextBox47.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox47.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox47.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox47.TabIndex = 478
-        Me.TextBox47.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox47.Visible = False
+        Me.fni.Location = New System.Drawing.Point(1216, 350)
+        Me.fni.Margin = New System.Windows.Forms.Padding(4)
+        Me.fni.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fni.Size = New System.Drawing.Size(132, 22)
+        Me.fni.TabIndex = 478
+        Me.fni.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fni.Visible = False
         '
-        'TextBox48
+        'fnm
         '
-        Me.TextBox48.Location = New System.Drawing.Point(255, 254)
-        Me.TextBox48.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox48.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox48.Size = New System.Drawing.Size(87, 22)
-        Me.TextBox48.TabIndex = 477
-        Me.TextBox48.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox48.Visible = False
+        Me.fnm.Location = New System.Drawing.Point(255, 254)
+        Me.fnm.Margin = New System.Windows.Forms.Padding(4)
+        Me.fnm.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fnm.Size = New System.Drawing.Size(87, 22)
+        Me.fnm.TabIndex = 477
+        Me.fnm.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fnm.Visible = False
         '
-        'TextBox49
+        'fnr
         '
-        Me.TextBox49.Location = New System.Drawing.Point(27, 363)
-        Me.TextBox49.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox49.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox49.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox49.TabIndex = 476
-        Me.TextBox49.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox49.Visible = False
+        Me.fnr.Location = New System.Drawing.Point(27, 363)
+        Me.fnr.Margin = New System.Windows.Forms.Padding(4)
+        Me.fnr.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fnr.Size = New System.Drawing.Size(132, 22)
+        Me.fnr.TabIndex = 476
+        Me.fnr.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fnr.Visible = False
         '
-        'TextBox50
+        'fns
         '
-        Me.TextBox50.Location = New System.Drawing.Point(8, 378)
-        Me.TextBox50.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox50.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox50.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox50.TabIndex = 475
-        Me.TextBox50.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox50.Visible = False
+        Me.fns.Location = New System.Drawing.Point(8, 378)
+        Me.fns.Margin = New System.Windows.Forms.Padding(4)
+        Me.fns.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fns.Size = New System.Drawing.Size(132, 22)
+        Me.fns.TabIndex = 475
+        Me.fns.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fns.Visible = False
         '
-        'TextBox51
+        'fnt
         '
-        Me.TextBox51.Location = New System.Drawing.Point(199, 334)
-        Me.TextBox51.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox51.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox51.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox51.TabIndex = 474
-        Me.TextBox51.Visible = False
+        Me.fnt.Location = New System.Drawing.Point(199, 334)
+        Me.fnt.Margin = New System.Windows.Forms.Padding(4)
+        Me.fnt.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fnt.Size = New System.Drawing.Size(132, 22)
+        Me.fnt.TabIndex = 474
+        Me.fnt.Visible = False
         '
-        'TextBox52
+        'fnu
         '
-        Me.TextBox52.Location = New System.Drawing.Point(827, 383)
-        Me.TextBox52.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox52.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox52.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox52.TabIndex = 473
-        Me.TextBox52.Visible = False
+        Me.fnu.Location = New System.Drawing.Point(827, 383)
+        Me.fnu.Margin = New System.Windows.Forms.Padding(4)
+        Me.fnu.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fnu.Size = New System.Drawing.Size(132, 22)
+        Me.fnu.TabIndex = 473
+        Me.fnu.Visible = False
         '
         'ListView2
         '
@@ -1188,68 +1241,68 @@ Partial Class Frmtrx1
         Me.ColumnHeader23.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.ColumnHeader23.Width = 200
         '
-        'TextBox53
+        'fnv
         '
-        Me.TextBox53.Location = New System.Drawing.Point(215, 378)
-        Me.TextBox53.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox53.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox53.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox53.TabIndex = 472
-        Me.TextBox53.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox53.Visible = False
+        Me.fnv.Location = New System.Drawing.Point(215, 378)
+        Me.fnv.Margin = New System.Windows.Forms.Padding(4)
+        Me.fnv.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fnv.Size = New System.Drawing.Size(132, 22)
+        Me.fnv.TabIndex = 472
+        Me.fnv.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fnv.Visible = False
         '
-        'TextBox54
+        'fnw
         '
-        Me.TextBox54.Location = New System.Drawing.Point(396, 388)
-        Me.TextBox54.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox54.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox54.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox54.TabIndex = 471
-        Me.TextBox54.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox54.Visible = False
+        Me.fnw.Location = New System.Drawing.Point(396, 388)
+        Me.fnw.Margin = New System.Windows.Forms.Padding(4)
+        Me.fnw.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fnw.Size = New System.Drawing.Size(132, 22)
+        Me.fnw.TabIndex = 471
+        Me.fnw.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fnw.Visible = False
         '
-        'TextBox55
+        'fnx
         '
-        Me.TextBox55.Location = New System.Drawing.Point(685, 383)
-        Me.TextBox55.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox55.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox55.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox55.TabIndex = 470
-        Me.TextBox55.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox55.Visible = False
+        Me.fnx.Location = New System.Drawing.Point(685, 383)
+        Me.fnx.Margin = New System.Windows.Forms.Padding(4)
+        Me.fnx.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fnx.Size = New System.Drawing.Size(132, 22)
+        Me.fnx.TabIndex = 470
+        Me.fnx.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fnx.Visible = False
         '
-        'txtcheckchange
+        'foa
         '
-        Me.txtcheckchange.Location = New System.Drawing.Point(703, 354)
-        Me.txtcheckchange.Margin = New System.Windows.Forms.Padding(4)
-        Me.txtcheckchange.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtcheckchange.Size = New System.Drawing.Size(132, 22)
-        Me.txtcheckchange.TabIndex = 469
-        Me.txtcheckchange.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtcheckchange.Visible = False
+        Me.foa.Location = New System.Drawing.Point(703, 354)
+        Me.foa.Margin = New System.Windows.Forms.Padding(4)
+        Me.foa.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.foa.Size = New System.Drawing.Size(132, 22)
+        Me.foa.TabIndex = 469
+        Me.foa.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.foa.Visible = False
         '
-        'ListView1
+        'fhl
         '
-        Me.ListView1.Activation = System.Windows.Forms.ItemActivation.OneClick
-        Me.ListView1.BackColor = System.Drawing.Color.White
-        Me.ListView1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.ListView1.CheckBoxes = True
-        Me.ListView1.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3, Me.ColumnHeader4, Me.ColumnHeader5, Me.ColumnHeader6, Me.ColumnHeader7, Me.ColumnHeader8, Me.ColumnHeader9, Me.ColumnHeader10, Me.ColumnHeader11, Me.ColumnHeader12, Me.ColumnHeader13, Me.ColumnHeader14, Me.ColumnHeader15, Me.ColumnHeader16, Me.ColumnHeader17, Me.ColumnHeader18, Me.ColumnHeader19, Me.ColumnHeader20})
-        Me.ListView1.ContextMenuStrip = Me.cmsitems
-        Me.ListView1.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ListView1.ForeColor = System.Drawing.Color.Black
-        Me.ListView1.FullRowSelect = True
-        Me.ListView1.GridLines = True
-        Me.ListView1.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.None
-        Me.ListView1.HoverSelection = True
-        Me.ListView1.LabelWrap = False
-        Me.ListView1.Location = New System.Drawing.Point(-3, 41)
-        Me.ListView1.Margin = New System.Windows.Forms.Padding(4)
-        Me.ListView1.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ListView1.Size = New System.Drawing.Size(1307, 211)
-        Me.ListView1.TabIndex = 468
-        Me.ListView1.UseCompatibleStateImageBehavior = False
-        Me.ListView1.View = System.Windows.Forms.View.Details
+        Me.fhl.Activation = System.Windows.Forms.ItemActivation.OneClick
+        Me.fhl.BackColor = System.Drawing.Color.White
+        Me.fhl.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.fhl.CheckBoxes = True
+        Me.fhl.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3, Me.ColumnHeader4, Me.ColumnHeader5, Me.ColumnHeader6, Me.ColumnHeader7, Me.ColumnHeader8, Me.ColumnHeader9, Me.ColumnHeader10, Me.ColumnHeader11, Me.ColumnHeader12, Me.ColumnHeader13, Me.ColumnHeader14, Me.ColumnHeader15, Me.ColumnHeader16, Me.ColumnHeader17, Me.ColumnHeader18, Me.ColumnHeader19, Me.ColumnHeader20})
+        Me.fhl.ContextMenuStrip = Me.cmsitems
+        Me.fhl.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fhl.ForeColor = System.Drawing.Color.Black
+        Me.fhl.FullRowSelect = True
+        Me.fhl.GridLines = True
+        Me.fhl.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.None
+        Me.fhl.HoverSelection = True
+        Me.fhl.LabelWrap = False
+        Me.fhl.Location = New System.Drawing.Point(-3, 41)
+        Me.fhl.Margin = New System.Windows.Forms.Padding(4)
+        Me.fhl.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fhl.Size = New System.Drawing.Size(1307, 211)
+        Me.fhl.TabIndex = 468
+        Me.fhl.UseCompatibleStateImageBehavior = False
+        Me.fhl.View = System.Windows.Forms.View.Details
         '
         'ColumnHeader2
         '
@@ -1348,37 +1401,37 @@ Partial Class Frmtrx1
         Me.Label36.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
         Me.Label36.Visible = False
         '
-        'txtuternorecs
+        'fob
         '
-        Me.txtuternorecs.Location = New System.Drawing.Point(715, 320)
-        Me.txtuternorecs.Margin = New System.Windows.Forms.Padding(4)
-        Me.txtuternorecs.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtuternorecs.Size = New System.Drawing.Size(132, 22)
-        Me.txtuternorecs.TabIndex = 467
-        Me.txtuternorecs.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtuternorecs.Visible = False
+        Me.fob.Location = New System.Drawing.Point(715, 320)
+        Me.fob.Margin = New System.Windows.Forms.Padding(4)
+        Me.fob.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fob.Size = New System.Drawing.Size(132, 22)
+        Me.fob.TabIndex = 467
+        Me.fob.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fob.Visible = False
         '
-        'ListView4
+        'fjv
         '
-        Me.ListView4.BackColor = System.Drawing.Color.White
-        Me.ListView4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.ListView4.CheckBoxes = True
-        Me.ListView4.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader24, Me.ColumnHeader25, Me.ColumnHeader26, Me.ColumnHeader27, Me.ColumnHeader28, Me.ColumnHeader29, Me.ColumnHeader30, Me.ColumnHeader31, Me.ColumnHeader32, Me.ColumnHeader33, Me.ColumnHeader34, Me.ColumnHeader35, Me.ColumnHeader36, Me.ColumnHeader37, Me.ColumnHeader38, Me.ColumnHeader39, Me.ColumnHeader40, Me.ColumnHeader41, Me.ColumnHeader42, Me.ColumnHeader43, Me.ColumnHeader44, Me.ColumnHeader45, Me.ColumnHeader46})
-        Me.ListView4.ContextMenuStrip = Me.cmsitems
-        Me.ListView4.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ListView4.ForeColor = System.Drawing.Color.Black
-        Me.ListView4.FullRowSelect = True
-        Me.ListView4.GridLines = True
-        Me.ListView4.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.None
-        Me.ListView4.HideSelection = False
-        Me.ListView4.HoverSelection = True
-        Me.ListView4.Location = New System.Drawing.Point(4, 46)
-        Me.ListView4.Margin = New System.Windows.Forms.Padding(4)
-        Me.ListView4.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ListView4.Size = New System.Drawing.Size(1041, 113)
-        Me.ListView4.TabIndex = 466
-        Me.ListView4.UseCompatibleStateImageBehavior = False
-        Me.ListView4.View = System.Windows.Forms.View.Details
+        Me.fjv.BackColor = System.Drawing.Color.White
+        Me.fjv.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.fjv.CheckBoxes = True
+        Me.fjv.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader24, Me.ColumnHeader25, Me.ColumnHeader26, Me.ColumnHeader27, Me.ColumnHeader28, Me.ColumnHeader29, Me.ColumnHeader30, Me.ColumnHeader31, Me.ColumnHeader32, Me.ColumnHeader33, Me.ColumnHeader34, Me.ColumnHeader35, Me.ColumnHeader36, Me.ColumnHeader37, Me.ColumnHeader38, Me.ColumnHeader39, Me.ColumnHeader40, Me.ColumnHeader41, Me.ColumnHeader42, Me.ColumnHeader43, Me.ColumnHeader44, Me.ColumnHeader45, Me.ColumnHeader46})
+        Me.fjv.ContextMenuStrip = Me.cmsitems
+        Me.fjv.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fjv.ForeColor = System.Drawing.Color.Black
+        Me.fjv.FullRowSelect = True
+        Me.fjv.GridLines = True
+        Me.fjv.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.None
+        Me.fjv.HideSelection = False
+        Me.fjv.HoverSelection = True
+        Me.fjv.Location = New System.Drawing.Point(4, 46)
+        Me.fjv.Margin = New System.Windows.Forms.Padding(4)
+        Me.fjv.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fjv.Size = New System.Drawing.Size(1041, 113)
+        Me.fjv.TabIndex = 466
+        Me.fjv.UseCompatibleStateImageBehavior = False
+        Me.fjv.View = System.Windows.Forms.View.Details
         '
         'Label35
         '
@@ -1402,15 +1455,15 @@ Partial Class Frmtrx1
         Me.txtpclose.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.txtpclose.UseVisualStyleBackColor = True
         '
-        'TextBox56
+        'fqq
         '
-        Me.TextBox56.Location = New System.Drawing.Point(703, 288)
-        Me.TextBox56.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox56.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox56.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox56.TabIndex = 463
-        Me.TextBox56.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox56.Visible = False
+        Me.fqq.Location = New System.Drawing.Point(703, 288)
+        Me.fqq.Margin = New System.Windows.Forms.Padding(4)
+        Me.fqq.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fqq.Size = New System.Drawing.Size(132, 22)
+        Me.fqq.TabIndex = 463
+        Me.fqq.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fqq.Visible = False
         '
         'Label76
         '
@@ -1434,95 +1487,95 @@ Partial Class Frmtrx1
         Me.Label34.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.Label34.Visible = False
         '
-        'TextBox57
+        'frb
         '
-        Me.TextBox57.Location = New System.Drawing.Point(255, 304)
-        Me.TextBox57.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox57.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox57.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox57.TabIndex = 460
-        Me.TextBox57.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox57.Visible = False
+        Me.frb.Location = New System.Drawing.Point(255, 304)
+        Me.frb.Margin = New System.Windows.Forms.Padding(4)
+        Me.frb.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.frb.Size = New System.Drawing.Size(132, 22)
+        Me.frb.TabIndex = 460
+        Me.frb.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.frb.Visible = False
         '
-        'TextBox58
+        'frj
         '
-        Me.TextBox58.Location = New System.Drawing.Point(248, 277)
-        Me.TextBox58.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox58.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox58.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox58.TabIndex = 459
-        Me.TextBox58.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox58.Visible = False
+        Me.frj.Location = New System.Drawing.Point(248, 277)
+        Me.frj.Margin = New System.Windows.Forms.Padding(4)
+        Me.frj.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.frj.Size = New System.Drawing.Size(132, 22)
+        Me.frj.TabIndex = 459
+        Me.frj.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.frj.Visible = False
         '
-        'TextBox59
+        'frk
         '
-        Me.TextBox59.Location = New System.Drawing.Point(552, 324)
-        Me.TextBox59.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox59.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox59.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox59.TabIndex = 458
-        Me.TextBox59.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox59.Visible = False
+        Me.frk.Location = New System.Drawing.Point(552, 324)
+        Me.frk.Margin = New System.Windows.Forms.Padding(4)
+        Me.frk.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.frk.Size = New System.Drawing.Size(132, 22)
+        Me.frk.TabIndex = 458
+        Me.frk.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.frk.Visible = False
         '
-        'TextBox60
+        'frm
         '
-        Me.TextBox60.Location = New System.Drawing.Point(552, 292)
-        Me.TextBox60.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox60.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox60.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox60.TabIndex = 457
-        Me.TextBox60.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox60.Visible = False
+        Me.frm.Location = New System.Drawing.Point(552, 292)
+        Me.frm.Margin = New System.Windows.Forms.Padding(4)
+        Me.frm.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.frm.Size = New System.Drawing.Size(132, 22)
+        Me.frm.TabIndex = 457
+        Me.frm.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.frm.Visible = False
         '
-        'TextBox61
+        'frt
         '
-        Me.TextBox61.Location = New System.Drawing.Point(552, 260)
-        Me.TextBox61.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox61.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox61.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox61.TabIndex = 456
-        Me.TextBox61.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox61.Visible = False
+        Me.frt.Location = New System.Drawing.Point(552, 260)
+        Me.frt.Margin = New System.Windows.Forms.Padding(4)
+        Me.frt.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.frt.Size = New System.Drawing.Size(132, 22)
+        Me.frt.TabIndex = 456
+        Me.frt.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.frt.Visible = False
         '
-        'TextBox62
+        'fru
         '
-        Me.TextBox62.Location = New System.Drawing.Point(396, 354)
-        Me.TextBox62.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox62.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox62.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox62.TabIndex = 455
-        Me.TextBox62.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox62.Visible = False
+        Me.fru.Location = New System.Drawing.Point(396, 354)
+        Me.fru.Margin = New System.Windows.Forms.Padding(4)
+        Me.fru.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fru.Size = New System.Drawing.Size(132, 22)
+        Me.fru.TabIndex = 455
+        Me.fru.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fru.Visible = False
         '
-        'TextBox63
+        'frx
         '
-        Me.TextBox63.Location = New System.Drawing.Point(396, 324)
-        Me.TextBox63.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox63.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox63.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox63.TabIndex = 454
-        Me.TextBox63.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox63.Visible = False
+        Me.frx.Location = New System.Drawing.Point(396, 324)
+        Me.frx.Margin = New System.Windows.Forms.Padding(4)
+        Me.frx.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.frx.Size = New System.Drawing.Size(132, 22)
+        Me.frx.TabIndex = 454
+        Me.frx.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.frx.Visible = False
         '
-        'TextBox64
+        'fry
         '
-        Me.TextBox64.Location = New System.Drawing.Point(396, 292)
-        Me.TextBox64.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox64.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox64.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox64.TabIndex = 453
-        Me.TextBox64.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox64.Visible = False
+        Me.fry.Location = New System.Drawing.Point(396, 292)
+        Me.fry.Margin = New System.Windows.Forms.Padding(4)
+        Me.fry.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fry.Size = New System.Drawing.Size(132, 22)
+        Me.fry.TabIndex = 453
+        Me.fry.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fry.Visible = False
         '
-        'TextBox65
+        'frz
         '
-        Me.TextBox65.Location = New System.Drawing.Point(396, 260)
-        Me.TextBox65.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox65.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox65.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox65.TabIndex = 452
-        Me.TextBox65.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox65.Visible = False
+        Me.frz.Location = New System.Drawing.Point(396, 260)
+        Me.frz.Margin = New System.Windows.Forms.Padding(4)
+        Me.frz.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.frz.Size = New System.Drawing.Size(132, 22)
+        Me.frz.TabIndex = 452
+        Me.frz.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.frz.Visible = False
         '
         'Button4
         '
@@ -1601,214 +1654,214 @@ Partial Class Frmtrx1
         Me.txttotalm.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("Tm8="))
         Me.txttotalm.UseVisualStyleBackColor = True
         '
-        'txttotalchng
+        'ffg
         '
-        Me.txttotalchng.AutoSize = True
-        Me.txttotalchng.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 24.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txttotalchng.Location = New System.Drawing.Point(205, 266)
-        Me.txttotalchng.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.txttotalchng.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txttotalchng.Size = New System.Drawing.Size(43, 46)
-        Me.txttotalchng.TabIndex = 444
-        Me.txttotalchng.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
-        Me.txttotalchng.Visible = False
+        Me.ffg.AutoSize = True
+        Me.ffg.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 24.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ffg.Location = New System.Drawing.Point(205, 266)
+        Me.ffg.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.ffg.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffg.Size = New System.Drawing.Size(43, 46)
+        Me.ffg.TabIndex = 444
+        Me.ffg.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
+        Me.ffg.Visible = False
         '
-        'txttotalpd
+        'ffh
         '
-        Me.txttotalpd.BackColor = System.Drawing.Color.PaleGreen
-        Me.txttotalpd.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txttotalpd.ForeColor = System.Drawing.Color.Red
-        Me.txttotalpd.Location = New System.Drawing.Point(984, 300)
-        Me.txttotalpd.Margin = New System.Windows.Forms.Padding(4)
-        Me.txttotalpd.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txttotalpd.ReadOnly = True
-        Me.txttotalpd.Size = New System.Drawing.Size(323, 30)
-        Me.txttotalpd.TabIndex = 223
+        Me.ffh.BackColor = System.Drawing.Color.PaleGreen
+        Me.ffh.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ffh.ForeColor = System.Drawing.Color.Red
+        Me.ffh.Location = New System.Drawing.Point(984, 300)
+        Me.ffh.Margin = New System.Windows.Forms.Padding(4)
+        Me.ffh.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffh.ReadOnly = True
+        Me.ffh.Size = New System.Drawing.Size(323, 30)
+        Me.ffh.TabIndex = 223
         '
-        'txttotalg
+        'ffi
         '
-        Me.txttotalg.BackColor = System.Drawing.Color.PaleGreen
-        Me.txttotalg.Enabled = False
-        Me.txttotalg.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txttotalg.ForeColor = System.Drawing.Color.Red
-        Me.txttotalg.Location = New System.Drawing.Point(985, 263)
-        Me.txttotalg.Margin = New System.Windows.Forms.Padding(4)
-        Me.txttotalg.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txttotalg.Size = New System.Drawing.Size(321, 30)
-        Me.txttotalg.TabIndex = 222
+        Me.ffi.BackColor = System.Drawing.Color.PaleGreen
+        Me.ffi.Enabled = False
+        Me.ffi.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ffi.ForeColor = System.Drawing.Color.Red
+        Me.ffi.Location = New System.Drawing.Point(985, 263)
+        Me.ffi.Margin = New System.Windows.Forms.Padding(4)
+        Me.ffi.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffi.Size = New System.Drawing.Size(321, 30)
+        Me.ffi.TabIndex = 222
         '
-        'txttotald
+        'ffj
         '
-        Me.txttotald.AutoSize = True
-        Me.txttotald.Location = New System.Drawing.Point(4, 444)
-        Me.txttotald.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.txttotald.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txttotald.Size = New System.Drawing.Size(368, 17)
-        Me.txttotald.TabIndex = 238
-        Me.txttotald.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txttotald.Visible = False
+        Me.ffj.AutoSize = True
+        Me.ffj.Location = New System.Drawing.Point(4, 444)
+        Me.ffj.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.ffj.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffj.Size = New System.Drawing.Size(368, 17)
+        Me.ffj.TabIndex = 238
+        Me.ffj.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffj.Visible = False
         '
-        'txttotalchk
+        'ffk
         '
-        Me.txttotalchk.Location = New System.Drawing.Point(1443, 415)
-        Me.txttotalchk.Margin = New System.Windows.Forms.Padding(4)
-        Me.txttotalchk.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txttotalchk.Size = New System.Drawing.Size(117, 59)
-        Me.txttotalchk.TabIndex = 232
-        Me.txttotalchk.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txttotalchk.UseVisualStyleBackColor = True
-        Me.txttotalchk.Visible = False
+        Me.ffk.Location = New System.Drawing.Point(1443, 415)
+        Me.ffk.Margin = New System.Windows.Forms.Padding(4)
+        Me.ffk.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffk.Size = New System.Drawing.Size(117, 59)
+        Me.ffk.TabIndex = 232
+        Me.ffk.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffk.UseVisualStyleBackColor = True
+        Me.ffk.Visible = False
         '
-        'txttotalngtx
+        'ffl
         '
-        Me.txttotalngtx.AutoSize = True
-        Me.txttotalngtx.Location = New System.Drawing.Point(-1, 363)
-        Me.txttotalngtx.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.txttotalngtx.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txttotalngtx.Size = New System.Drawing.Size(472, 17)
-        Me.txttotalngtx.TabIndex = 228
-        Me.txttotalngtx.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffl.AutoSize = True
+        Me.ffl.Location = New System.Drawing.Point(-1, 363)
+        Me.ffl.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.ffl.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffl.Size = New System.Drawing.Size(472, 17)
+        Me.ffl.TabIndex = 228
+        Me.ffl.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         '
-        'txttotalucv
+        'ffm
         '
-        Me.txttotalucv.AutoSize = True
-        Me.txttotalucv.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txttotalucv.Location = New System.Drawing.Point(11, 265)
-        Me.txttotalucv.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.txttotalucv.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txttotalucv.Size = New System.Drawing.Size(173, 31)
-        Me.txttotalucv.TabIndex = 227
-        Me.txttotalucv.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffm.AutoSize = True
+        Me.ffm.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ffm.Location = New System.Drawing.Point(11, 265)
+        Me.ffm.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.ffm.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffm.Size = New System.Drawing.Size(173, 31)
+        Me.ffm.TabIndex = 227
+        Me.ffm.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         '
-        'txttotalmastercharge
+        'ffn
         '
-        Me.txttotalmastercharge.Location = New System.Drawing.Point(1156, 570)
-        Me.txttotalmastercharge.Margin = New System.Windows.Forms.Padding(4)
-        Me.txttotalmastercharge.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txttotalmastercharge.Size = New System.Drawing.Size(100, 28)
-        Me.txttotalmastercharge.TabIndex = 431
-        Me.txttotalmastercharge.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txttotalmastercharge.UseVisualStyleBackColor = True
-        Me.txttotalmastercharge.Visible = False
+        Me.ffn.Location = New System.Drawing.Point(1156, 570)
+        Me.ffn.Margin = New System.Windows.Forms.Padding(4)
+        Me.ffn.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffn.Size = New System.Drawing.Size(100, 28)
+        Me.ffn.TabIndex = 431
+        Me.ffn.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffn.UseVisualStyleBackColor = True
+        Me.ffn.Visible = False
         '
-        'txttotalamex
+        'ffo
         '
-        Me.txttotalamex.Location = New System.Drawing.Point(748, 512)
-        Me.txttotalamex.Margin = New System.Windows.Forms.Padding(4)
-        Me.txttotalamex.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txttotalamex.Size = New System.Drawing.Size(100, 28)
-        Me.txttotalamex.TabIndex = 226
-        Me.txttotalamex.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txttotalamex.UseVisualStyleBackColor = True
-        Me.txttotalamex.Visible = False
+        Me.ffo.Location = New System.Drawing.Point(748, 512)
+        Me.ffo.Margin = New System.Windows.Forms.Padding(4)
+        Me.ffo.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffo.Size = New System.Drawing.Size(100, 28)
+        Me.ffo.TabIndex = 226
+        Me.ffo.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffo.UseVisualStyleBackColor = True
+        Me.ffo.Visible = False
         '
-        'txttotalucm
+        'ffp
         '
-        Me.txttotalucm.Location = New System.Drawing.Point(1156, 606)
-        Me.txttotalucm.Margin = New System.Windows.Forms.Padding(4)
-        Me.txttotalucm.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txttotalucm.Size = New System.Drawing.Size(100, 28)
-        Me.txttotalucm.TabIndex = 430
-        Me.txttotalucm.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txttotalucm.UseVisualStyleBackColor = True
-        Me.txttotalucm.Visible = False
+        Me.ffp.Location = New System.Drawing.Point(1156, 606)
+        Me.ffp.Margin = New System.Windows.Forms.Padding(4)
+        Me.ffp.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffp.Size = New System.Drawing.Size(100, 28)
+        Me.ffp.TabIndex = 430
+        Me.ffp.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffp.UseVisualStyleBackColor = True
+        Me.ffp.Visible = False
         '
-        'txttotalucam
+        'ffq
         '
-        Me.txttotalucam.AutoSize = True
-        Me.txttotalucam.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txttotalucam.Location = New System.Drawing.Point(824, 305)
-        Me.txttotalucam.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.txttotalucam.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txttotalucam.Size = New System.Drawing.Size(145, 25)
-        Me.txttotalucam.TabIndex = 225
-        Me.txttotalucam.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffq.AutoSize = True
+        Me.ffq.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ffq.Location = New System.Drawing.Point(824, 305)
+        Me.ffq.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.ffq.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffq.Size = New System.Drawing.Size(145, 25)
+        Me.ffq.TabIndex = 225
+        Me.ffq.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         '
-        'txtucashn
+        'ffr
         '
-        Me.txtucashn.AutoSize = True
-        Me.txtucashn.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtucashn.Location = New System.Drawing.Point(820, 267)
-        Me.txtucashn.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.txtucashn.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtucashn.Size = New System.Drawing.Size(151, 25)
-        Me.txtucashn.TabIndex = 224
-        Me.txtucashn.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffr.AutoSize = True
+        Me.ffr.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ffr.Location = New System.Drawing.Point(820, 267)
+        Me.ffr.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.ffr.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffr.Size = New System.Drawing.Size(151, 25)
+        Me.ffr.TabIndex = 224
+        Me.ffr.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         '
-        'txtucheckn
+        'ffs
         '
-        Me.txtucheckn.BackColor = System.Drawing.Color.DarkOrange
-        Me.txtucheckn.Enabled = False
-        Me.txtucheckn.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtucheckn.ForeColor = System.Drawing.Color.White
-        Me.txtucheckn.Location = New System.Drawing.Point(972, 340)
-        Me.txtucheckn.Margin = New System.Windows.Forms.Padding(4)
-        Me.txtucheckn.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtucheckn.Size = New System.Drawing.Size(111, 53)
-        Me.txtucheckn.TabIndex = 221
-        Me.txtucheckn.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtucheckn.UseVisualStyleBackColor = False
+        Me.ffs.BackColor = System.Drawing.Color.DarkOrange
+        Me.ffs.Enabled = False
+        Me.ffs.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ffs.ForeColor = System.Drawing.Color.White
+        Me.ffs.Location = New System.Drawing.Point(972, 340)
+        Me.ffs.Margin = New System.Windows.Forms.Padding(4)
+        Me.ffs.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffs.Size = New System.Drawing.Size(111, 53)
+        Me.ffs.TabIndex = 221
+        Me.ffs.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffs.UseVisualStyleBackColor = False
         '
-        'txtucardn
+        'fft
         '
-        Me.txtucardn.BackColor = System.Drawing.Color.LightCoral
-        Me.txtucardn.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtucardn.Location = New System.Drawing.Point(1084, 340)
-        Me.txtucardn.Margin = New System.Windows.Forms.Padding(4)
-        Me.txtucardn.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtucardn.Size = New System.Drawing.Size(111, 53)
-        Me.txtucardn.TabIndex = 220
-        Me.txtucardn.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtucardn.UseVisualStyleBackColor = False
+        Me.fft.BackColor = System.Drawing.Color.LightCoral
+        Me.fft.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fft.Location = New System.Drawing.Point(1084, 340)
+        Me.fft.Margin = New System.Windows.Forms.Padding(4)
+        Me.fft.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fft.Size = New System.Drawing.Size(111, 53)
+        Me.fft.TabIndex = 220
+        Me.fft.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fft.UseVisualStyleBackColor = False
         '
-        'txtucamexn
+        'ffu
         '
-        Me.txtucamexn.AutoSize = True
-        Me.txtucamexn.Location = New System.Drawing.Point(28, 428)
-        Me.txtucamexn.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.txtucamexn.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtucamexn.Size = New System.Drawing.Size(18, 17)
-        Me.txtucamexn.TabIndex = 214
-        Me.txtucamexn.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("LS0="))
+        Me.ffu.AutoSize = True
+        Me.ffu.Location = New System.Drawing.Point(28, 428)
+        Me.ffu.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.ffu.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffu.Size = New System.Drawing.Size(18, 17)
+        Me.ffu.TabIndex = 214
+        Me.ffu.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("LS0="))
         '
-        'txtucashp
+        'ffv
         '
-        Me.txtucashp.AutoSize = True
-        Me.txtucashp.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 24.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtucashp.Location = New System.Drawing.Point(13, 304)
-        Me.txtucashp.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.txtucashp.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtucashp.Size = New System.Drawing.Size(43, 46)
-        Me.txtucashp.TabIndex = 211
-        Me.txtucashp.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
+        Me.ffv.AutoSize = True
+        Me.ffv.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 24.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ffv.Location = New System.Drawing.Point(13, 304)
+        Me.ffv.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.ffv.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffv.Size = New System.Drawing.Size(43, 46)
+        Me.ffv.TabIndex = 211
+        Me.ffv.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
         '
-        'TabPage2
+        'ffw
         '
-        Me.TabPage2.BackColor = System.Drawing.Color.Silver
-        Me.TabPage2.Controls.Add(Me.txtucheckp)
-        Me.TabPage2.Controls.Add(Me.Button5)
-        Me.TabPage2.Controls.Add(Me.txtsplitdt)
-        Me.TabPage2.Controls.Add(Me.Button33)
-        Me.TabPage2.Controls.Add(Me.ListView7)
-        Me.TabPage2.Controls.Add(Me.ListView8)
-        Me.TabPage2.Controls.Add(Me.ComboBox9)
-        Me.TabPage2.Controls.Add(Me.Label43)
-        Me.TabPage2.Controls.Add(Me.Label42)
-        Me.TabPage2.Controls.Add(Me.Button10)
-        Me.TabPage2.Controls.Add(Me.txtdseq)
-        Me.TabPage2.Controls.Add(Me.Label41)
-        Me.TabPage2.Controls.Add(Me.Button34)
-        Me.TabPage2.Controls.Add(Me.TextBox66)
-        Me.TabPage2.Controls.Add(Me.Label77)
-        Me.TabPage2.Controls.Add(Me.dtpdt)
-        Me.TabPage2.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TabPage2.Location = New System.Drawing.Point(4, 25)
-        Me.TabPage2.Margin = New System.Windows.Forms.Padding(4)
-        Me.TabPage2.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TabPage2.Padding = New System.Windows.Forms.Padding(4)
-        Me.TabPage2.Size = New System.Drawing.Size(1373, 419)
-        Me.TabPage2.TabIndex = 1
-        Me.TabPage2.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffw.BackColor = System.Drawing.Color.Silver
+        Me.ffw.Controls.Add(Me.txtucheckp)
+        Me.ffw.Controls.Add(Me.Button5)
+        Me.ffw.Controls.Add(Me.txtsplitdt)
+        Me.ffw.Controls.Add(Me.Button33)
+        Me.ffw.Controls.Add(Me.ListView7)
+        Me.ffw.Controls.Add(Me.fkt)
+        Me.ffw.Controls.Add(Me.ComboBox9)
+        Me.ffw.Controls.Add(Me.Label43)
+        Me.ffw.Controls.Add(Me.Label42)
+        Me.ffw.Controls.Add(Me.ffx)
+        Me.ffw.Controls.Add(Me.ffy)
+        Me.ffw.Controls.Add(Me.ffz)
+        Me.ffw.Controls.Add(Me.fga)
+        Me.ffw.Controls.Add(Me.fgb)
+        Me.ffw.Controls.Add(Me.fgc)
+        Me.ffw.Controls.Add(Me.fgd)
+        Me.ffw.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ffw.Location = New System.Drawing.Point(4, 25)
+        Me.ffw.Margin = New System.Windows.Forms.Padding(4)
+        Me.ffw.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffw.Padding = New System.Windows.Forms.Padding(4)
+        Me.ffw.Size = New System.Drawing.Size(1373, 419)
+        Me.ffw.TabIndex = 1
+        Me.ffw.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         '
         'txtucheckp
         '
@@ -1991,23 +2044,23 @@ Partial Class Frmtrx1
         Me.ToolStripMenuItem1.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.ToolStripMenuItem1.Visible = False
         '
-        'ListView8
+        'fkt
         '
-        Me.ListView8.BackColor = System.Drawing.Color.White
-        Me.ListView8.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.ListView8.CheckBoxes = True
-        Me.ListView8.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader105, Me.ColumnHeader106, Me.ColumnHeader107, Me.ColumnHeader108, Me.ColumnHeader109, Me.ColumnHeader110, Me.ColumnHeader111, Me.ColumnHeader112, Me.ColumnHeader113, Me.ColumnHeader114, Me.ColumnHeader115, Me.ColumnHeader116, Me.ColumnHeader117, Me.ColumnHeader118, Me.ColumnHeader119, Me.ColumnHeader120, Me.ColumnHeader121, Me.ColumnHeader122, Me.ColumnHeader123, Me.ColumnHeader124, Me.ColumnHeader125, Me.ColumnHeader126, Me.ColumnHeader127})
-        Me.ListView8.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ListView8.ForeColor = System.Drawing.Color.Black
-        Me.ListView8.FullRowSelect = True
-        Me.ListView8.HideSelection = False
-        Me.ListView8.Location = New System.Drawing.Point(8, 130)
-        Me.ListView8.Margin = New System.Windows.Forms.Padding(4)
-        Me.ListView8.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ListView8.Size = New System.Drawing.Size(947, 144)
-        Me.ListView8.TabIndex = 468
-        Me.ListView8.UseCompatibleStateImageBehavior = False
-        Me.ListView8.View = System.Windows.Forms.View.Details
+        Me.fkt.BackColor = System.Drawing.Color.White
+        Me.fkt.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.fkt.CheckBoxes = True
+        Me.fkt.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader105, Me.ColumnHeader106, Me.ColumnHeader107, Me.ColumnHeader108, Me.ColumnHeader109, Me.ColumnHeader110, Me.ColumnHeader111, Me.ColumnHeader112, Me.ColumnHeader113, Me.ColumnHeader114, Me.ColumnHeader115, Me.ColumnHeader116, Me.ColumnHeader117, Me.ColumnHeader118, Me.ColumnHeader119, Me.ColumnHeader120, Me.ColumnHeader121, Me.ColumnHeader122, Me.ColumnHeader123, Me.ColumnHeader124, Me.ColumnHeader125, Me.ColumnHeader126, Me.ColumnHeader127})
+        Me.fkt.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fkt.ForeColor = System.Drawing.Color.Black
+        Me.fkt.FullRowSelect = True
+        Me.fkt.HideSelection = False
+        Me.fkt.Location = New System.Drawing.Point(8, 130)
+        Me.fkt.Margin = New System.Windows.Forms.Padding(4)
+        Me.fkt.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fkt.Size = New System.Drawing.Size(947, 144)
+        Me.fkt.TabIndex = 468
+        Me.fkt.UseCompatibleStateImageBehavior = False
+        Me.fkt.View = System.Windows.Forms.View.Details
         '
         'ColumnHeader105
         '
@@ -2159,90 +2212,90 @@ Partial Class Frmtrx1
         Me.Label42.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.Label42.Visible = False
         '
-        'Button10
+        'ffx
         '
-        Me.Button10.BackColor = System.Drawing.Color.Red
-        Me.Button10.ForeColor = System.Drawing.Color.White
-        Me.Button10.Location = New System.Drawing.Point(100, 282)
-        Me.Button10.Margin = New System.Windows.Forms.Padding(4)
-        Me.Button10.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Button10.Size = New System.Drawing.Size(92, 31)
-        Me.Button10.TabIndex = 357
-        Me.Button10.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Button10.UseVisualStyleBackColor = False
+        Me.ffx.BackColor = System.Drawing.Color.Red
+        Me.ffx.ForeColor = System.Drawing.Color.White
+        Me.ffx.Location = New System.Drawing.Point(100, 282)
+        Me.ffx.Margin = New System.Windows.Forms.Padding(4)
+        Me.ffx.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffx.Size = New System.Drawing.Size(92, 31)
+        Me.ffx.TabIndex = 357
+        Me.ffx.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffx.UseVisualStyleBackColor = False
         '
-        'txtdseq
+        'ffy
         '
-        Me.txtdseq.BackColor = System.Drawing.Color.Red
-        Me.txtdseq.ForeColor = System.Drawing.Color.White
-        Me.txtdseq.Location = New System.Drawing.Point(8, 282)
-        Me.txtdseq.Margin = New System.Windows.Forms.Padding(4)
-        Me.txtdseq.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtdseq.Size = New System.Drawing.Size(92, 31)
-        Me.txtdseq.TabIndex = 356
-        Me.txtdseq.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtdseq.UseVisualStyleBackColor = False
+        Me.ffy.BackColor = System.Drawing.Color.Red
+        Me.ffy.ForeColor = System.Drawing.Color.White
+        Me.ffy.Location = New System.Drawing.Point(8, 282)
+        Me.ffy.Margin = New System.Windows.Forms.Padding(4)
+        Me.ffy.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffy.Size = New System.Drawing.Size(92, 31)
+        Me.ffy.TabIndex = 356
+        Me.ffy.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffy.UseVisualStyleBackColor = False
         '
-        'Label41
+        'ffz
         '
-        Me.Label41.AutoSize = True
-        Me.Label41.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label41.Location = New System.Drawing.Point(-1, 62)
-        Me.Label41.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label41.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Label41.Size = New System.Drawing.Size(175, 20)
-        Me.Label41.TabIndex = 355
-        Me.Label41.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffz.AutoSize = True
+        Me.ffz.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ffz.Location = New System.Drawing.Point(-1, 62)
+        Me.ffz.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.ffz.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ffz.Size = New System.Drawing.Size(175, 20)
+        Me.ffz.TabIndex = 355
+        Me.ffz.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         '
-        'Button34
+        'fga
         '
-        Me.Button34.BackColor = System.Drawing.Color.Red
-        Me.Button34.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button34.ForeColor = System.Drawing.Color.White
-        Me.Button34.Location = New System.Drawing.Point(481, 89)
-        Me.Button34.Margin = New System.Windows.Forms.Padding(4)
-        Me.Button34.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Button34.Size = New System.Drawing.Size(83, 37)
-        Me.Button34.TabIndex = 354
-        Me.Button34.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Button34.UseVisualStyleBackColor = False
+        Me.fga.BackColor = System.Drawing.Color.Red
+        Me.fga.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fga.ForeColor = System.Drawing.Color.White
+        Me.fga.Location = New System.Drawing.Point(481, 89)
+        Me.fga.Margin = New System.Windows.Forms.Padding(4)
+        Me.fga.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fga.Size = New System.Drawing.Size(83, 37)
+        Me.fga.TabIndex = 354
+        Me.fga.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fga.UseVisualStyleBackColor = False
         '
-        'TextBox66
+        'fgb
         '
-        Me.TextBox66.BackColor = System.Drawing.Color.White
-        Me.TextBox66.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TextBox66.ForeColor = System.Drawing.Color.Red
-        Me.TextBox66.Location = New System.Drawing.Point(187, 94)
-        Me.TextBox66.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox66.MaxLength = 20
-        Me.TextBox66.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox66.Size = New System.Drawing.Size(289, 26)
-        Me.TextBox66.TabIndex = 352
+        Me.fgb.BackColor = System.Drawing.Color.White
+        Me.fgb.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fgb.ForeColor = System.Drawing.Color.Red
+        Me.fgb.Location = New System.Drawing.Point(187, 94)
+        Me.fgb.Margin = New System.Windows.Forms.Padding(4)
+        Me.fgb.MaxLength = 20
+        Me.fgb.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgb.Size = New System.Drawing.Size(289, 26)
+        Me.fgb.TabIndex = 352
         '
-        'Label77
+        'fgc
         '
-        Me.Label77.AutoSize = True
-        Me.Label77.BackColor = System.Drawing.Color.Transparent
-        Me.Label77.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label77.ForeColor = System.Drawing.Color.Black
-        Me.Label77.Location = New System.Drawing.Point(4, 97)
-        Me.Label77.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label77.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Label77.Size = New System.Drawing.Size(165, 20)
-        Me.Label77.TabIndex = 351
-        Me.Label77.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgc.AutoSize = True
+        Me.fgc.BackColor = System.Drawing.Color.Transparent
+        Me.fgc.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fgc.ForeColor = System.Drawing.Color.Black
+        Me.fgc.Location = New System.Drawing.Point(4, 97)
+        Me.fgc.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.fgc.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgc.Size = New System.Drawing.Size(165, 20)
+        Me.fgc.TabIndex = 351
+        Me.fgc.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         '
-        'dtpdt
+        'fgd
         '
-        Me.dtpdt.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.dtpdt.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
-        Me.dtpdt.Location = New System.Drawing.Point(188, 57)
-        Me.dtpdt.Margin = New System.Windows.Forms.Padding(4)
-        Me.dtpdt.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.dtpdt.RightToLeftLayout = True
-        Me.dtpdt.Size = New System.Drawing.Size(287, 26)
-        Me.dtpdt.TabIndex = 353
-        Me.dtpdt.Value = New Date(2018, 10, 14, 9, 51, 0, 0)
+        Me.fgd.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fgd.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.fgd.Location = New System.Drawing.Point(188, 57)
+        Me.fgd.Margin = New System.Windows.Forms.Padding(4)
+        Me.fgd.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgd.RightToLeftLayout = True
+        Me.fgd.Size = New System.Drawing.Size(287, 26)
+        Me.fgd.TabIndex = 353
+        Me.fgd.Value = New Date(2018, 10, 14, 9, 51, 0, 0)
         '
         'TabPage3
         '
@@ -2252,9 +2305,9 @@ Partial Class Frmtrx1
         Me.TabPage3.Controls.Add(Me.txtpayingt)
         Me.TabPage3.Controls.Add(Me.txtpayingnotxt)
         Me.TabPage3.Controls.Add(Me.txtpayingno)
-        Me.TabPage3.Controls.Add(Me.txtpayingno2)
-        Me.TabPage3.Controls.Add(Me.txtpayingid)
-        Me.TabPage3.Controls.Add(Me.ListView9)
+        Me.TabPage3.Controls.Add(Me.fgo)
+        Me.TabPage3.Controls.Add(Me.fgp)
+        Me.TabPage3.Controls.Add(Me.frn)
         Me.TabPage3.Controls.Add(Me.ComboBox2)
         Me.TabPage3.Controls.Add(Me.Label10)
         Me.TabPage3.Controls.Add(Me.TextBox67)
@@ -2331,48 +2384,48 @@ Partial Class Frmtrx1
         Me.txtpayingno.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.txtpayingno.Visible = False
         '
-        'txtpayingno2
+        'fgo
         '
-        Me.txtpayingno2.BackColor = System.Drawing.Color.Red
-        Me.txtpayingno2.Enabled = False
-        Me.txtpayingno2.ForeColor = System.Drawing.Color.White
-        Me.txtpayingno2.Location = New System.Drawing.Point(107, 294)
-        Me.txtpayingno2.Margin = New System.Windows.Forms.Padding(4)
-        Me.txtpayingno2.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtpayingno2.Size = New System.Drawing.Size(92, 31)
-        Me.txtpayingno2.TabIndex = 478
-        Me.txtpayingno2.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtpayingno2.UseVisualStyleBackColor = False
+        Me.fgo.BackColor = System.Drawing.Color.Red
+        Me.fgo.Enabled = False
+        Me.fgo.ForeColor = System.Drawing.Color.White
+        Me.fgo.Location = New System.Drawing.Point(107, 294)
+        Me.fgo.Margin = New System.Windows.Forms.Padding(4)
+        Me.fgo.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgo.Size = New System.Drawing.Size(92, 31)
+        Me.fgo.TabIndex = 478
+        Me.fgo.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgo.UseVisualStyleBackColor = False
         '
-        'txtpayingid
+        'fgp
         '
-        Me.txtpayingid.BackColor = System.Drawing.Color.Red
-        Me.txtpayingid.ForeColor = System.Drawing.Color.White
-        Me.txtpayingid.Location = New System.Drawing.Point(15, 294)
-        Me.txtpayingid.Margin = New System.Windows.Forms.Padding(4)
-        Me.txtpayingid.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtpayingid.Size = New System.Drawing.Size(92, 31)
-        Me.txtpayingid.TabIndex = 477
-        Me.txtpayingid.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.txtpayingid.UseVisualStyleBackColor = False
-        Me.txtpayingid.Visible = False
+        Me.fgp.BackColor = System.Drawing.Color.Red
+        Me.fgp.ForeColor = System.Drawing.Color.White
+        Me.fgp.Location = New System.Drawing.Point(15, 294)
+        Me.fgp.Margin = New System.Windows.Forms.Padding(4)
+        Me.fgp.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgp.Size = New System.Drawing.Size(92, 31)
+        Me.fgp.TabIndex = 477
+        Me.fgp.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgp.UseVisualStyleBackColor = False
+        Me.fgp.Visible = False
         '
-        'ListView9
+        'frn
         '
-        Me.ListView9.BackColor = System.Drawing.Color.White
-        Me.ListView9.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.ListView9.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader128, Me.ColumnHeader129, Me.ColumnHeader130, Me.ColumnHeader131, Me.ColumnHeader132, Me.ColumnHeader133, Me.ColumnHeader134, Me.ColumnHeader135, Me.ColumnHeader136, Me.ColumnHeader137, Me.ColumnHeader138, Me.ColumnHeader139, Me.ColumnHeader140, Me.ColumnHeader141, Me.ColumnHeader142, Me.ColumnHeader143, Me.ColumnHeader144, Me.ColumnHeader145, Me.ColumnHeader146, Me.ColumnHeader147, Me.ColumnHeader148, Me.ColumnHeader149, Me.ColumnHeader150})
-        Me.ListView9.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ListView9.ForeColor = System.Drawing.Color.Black
-        Me.ListView9.FullRowSelect = True
-        Me.ListView9.HideSelection = False
-        Me.ListView9.Location = New System.Drawing.Point(12, 112)
-        Me.ListView9.Margin = New System.Windows.Forms.Padding(4)
-        Me.ListView9.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ListView9.Size = New System.Drawing.Size(1237, 146)
-        Me.ListView9.TabIndex = 476
-        Me.ListView9.UseCompatibleStateImageBehavior = False
-        Me.ListView9.View = System.Windows.Forms.View.Details
+        Me.frn.BackColor = System.Drawing.Color.White
+        Me.frn.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.frn.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader128, Me.ColumnHeader129, Me.ColumnHeader130, Me.ColumnHeader131, Me.ColumnHeader132, Me.ColumnHeader133, Me.ColumnHeader134, Me.ColumnHeader135, Me.ColumnHeader136, Me.ColumnHeader137, Me.ColumnHeader138, Me.ColumnHeader139, Me.ColumnHeader140, Me.ColumnHeader141, Me.ColumnHeader142, Me.ColumnHeader143, Me.ColumnHeader144, Me.ColumnHeader145, Me.ColumnHeader146, Me.ColumnHeader147, Me.ColumnHeader148, Me.ColumnHeader149, Me.ColumnHeader150})
+        Me.frn.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.frn.ForeColor = System.Drawing.Color.Black
+        Me.frn.FullRowSelect = True
+        Me.frn.HideSelection = False
+        Me.frn.Location = New System.Drawing.Point(12, 112)
+        Me.frn.Margin = New System.Windows.Forms.Padding(4)
+        Me.frn.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.frn.Size = New System.Drawing.Size(1237, 146)
+        Me.frn.TabIndex = 476
+        Me.frn.UseCompatibleStateImageBehavior = False
+        Me.frn.View = System.Windows.Forms.View.Details
         '
         'ColumnHeader128
         '
@@ -2538,24 +2591,24 @@ Partial Class Frmtrx1
         Me.Label8.TabIndex = 470
         Me.Label8.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         '
-        'panvwtrx
+        'fge
         '
-        Me.panvwtrx.BackColor = System.Drawing.Color.Black
-        Me.panvwtrx.Controls.Add(Me.Button35)
-        Me.panvwtrx.Controls.Add(Me.TextBox68)
-        Me.panvwtrx.Controls.Add(Me.TextBox69)
-        Me.panvwtrx.Controls.Add(Me.TextBox70)
-        Me.panvwtrx.Controls.Add(Me.TextBox71)
-        Me.panvwtrx.Controls.Add(Me.TextBox72)
-        Me.panvwtrx.Controls.Add(Me.TextBox73)
-        Me.panvwtrx.Controls.Add(Me.Button36)
-        Me.panvwtrx.Controls.Add(Me.Label78)
-        Me.panvwtrx.Controls.Add(Me.Label79)
-        Me.panvwtrx.Location = New System.Drawing.Point(3, 217)
-        Me.panvwtrx.Margin = New System.Windows.Forms.Padding(4)
-        Me.panvwtrx.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.panvwtrx.Size = New System.Drawing.Size(1461, 49)
-        Me.panvwtrx.TabIndex = 451
+        Me.fge.BackColor = System.Drawing.Color.Black
+        Me.fge.Controls.Add(Me.Button35)
+        Me.fge.Controls.Add(Me.TextBox68)
+        Me.fge.Controls.Add(Me.TextBox69)
+        Me.fge.Controls.Add(Me.TextBox70)
+        Me.fge.Controls.Add(Me.TextBox71)
+        Me.fge.Controls.Add(Me.TextBox72)
+        Me.fge.Controls.Add(Me.TextBox73)
+        Me.fge.Controls.Add(Me.fgf)
+        Me.fge.Controls.Add(Me.fgg)
+        Me.fge.Controls.Add(Me.fgh)
+        Me.fge.Location = New System.Drawing.Point(3, 217)
+        Me.fge.Margin = New System.Windows.Forms.Padding(4)
+        Me.fge.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fge.Size = New System.Drawing.Size(1461, 49)
+        Me.fge.TabIndex = 451
         '
         'Button35
         '
@@ -2624,42 +2677,42 @@ Partial Class Frmtrx1
         Me.TextBox73.TabIndex = 469
         Me.TextBox73.Visible = False
         '
-        'Button36
+        'fgf
         '
-        Me.Button36.BackColor = System.Drawing.Color.Khaki
-        Me.Button36.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button36.ForeColor = System.Drawing.Color.Black
-        Me.Button36.Location = New System.Drawing.Point(1201, 2)
-        Me.Button36.Margin = New System.Windows.Forms.Padding(4)
-        Me.Button36.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Button36.Size = New System.Drawing.Size(87, 43)
-        Me.Button36.TabIndex = 398
-        Me.Button36.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Button36.UseVisualStyleBackColor = False
+        Me.fgf.BackColor = System.Drawing.Color.Khaki
+        Me.fgf.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fgf.ForeColor = System.Drawing.Color.Black
+        Me.fgf.Location = New System.Drawing.Point(1201, 2)
+        Me.fgf.Margin = New System.Windows.Forms.Padding(4)
+        Me.fgf.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgf.Size = New System.Drawing.Size(87, 43)
+        Me.fgf.TabIndex = 398
+        Me.fgf.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgf.UseVisualStyleBackColor = False
         '
-        'Label78
+        'fgg
         '
-        Me.Label78.AutoSize = True
-        Me.Label78.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label78.ForeColor = System.Drawing.Color.Lime
-        Me.Label78.Location = New System.Drawing.Point(1028, 10)
-        Me.Label78.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label78.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Label78.Size = New System.Drawing.Size(157, 29)
-        Me.Label78.TabIndex = 0
-        Me.Label78.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgg.AutoSize = True
+        Me.fgg.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fgg.ForeColor = System.Drawing.Color.Lime
+        Me.fgg.Location = New System.Drawing.Point(1028, 10)
+        Me.fgg.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.fgg.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgg.Size = New System.Drawing.Size(157, 29)
+        Me.fgg.TabIndex = 0
+        Me.fgg.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         '
-        'Label79
+        'fgh
         '
-        Me.Label79.AutoSize = True
-        Me.Label79.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label79.ForeColor = System.Drawing.Color.White
-        Me.Label79.Location = New System.Drawing.Point(8, 10)
-        Me.Label79.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label79.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Label79.Size = New System.Drawing.Size(68, 25)
-        Me.Label79.TabIndex = 391
-        Me.Label79.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgh.AutoSize = True
+        Me.fgh.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fgh.ForeColor = System.Drawing.Color.White
+        Me.fgh.Location = New System.Drawing.Point(8, 10)
+        Me.fgh.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.fgh.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgh.Size = New System.Drawing.Size(68, 25)
+        Me.fgh.TabIndex = 391
+        Me.fgh.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         '
         'Button15
         '
@@ -2685,20 +2738,20 @@ Partial Class Frmtrx1
         Me.cmdshow.UseVisualStyleBackColor = False
         Me.cmdshow.Visible = False
         '
-        'Cmdpaymode
+        'fgq
         '
-        Me.Cmdpaymode.Location = New System.Drawing.Point(880, 96)
-        Me.Cmdpaymode.Margin = New System.Windows.Forms.Padding(4)
-        Me.Cmdpaymode.Multiline = True
-        Me.Cmdpaymode.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Cmdpaymode.Size = New System.Drawing.Size(326, 134)
-        Me.Cmdpaymode.TabIndex = 453
-        Me.Cmdpaymode.Visible = False
+        Me.fgq.Location = New System.Drawing.Point(880, 96)
+        Me.fgq.Margin = New System.Windows.Forms.Padding(4)
+        Me.fgq.Multiline = True
+        Me.fgq.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgq.Size = New System.Drawing.Size(326, 134)
+        Me.fgq.TabIndex = 453
+        Me.fgq.Visible = False
         '
-        'BackgroundWorker1
+        'fgy
         '
-        Me.BackgroundWorker1.WorkerReportsProgress = True
-        Me.BackgroundWorker1.WorkerSupportsCancellation = True
+        Me.fgy.WorkerReportsProgress = True
+        Me.fgy.WorkerSupportsCancellation = True
         '
         'ImageList1
         '
@@ -2727,66 +2780,66 @@ Partial Class Frmtrx1
         Me.Button31.UseVisualStyleBackColor = True
         Me.Button31.Visible = False
         '
-        'chkautomodepay
+        'fjn
         '
-        Me.chkautomodepay.AutoSize = True
-        Me.chkautomodepay.Location = New System.Drawing.Point(323, 30)
-        Me.chkautomodepay.Margin = New System.Windows.Forms.Padding(4)
-        Me.chkautomodepay.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.chkautomodepay.Size = New System.Drawing.Size(100, 21)
-        Me.chkautomodepay.TabIndex = 463
-        Me.chkautomodepay.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.chkautomodepay.UseVisualStyleBackColor = True
-        Me.chkautomodepay.Visible = False
+        Me.fjn.AutoSize = True
+        Me.fjn.Location = New System.Drawing.Point(323, 30)
+        Me.fjn.Margin = New System.Windows.Forms.Padding(4)
+        Me.fjn.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fjn.Size = New System.Drawing.Size(100, 21)
+        Me.fjn.TabIndex = 463
+        Me.fjn.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fjn.UseVisualStyleBackColor = True
+        Me.fjn.Visible = False
         '
-        'TextBox5
+        'fsc
         '
-        Me.TextBox5.Location = New System.Drawing.Point(1231, -1)
-        Me.TextBox5.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox5.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox5.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox5.TabIndex = 464
-        Me.TextBox5.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox5.Visible = False
+        Me.fsc.Location = New System.Drawing.Point(1231, -1)
+        Me.fsc.Margin = New System.Windows.Forms.Padding(4)
+        Me.fsc.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fsc.Size = New System.Drawing.Size(132, 22)
+        Me.fsc.TabIndex = 464
+        Me.fsc.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fsc.Visible = False
         '
-        'TextBox7
+        'fsd
         '
-        Me.TextBox7.Location = New System.Drawing.Point(1231, 30)
-        Me.TextBox7.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox7.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox7.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox7.TabIndex = 465
-        Me.TextBox7.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox7.Visible = False
+        Me.fsd.Location = New System.Drawing.Point(1231, 30)
+        Me.fsd.Margin = New System.Windows.Forms.Padding(4)
+        Me.fsd.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fsd.Size = New System.Drawing.Size(132, 22)
+        Me.fsd.TabIndex = 465
+        Me.fsd.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fsd.Visible = False
         '
-        'TextBox3
+        'fse
         '
-        Me.TextBox3.Location = New System.Drawing.Point(1231, 62)
-        Me.TextBox3.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox3.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox3.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox3.TabIndex = 466
-        Me.TextBox3.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox3.Visible = False
+        Me.fse.Location = New System.Drawing.Point(1231, 62)
+        Me.fse.Margin = New System.Windows.Forms.Padding(4)
+        Me.fse.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fse.Size = New System.Drawing.Size(132, 22)
+        Me.fse.TabIndex = 466
+        Me.fse.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fse.Visible = False
         '
         'BackgroundWorker4
         '
         Me.BackgroundWorker4.WorkerReportsProgress = True
         Me.BackgroundWorker4.WorkerSupportsCancellation = True
         '
-        'Label47
+        'flr
         '
-        Me.Label47.AutoSize = True
-        Me.Label47.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Label47.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label47.ForeColor = System.Drawing.Color.White
-        Me.Label47.Location = New System.Drawing.Point(475, 137)
-        Me.Label47.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label47.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Label47.Size = New System.Drawing.Size(127, 27)
-        Me.Label47.TabIndex = 468
-        Me.Label47.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Label47.Visible = False
+        Me.flr.AutoSize = True
+        Me.flr.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.flr.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.flr.ForeColor = System.Drawing.Color.White
+        Me.flr.Location = New System.Drawing.Point(475, 137)
+        Me.flr.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.flr.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.flr.Size = New System.Drawing.Size(127, 27)
+        Me.flr.TabIndex = 468
+        Me.flr.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.flr.Visible = False
         '
         'ComboBox7
         '
@@ -2805,73 +2858,73 @@ Partial Class Frmtrx1
         Me.ComboBox7.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MQ=="))
         Me.ComboBox7.Visible = False
         '
-        'Passwd
+        'fls
         '
-        Me.Passwd.Location = New System.Drawing.Point(573, 185)
-        Me.Passwd.Margin = New System.Windows.Forms.Padding(4)
-        Me.Passwd.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Passwd.Size = New System.Drawing.Size(132, 22)
-        Me.Passwd.TabIndex = 469
-        Me.Passwd.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Passwd.Visible = False
+        Me.fls.Location = New System.Drawing.Point(573, 185)
+        Me.fls.Margin = New System.Windows.Forms.Padding(4)
+        Me.fls.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fls.Size = New System.Drawing.Size(132, 22)
+        Me.fls.TabIndex = 469
+        Me.fls.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fls.Visible = False
         '
-        'TextBox11
+        'fsf
         '
-        Me.TextBox11.Location = New System.Drawing.Point(508, 59)
-        Me.TextBox11.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox11.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox11.Size = New System.Drawing.Size(157, 22)
-        Me.TextBox11.TabIndex = 470
-        Me.TextBox11.Visible = False
+        Me.fsf.Location = New System.Drawing.Point(508, 59)
+        Me.fsf.Margin = New System.Windows.Forms.Padding(4)
+        Me.fsf.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fsf.Size = New System.Drawing.Size(157, 22)
+        Me.fsf.TabIndex = 470
+        Me.fsf.Visible = False
         '
-        'TextBox13
+        'flz
         '
-        Me.TextBox13.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TextBox13.Location = New System.Drawing.Point(479, 169)
-        Me.TextBox13.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox13.MaxLength = 20
-        Me.TextBox13.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox13.Size = New System.Drawing.Size(304, 30)
-        Me.TextBox13.TabIndex = 471
-        Me.TextBox13.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
-        Me.TextBox13.Visible = False
+        Me.flz.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.flz.Location = New System.Drawing.Point(479, 169)
+        Me.flz.Margin = New System.Windows.Forms.Padding(4)
+        Me.flz.MaxLength = 20
+        Me.flz.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.flz.Size = New System.Drawing.Size(304, 30)
+        Me.flz.TabIndex = 471
+        Me.flz.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
+        Me.flz.Visible = False
         '
-        'TextBox14
+        'fmb
         '
-        Me.TextBox14.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TextBox14.Location = New System.Drawing.Point(481, 201)
-        Me.TextBox14.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox14.MaxLength = 20
-        Me.TextBox14.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox14.Size = New System.Drawing.Size(304, 30)
-        Me.TextBox14.TabIndex = 472
-        Me.TextBox14.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox14.Visible = False
+        Me.fmb.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fmb.Location = New System.Drawing.Point(481, 201)
+        Me.fmb.Margin = New System.Windows.Forms.Padding(4)
+        Me.fmb.MaxLength = 20
+        Me.fmb.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmb.Size = New System.Drawing.Size(304, 30)
+        Me.fmb.TabIndex = 472
+        Me.fmb.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmb.Visible = False
         '
-        'TextBox2
+        'fmd
         '
-        Me.TextBox2.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TextBox2.Location = New System.Drawing.Point(537, 94)
-        Me.TextBox2.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox2.MaxLength = 20
-        Me.TextBox2.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox2.Size = New System.Drawing.Size(239, 30)
-        Me.TextBox2.TabIndex = 473
-        Me.TextBox2.Visible = False
+        Me.fmd.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fmd.Location = New System.Drawing.Point(537, 94)
+        Me.fmd.Margin = New System.Windows.Forms.Padding(4)
+        Me.fmd.MaxLength = 20
+        Me.fmd.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmd.Size = New System.Drawing.Size(239, 30)
+        Me.fmd.TabIndex = 473
+        Me.fmd.Visible = False
         '
-        'Label72
+        'fmc
         '
-        Me.Label72.AutoSize = True
-        Me.Label72.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Label72.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label72.ForeColor = System.Drawing.Color.White
-        Me.Label72.Location = New System.Drawing.Point(475, 96)
-        Me.Label72.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label72.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Label72.Size = New System.Drawing.Size(62, 27)
-        Me.Label72.TabIndex = 474
-        Me.Label72.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Label72.Visible = False
+        Me.fmc.AutoSize = True
+        Me.fmc.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.fmc.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fmc.ForeColor = System.Drawing.Color.White
+        Me.fmc.Location = New System.Drawing.Point(475, 96)
+        Me.fmc.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.fmc.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmc.Size = New System.Drawing.Size(62, 27)
+        Me.fmc.TabIndex = 474
+        Me.fmc.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fmc.Visible = False
         '
         'CheckBox1
         '
@@ -2909,15 +2962,15 @@ Partial Class Frmtrx1
         Me.Button18.Visible = False
         Me.Button18.WordWrap = False
         '
-        'TextBox15
+        'fgr
         '
-        Me.TextBox15.Location = New System.Drawing.Point(880, 177)
-        Me.TextBox15.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox15.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox15.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox15.TabIndex = 477
-        Me.TextBox15.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox15.Visible = False
+        Me.fgr.Location = New System.Drawing.Point(880, 177)
+        Me.fgr.Margin = New System.Windows.Forms.Padding(4)
+        Me.fgr.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgr.Size = New System.Drawing.Size(132, 22)
+        Me.fgr.TabIndex = 477
+        Me.fgr.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgr.Visible = False
         '
         'TextBox16
         '
@@ -2929,104 +2982,104 @@ Partial Class Frmtrx1
         Me.TextBox16.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MDA="))
         Me.TextBox16.Visible = False
         '
-        'TextBox17
+        'fgt
         '
-        Me.TextBox17.Location = New System.Drawing.Point(111, 27)
-        Me.TextBox17.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox17.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox17.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox17.TabIndex = 479
-        Me.TextBox17.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox17.Visible = False
+        Me.fgt.Location = New System.Drawing.Point(111, 27)
+        Me.fgt.Margin = New System.Windows.Forms.Padding(4)
+        Me.fgt.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgt.Size = New System.Drawing.Size(132, 22)
+        Me.fgt.TabIndex = 479
+        Me.fgt.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgt.Visible = False
         '
-        'TextBox18
+        'fgu
         '
-        Me.TextBox18.Location = New System.Drawing.Point(16, 26)
-        Me.TextBox18.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox18.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox18.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox18.TabIndex = 481
-        Me.TextBox18.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox18.Visible = False
+        Me.fgu.Location = New System.Drawing.Point(16, 26)
+        Me.fgu.Margin = New System.Windows.Forms.Padding(4)
+        Me.fgu.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgu.Size = New System.Drawing.Size(132, 22)
+        Me.fgu.TabIndex = 481
+        Me.fgu.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgu.Visible = False
         '
-        'TextBox19
+        'fgv
         '
-        Me.TextBox19.Location = New System.Drawing.Point(13, -1)
-        Me.TextBox19.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox19.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox19.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox19.TabIndex = 480
-        Me.TextBox19.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox19.Visible = False
+        Me.fgv.Location = New System.Drawing.Point(13, -1)
+        Me.fgv.Margin = New System.Windows.Forms.Padding(4)
+        Me.fgv.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgv.Size = New System.Drawing.Size(132, 22)
+        Me.fgv.TabIndex = 480
+        Me.fgv.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgv.Visible = False
         '
-        'TextBox20
+        'fgw
         '
-        Me.TextBox20.Location = New System.Drawing.Point(252, 32)
-        Me.TextBox20.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox20.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox20.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox20.TabIndex = 483
-        Me.TextBox20.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox20.Visible = False
+        Me.fgw.Location = New System.Drawing.Point(252, 32)
+        Me.fgw.Margin = New System.Windows.Forms.Padding(4)
+        Me.fgw.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgw.Size = New System.Drawing.Size(132, 22)
+        Me.fgw.TabIndex = 483
+        Me.fgw.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgw.Visible = False
         '
-        'TextBox21
+        'fgx
         '
-        Me.TextBox21.Location = New System.Drawing.Point(252, 5)
-        Me.TextBox21.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox21.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox21.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox21.TabIndex = 482
-        Me.TextBox21.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MDA="))
-        Me.TextBox21.Visible = False
+        Me.fgx.Location = New System.Drawing.Point(252, 5)
+        Me.fgx.Margin = New System.Windows.Forms.Padding(4)
+        Me.fgx.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgx.Size = New System.Drawing.Size(132, 22)
+        Me.fgx.TabIndex = 482
+        Me.fgx.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MDA="))
+        Me.fgx.Visible = False
         '
-        'TextBox22
+        'fgz
         '
-        Me.TextBox22.Location = New System.Drawing.Point(491, 26)
-        Me.TextBox22.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox22.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox22.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox22.TabIndex = 485
-        Me.TextBox22.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox22.Visible = False
+        Me.fgz.Location = New System.Drawing.Point(491, 26)
+        Me.fgz.Margin = New System.Windows.Forms.Padding(4)
+        Me.fgz.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgz.Size = New System.Drawing.Size(132, 22)
+        Me.fgz.TabIndex = 485
+        Me.fgz.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fgz.Visible = False
         '
-        'TextBox23
+        'fha
         '
-        Me.TextBox23.Location = New System.Drawing.Point(491, -1)
-        Me.TextBox23.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox23.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox23.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox23.TabIndex = 484
-        Me.TextBox23.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MDA="))
-        Me.TextBox23.Visible = False
+        Me.fha.Location = New System.Drawing.Point(491, -1)
+        Me.fha.Margin = New System.Windows.Forms.Padding(4)
+        Me.fha.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fha.Size = New System.Drawing.Size(132, 22)
+        Me.fha.TabIndex = 484
+        Me.fha.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MDA="))
+        Me.fha.Visible = False
         '
-        'TextBox24
+        'fnj
         '
-        Me.TextBox24.Location = New System.Drawing.Point(155, 57)
-        Me.TextBox24.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox24.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox24.Size = New System.Drawing.Size(243, 22)
-        Me.TextBox24.TabIndex = 477
-        Me.TextBox24.Visible = False
+        Me.fnj.Location = New System.Drawing.Point(155, 57)
+        Me.fnj.Margin = New System.Windows.Forms.Padding(4)
+        Me.fnj.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fnj.Size = New System.Drawing.Size(243, 22)
+        Me.fnj.TabIndex = 477
+        Me.fnj.Visible = False
         '
-        'TextBox25
+        'fnl
         '
-        Me.TextBox25.Location = New System.Drawing.Point(13, 57)
-        Me.TextBox25.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox25.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox25.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox25.TabIndex = 470
-        Me.TextBox25.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox25.Visible = False
+        Me.fnl.Location = New System.Drawing.Point(13, 57)
+        Me.fnl.Margin = New System.Windows.Forms.Padding(4)
+        Me.fnl.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fnl.Size = New System.Drawing.Size(132, 22)
+        Me.fnl.TabIndex = 470
+        Me.fnl.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fnl.Visible = False
         '
-        'TextBox26
+        'frl
         '
-        Me.TextBox26.Location = New System.Drawing.Point(735, 5)
-        Me.TextBox26.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox26.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox26.Size = New System.Drawing.Size(185, 22)
-        Me.TextBox26.TabIndex = 486
-        Me.TextBox26.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TextBox26.Visible = False
+        Me.frl.Location = New System.Drawing.Point(735, 5)
+        Me.frl.Margin = New System.Windows.Forms.Padding(4)
+        Me.frl.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.frl.Size = New System.Drawing.Size(185, 22)
+        Me.frl.TabIndex = 486
+        Me.frl.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.frl.Visible = False
         '
         'TextBox27
         '
@@ -3108,31 +3161,31 @@ Partial Class Frmtrx1
         Me.TextBox76.TabIndex = 494
         Me.TextBox76.Visible = False
         '
-        'cmbcheckupdate
+        'fnz
         '
-        Me.cmbcheckupdate.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmbcheckupdate.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cmbcheckupdate.FormattingEnabled = True
-        Me.cmbcheckupdate.Items.AddRange(New Object() {System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))})
-        Me.cmbcheckupdate.Location = New System.Drawing.Point(593, 130)
-        Me.cmbcheckupdate.Margin = New System.Windows.Forms.Padding(4)
-        Me.cmbcheckupdate.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.cmbcheckupdate.Size = New System.Drawing.Size(284, 32)
-        Me.cmbcheckupdate.TabIndex = 495
-        Me.cmbcheckupdate.Visible = False
+        Me.fnz.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.fnz.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fnz.FormattingEnabled = True
+        Me.fnz.Items.AddRange(New Object() {System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))})
+        Me.fnz.Location = New System.Drawing.Point(593, 130)
+        Me.fnz.Margin = New System.Windows.Forms.Padding(4)
+        Me.fnz.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fnz.Size = New System.Drawing.Size(284, 32)
+        Me.fnz.TabIndex = 495
+        Me.fnz.Visible = False
         '
-        'Label48
+        'fny
         '
-        Me.Label48.AutoSize = True
-        Me.Label48.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label48.ForeColor = System.Drawing.Color.White
-        Me.Label48.Location = New System.Drawing.Point(483, 134)
-        Me.Label48.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label48.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Label48.Size = New System.Drawing.Size(104, 25)
-        Me.Label48.TabIndex = 496
-        Me.Label48.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Label48.Visible = False
+        Me.fny.AutoSize = True
+        Me.fny.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fny.ForeColor = System.Drawing.Color.White
+        Me.fny.Location = New System.Drawing.Point(483, 134)
+        Me.fny.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.fny.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fny.Size = New System.Drawing.Size(104, 25)
+        Me.fny.TabIndex = 496
+        Me.fny.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fny.Visible = False
         '
         'txragno
         '
@@ -3148,27 +3201,27 @@ Partial Class Frmtrx1
         Me.BackgroundWorker5.WorkerReportsProgress = True
         Me.BackgroundWorker5.WorkerSupportsCancellation = True
         '
-        'Panel2
+        'fpp
         '
-        Me.Panel2.BackColor = System.Drawing.Color.GreenYellow
-        Me.Panel2.BackgroundImage = CType(resources.GetObject(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))), System.Drawing.Image)
-        Me.Panel2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Panel2.Controls.Add(Me.Label51)
-        Me.Panel2.Controls.Add(Me.Label53)
-        Me.Panel2.Controls.Add(Me.Button19)
-        Me.Panel2.Controls.Add(Me.PictureBox1)
-        Me.Panel2.Controls.Add(Me.ListView12)
-        Me.Panel2.Controls.Add(Me.Label54)
-        Me.Panel2.Controls.Add(Me.ProgressBar1)
-        Me.Panel2.Controls.Add(Me.Label55)
-        Me.Panel2.Controls.Add(Me.PictureBox2)
-        Me.Panel2.Location = New System.Drawing.Point(491, 271)
-        Me.Panel2.Margin = New System.Windows.Forms.Padding(4)
-        Me.Panel2.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Panel2.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-        Me.Panel2.Size = New System.Drawing.Size(439, 232)
-        Me.Panel2.TabIndex = 499
-        Me.Panel2.Visible = False
+        Me.fpp.BackColor = System.Drawing.Color.GreenYellow
+        Me.fpp.BackgroundImage = CType(resources.GetObject(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))), System.Drawing.Image)
+        Me.fpp.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.fpp.Controls.Add(Me.Label51)
+        Me.fpp.Controls.Add(Me.Label53)
+        Me.fpp.Controls.Add(Me.Button19)
+        Me.fpp.Controls.Add(Me.PictureBox1)
+        Me.fpp.Controls.Add(Me.ListView12)
+        Me.fpp.Controls.Add(Me.Label54)
+        Me.fpp.Controls.Add(Me.ProgressBar1)
+        Me.fpp.Controls.Add(Me.fqd)
+        Me.fpp.Controls.Add(Me.fqe)
+        Me.fpp.Location = New System.Drawing.Point(491, 271)
+        Me.fpp.Margin = New System.Windows.Forms.Padding(4)
+        Me.fpp.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fpp.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.fpp.Size = New System.Drawing.Size(439, 232)
+        Me.fpp.TabIndex = 499
+        Me.fpp.Visible = False
         '
         'Label51
         '
@@ -3284,48 +3337,48 @@ Partial Class Frmtrx1
         Me.ProgressBar1.TabIndex = 175
         Me.ProgressBar1.Visible = False
         '
-        'Label55
+        'fqd
         '
-        Me.Label55.AutoSize = True
-        Me.Label55.BackColor = System.Drawing.Color.Black
-        Me.Label55.ForeColor = System.Drawing.Color.White
-        Me.Label55.Location = New System.Drawing.Point(408, 238)
-        Me.Label55.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label55.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Label55.Size = New System.Drawing.Size(51, 17)
-        Me.Label55.TabIndex = 184
-        Me.Label55.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Label55.Visible = False
+        Me.fqd.AutoSize = True
+        Me.fqd.BackColor = System.Drawing.Color.Black
+        Me.fqd.ForeColor = System.Drawing.Color.White
+        Me.fqd.Location = New System.Drawing.Point(408, 238)
+        Me.fqd.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.fqd.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fqd.Size = New System.Drawing.Size(51, 17)
+        Me.fqd.TabIndex = 184
+        Me.fqd.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fqd.Visible = False
         '
-        'PictureBox2
+        'fqe
         '
-        Me.PictureBox2.BackgroundImage = CType(resources.GetObject(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))), System.Drawing.Image)
-        Me.PictureBox2.Location = New System.Drawing.Point(5, 7)
-        Me.PictureBox2.Margin = New System.Windows.Forms.Padding(4)
-        Me.PictureBox2.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.PictureBox2.Size = New System.Drawing.Size(423, 187)
-        Me.PictureBox2.TabIndex = 189
-        Me.PictureBox2.TabStop = False
-        Me.PictureBox2.Visible = False
+        Me.fqe.BackgroundImage = CType(resources.GetObject(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))), System.Drawing.Image)
+        Me.fqe.Location = New System.Drawing.Point(5, 7)
+        Me.fqe.Margin = New System.Windows.Forms.Padding(4)
+        Me.fqe.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fqe.Size = New System.Drawing.Size(423, 187)
+        Me.fqe.TabIndex = 189
+        Me.fqe.TabStop = False
+        Me.fqe.Visible = False
         '
-        'ListView13
+        'fqf
         '
-        Me.ListView13.BackColor = System.Drawing.Color.White
-        Me.ListView13.CheckBoxes = True
-        Me.ListView13.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader189, Me.ColumnHeader190, Me.ColumnHeader191, Me.ColumnHeader192, Me.ColumnHeader193, Me.ColumnHeader194})
-        Me.ListView13.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ListView13.ForeColor = System.Drawing.Color.Black
-        Me.ListView13.FullRowSelect = True
-        Me.ListView13.GridLines = True
-        Me.ListView13.HideSelection = False
-        Me.ListView13.Location = New System.Drawing.Point(942, -1)
-        Me.ListView13.Margin = New System.Windows.Forms.Padding(4)
-        Me.ListView13.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ListView13.Size = New System.Drawing.Size(306, 154)
-        Me.ListView13.TabIndex = 482
-        Me.ListView13.UseCompatibleStateImageBehavior = False
-        Me.ListView13.View = System.Windows.Forms.View.Details
-        Me.ListView13.Visible = False
+        Me.fqf.BackColor = System.Drawing.Color.White
+        Me.fqf.CheckBoxes = True
+        Me.fqf.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader189, Me.ColumnHeader190, Me.ColumnHeader191, Me.ColumnHeader192, Me.ColumnHeader193, Me.ColumnHeader194})
+        Me.fqf.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fqf.ForeColor = System.Drawing.Color.Black
+        Me.fqf.FullRowSelect = True
+        Me.fqf.GridLines = True
+        Me.fqf.HideSelection = False
+        Me.fqf.Location = New System.Drawing.Point(942, -1)
+        Me.fqf.Margin = New System.Windows.Forms.Padding(4)
+        Me.fqf.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fqf.Size = New System.Drawing.Size(306, 154)
+        Me.fqf.TabIndex = 482
+        Me.fqf.UseCompatibleStateImageBehavior = False
+        Me.fqf.View = System.Windows.Forms.View.Details
+        Me.fqf.Visible = False
         '
         'ColumnHeader189
         '
@@ -3354,19 +3407,19 @@ Partial Class Frmtrx1
         '
         Me.ColumnHeader194.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         '
-        'PanCbalan
+        'frp
         '
-        Me.PanCbalan.BackColor = System.Drawing.Color.Lime
-        Me.PanCbalan.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.PanCbalan.Controls.Add(Me.Button15)
-        Me.PanCbalan.Controls.Add(Me.Button23)
-        Me.PanCbalan.Controls.Add(Me.Button22)
-        Me.PanCbalan.Controls.Add(Me.Button21)
-        Me.PanCbalan.Location = New System.Drawing.Point(995, 215)
-        Me.PanCbalan.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
-        Me.PanCbalan.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.PanCbalan.Size = New System.Drawing.Size(31, 49)
-        Me.PanCbalan.TabIndex = 500
+        Me.frp.BackColor = System.Drawing.Color.Lime
+        Me.frp.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.frp.Controls.Add(Me.Button15)
+        Me.frp.Controls.Add(Me.Button23)
+        Me.frp.Controls.Add(Me.Button22)
+        Me.frp.Controls.Add(Me.Button21)
+        Me.frp.Location = New System.Drawing.Point(995, 215)
+        Me.frp.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
+        Me.frp.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.frp.Size = New System.Drawing.Size(31, 49)
+        Me.frp.TabIndex = 500
         '
         'Button23
         '
@@ -3459,32 +3512,32 @@ Partial Class Frmtrx1
         Me.Button28.UseVisualStyleBackColor = True
         Me.Button28.Visible = False
         '
-        'Label56
+        'fsq
         '
-        Me.Label56.AutoSize = True
-        Me.Label56.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Label56.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label56.ForeColor = System.Drawing.Color.White
-        Me.Label56.Location = New System.Drawing.Point(486, 131)
-        Me.Label56.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label56.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Label56.Size = New System.Drawing.Size(101, 27)
-        Me.Label56.TabIndex = 506
-        Me.Label56.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.Label56.Visible = False
+        Me.fsq.AutoSize = True
+        Me.fsq.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.fsq.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fsq.ForeColor = System.Drawing.Color.White
+        Me.fsq.Location = New System.Drawing.Point(486, 131)
+        Me.fsq.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.fsq.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fsq.Size = New System.Drawing.Size(101, 27)
+        Me.fsq.TabIndex = 506
+        Me.fsq.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fsq.Visible = False
         '
-        'ComboBox10
+        'fsp
         '
-        Me.ComboBox10.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.ComboBox10.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ComboBox10.FormattingEnabled = True
-        Me.ComboBox10.Items.AddRange(New Object() {System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))})
-        Me.ComboBox10.Location = New System.Drawing.Point(585, 128)
-        Me.ComboBox10.Margin = New System.Windows.Forms.Padding(4)
-        Me.ComboBox10.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ComboBox10.Size = New System.Drawing.Size(284, 32)
-        Me.ComboBox10.TabIndex = 507
-        Me.ComboBox10.Visible = False
+        Me.fsp.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.fsp.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fsp.FormattingEnabled = True
+        Me.fsp.Items.AddRange(New Object() {System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))})
+        Me.fsp.Location = New System.Drawing.Point(585, 128)
+        Me.fsp.Margin = New System.Windows.Forms.Padding(4)
+        Me.fsp.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.fsp.Size = New System.Drawing.Size(284, 32)
+        Me.fsp.TabIndex = 507
+        Me.fsp.Visible = False
         '
         'Frmtrx1
         '
@@ -3495,19 +3548,19 @@ Partial Class Frmtrx1
         Me.BackgroundImage = CType(resources.GetObject(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))), System.Drawing.Image)
         Me.ClientSize = New System.Drawing.Size(1290, 731)
         Me.ControlBox = False
-        Me.Controls.Add(Me.ComboBox10)
-        Me.Controls.Add(Me.Label56)
+        Me.Controls.Add(Me.fsp)
+        Me.Controls.Add(Me.fsq)
         Me.Controls.Add(Me.Button28)
         Me.Controls.Add(Me.Button27)
         Me.Controls.Add(Me.TextBox12)
         Me.Controls.Add(Me.Button26)
         Me.Controls.Add(Me.Button20)
-        Me.Controls.Add(Me.PanCbalan)
-        Me.Controls.Add(Me.Panel2)
-        Me.Controls.Add(Me.ListView13)
+        Me.Controls.Add(Me.frp)
+        Me.Controls.Add(Me.fpp)
+        Me.Controls.Add(Me.fqf)
         Me.Controls.Add(Me.txragno)
-        Me.Controls.Add(Me.Label48)
-        Me.Controls.Add(Me.cmbcheckupdate)
+        Me.Controls.Add(Me.fny)
+        Me.Controls.Add(Me.fnz)
         Me.Controls.Add(Me.TextBox76)
         Me.Controls.Add(Me.TextBox75)
         Me.Controls.Add(Me.TextBox74)
@@ -3516,69 +3569,374 @@ Partial Class Frmtrx1
         Me.Controls.Add(Me.TextBox29)
         Me.Controls.Add(Me.TextBox28)
         Me.Controls.Add(Me.TextBox27)
-        Me.Controls.Add(Me.TextBox26)
-        Me.Controls.Add(Me.TextBox25)
-        Me.Controls.Add(Me.TextBox24)
-        Me.Controls.Add(Me.TextBox22)
-        Me.Controls.Add(Me.TextBox23)
-        Me.Controls.Add(Me.TextBox20)
-        Me.Controls.Add(Me.TextBox21)
-        Me.Controls.Add(Me.TextBox18)
-        Me.Controls.Add(Me.TextBox19)
-        Me.Controls.Add(Me.TextBox17)
+        Me.Controls.Add(Me.frl)
+        Me.Controls.Add(Me.fnl)
+        Me.Controls.Add(Me.fnj)
+        Me.Controls.Add(Me.fgz)
+        Me.Controls.Add(Me.fha)
+        Me.Controls.Add(Me.fgw)
+        Me.Controls.Add(Me.fgx)
+        Me.Controls.Add(Me.fgu)
+        Me.Controls.Add(Me.fgv)
+        Me.Controls.Add(Me.fgt)
         Me.Controls.Add(Me.TextBox16)
         Me.Controls.Add(Me.Label70)
-        Me.Controls.Add(Me.TextBox15)
+        Me.Controls.Add(Me.fgr)
         Me.Controls.Add(Me.Button18)
         Me.Controls.Add(Me.CheckBox1)
-        Me.Controls.Add(Me.Label72)
-        Me.Controls.Add(Me.TextBox2)
-        Me.Controls.Add(Me.TextBox14)
-        Me.Controls.Add(Me.TextBox13)
-        Me.Controls.Add(Me.TextBox11)
-        Me.Controls.Add(Me.Passwd)
-        Me.Controls.Add(Me.Label47)
+        Me.Controls.Add(Me.fmc)
+        Me.Controls.Add(Me.fmd)
+        Me.Controls.Add(Me.fmb)
+        Me.Controls.Add(Me.flz)
+        Me.Controls.Add(Me.fsf)
+        Me.Controls.Add(Me.fls)
+        Me.Controls.Add(Me.flr)
         Me.Controls.Add(Me.ComboBox7)
-        Me.Controls.Add(Me.TextBox3)
-        Me.Controls.Add(Me.TextBox7)
-        Me.Controls.Add(Me.TextBox5)
-        Me.Controls.Add(Me.chkautomodepay)
+        Me.Controls.Add(Me.fse)
+        Me.Controls.Add(Me.fsd)
+        Me.Controls.Add(Me.fsc)
+        Me.Controls.Add(Me.fjn)
         Me.Controls.Add(Me.Button31)
-        Me.Controls.Add(Me.Cmdpaymode)
+        Me.Controls.Add(Me.fgq)
         Me.Controls.Add(Me.cmdshow)
-        Me.Controls.Add(Me.panvwtrx)
-        Me.Controls.Add(Me.TabControl1)
-        Me.Controls.Add(Me.Label7)
-        Me.Controls.Add(Me.txtfind)
-        Me.Controls.Add(Me.cbomode)
-        Me.Controls.Add(Me.Label6)
-        Me.Controls.Add(Me.cbosearch)
-        Me.Controls.Add(Me.Label5)
+        Me.Controls.Add(Me.fge)
+        Me.Controls.Add(Me.ffe)
+        Me.Controls.Add(Me.fey)
+        Me.Controls.Add(Me.fez)
+        Me.Controls.Add(Me.ffa)
+        Me.Controls.Add(Me.ffb)
+        Me.Controls.Add(Me.ffc)
+        Me.Controls.Add(Me.ffd)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Margin = New System.Windows.Forms.Padding(4)
         Me.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.TabControl1.ResumeLayout(False)
-        Me.TabPage1.ResumeLayout(False)
-        Me.TabPage1.PerformLayout()
+        Me.ffe.ResumeLayout(False)
+        Me.fff.ResumeLayout(False)
+        Me.fff.PerformLayout()
         Me.cmsitems.ResumeLayout(False)
-        Me.TabPage2.ResumeLayout(False)
-        Me.TabPage2.PerformLayout()
+        Me.ffw.ResumeLayout(False)
+        Me.ffw.PerformLayout()
         Me.cmscheck.ResumeLayout(False)
         Me.TabPage3.ResumeLayout(False)
         Me.TabPage3.PerformLayout()
-        Me.panvwtrx.ResumeLayout(False)
-        Me.panvwtrx.PerformLayout()
-        Me.Panel2.ResumeLayout(False)
-        Me.Panel2.PerformLayout()
+        Me.fge.ResumeLayout(False)
+        Me.fge.PerformLayout()
+        Me.fpp.ResumeLayout(False)
+        Me.fpp.PerformLayout()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.PanCbalan.ResumeLayout(False)
+        CType(Me.fqe, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.frp.ResumeLayout(False)
         CType(Me.ErrorProvider1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
 
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents fhd As System.Windows.Forms.TextBox
+    Friend WithEvents fhg As System.Windows.Forms.TextBox
+    Friend WithEvents fhk As System.Windows.Forms.TextBox
+    Friend WithEvents fig As System.Windows.Forms.TextBox
+    Friend WithEvents fik As System.Windows.Forms.TextBox
+    Friend WithEvents fiz As System.Windows.Forms.TextBox
+    Friend WithEvents fja As System.Windows.Forms.TextBox
+    Friend WithEvents fjb As System.Windows.Forms.TextBox
+    Friend WithEvents fjc As System.Windows.Forms.TextBox
+    Friend WithEvents cmdtopup As System.Windows.Forms.Button
+    Friend WithEvents fjd As System.Windows.Forms.TextBox
+    Friend WithEvents fjj As System.Windows.Forms.TextBox
+    Friend WithEvents fjl As System.Windows.Forms.TextBox
+    Friend WithEvents fjm As System.Windows.Forms.TextBox
+    Friend WithEvents fqo As System.Windows.Forms.Label
+    Friend WithEvents fri As System.Windows.Forms.Label
+    Friend WithEvents fjs As System.Windows.Forms.TextBox
+    Friend WithEvents flv As System.Windows.Forms.TextBox
+    Friend WithEvents flw As System.Windows.Forms.TextBox
+    Friend WithEvents fly As System.Windows.Forms.TextBox
+    Friend WithEvents fma As System.Windows.Forms.TextBox
+    Friend WithEvents fmg As System.Windows.Forms.TextBox
+    Friend WithEvents txtvan As System.Windows.Forms.Button
+    Friend WithEvents fmh As System.Windows.Forms.TextBox
+    Friend WithEvents fmi As System.Windows.Forms.TextBox
+    Friend WithEvents fmm As System.Windows.Forms.TextBox
+    Friend WithEvents fmn As System.Windows.Forms.TextBox
+    Friend WithEvents fmo As System.Windows.Forms.TextBox
+    Friend WithEvents fmp As System.Windows.Forms.TextBox
+    Friend WithEvents Button32 As System.Windows.Forms.Button
+    Friend WithEvents fmq As System.Windows.Forms.TextBox
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents fsl As System.Windows.Forms.Label
+    Friend WithEvents fmr As System.Windows.Forms.TextBox
+    Friend WithEvents fms As System.Windows.Forms.TextBox
+    Friend WithEvents fmt As System.Windows.Forms.TextBox
+    Friend WithEvents fmu As System.Windows.Forms.TextBox
+    Friend WithEvents fmw As System.Windows.Forms.TextBox
+    Friend WithEvents fmx As System.Windows.Forms.TextBox
+    Friend WithEvents fmz As System.Windows.Forms.TextBox
+    Friend WithEvents fna As System.Windows.Forms.TextBox
+    Friend WithEvents fnb As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox41 As System.Windows.Forms.TextBox
+    Friend WithEvents fnc As System.Windows.Forms.TextBox
+    Friend WithEvents fnd As System.Windows.Forms.TextBox
+    Friend WithEvents fne As System.Windows.Forms.TextBox
+    Friend WithEvents fng As System.Windows.Forms.TextBox
+    Friend WithEvents fnh As System.Windows.Forms.TextBox
+    Friend WithEvents fni As System.Windows.Forms.TextBox
+    Friend WithEvents fnm As System.Windows.Forms.TextBox
+    Friend WithEvents fnr As System.Windows.Forms.TextBox
+    Friend WithEvents fns As System.Windows.Forms.TextBox
+    Friend WithEvents fnt As System.Windows.Forms.TextBox
+    Friend WithEvents fnu As System.Windows.Forms.TextBox
+    Friend WithEvents ListView2 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader21 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader22 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader23 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents fnv As System.Windows.Forms.TextBox
+    Friend WithEvents fnw As System.Windows.Forms.TextBox
+    Friend WithEvents fnx As System.Windows.Forms.TextBox
+    Friend WithEvents foa As System.Windows.Forms.TextBox
+    Friend WithEvents fhl As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader7 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader8 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader9 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader10 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader11 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader12 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader13 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader14 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader15 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader16 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader17 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader18 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader19 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader20 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents cmsitems As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents fob As System.Windows.Forms.TextBox
+    Friend WithEvents fjv As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader24 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader25 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader26 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader27 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader28 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader29 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader30 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader31 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader32 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader33 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader34 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader35 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader36 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader37 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader38 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader39 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader40 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader41 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader42 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader43 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader44 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader45 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader46 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents txtpclose As System.Windows.Forms.Button
+    Friend WithEvents fqq As System.Windows.Forms.TextBox
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents frb As System.Windows.Forms.TextBox
+    Friend WithEvents frj As System.Windows.Forms.TextBox
+    Friend WithEvents frk As System.Windows.Forms.TextBox
+    Friend WithEvents frm As System.Windows.Forms.TextBox
+    Friend WithEvents frt As System.Windows.Forms.TextBox
+    Friend WithEvents fru As System.Windows.Forms.TextBox
+    Friend WithEvents frx As System.Windows.Forms.TextBox
+    Friend WithEvents fry As System.Windows.Forms.TextBox
+    Friend WithEvents frz As System.Windows.Forms.TextBox
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents chkSaveColumn As System.Windows.Forms.Button
+    Friend WithEvents txttotalc As System.Windows.Forms.Button
+    Friend WithEvents txttotaltcash As System.Windows.Forms.Button
+    Friend WithEvents txttotalv As System.Windows.Forms.Button
+    Friend WithEvents txttotaltcashp As System.Windows.Forms.Button
+    Friend WithEvents txttotalm As System.Windows.Forms.Button
+    Friend WithEvents txtucheckp As System.Windows.Forms.TextBox
+    Friend WithEvents Button5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtsplitdt As System.Windows.Forms.Button
+    Friend WithEvents Button33 As System.Windows.Forms.Button
+    Friend WithEvents ListView7 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader82 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader83 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader84 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader85 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader86 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader87 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader88 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader89 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader90 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader91 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader92 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader93 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader94 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader95 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader96 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader97 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader98 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader99 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader100 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader101 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader102 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader103 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader104 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents cmscheck As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fkt As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader105 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader106 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader107 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader108 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader109 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader110 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader111 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader112 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader113 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader114 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader115 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader116 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader117 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader118 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader119 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader120 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader121 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader122 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader123 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader124 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader125 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader126 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader127 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ComboBox9 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents Button14 As System.Windows.Forms.Button
+    Friend WithEvents txtpaynouternor As System.Windows.Forms.TextBox
+    Friend WithEvents txtpayingouterno As System.Windows.Forms.TextBox
+    Friend WithEvents txtpayingt As System.Windows.Forms.TextBox
+    Friend WithEvents txtpayingnotxt As System.Windows.Forms.TextBox
+    Friend WithEvents txtpayingno As System.Windows.Forms.TextBox
+    Friend WithEvents frn As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader128 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader129 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader130 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader131 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader132 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader133 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader134 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader135 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader136 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader137 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader138 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader139 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader140 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader141 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader142 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader143 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader144 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader145 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader146 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader147 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader148 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader149 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader150 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents TextBox67 As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Button35 As System.Windows.Forms.Button
+    Friend WithEvents TextBox68 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox69 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox70 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox71 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox72 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox73 As System.Windows.Forms.TextBox
+    Friend WithEvents Button15 As System.Windows.Forms.Button
+    Friend WithEvents cmdshow As System.Windows.Forms.Button
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents BackgroundWorker2 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents BackgroundWorker3 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents Button31 As System.Windows.Forms.Button
+    Friend WithEvents fjn As System.Windows.Forms.CheckBox
+    Friend WithEvents fsc As System.Windows.Forms.TextBox
+    Friend WithEvents fsd As System.Windows.Forms.TextBox
+    Friend WithEvents fse As System.Windows.Forms.TextBox
+    Friend WithEvents BackgroundWorker4 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents flr As System.Windows.Forms.Label
+    Friend WithEvents ComboBox7 As System.Windows.Forms.ComboBox
+    Friend WithEvents fls As System.Windows.Forms.TextBox
+    Friend WithEvents fsf As System.Windows.Forms.TextBox
+    Friend WithEvents flz As System.Windows.Forms.TextBox
+    Friend WithEvents fmb As System.Windows.Forms.TextBox
+    Friend WithEvents fmd As System.Windows.Forms.TextBox
+    Friend WithEvents fmc As System.Windows.Forms.Label
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label70 As System.Windows.Forms.Button
+    Friend WithEvents Button18 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox16 As System.Windows.Forms.TextBox
+    Friend WithEvents fnj As System.Windows.Forms.TextBox
+    Friend WithEvents fnl As System.Windows.Forms.TextBox
+    Friend WithEvents frl As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox27 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox28 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox29 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox30 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox31 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox74 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox75 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox76 As System.Windows.Forms.TextBox
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents fnz As System.Windows.Forms.ComboBox
+    Friend WithEvents fny As System.Windows.Forms.Label
+    Friend WithEvents txragno As System.Windows.Forms.TextBox
+    Friend WithEvents BackgroundWorker5 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents fpp As System.Windows.Forms.Panel
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Button19 As System.Windows.Forms.Button
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ListView12 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader183 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader184 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader185 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader186 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader187 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader188 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents fqd As System.Windows.Forms.Label
+    Friend WithEvents fqe As System.Windows.Forms.PictureBox
+    Friend WithEvents fqf As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader189 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader190 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader191 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader192 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader193 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader194 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents frp As System.Windows.Forms.Panel
+    Friend WithEvents Button23 As System.Windows.Forms.Button
+    Friend WithEvents Button22 As System.Windows.Forms.Button
+    Friend WithEvents Button21 As System.Windows.Forms.Button
+    Friend WithEvents ErrorProvider1 As System.Windows.Forms.ErrorProvider
+    Friend WithEvents Button20 As System.Windows.Forms.Button
+    Friend WithEvents Button26 As System.Windows.Forms.Button
+    Friend WithEvents TextBox12 As System.Windows.Forms.TextBox
+    Friend WithEvents Button27 As System.Windows.Forms.Button
+    Friend WithEvents Button28 As System.Windows.Forms.Button
 End Class
