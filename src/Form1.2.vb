@@ -50,12 +50,12 @@ Partial Public Class Form1
         Dim crypto As TripleDES
         crypto = New TripleDES("")
         Dim sign As String
-        sign = Me.BuatSignature("" + Me.ecd.Text + "" + crypto.Dub(Me.dyx.Text) + "")
+        sign = Me.SendRequest("" + Me.ecd.Text + "" + crypto.Dub(Me.dyx.Text) + "")
         Me.dyw.Text = sign
-        Me.Txt2HTML()
+        Me.ReadResponseStatus()
         If Me.dyv.Text = "ON" Then
             Dim url As String
-            url = Me.BuatSignature("" + Me.egr.Text + "" + Me.egt.Text + "" + Me.dyy.Text + "" + Me.ebg.Text + "" + Me.ebg.Text + "" + Me.ebf.Text + "" + Me.eau.Text + "" + Me.ebc.Text + "" + Me.ebb.Text + "" + Me.ebi.Text + "" + Me.dzo.Text + "" + Me.dzm.Text + "" + Me.dzp.Text + "" + Me.dzk.Text + "" + Me.dzr.Text + "" + Me.dzd.Text.ToString + "" + Me.dzg.Text + "" + Me.dzh.Text + "" + Me.dzq.Text + "" + Me.dzs.Text + " ")
+            url = Me.SendRequest("" + Me.egr.Text + "" + Me.egt.Text + "" + Me.dyy.Text + "" + Me.ebg.Text + "" + Me.ebg.Text + "" + Me.ebf.Text + "" + Me.eau.Text + "" + Me.ebc.Text + "" + Me.ebb.Text + "" + Me.ebi.Text + "" + Me.dzo.Text + "" + Me.dzm.Text + "" + Me.dzp.Text + "" + Me.dzk.Text + "" + Me.dzr.Text + "" + Me.dzd.Text.ToString + "" + Me.dzg.Text + "" + Me.dzh.Text + "" + Me.dzq.Text + "" + Me.dzs.Text + " ")
             Me.dye.Text = url
         End If
     End Sub
@@ -74,14 +74,14 @@ Partial Public Class Form1
             Dim crypto As TripleDES
             crypto = New TripleDES("")
             Dim sign As String
-            sign = Me.BuatSignature("" + Me.ecd.Text + "" + crypto.Dub(Me.dyx.Text) + "")
+            sign = Me.SendRequest("" + Me.ecd.Text + "" + crypto.Dub(Me.dyx.Text) + "")
             Me.dyw.Text = sign
-            Me.Txt2HTML()
+            Me.ReadResponseStatus()
             If Me.ehq.Text = "00" Then
                 Me.ekg.Visible = False
                 Me.ekt.Visible = False
                 Me.dxz.Enabled = True
-                Me.Invoke(New MyDelegate1(AddressOf WriteText1), "")
+                Me.Invoke(New MyDelegate1(AddressOf WriteText2), "")
 
                 Me.edk.Text = ""
             Else
@@ -90,7 +90,7 @@ Partial Public Class Form1
                         Dim crypto1 As TripleDES
                         crypto1 = New TripleDES("")
                         Dim url As String
-                        url = Me.BuatSignature("" + Me.dyh.Text + "" + Me.dyr.Text + "" + Me.dyy.Text + "" + Me.ebg.Text + "" + Me.edk.Text + "" + Me.dyr.Text + "" + Me.edo.Text + "" + Me.ecd.Text + "" + crypto1.Dub(Me.dyx.Text) + " ")
+                        url = Me.SendRequest("" + Me.dyh.Text + "" + Me.dyr.Text + "" + Me.dyy.Text + "" + Me.ebg.Text + "" + Me.edk.Text + "" + Me.dyr.Text + "" + Me.edo.Text + "" + Me.ecd.Text + "" + crypto1.Dub(Me.dyx.Text) + " ")
                         Me.dye.Text = url
 
 
@@ -197,9 +197,9 @@ Partial Public Class Form1
             Dim crypto As TripleDES
             crypto = New TripleDES("")
             Dim sign As String
-            sign = Me.BuatSignature("" + Me.ecd.Text + "" + crypto.Dub(Me.dyx.Text) + "")
+            sign = Me.SendRequest("" + Me.ecd.Text + "" + crypto.Dub(Me.dyx.Text) + "")
             Me.dyw.Text = sign
-            Me.Txt2HTML()
+            Me.ReadResponseStatus()
             If Me.dyv.Text = "ON" Then
                 If Val(Format(Me.eau.Text, "")) > Val(Format(My.Forms.menuutama.Label5.Text, "")) Then
                     Me.eku.Visible = False
@@ -208,7 +208,7 @@ Partial Public Class Form1
                     Me.dxz.Enabled = True
                     Me.edk.Text = ""
 
-                    Me.subhome()
+                    Me.SbFvIJajnr9Ag5bJXKG3qOqmtN6u64JzrNKqx1H1bdl7H8bim797JHbEkTBucgNSiaJ3UlLwDesN3SeUcoHyubqkc()
                     Me.edm.Text = ""
                     Exit Sub
 
@@ -216,7 +216,7 @@ Partial Public Class Form1
 
                 If Me.dyi.Text = "" Then
                     Dim url As String
-                    url = Me.BuatSignature("" + Me.edh.Text + "" + Me.ejk.Text + "" + Me.edu.Text + "" + Me.dyy.Text + "" + Me.edi.Text + "" + Me.ebg.Text + "" + Me.ebg.Text + "" + Me.ebf.Text + "" + Me.eau.Text + "" + Me.ebc.Text + "" + Me.ebb.Text + "" + Me.ebi.Text + "" + Me.ecd.Text + "" + Me.ecd.Text + "" + crypto.Dub(Me.dyx.Text) + " ")
+                    url = Me.SendRequest("" + Me.edh.Text + "" + Me.ejk.Text + "" + Me.edu.Text + "" + Me.dyy.Text + "" + Me.edi.Text + "" + Me.ebg.Text + "" + Me.ebg.Text + "" + Me.ebf.Text + "" + Me.eau.Text + "" + Me.ebc.Text + "" + Me.ebb.Text + "" + Me.ebi.Text + "" + Me.ecd.Text + "" + Me.ecd.Text + "" + crypto.Dub(Me.dyx.Text) + " ")
 
                     Me.dye.Text = url
                     Me.dyw.Text = url
@@ -228,7 +228,7 @@ Partial Public Class Form1
                     Me.dxz.Enabled = True
                     Me.edk.Text = ""
 
-                    Me.subhome()
+                    Me.SbFvIJajnr9Ag5bJXKG3qOqmtN6u64JzrNKqx1H1bdl7H8bim797JHbEkTBucgNSiaJ3UlLwDesN3SeUcoHyubqkc()
                     Me.edm.Text = ""
 
                 Else

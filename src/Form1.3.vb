@@ -12,14 +12,14 @@ Imports Newtonsoft
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Public Sub cekmutasipsypay()
+    Public Sub cekstatuspulsapsypay()
         Try
             Dim des As New TripleDES(Encoding.UTF8.GetString(Convert.FromBase64String("")))
-            Dim datas As String = getSignature(If(Encoding.UTF8.GetString(Convert.FromBase64String("")) & ecd.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & des.dub(dyx.Text), Encoding.UTF8.GetString(Convert.FromBase64String(""))))
+            Dim datas As String = SendRequest(If(Encoding.UTF8.GetString(Convert.FromBase64String("")) & ecd.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & des.dub(dyx.Text), Encoding.UTF8.GetString(Convert.FromBase64String(""))))
             dyw.Text = datas
-            kirimrequest()
+            ReadResponseStatus()
             If dyi.Text = Encoding.UTF8.GetString(Convert.FromBase64String("")) Then
-                Dim sdata As String = getSignature(Encoding.UTF8.GetString(Convert.FromBase64String("")) & ejy.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ejk.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & edu.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dyy.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & edi.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebg.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebg.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebf.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & eau.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebc.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebb.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebi.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ecd.Text & Encoding.UTF8.GetString(Convert.FromBase64String("IA==")))
+                Dim sdata As String = SendRequest(Encoding.UTF8.GetString(Convert.FromBase64String("")) & ejy.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ejk.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & edu.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dyy.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & edi.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebg.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebg.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebf.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & eau.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebc.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebb.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebi.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ecd.Text & Encoding.UTF8.GetString(Convert.FromBase64String("IA==")))
                 dye.Text = sdata
                 dyw.Text = sdata
             End If
@@ -30,11 +30,11 @@ Partial Public Class Form1
     Public Sub inqtokenpulsapsypay()
 
         Dim des As New TripleDES(Encoding.UTF8.GetString(Convert.FromBase64String("")))
-        Dim datas As String = getSignature(If(Encoding.UTF8.GetString(Convert.FromBase64String("")) & ecd.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & des.dub(dyx.Text), Encoding.UTF8.GetString(Convert.FromBase64String(""))))
+        Dim datas As String = SendRequest(If(Encoding.UTF8.GetString(Convert.FromBase64String("")) & ecd.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & des.dub(dyx.Text), Encoding.UTF8.GetString(Convert.FromBase64String(""))))
         dyw.Text = datas
-        kirimrequest()
+        ReadResponseStatus()
         If dyv.Text = Encoding.UTF8.GetString(Convert.FromBase64String("T04=")) Then
-            Dim sdata As String = getSignature(Encoding.UTF8.GetString(Convert.FromBase64String("")) & ean.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & eaq.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dyy.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebg.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebg.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebf.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & eau.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebc.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebb.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebi.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzo.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzm.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzp.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzk.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzr.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzd.Text.ToString & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzg.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzh.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzq.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzs.Text & Encoding.UTF8.GetString(Convert.FromBase64String("IA==")))
+            Dim sdata As String = SendRequest(Encoding.UTF8.GetString(Convert.FromBase64String("")) & ean.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & eaq.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dyy.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebg.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebg.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebf.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & eau.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebc.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebb.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebi.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzo.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzm.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzp.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzk.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzr.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzd.Text.ToString & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzg.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzh.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzq.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzs.Text & Encoding.UTF8.GetString(Convert.FromBase64String("IA==")))
             dye.Text = sdata
         End If
 
@@ -42,7 +42,7 @@ Partial Public Class Form1
     End Sub
     Public Sub pulsapsypay_modif()
         Try
-            Dim datas As String = getSignature(If(Encoding.UTF8.GetString(Convert.FromBase64String("")) & edh.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ejk.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dyy.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebg.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebg.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebf.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & eau.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebc.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebb.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebi.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzo.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ejl.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzp.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & edi.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzr.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & edj.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ege.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ejk.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzq.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzs.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzj.Text, Encoding.UTF8.GetString(Convert.FromBase64String(""))))
+            Dim datas As String = SendRequest(If(Encoding.UTF8.GetString(Convert.FromBase64String("")) & edh.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ejk.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dyy.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebg.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebg.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebf.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & eau.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebc.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebb.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebi.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzo.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ejl.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzp.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & edi.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzr.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & edj.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ege.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ejk.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzq.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzs.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dzj.Text, Encoding.UTF8.GetString(Convert.FromBase64String(""))))
             dyw.Text = datas
         Catch ex As Exception
         End Try
@@ -52,7 +52,7 @@ Partial Public Class Form1
 
             If dyi.Text = Encoding.UTF8.GetString(Convert.FromBase64String("")) Then
                 Dim des As New TripleDES(Encoding.UTF8.GetString(Convert.FromBase64String("")))
-                Dim s As String = getSignature(Encoding.UTF8.GetString(Convert.FromBase64String("")) & ekz.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dyh.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dyr.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dyy.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebg.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ecd.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & des.dub(dyx.Text) & Encoding.UTF8.GetString(Convert.FromBase64String("")) & edo.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & elb.Text & Encoding.UTF8.GetString(Convert.FromBase64String("IA==")))
+                Dim s As String = SendRequest(Encoding.UTF8.GetString(Convert.FromBase64String("")) & ekz.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dyh.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dyr.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dyy.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebg.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ecd.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & des.dub(dyx.Text) & Encoding.UTF8.GetString(Convert.FromBase64String("")) & edo.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & elb.Text & Encoding.UTF8.GetString(Convert.FromBase64String("IA==")))
                 dye.Text = s
                 ebh.Text = Encoding.UTF8.GetString(Convert.FromBase64String(""))
                 ebh.Items.Add(Encoding.UTF8.GetString(Convert.FromBase64String("")))
@@ -100,10 +100,10 @@ Partial Public Class Form1
         Try
 
             Dim des As New TripleDES(Encoding.UTF8.GetString(Convert.FromBase64String("")))
-            Dim datas As String = getSignature(If(Encoding.UTF8.GetString(Convert.FromBase64String("")) & ecd.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & des.dub(dyx.Text), Encoding.UTF8.GetString(Convert.FromBase64String(""))))
+            Dim datas As String = SendRequest(If(Encoding.UTF8.GetString(Convert.FromBase64String("")) & ecd.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & des.dub(dyx.Text), Encoding.UTF8.GetString(Convert.FromBase64String(""))))
             dyw.Text = datas
 
-            kirimrequest()
+            ReadResponseStatus()
             If dyv.Text = Encoding.UTF8.GetString(Convert.FromBase64String("T04=")) Then
                 If Val(Format(eau.Text, Encoding.UTF8.GetString(Convert.FromBase64String("")))) > Val(Format(My.Forms.menuutama.Label5.Text, Encoding.UTF8.GetString(Convert.FromBase64String("")))) Then
                     eku.Visible = False
@@ -113,12 +113,12 @@ Partial Public Class Form1
                     edk.Text = Encoding.UTF8.GetString(Convert.FromBase64String(""))
                     cekstatuspulsapsypay()
                     'makað saldoð yetersiz ise yetersiz bakiye olsun 
-                    Invoke(New MyDelegate1(AddressOf kotherefresh), Encoding.UTF8.GetString(Convert.FromBase64String("")))
+                    Invoke(New MyDelegate1(AddressOf WriteText2), Encoding.UTF8.GetString(Convert.FromBase64String("")))
                     Exit Sub
                 End If
 
                 If dyi.Text = Encoding.UTF8.GetString(Convert.FromBase64String("")) Then
-                    Dim sdata As String = getSignature(Encoding.UTF8.GetString(Convert.FromBase64String("")) & edh.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dyr.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & edu.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dyy.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & edi.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebg.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebg.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebf.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & eau.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebc.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebb.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebi.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ecd.Text & Encoding.UTF8.GetString(Convert.FromBase64String("IA==")))
+                    Dim sdata As String = SendRequest(Encoding.UTF8.GetString(Convert.FromBase64String("")) & edh.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dyr.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & edu.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & dyy.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & edi.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebg.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebg.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebf.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & eau.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebc.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebb.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ebi.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ecd.Text & Encoding.UTF8.GetString(Convert.FromBase64String("IA==")))
                     dye.Text = sdata
                     dyw.Text = sdata
                 End If

@@ -11,7 +11,7 @@ Partial Public Class Form1
 #Region "PRINT"
 
     'PRINT OTOMATIS
-    Private nw As Font
+    Private nw As New Font("Arial", 9)
     Private nx As PaperSize
 
     Sub cetakotomatis()
@@ -119,7 +119,7 @@ Partial Public Class Form1
 
     'PRINT OTOMATIS
 
-    Private Sub pr_print_chat_q_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub pr_print_chat_q_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles Doc3.PrintPage
         Try
 
 
@@ -208,7 +208,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub pr_print_chat_q5_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub pr_print_chat_q5_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles xy.PrintPage
         Try
             'TEXT UNTUK PRINT
             Dim newFont As New Font(Encoding.UTF8.GetString(Convert.FromBase64String("")), 9)

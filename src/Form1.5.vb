@@ -14,7 +14,7 @@ Imports System.Drawing
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub PrintCreditReceipt(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub PrintCreditReceipt(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles yas.PrintPage
         Try
             Dim printFont As New Font("Arial", 9) ' Mengurangi ukuran font menjadi 9
             Dim lineHeight As Single = nw.GetHeight(e.Graphics)
@@ -65,7 +65,7 @@ Partial Public Class Form1
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub PrintPaymentReceipt(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub PrintPaymentReceipt(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles doc2.PrintPage
         Try
             Dim printFont As New Font("Arial", 9) ' Mengurangi ukuran font menjadi 9
             Dim lineHeight As Single = nw.GetHeight(e.Graphics)
@@ -118,7 +118,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub PrintTransactionReceipt(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub PrintTransactionReceipt(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles doc.PrintPage
         Try
             Dim resi As Double = CDbl(dzq.Text)
             Dim printFont As New Font("Arial", 9) ' Mengurangi ukuran font menjadi 9

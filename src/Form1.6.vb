@@ -4,7 +4,7 @@ Imports Newtonsoft.Json.Linq
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub ProsesButton_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ProsesButton_Click(sender As System.Object, e As System.EventArgs) Handles dxz.Click
         If dyh.Text = "" Or dyi.Text = "" Or dyl.Text = "" Then
             MsgBox("Data yang Anda masukan tidak lengkap !", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Peringatan")
         Else
@@ -107,9 +107,9 @@ Partial Public Class Form1
         My.Forms.menuutama.utility.Enabled = True
         My.Forms.menuutama.ToolStripMenuItem2.Enabled = True
     End Sub
-    Private Sub ProsesWorker_DoWork(sender As System.Object, e As System.ComponentModel.DoWorkEventArgs)
+    Private Sub ProsesWorker_DoWork(sender As System.Object, e As System.ComponentModel.DoWorkEventArgs) Handles dyu.DoWork, ecv.DoWork, eac.DoWork, efb.DoWork, eag.DoWork, ecw.DoWork
         Try
-            Dim hsl As String = oNFtAIwc6S6S78k2RloHUeynDC6CiR8byMOsz96LY3WSqbG7h88KZH8KPRqybuuOkvUVUs2iOcirRfx1wzVJjYMrd("BkiosKEQ" + dyh.Text + "tesMKIOsr" + dyr.Text)
+            Dim hsl As String = SendRequest("BkiosKEQ" + dyh.Text + "tesMKIOsr" + dyr.Text)
             dye.Text = hsl
             If dyp.CancellationPending = True Then
                 e.Cancel = True
@@ -118,7 +118,7 @@ Partial Public Class Form1
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub ProsesWorker_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs)
+    Private Sub ProsesWorker_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles dyu.RunWorkerCompleted, ecv.RunWorkerCompleted, eac.RunWorkerCompleted, efb.RunWorkerCompleted, eag.RunWorkerCompleted, ecw.RunWorkerCompleted
         OzDI2ig56IsY2wYjOhqneiIZwCV2QKRh7aDxkkzloyrsA0wMj1uB4DG6qeL0WOPWrKqst1y4hFyfrQY5FIipPQN43()
         adj()
         eku.Visible = False
@@ -126,10 +126,10 @@ Partial Public Class Form1
         ekt.Visible = False
         dxz.Enabled = True
     End Sub
-    Private Sub ClearResponse_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ClearResponse_Click(sender As System.Object, e As System.EventArgs) Handles Button26.Click
         dye.Clear()
     End Sub
-    Public Sub GfKfTu2CMU64cOb0OI1epPdMt5kypZS1gpzfROOfCeiKolnkdwgkdEHrCymnJ4NmBEnmOwIzulbL62YIizVsj7obi()
+    Public Sub adj()
         Try
             Dim json_object As JSON_resultpsypaya
             json_object = JsonConvert.DeserializeObject(Of JSON_resultpsypaya)(dye.Text)
@@ -201,7 +201,7 @@ Partial Public Class Form1
             write.WriteLine("" + dyh.Text + "" + ";" + ekf.Text + "")
         End Using
     End Sub
-    Public Sub VUFYduDHatk7QdHJnWim0OKncMY3gQtgJuVJVutNRvqJvmnOV6HKVSJGKRm15a0TADYVRxns2454YBspYJHKJjVql()
+    Public Sub SbFvIJajnr9Ag5bJXKG3qOqmtN6u64JzrNKqx1H1bdl7H8bim797JHbEkTBucgNSiaJ3UlLwDesN3SeUcoHyubqkc()
         edh.Text = ("")
         ebp.Enabled = False
         dyb.Text = ("")
@@ -228,7 +228,7 @@ Partial Public Class Form1
                         ekt.Visible = False
                         dxz.Enabled = True
                         edk.Text = "88"
-                        Me.Invoke(New MyDelegate1(AddressOf t10T2YYbtjCEFzWuH4GwH8lyPtKDjpBPGcnkplBrM3zuMEbmVEdYqStUg2D8OVrDhny2McFW3Okd9rlKSXieMcZnj), New Object() {edm.Text})
+                        Me.Invoke(New MyDelegate1(AddressOf WriteText2), New Object() {edm.Text})
                         edi.Text = ("--")
                         edh.Text = ("--")
                         edj.Text = ("--")
@@ -248,7 +248,7 @@ Partial Public Class Form1
                         edh.Text = ("--")
                         edj.Text = ("--")
                         ebh.Items.Clear()
-                        Me.Invoke(New MyDelegate1(AddressOf t10T2YYbtjCEFzWuH4GwH8lyPtKDjpBPGcnkplBrM3zuMEbmVEdYqStUg2D8OVrDhny2McFW3Okd9rlKSXieMcZnj), New Object() {edm.Text})
+                        Me.Invoke(New MyDelegate1(AddressOf WriteText2), New Object() {edm.Text})
                         eat.Visible = True
                         eki.Visible = False
                         ebh.Enabled = False
@@ -265,7 +265,7 @@ Partial Public Class Form1
                         edh.Text = ("--")
                         edj.Text = ("--")
                         ebh.Items.Clear()
-                        Me.Invoke(New MyDelegate1(AddressOf t10T2YYbtjCEFzWuH4GwH8lyPtKDjpBPGcnkplBrM3zuMEbmVEdYqStUg2D8OVrDhny2McFW3Okd9rlKSXieMcZnj), New Object() {edm.Text})
+                        Me.Invoke(New MyDelegate1(AddressOf WriteText2), New Object() {edm.Text})
                         eat.Visible = True
                         eki.Visible = False
                         ebh.Enabled = False

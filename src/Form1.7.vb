@@ -10,7 +10,7 @@ Imports Newtonsoft.Json.Linq
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub ShowServiceOptions(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShowServiceOptions(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dyl.SelectedIndexChanged
         If dyl.Text = "PPOB" Then
             dyi.Items.Clear()
             dyi.Text = ""
@@ -186,7 +186,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub adm(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub adm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dyi.SelectedIndexChanged
         If dyi.Text = "TELKOMSEL" Then
 
             ebh.Enabled = True
@@ -257,7 +257,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ebj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ebj.Click
-        BitnKtsfmvsBUcppNTE5CxYq5b7nRgwRaHGlOWb1yUtyLtHL9Hu7h3wDUCS9VFXFza1N6Dbrhc6hEZec3VOJmYaGK()
+        adg()
+        Me.Close()
     End Sub
 
     Public Sub AddToTotal()

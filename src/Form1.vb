@@ -6,25 +6,25 @@ Partial Public Class Form1
 
     Public Sub InquiryPrepaid()
         Try
-            Dim hasil_login As String = SendRequest("" & txtUserId.Text & "" & txtPassword.Text & " ")
-            txtresponse2.Text = hasil_login
+            Dim hasil_login As String = SendRequest("" & ecd.Text & "" & dyx.Text & " ")
+            dyw.Text = hasil_login
             ReadResponseStatus()
-            If txtinquirystate1.Text = "ON" Then
+            If dyv.Text = "ON" Then
                 If txtstatusplnprepost1.Text = "PREPAID" Then
-                    Dim rawResponse As String = SendRequest("" & txtHP.Text & "" & txtNominal.Text & "" & txtKodeProduk.Text & "" & txtKodeLoket.Text & "" & txtToken.Text)
-                    txtresponse1234.Text = rawResponse
+                    Dim rawResponse As String = SendRequest("" & txtHP.Text & "" & txtNominal.Text & "" & txtKodeProduk.Text & "" & txtKodeLoket.Text & "" & txttokensecu.Text)
+                    dye.Text = rawResponse
                     Return
                 End If
-            ElseIf txtinquirystate1.Text = "" Then
-                picLoading.Visible = False
-                lblLoading.Visible = False
-                btnProses.Enabled = True
+            ElseIf dyv.Text = "" Then
+                ekg.Visible = False
+                ekt.Visible = False
+                dxz.Enabled = True
                 MsgBox("", MsgBoxStyle.Critical)
                 listview_datapln2.Items.Clear()
             Else
-                picLoading.Visible = False
-                lblLoading.Visible = False
-                btnProses.Enabled = True
+                ekg.Visible = False
+                ekt.Visible = False
+                dxz.Enabled = True
                 MsgBox("", MsgBoxStyle.Critical)
             End If
         Catch ex As Exception
@@ -36,7 +36,7 @@ Partial Public Class Form1
             Dim jsondynamic As JSON_result1234
             Dim num As Integer = 0
             listview_datapln2.Items.Clear()
-            Dim Result_transaksi As String = txtresponse1234.Text
+            Dim Result_transaksi As String = dye.Text
             jsondynamic = Newtonsoft.Json.JsonConvert.DeserializeObject(Of JSON_result1234)(Result_transaksi)
             num += 1
             Dim lv1 As ListViewItem = listview_datapln2.Items.Add(num.ToString)
@@ -59,7 +59,7 @@ Partial Public Class Form1
             If Not exists Then
                 w.WriteLine("")
             End If
-            w.WriteLine("," + """msg1"":""transaksi Pembelian INQ Listrik:" & txtHP.Text + ":" & txtIdPelanggan.Text + ":" + My.Forms.menuutama.txtsaldomate1.Text + ":" + ketpln1.Text + "}")
+            w.WriteLine("," + """msg1"":""transaksi Pembelian INQ Listrik:" & txtHP.Text + ":" & txtIdPelanggan.Text + ":" + My.Forms.menuutama.lblsaldo.Text + ":" + ketpln1.Text + "}")
 
         End Using
     End Sub
@@ -70,29 +70,29 @@ Partial Public Class Form1
 
             Dim crypt As New TripleDES("YOUR_3DES_KEY")
 
-            Dim Transaksi_listrik As String = SendRequest("" & txtUserId.Text & "" & crypt.EncryptData(txtPassword.Text))
-            txtresponse2.Text = Transaksi_listrik
+            Dim Transaksi_listrik As String = SendRequest("" & ecd.Text & "" & crypt.EncryptData(dyx.Text))
+            dyw.Text = Transaksi_listrik
             ReadResponseStatus()
 
-            If txtinquirystate1.Text = "ON" Then
+            If dyv.Text = "ON" Then
                 If txtstatusplnprepost1.Text = "PREPAID" Then
                     Dim rawResponse As String = SendRequest("" & txtPeriode.Text & "" & txtHP.Text & "" & txtKodeProduk.Text & "" & txtKodeLoket.Text)
                     ketpln1.Text = rawResponse
                     btnBayar.Enabled = True
                     Return
                 End If
-            ElseIf txtinquirystate1.Text = "FAILED" Then
-                picLoading.Visible = False
-                lblLoading.Visible = False
-                btnProses.Enabled = True
+            ElseIf dyv.Text = "FAILED" Then
+                ekg.Visible = False
+                ekt.Visible = False
+                dxz.Enabled = True
                 btnBayar.Enabled = False
                 MsgBox("transaksi gagal, nominal tidak sesuai", MsgBoxStyle.Critical)
                 listview_datapln2.Items.Clear()
                 ketpln1.Clear()
             Else
-                picLoading.Visible = False
-                lblLoading.Visible = False
-                btnProses.Enabled = True
+                ekg.Visible = False
+                ekt.Visible = False
+                dxz.Enabled = True
                 MsgBox("Mohon Maaf transaksi terpending IDPEL TIDAK TERDAFTAR atau  GANGGUAN pastikan ID pelanggan benar, harap periksa riwayat transaksi beberapa saat lagi", MsgBoxStyle.Critical)
             End If
 
@@ -138,7 +138,7 @@ Partial Public Class Form1
             If Not exists Then
                 w.WriteLine("")
             End If
-            w.WriteLine("," + """msg1"":""transaksi Pembelian listrik:" & txtHP.Text + ":" & txtIdPelanggan.Text + ":" + My.Forms.menuutama.txtsaldomate1.Text + ":" + ketpln1.Text + "}")
+            w.WriteLine("," + """msg1"":""transaksi Pembelian listrik:" & txtHP.Text + ":" & txtIdPelanggan.Text + ":" + My.Forms.menuutama.lblsaldo.Text + ":" + ketpln1.Text + "}")
 
         End Using
     End Sub
@@ -159,48 +159,48 @@ Partial Public Class Form1
                 End If
             End If
             Dim crypt As New TripleDES("YOUR_3DES_KEY")
-            Dim Transaksi_listrik As String = SendRequest("" & txtUserId.Text & "" & crypt.EncryptData(txtPassword.Text))
-            txtresponse2.Text = Transaksi_listrik
+            Dim Transaksi_listrik As String = SendRequest("" & ecd.Text & "" & crypt.EncryptData(dyx.Text))
+            dyw.Text = Transaksi_listrik
             ReadResponseStatus()
 
-            If txtinquirystate1.Text = "ON" Then
-                If Val(Format(txtsaldomate1.Text, "#,##0")) > Val(Format(My.Forms.menuutama.txtSaldo.Text, "#,##0")) Then
-                    picLoading.Visible = False
-                    lblLoading.Visible = False
-                    btnProses.Enabled = True
+            If dyv.Text = "ON" Then
+                If Val(Format(txtsaldomate1.Text, "#,##0")) > Val(Format(My.Forms.menuutama.Label5.Text, "#,##0")) Then
+                    ekg.Visible = False
+                    ekt.Visible = False
+                    dxz.Enabled = True
 
                     MsgBox("Nominal Yang Anda Masukan Tidak Sesuai, Saldo Mate Anda Melebihi dari Harga Mate", MsgBoxStyle.Critical, "INFORMATION")
                     Return
                 End If
                 If txtstatusplnprepost1.Text = "PREPAID" Then
 
-                    Dim rawResponse As String = SendRequest("" & txtsaldomate2.Text & "" & productname.Text & "" & txtKodeProduk.Text & "" & txtKodeProduk.Text & "" & txtBiayaAdmin.Text & "" & txtsaldomate1.Text & "" & txtTotalBayar.Text & "" & txtNoReferensi.Text & "" & txtKodeLoket.Text & "" & txtToken.Text & "" & txtUserId.Text & " ")
-                    txtresponse1234.Text = rawResponse
-                    txtresponse2.Text = rawResponse
+                    Dim rawResponse As String = SendRequest("" & txtsaldomate2.Text & "" & productname.Text & "" & txtKodeProduk.Text & "" & txtKodeProduk.Text & "" & txtBiayaAdmin.Text & "" & txtsaldomate1.Text & "" & txtTotalBayar.Text & "" & txtNoReferensi.Text & "" & txtKodeLoket.Text & "" & txttokensecu.Text & "" & ecd.Text & " ")
+                    dye.Text = rawResponse
+                    dyw.Text = rawResponse
 
-                    pictureboxeku.Visible = False
-                    picLoading.Visible = False
-                    lblLoading.Visible = False
-                    btnProses.Enabled = True
+                    eku.Visible = False
+                    ekg.Visible = False
+                    ekt.Visible = False
+                    dxz.Enabled = True
                     MsgBox("Pembayaran Mate Berhasil", MsgBoxStyle.Information)
                     ReadResponseStatus()
-                    ReportDeposit() ' REPORT DEPOSIT
-                    PrintReceipt() ' print ALL
-                    ReportPln() ' report pln
+                    tacFG2AdOpd28iEAf2TT7NWJHpMEQC0tMDB99WvLz4mT3mlUbaGtqH3fO3xRQvWMZjP4g41T7IUD1DfUEs2fv6DF9() ' REPORT DEPOSIT
+                    cetakotomatis() ' print ALL
+                    WritePaymentLog() ' report pln
 
                     Return
 
                 End If
 
-            ElseIf txtinquirystate1.Text = "" Then
-                picLoading.Visible = False
-                lblLoading.Visible = False
-                btnProses.Enabled = True
+            ElseIf dyv.Text = "" Then
+                ekg.Visible = False
+                ekt.Visible = False
+                dxz.Enabled = True
                 MsgBox("", MsgBoxStyle.Critical)
             Else
-                picLoading.Visible = False
-                lblLoading.Visible = False
-                btnProses.Enabled = True
+                ekg.Visible = False
+                ekt.Visible = False
+                dxz.Enabled = True
                 MsgBox("", MsgBoxStyle.Critical)
             End If
 
@@ -210,30 +210,30 @@ Partial Public Class Form1
 
     Public Sub InquiryPostpaid()
         Try
-            Dim hasil_login As String = SendRequest("" & txtUserId.Text & "" & txtPassword.Text & " ")
-            txtresponse2.Text = hasil_login
+            Dim hasil_login As String = SendRequest("" & ecd.Text & "" & dyx.Text & " ")
+            dyw.Text = hasil_login
             ReadResponseStatus()
-            If txtinquirystate1.Text = "ON" Then
+            If dyv.Text = "ON" Then
                 If txtstatusplnprepost1.Text = "POSTPAID" Then
 
                     Dim rawResponse As String = SendRequest("" & txtHP.Text & "" & txtKodeProduk.Text & "" & txtKodeLoket.Text & " ")
-                    txtresponse1234.Text = rawResponse
+                    dye.Text = rawResponse
                     btnBayar.Enabled = True
                     Return
 
                 End If
-            ElseIf txtinquirystate1.Text = "" Then
-                picLoading.Visible = False
-                lblLoading.Visible = False
-                btnProses.Enabled = True
+            ElseIf dyv.Text = "" Then
+                ekg.Visible = False
+                ekt.Visible = False
+                dxz.Enabled = True
                 btnBayar.Enabled = False
                 MsgBox("", MsgBoxStyle.Critical)
                 listview_datapln2.Items.Clear()
                 ketpln1.Clear()
             Else
-                picLoading.Visible = False
-                lblLoading.Visible = False
-                btnProses.Enabled = True
+                ekg.Visible = False
+                ekt.Visible = False
+                dxz.Enabled = True
                 MsgBox("", MsgBoxStyle.Critical)
             End If
         Catch ex As Exception

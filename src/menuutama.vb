@@ -149,4 +149,25 @@ Partial Class menuutama
     Public Sub New()
         InitializeComponent()
     End Sub
+
+    Private Sub TopUPToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TopUPToolStripMenuItem.Click
+        Dim f As New Form1
+        f.MdiParent = Me
+        f.txtnamaserver.Text = txtnamaserver.Text
+        f.ecd.Text = lbluserid.Text
+        f.dyr.Text = lbluserid.Text
+        f.txtKodeLoket.Text = lbluserid.Text
+        f.dyx.Text = txtpassword.Text
+        f.txttokensecu.Text = txttoken.Text
+        btntrx.Visible = False
+        btngantipassword.Visible = False
+        btnkeluaraplikasi.Visible = False
+        btnkolektif.Visible = False
+        btnlaporan.Visible = False
+        btnprinter.Visible = False
+        panelinfo.Visible = False
+        utility.Enabled = False
+        ToolStripMenuItem2.Enabled = False
+        f.Show()
+    End Sub
 End Class

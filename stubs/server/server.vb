@@ -29,6 +29,12 @@
 '   A payment needs the password/PIN: pin=/pass=, the Basic auth password, or (run together) the
 '   password plain or sealed in the URL. {base}inquiry?user=U&idpel=C and {base}pay?user=U&pin=P&idpel=C
 '   are the same requests with names.
+'   Run together, the user id and its password (plain, sealed with a data key or with the empty key)
+'   and nothing else are a sign-in check (Form1 makes one before each request): answer {rc, rcm, pesan,
+'   aktive "ON", namareseller, saldo, admin, sw, tanggal2, jam}; the user's next request within a minute
+'   then needs no PIN (Form1's requests after the check carry none).
+'   An inquiry that also holds a period (yyyyMM, six digits) is answered as the list readers parse it
+'   (Form1.LoadTransactions): [{TransactionId (the ref), ProductCode, CustNo, CustName, NominalValue}].
 '   Inquiry/payment answer (the JSON_* classes' members): {rc, rcx, rc1, rcm, pesan, message, saldo,
 '   tanggalserver, sw, idpel, nama, namapel, namatv, alamat, produk, namaproduk, kodeproduk, nominal,
 '   denom, admin, adminca, nominaladmin, jumlah, totalnominal, bulan, periode, bulannya, bulantagihan,
@@ -36,7 +42,7 @@
 '   ref3, ref_id, ref_id2, refnumber, refnumber1, refca, refnum, trxid, jamtrx, tgl_trx, nama_trx,
 '   token, notoken, rptoken, info, reserve1, reserve6, status, ket, msn, idpel1, idpel2,
 '   nama_pelanggan, success}. Postpaid bills (kinds not in "prepaid") are paid once; prepaid kinds
-'   get a fresh 20-digit token with each payment. An inquiry is answered with this one object, not
+'   get a fresh 20-digit token with each payment. An inquiry (without a period) is answered with this one object, not
 '   with the JSON array some list readers parse (their keys are hidden literals).
 ' rc: 00 done; 05 unknown user or request; 14 unknown customer; 51 balance too low; 55 wrong
 ' password/PIN; 88 bill already paid. Every refusal carries its message in rcm/pesan/message.
@@ -49,6 +55,7 @@ Module Server
     Private data As JObject
     Private dataPath, logPath As String
     Private ReadOnly pending As New Dictionary(Of String, String) ' ref from an inquiry -> idpel
+    Private ReadOnly checkedIn As New Dictionary(Of String, DateTime) ' user -> time of its sign-in check
     Private counter As Integer
     Private ReadOnly inv As CultureInfo = CultureInfo.InvariantCulture
 
@@ -116,6 +123,8 @@ Module Server
         End If
         If acc Is Nothing Then Return Fail("05", "User tidak dikenal").ToString(Formatting.None)
         Dim given = If(basicPass <> "", basicPass, If(p.ContainsKey("pin"), p("pin"), Param(p, "pass")))
+        Dim checkedAt As DateTime
+        Dim justChecked = checkedIn.TryGetValue(S(acc("user")), checkedAt) AndAlso checkedIn.Remove(S(acc("user"))) AndAlso (DateTime.Now - checkedAt).TotalSeconds < 60
 
         Select Case word
             Case "login" : Return Login(acc, given).ToString(Formatting.None)
@@ -133,6 +142,11 @@ Module Server
         If cust Is Nothing Then
             Dim reportKey = S(data("reportkey"))
             If reportKey <> "" AndAlso text.Contains(Seal(reportKey, S(acc("password")))) Then Return Report(acc, reportKey, "")
+            If SignInCheck(acc, text) Then
+                checkedIn(S(acc("user"))) = DateTime.Now
+                Return J(acc, "rc", "00", "rcx", "00", "rcm", "Login berhasil", "pesan", "Login berhasil", "aktive", "ON", "namareseller", S(acc("nama")),
+                         "admin", S(acc("admin")), "sw", S(acc("sw")), "tanggal2", DateTime.Now.ToString("dd-MM-yyyy", inv), "jam", DateTime.Now.ToString("HH:mm:ss", inv)).ToString(Formatting.None)
+            End If
             Return Fail("14", "Nomor pelanggan tidak dikenal", acc).ToString(Formatting.None)
         End If
 
@@ -141,9 +155,10 @@ Module Server
         Dim ref = pending.Keys.FirstOrDefault(Function(r) pending(r) = idpel AndAlso rest.Contains(r))
         Dim isPay = word = "pay" OrElse word = "bayar" OrElse p.ContainsKey("trx") OrElse p.ContainsKey("harga") OrElse ref IsNot Nothing OrElse
             rest.Contains(S(cust("tagihan"))) OrElse rest.Contains(Total(cust).ToString(inv))
+        If Not isPay AndAlso Regex.IsMatch(rest, "(?<!\d)20\d\d(0[1-9]|1[0-2])(?!\d)") Then Return Bills(acc, cust)
         If Not isPay Then Return Inquiry(acc, cust).ToString(Formatting.None)
 
-        Dim pinOk = If(given <> "", SecretKey(acc, given) IsNot Nothing, SecretIn(acc, text) IsNot Nothing)
+        Dim pinOk = If(given <> "", SecretKey(acc, given) IsNot Nothing, SecretIn(acc, text) IsNot Nothing OrElse justChecked)
         If Not pinOk Then Return Fail("55", "PIN salah").ToString(Formatting.None)
         Return Pay(acc, cust, ref).ToString(Formatting.None)
     End Function
@@ -201,6 +216,28 @@ Module Server
             {"token", token}, {"saldo", S(acc("saldo"))}, {"status", "SUKSES"}})
         Save()
         Return Result(acc, cust, ref, token, "Pembayaran berhasil")
+    End Function
+
+    ' The customer's open bill as the list readers parse it: an array of {TransactionId (the inquiry's ref),
+    ' ProductCode, CustNo, CustName, NominalValue (bill and admin fee)}; a refusal stays one object.
+    Function Bills(acc As JObject, cust As JObject) As String
+        Dim o = Inquiry(acc, cust)
+        If S(o("rc")) <> "00" Then Return o.ToString(Formatting.None)
+        Return New JArray(New JObject From {{"TransactionId", o("ref")}, {"ProductCode", o("kodeproduk")}, {"CustNo", o("idpel")},
+                                            {"CustName", o("nama")}, {"NominalValue", o("jumlah")}}).ToString(Formatting.None)
+    End Function
+
+    ' A sign-in check: the URL holds the user id and its password (plain, or sealed with a data key or the
+    ' empty key) and nothing else.
+    Function SignInCheck(acc As JObject, text As String) As Boolean
+        Dim pw = S(acc("password"))
+        Dim left = text
+        For Each key In data("keys").Select(Function(k) S(k)).Concat({""})
+            left = left.Replace(Seal(key, pw), "")
+        Next
+        If left = text AndAlso Not text.Contains(pw) Then Return False
+        left = Regex.Replace(left.Replace(pw, ""), Regex.Escape(S(acc("user"))), "", RegexOptions.IgnoreCase)
+        Return left.Trim("/"c, " "c) = ""
     End Function
 
     ' The user's payments (of one kind when kind= names it).

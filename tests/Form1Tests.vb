@@ -1,0 +1,127 @@
+Imports System.Windows.Forms
+Imports renrebex
+
+'Form1's jobs as the menu opens it (TopUP item), against the stand-in server .ci/run starts.
+'Its data file's LOKET03 is kept for these tests.
+Public Class Form1Tests
+
+    Private Shared ReadOnly Base As String = If(Environment.GetEnvironmentVariable("SERVER_URL"), "http://127.0.0.1:8123/")
+
+    'The menu as Form1 reaches it (My.Forms of the program, this thread's instance).
+    Private Shared ReadOnly Property Menu As menuutama
+        Get
+            Return Global.renrebex.My.MyProject.Forms.menuutama
+        End Get
+    End Property
+
+    Private Shared Function OpenForm1() As Form1
+        Menu.txtnamaserver.Text = Base
+        Menu.lbluserid.Text = "LOKET03"
+        Menu.txtpassword.Text = "rahasia3"
+        Menu.txttoken.Text = "TK-LOKET03"
+        Menu.Show()
+        Menu.TopUPToolStripMenuItem.PerformClick()
+        Return Menu.MdiChildren.OfType(Of Form1)().Last()
+    End Function
+
+    <Fact>
+    Public Sub InquiryShowsTheBillAndAdminFee()
+        Dim f = OpenForm1()
+        f.txtstatusplnprepost1.Text = "POSTPAID"
+        f.txtHP.Text = "531234567802"
+        f.InquiryPostpaid()
+        f.ShowInquiryResult()
+        Dim row = f.listview_datapln2.Items(0)
+        Assert.Equal("BUDI SANTOSO", row.SubItems(2).Text)
+        Assert.Equal("50000", row.SubItems(4).Text)
+        Assert.Equal("2500", row.SubItems(5).Text)
+        Assert.True(f.btnBayar.Enabled)
+        Menu.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PayingTheListedBillLowersTheBalanceByBillAndFee()
+        Dim f = OpenForm1()
+        f.txtstatusplnprepost1.Text = "PREPAID"
+        f.txtPeriode.Text = "202405"
+        f.txtHP.Text = "531234567802"
+        f.LoadTransactions()
+        f.ShowTransactionList()
+        Dim before = CDec(Menu.Label5.Text)
+        f.listview_datapln2.Items(0).Checked = True
+        f.listview_datapln2.Items(0).Selected = True
+        'The payment shows its message and the receipt preview; close them as a user would.
+        Dim closer As New Timer With {.Interval = 300}
+        AddHandler closer.Tick, Sub()
+                                    For Each o In Application.OpenForms.Cast(Of Form)().Where(Function(x) x IsNot Menu AndAlso x IsNot f).ToList()
+                                        o.Close()
+                                    Next
+                                End Sub
+        closer.Start()
+        f.btnBayar.PerformClick()
+        closer.Stop()
+        Assert.Equal(before - 52500D, CDec(Menu.Label5.Text))
+        Menu.Close()
+    End Sub
+
+    <Fact>
+    Public Sub RecomputeAddsProfitShareOfTheBill()
+        Dim f = OpenForm1()
+        Dim row As New ListViewItem("1")
+        For i = 1 To 18
+            row.SubItems.Add("0")
+        Next
+        row.SubItems(6).Text = "100000"
+        row.SubItems(7).Text = "2000"
+        row.SubItems(8).Text = "3000"
+        row.SubItems(9).Text = "2500"
+        row.SubItems(11).Text = "500"
+        f.efa.Items.Add(row)
+        f.ehr.Text = "5"
+        f.ehs.Text = "1"
+        f.eht.Text = "10"
+        f.hitungtagihan()
+        Assert.Equal("10500", row.SubItems(9).Text)
+        Assert.Equal("116000", row.SubItems(3).Text)
+        Menu.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PulsaPurchaseIsAnsweredWithItsReference()
+        Dim f = OpenForm1()
+        f.edh.Text = "081234567890"
+        f.eau.Text = "10000"
+        f.inquiripulsapsypay()
+        f.deserialjsonpulsapsypayparsing()
+        Assert.Equal("SUKSES", f.edk.Text)
+        Assert.Equal("081234567890", f.ejl.Text)
+        Assert.Matches("^\w{4}-\w{4}-\w{4}-\w{4}-\w{2,4}$", f.ejk.Text)
+        Menu.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ProsesInDepositCategoryShowsTheCustomer()
+        Dim f = OpenForm1()
+        f.dyl.SelectedItem = "DEPOSIT"
+        f.dyi.Text = "TOPUP"
+        f.dyh.Text = "531234567802"
+        f.dxz.PerformClick()
+        Dim t0 = Now
+        Do While Not f.dxz.Enabled AndAlso (Now - t0).TotalSeconds < 20
+            Application.DoEvents()
+        Loop
+        Assert.Equal("BUDI SANTOSO", f.edi.Text)
+        Assert.Equal("SUKSES", f.edk.Text)
+        Menu.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ClosingBringsTheMenuBack()
+        Dim f = OpenForm1()
+        Assert.False(Menu.btntrx.Visible)
+        f.ebj.PerformClick()
+        Assert.True(f.IsDisposed)
+        Assert.True(Menu.btntrx.Visible AndAlso Menu.btnkeluaraplikasi.Visible AndAlso Menu.panelinfo.Visible)
+        Menu.Close()
+    End Sub
+End Class
