@@ -86,6 +86,26 @@ Public Class Form1Tests
         Menu.Close()
     End Sub
 
+    'Below the profit threshold (ehr < ehs) the bill keeps its admin fee and gets no profit share.
+    <Fact>
+    Public Sub RecomputeBelowThresholdKeepsTheAdminFee()
+        Dim f = OpenForm1()
+        Dim row As New ListViewItem("1")
+        For i = 1 To 18
+            row.SubItems.Add("0")
+        Next
+        row.SubItems(6).Text = "100000"
+        row.SubItems(9).Text = "2500"
+        f.efa.Items.Add(row)
+        f.ehr.Text = "1"
+        f.ehs.Text = "5"
+        f.eht.Text = "10"
+        f.hitungtagihan()
+        Assert.Equal("2500", row.SubItems(9).Text)
+        Assert.Equal("102500", row.SubItems(3).Text)
+        Menu.Close()
+    End Sub
+
     <Fact>
     Public Sub PulsaPurchaseIsAnsweredWithItsReference()
         Dim f = OpenForm1()
