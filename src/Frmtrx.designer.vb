@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class Frmtrx
     Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -8,76 +24,76 @@ Partial Public Class Frmtrx
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frmtrx))
-        Me.uygfgzlk = New System.Windows.Forms.Label()
-        Me.iuyfugny = New System.Windows.Forms.TextBox()
-        Me.glfgjgvj = New System.Windows.Forms.ComboBox()
+        Me.eqa = New System.Windows.Forms.Label()
+        Me.eqb = New System.Windows.Forms.TextBox()
+        Me.eqc = New System.Windows.Forms.ComboBox()
         Me.vhdufuys = New System.Windows.Forms.Label()
-        Me.giygyyfg = New System.Windows.Forms.ComboBox()
+        Me.eqe = New System.Windows.Forms.ComboBox()
         Me.ggghjfgy = New System.Windows.Forms.Label()
         Me.guhjgfhg = New System.Windows.Forms.TabControl()
         Me.rdgrdgr = New System.Windows.Forms.TabPage()
-        Me.fgvjfjvu = New System.Windows.Forms.TextBox()
-        Me.eugfjojy = New System.Windows.Forms.TextBox()
-        Me.giuiugvj = New System.Windows.Forms.TextBox()
-        Me.bvgfugyib = New System.Windows.Forms.TextBox()
-        Me.nbvyvygvj = New System.Windows.Forms.TextBox()
-        Me.fgjgvjgvj = New System.Windows.Forms.TextBox()
-        Me.fruguohfyg = New System.Windows.Forms.TextBox()
-        Me.ygvklhvh = New System.Windows.Forms.TextBox()
+        Me.erd = New System.Windows.Forms.TextBox()
+        Me.erf = New System.Windows.Forms.TextBox()
+        Me.erj = New System.Windows.Forms.TextBox()
+        Me.ert = New System.Windows.Forms.TextBox()
+        Me.erv = New System.Windows.Forms.TextBox()
+        Me.erw = New System.Windows.Forms.TextBox()
+        Me.erx = New System.Windows.Forms.TextBox()
+        Me.ery = New System.Windows.Forms.TextBox()
         Me.gbvhjvjh = New System.Windows.Forms.Button()
-        Me.gfigvihgl = New System.Windows.Forms.TextBox()
-        Me.rffguigg = New System.Windows.Forms.TextBox()
-        Me.khvvuvhv = New System.Windows.Forms.TextBox()
-        Me.fchgvjvj = New System.Windows.Forms.TextBox()
+        Me.erz = New System.Windows.Forms.TextBox()
+        Me.esb = New System.Windows.Forms.TextBox()
+        Me.esc = New System.Windows.Forms.TextBox()
+        Me.esd = New System.Windows.Forms.TextBox()
         Me.adas = New System.Windows.Forms.Label()
         Me.eqwd = New System.Windows.Forms.Label()
-        Me.cvjvhjv = New System.Windows.Forms.TextBox()
-        Me.ctfuguvoinj = New System.Windows.Forms.TextBox()
-        Me.efuhgmlh = New System.Windows.Forms.TextBox()
-        Me.jvhjvghjv = New System.Windows.Forms.TextBox()
-        Me.gjhgvjhvhj = New System.Windows.Forms.TextBox()
-        Me.tfuvljv = New System.Windows.Forms.TextBox()
+        Me.esf = New System.Windows.Forms.TextBox()
+        Me.esi = New System.Windows.Forms.TextBox()
+        Me.esm = New System.Windows.Forms.TextBox()
+        Me.eti = New System.Windows.Forms.TextBox()
+        Me.etm = New System.Windows.Forms.TextBox()
+        Me.eub = New System.Windows.Forms.TextBox()
         Me.uguhguoh = New System.Windows.Forms.Button()
-        Me.gvjhbvjh = New System.Windows.Forms.TextBox()
-        Me.tguygnjgh = New System.Windows.Forms.TextBox()
-        Me.mfyufvoivb = New System.Windows.Forms.TextBox()
-        Me.uvgyguygj = New System.Windows.Forms.TextBox()
-        Me.cvhvcvj = New System.Windows.Forms.TextBox()
-        Me.efugygy = New System.Windows.Forms.TextBox()
+        Me.euc = New System.Windows.Forms.TextBox()
+        Me.eud = New System.Windows.Forms.TextBox()
+        Me.eue = New System.Windows.Forms.TextBox()
+        Me.euf = New System.Windows.Forms.TextBox()
+        Me.eul = New System.Windows.Forms.TextBox()
+        Me.eun = New System.Windows.Forms.TextBox()
         Me.nvbvhgv = New System.Windows.Forms.Button()
-        Me.gjhgvhgv = New System.Windows.Forms.TextBox()
+        Me.euo = New System.Windows.Forms.TextBox()
         Me.rguyfouchgy = New System.Windows.Forms.Label()
         Me.vhkgbvhj = New System.Windows.Forms.Label()
-        Me.rcuhdig = New System.Windows.Forms.TextBox()
-        Me.fger = New System.Windows.Forms.TextBox()
-        Me.gfsd = New System.Windows.Forms.TextBox()
-        Me.nbfd = New System.Windows.Forms.TextBox()
-        Me.fged = New System.Windows.Forms.TextBox()
-        Me.bbg = New System.Windows.Forms.TextBox()
-        Me.rcuhidh = New System.Windows.Forms.TextBox()
-        Me.rtcif = New System.Windows.Forms.TextBox()
-        Me.rtuigjbvi = New System.Windows.Forms.TextBox()
-        Me.fyugvjvu = New System.Windows.Forms.TextBox()
-        Me.fguhjvig = New System.Windows.Forms.TextBox()
-        Me.fycgjlig = New System.Windows.Forms.TextBox()
-        Me.fhgvjhhjl = New System.Windows.Forms.TextBox()
-        Me.cfguhoigb = New System.Windows.Forms.TextBox()
-        Me.rctgvtg = New System.Windows.Forms.TextBox()
-        Me.rguohghu = New System.Windows.Forms.TextBox()
-        Me.hfgyguyu = New System.Windows.Forms.TextBox()
-        Me.rgchguhf = New System.Windows.Forms.TextBox()
-        Me.TextBox1 = New System.Windows.Forms.TextBox()
-        Me.TextBox2 = New System.Windows.Forms.TextBox()
-        Me.TextBox3 = New System.Windows.Forms.TextBox()
+        Me.euu = New System.Windows.Forms.TextBox()
+        Me.ewv = New System.Windows.Forms.TextBox()
+        Me.eww = New System.Windows.Forms.TextBox()
+        Me.ewx = New System.Windows.Forms.TextBox()
+        Me.ewy = New System.Windows.Forms.TextBox()
+        Me.ewz = New System.Windows.Forms.TextBox()
+        Me.exi = New System.Windows.Forms.TextBox()
+        Me.exj = New System.Windows.Forms.TextBox()
+        Me.exk = New System.Windows.Forms.TextBox()
+        Me.ers = New System.Windows.Forms.TextBox()
+        Me.exo = New System.Windows.Forms.TextBox()
+        Me.exp = New System.Windows.Forms.TextBox()
+        Me.exq = New System.Windows.Forms.TextBox()
+        Me.exr = New System.Windows.Forms.TextBox()
+        Me.exs = New System.Windows.Forms.TextBox()
+        Me.ext = New System.Windows.Forms.TextBox()
+        Me.exu = New System.Windows.Forms.TextBox()
+        Me.exv = New System.Windows.Forms.TextBox()
+        Me.exw = New System.Windows.Forms.TextBox()
+        Me.exy = New System.Windows.Forms.TextBox()
+        Me.exz = New System.Windows.Forms.TextBox()
         Me.vuefogh = New System.Windows.Forms.ListView()
         Me.hgfybvgy = New System.Windows.Forms.ColumnHeader()
         Me.chgvgjg = New System.Windows.Forms.ColumnHeader()
         Me.xfhguyhnoi = New System.Windows.Forms.ColumnHeader()
-        Me.vhbvhvj = New System.Windows.Forms.TextBox()
-        Me.mfythvv = New System.Windows.Forms.TextBox()
-        Me.gvjhjgv = New System.Windows.Forms.TextBox()
-        Me.vhvhvjv = New System.Windows.Forms.TextBox()
-        Me.jvmhvj = New System.Windows.Forms.ListView()
+        Me.eyb = New System.Windows.Forms.TextBox()
+        Me.eyc = New System.Windows.Forms.TextBox()
+        Me.eyd = New System.Windows.Forms.TextBox()
+        Me.eye = New System.Windows.Forms.TextBox()
+        Me.esn = New System.Windows.Forms.ListView()
         Me.cgvuygvoij = New System.Windows.Forms.ColumnHeader()
         Me.VHYFYG = New System.Windows.Forms.ColumnHeader()
         Me.fxhjgkiuhvij = New System.Windows.Forms.ColumnHeader()
@@ -98,11 +114,11 @@ Partial Public Class Frmtrx
         Me.gnuohiu = New System.Windows.Forms.ColumnHeader()
         Me.gyufgvjhb = New System.Windows.Forms.ColumnHeader()
         Me.gftyvuoybiu = New System.Windows.Forms.ColumnHeader()
-        Me.mvbvhvj = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.vhvkgygyifk = New System.Windows.Forms.ToolStripMenuItem()
+        Me.fbz = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.fca = New System.Windows.Forms.ToolStripMenuItem()
         Me.rguoyuyob = New System.Windows.Forms.Label()
-        Me.cijkhvuk = New System.Windows.Forms.TextBox()
-        Me.vjhvgjgh = New System.Windows.Forms.ListView()
+        Me.eyf = New System.Windows.Forms.TextBox()
+        Me.eux = New System.Windows.Forms.ListView()
         Me.rgcyufiu = New System.Windows.Forms.ColumnHeader()
         Me.zzz = New System.Windows.Forms.ColumnHeader()
         Me.xxx = New System.Windows.Forms.ColumnHeader()
@@ -128,18 +144,18 @@ Partial Public Class Frmtrx
         Me.ColumnHeader5 = New System.Windows.Forms.ColumnHeader()
         Me.nvhguoyogn = New System.Windows.Forms.Label()
         Me.hvghjvghjv = New System.Windows.Forms.Button()
-        Me.cuygyubvhv = New System.Windows.Forms.TextBox()
+        Me.eyg = New System.Windows.Forms.TextBox()
         Me.nhggcghj = New System.Windows.Forms.Label()
         Me.dgfuhgyin = New System.Windows.Forms.Label()
-        Me.cjvjhvuhj = New System.Windows.Forms.TextBox()
-        Me.dhcuhvuub = New System.Windows.Forms.TextBox()
-        Me.giguigoi = New System.Windows.Forms.TextBox()
-        Me.chjgjvhg = New System.Windows.Forms.TextBox()
-        Me.ferhgfhjhjo = New System.Windows.Forms.TextBox()
-        Me.ndddfe = New System.Windows.Forms.TextBox()
-        Me.ghjvhgjgv = New System.Windows.Forms.TextBox()
-        Me.dfugnyguy = New System.Windows.Forms.TextBox()
-        Me.jfgyvjgh = New System.Windows.Forms.TextBox()
+        Me.eyi = New System.Windows.Forms.TextBox()
+        Me.eyj = New System.Windows.Forms.TextBox()
+        Me.eyk = New System.Windows.Forms.TextBox()
+        Me.eyl = New System.Windows.Forms.TextBox()
+        Me.eyn = New System.Windows.Forms.TextBox()
+        Me.eyt = New System.Windows.Forms.TextBox()
+        Me.eyu = New System.Windows.Forms.TextBox()
+        Me.eyv = New System.Windows.Forms.TextBox()
+        Me.eyw = New System.Windows.Forms.TextBox()
         Me.ghuhgofjoidy = New System.Windows.Forms.Button()
         Me.hvkryklreu = New System.Windows.Forms.Button()
         Me.fcugyyvyy = New System.Windows.Forms.Button()
@@ -164,11 +180,11 @@ Partial Public Class Frmtrx
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.ewruygy = New System.Windows.Forms.TabPage()
-        Me.ghvjfjh = New System.Windows.Forms.TextBox()
-        Me.cvjhvgv = New System.Windows.Forms.TextBox()
+        Me.eyx = New System.Windows.Forms.TextBox()
+        Me.eyy = New System.Windows.Forms.TextBox()
         Me.cvbhvhjv = New System.Windows.Forms.Button()
         Me.rwryfyug = New System.Windows.Forms.Button()
-        Me.gjyguhoy = New System.Windows.Forms.ListView()
+        Me.eug = New System.Windows.Forms.ListView()
         Me.splSN = New System.Windows.Forms.ColumnHeader()
         Me.ColumnHeader8 = New System.Windows.Forms.ColumnHeader()
         Me.ColumnHeader10 = New System.Windows.Forms.ColumnHeader()
@@ -194,7 +210,7 @@ Partial Public Class Frmtrx
         Me.ColumnHeader25 = New System.Windows.Forms.ColumnHeader()
         Me.ctxDel = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.mnuCopy = New System.Windows.Forms.ToolStripMenuItem()
-        Me.gjyguhoy1 = New System.Windows.Forms.ListView()
+        Me.evv = New System.Windows.Forms.ListView()
         Me.SERIALNO = New System.Windows.Forms.ColumnHeader()
         Me.COLUMN1 = New System.Windows.Forms.ColumnHeader()
         Me.COLUMN2 = New System.Windows.Forms.ColumnHeader()
@@ -221,23 +237,23 @@ Partial Public Class Frmtrx
         Me.fdjhvgyu = New System.Windows.Forms.ComboBox()
         Me.jdbvhgyvbh = New System.Windows.Forms.Label()
         Me.mvnhbvhbjvjh = New System.Windows.Forms.Label()
-        Me.Button1 = New System.Windows.Forms.Button()
-        Me.Button2 = New System.Windows.Forms.Button()
+        Me.fcp = New System.Windows.Forms.Button()
+        Me.fcb = New System.Windows.Forms.Button()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Button3 = New System.Windows.Forms.Button()
         Me.TextBox4 = New System.Windows.Forms.TextBox()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.DateTimePicker1 = New System.Windows.Forms.DateTimePicker()
         Me.yfjgvikgh = New System.Windows.Forms.TabPage()
-        Me.Button4 = New System.Windows.Forms.Button()
-        Me.TextBox5 = New System.Windows.Forms.TextBox()
-        Me.TextBox6 = New System.Windows.Forms.TextBox()
-        Me.TextBox7 = New System.Windows.Forms.TextBox()
-        Me.TextBox8 = New System.Windows.Forms.TextBox()
-        Me.TextBox9 = New System.Windows.Forms.TextBox()
-        Me.Button5 = New System.Windows.Forms.Button()
-        Me.Button6 = New System.Windows.Forms.Button()
-        Me.ListView1 = New System.Windows.Forms.ListView()
+        Me.erq = New System.Windows.Forms.Button()
+        Me.fcc = New System.Windows.Forms.TextBox()
+        Me.fcd = New System.Windows.Forms.TextBox()
+        Me.fce = New System.Windows.Forms.TextBox()
+        Me.fcf = New System.Windows.Forms.TextBox()
+        Me.fcg = New System.Windows.Forms.TextBox()
+        Me.eqk = New System.Windows.Forms.Button()
+        Me.ern = New System.Windows.Forms.Button()
+        Me.fco = New System.Windows.Forms.ListView()
         Me.ColumnHeader29 = New System.Windows.Forms.ColumnHeader()
         Me.ColumnHeader30 = New System.Windows.Forms.ColumnHeader()
         Me.ColumnHeader31 = New System.Windows.Forms.ColumnHeader()
@@ -262,71 +278,71 @@ Partial Public Class Frmtrx
         Me.ColumnHeader50 = New System.Windows.Forms.ColumnHeader()
         Me.ColumnHeader51 = New System.Windows.Forms.ColumnHeader()
         Me.ComboBox1 = New System.Windows.Forms.ComboBox()
-        Me.Label5 = New System.Windows.Forms.Label()
-        Me.TextBox10 = New System.Windows.Forms.TextBox()
-        Me.Label6 = New System.Windows.Forms.Label()
+        Me.fci = New System.Windows.Forms.Label()
+        Me.fch = New System.Windows.Forms.TextBox()
+        Me.fcj = New System.Windows.Forms.Label()
         Me.Panel1 = New System.Windows.Forms.Panel()
-        Me.TextBox11 = New System.Windows.Forms.TextBox()
-        Me.TextBox12 = New System.Windows.Forms.TextBox()
-        Me.TextBox13 = New System.Windows.Forms.TextBox()
-        Me.TextBox14 = New System.Windows.Forms.TextBox()
-        Me.TextBox15 = New System.Windows.Forms.TextBox()
-        Me.TextBox16 = New System.Windows.Forms.TextBox()
-        Me.TextBox17 = New System.Windows.Forms.TextBox()
-        Me.TextBox18 = New System.Windows.Forms.TextBox()
-        Me.Button7 = New System.Windows.Forms.Button()
-        Me.Label7 = New System.Windows.Forms.Label()
-        Me.Label8 = New System.Windows.Forms.Label()
-        Me.Button8 = New System.Windows.Forms.Button()
-        Me.Button9 = New System.Windows.Forms.Button()
-        Me.TextBox19 = New System.Windows.Forms.TextBox()
-        Me.gvhvhjy = New System.ComponentModel.BackgroundWorker()
+        Me.fbt = New System.Windows.Forms.TextBox()
+        Me.fbu = New System.Windows.Forms.TextBox()
+        Me.fbv = New System.Windows.Forms.TextBox()
+        Me.fbw = New System.Windows.Forms.TextBox()
+        Me.fbx = New System.Windows.Forms.TextBox()
+        Me.fby = New System.Windows.Forms.TextBox()
+        Me.fbr = New System.Windows.Forms.TextBox()
+        Me.fbn = New System.Windows.Forms.TextBox()
+        Me.fbo = New System.Windows.Forms.Button()
+        Me.fbp = New System.Windows.Forms.Label()
+        Me.fbq = New System.Windows.Forms.Label()
+        Me.fbs = New System.Windows.Forms.Button()
+        Me.ezb = New System.Windows.Forms.Button()
+        Me.eyz = New System.Windows.Forms.TextBox()
+        Me.esa = New System.ComponentModel.BackgroundWorker()
         Me.imgListView = New System.Windows.Forms.ImageList(Me.components)
         Me.gfhjfgyh = New System.ComponentModel.BackgroundWorker()
         Me.hffjhfjhg = New System.ComponentModel.BackgroundWorker()
-        Me.mhgcfghcg = New System.Windows.Forms.Button()
-        Me.mnhgvhvm = New System.Windows.Forms.CheckBox()
-        Me.hjbvhvh = New System.Windows.Forms.TextBox()
-        Me.vvhfvhgv = New System.Windows.Forms.TextBox()
-        Me.ghvgjh = New System.Windows.Forms.TextBox()
+        Me.eza = New System.Windows.Forms.Button()
+        Me.eup = New System.Windows.Forms.CheckBox()
+        Me.fck = New System.Windows.Forms.TextBox()
+        Me.fcl = New System.Windows.Forms.TextBox()
+        Me.fcm = New System.Windows.Forms.TextBox()
         Me.ghjgbhj = New System.ComponentModel.BackgroundWorker()
-        Me.otuyyoug = New System.Windows.Forms.Label()
-        Me.khgfkfhfjyin = New System.Windows.Forms.ComboBox()
-        Me.cvjgvhjh = New System.Windows.Forms.TextBox()
-        Me.cbuhbvjbcj = New System.Windows.Forms.TextBox()
-        Me.jvhjbvhv = New System.Windows.Forms.TextBox()
-        Me.nvhjvhvhvj = New System.Windows.Forms.TextBox()
-        Me.tfyugyu = New System.Windows.Forms.TextBox()
-        Me.upjgtyu = New System.Windows.Forms.Label()
+        Me.eqo = New System.Windows.Forms.Label()
+        Me.equ = New System.Windows.Forms.ComboBox()
+        Me.exd = New System.Windows.Forms.TextBox()
+        Me.exa = New System.Windows.Forms.TextBox()
+        Me.ewu = New System.Windows.Forms.TextBox()
+        Me.ewt = New System.Windows.Forms.TextBox()
+        Me.exb = New System.Windows.Forms.TextBox()
+        Me.exe = New System.Windows.Forms.Label()
         Me.rtoy = New System.Windows.Forms.CheckBox()
-        Me.vgjyoygo = New System.Windows.Forms.Button()
-        Me.tgjhjguip = New System.Windows.Forms.TextBox()
-        Me.gnyguojfg = New System.Windows.Forms.TextBox()
-        Me.tfytoygo = New System.Windows.Forms.TextBox()
-        Me.btxtr = New System.Windows.Forms.TextBox()
-        Me.rftyuvbguui = New System.Windows.Forms.TextBox()
-        Me.ftyuvguvhjo = New System.Windows.Forms.TextBox()
-        Me.ktfglbyity = New System.Windows.Forms.TextBox()
-        Me.besduf = New System.Windows.Forms.TextBox()
-        Me.fhcddezfd = New System.Windows.Forms.TextBox()
-        Me.kjbrfeise = New System.Windows.Forms.TextBox()
-        Me.kabseur = New System.Windows.Forms.TextBox()
-        Me.dhruif = New System.Windows.Forms.TextBox()
-        Me.ldfhgyr = New System.Windows.Forms.TextBox()
-        Me.txaxxu = New System.Windows.Forms.TextBox()
-        Me.mbfilnkjniue = New System.Windows.Forms.TextBox()
-        Me.tfytbuguk = New System.Windows.Forms.TextBox()
+        Me.exf = New System.Windows.Forms.Button()
+        Me.fcn = New System.Windows.Forms.TextBox()
+        Me.fcu = New System.Windows.Forms.TextBox()
+        Me.fcv = New System.Windows.Forms.TextBox()
+        Me.fcw = New System.Windows.Forms.TextBox()
+        Me.fcx = New System.Windows.Forms.TextBox()
+        Me.fcy = New System.Windows.Forms.TextBox()
+        Me.fcz = New System.Windows.Forms.TextBox()
+        Me.fda = New System.Windows.Forms.TextBox()
+        Me.fdd = New System.Windows.Forms.TextBox()
+        Me.fde = New System.Windows.Forms.TextBox()
+        Me.fdf = New System.Windows.Forms.TextBox()
+        Me.fdg = New System.Windows.Forms.TextBox()
+        Me.fdh = New System.Windows.Forms.TextBox()
+        Me.fdi = New System.Windows.Forms.TextBox()
+        Me.ezc = New System.Windows.Forms.TextBox()
+        Me.ezd = New System.Windows.Forms.TextBox()
         Me.twfiuyfgku = New System.Windows.Forms.TextBox()
         Me.bfuygkjh = New System.Windows.Forms.TextBox()
         Me.TextBox20 = New System.Windows.Forms.TextBox()
         Me.TextBox21 = New System.Windows.Forms.TextBox()
         Me.TextBox22 = New System.Windows.Forms.TextBox()
         Me.uhbteyr = New System.Windows.Forms.Timer(Me.components)
-        Me.ComboBox2 = New System.Windows.Forms.ComboBox()
-        Me.Label9 = New System.Windows.Forms.Label()
-        Me.TextBox23 = New System.Windows.Forms.TextBox()
+        Me.eqt = New System.Windows.Forms.ComboBox()
+        Me.eqv = New System.Windows.Forms.Label()
+        Me.eqs = New System.Windows.Forms.TextBox()
         Me.ttrusiri = New System.ComponentModel.BackgroundWorker()
-        Me.Panel2 = New System.Windows.Forms.Panel()
+        Me.faq = New System.Windows.Forms.Panel()
         Me.utidydi = New System.Windows.Forms.Label()
         Me.tydud = New System.Windows.Forms.Label()
         Me.fwego = New System.Windows.Forms.Button()
@@ -334,84 +350,84 @@ Partial Public Class Frmtrx
         Me.grrgga = New System.Windows.Forms.ListView()
         Me.vdseraf = New System.Windows.Forms.ColumnHeader()
         Me.ewew = New System.Windows.Forms.ColumnHeader()
-        Me.gdgtd = New System.Windows.Forms.ColumnHeader()
-        Me.etyutej = New System.Windows.Forms.ColumnHeader()
-        Me.riertw = New System.Windows.Forms.ColumnHeader()
-        Me.sdesr = New System.Windows.Forms.ColumnHeader()
-        Me.qeqerq = New System.Windows.Forms.Label()
-        Me.ipinu = New System.Windows.Forms.ProgressBar()
-        Me.hjcyfyc = New System.Windows.Forms.Label()
-        Me.yigvu = New System.Windows.Forms.PictureBox()
-        Me.gydguy = New System.Windows.Forms.ListView()
-        Me.auidu = New System.Windows.Forms.ColumnHeader()
-        Me.fdfjhf = New System.Windows.Forms.ColumnHeader()
-        Me.iotuuyp = New System.Windows.Forms.ColumnHeader()
-        Me.nmfghngg = New System.Windows.Forms.ColumnHeader()
-        Me.iyiuyyhd = New System.Windows.Forms.ColumnHeader()
-        Me.jhvjbhv = New System.Windows.Forms.ColumnHeader()
-        Me.djhg = New System.Windows.Forms.Panel()
-        Me.tuytfgtjyf = New System.Windows.Forms.Button()
-        Me.vjghjfyujy = New System.Windows.Forms.Button()
-        Me.cfgysf = New System.Windows.Forms.Button()
-        Me.eqwew = New System.Windows.Forms.ErrorProvider(Me.components)
-        Me.fdjhcfg = New System.Windows.Forms.Button()
-        Me.iuyfuytibiu = New System.Windows.Forms.TextBox()
-        Me.ghfhgyfh = New System.Windows.Forms.Button()
-        Me.ytfutyu = New System.Windows.Forms.ComboBox()
-        Me.ytuyg = New System.Windows.Forms.Label()
+        Me.fay = New System.Windows.Forms.ColumnHeader()
+        Me.faz = New System.Windows.Forms.ColumnHeader()
+        Me.fba = New System.Windows.Forms.ColumnHeader()
+        Me.fbb = New System.Windows.Forms.ColumnHeader()
+        Me.fbc = New System.Windows.Forms.Label()
+        Me.fbd = New System.Windows.Forms.ProgressBar()
+        Me.fbe = New System.Windows.Forms.Label()
+        Me.fbf = New System.Windows.Forms.PictureBox()
+        Me.fbg = New System.Windows.Forms.ListView()
+        Me.fbh = New System.Windows.Forms.ColumnHeader()
+        Me.fbi = New System.Windows.Forms.ColumnHeader()
+        Me.fbj = New System.Windows.Forms.ColumnHeader()
+        Me.fbk = New System.Windows.Forms.ColumnHeader()
+        Me.fbl = New System.Windows.Forms.ColumnHeader()
+        Me.fbm = New System.Windows.Forms.ColumnHeader()
+        Me.fcq = New System.Windows.Forms.Panel()
+        Me.fcr = New System.Windows.Forms.Button()
+        Me.fcs = New System.Windows.Forms.Button()
+        Me.fct = New System.Windows.Forms.Button()
+        Me.fdb = New System.Windows.Forms.ErrorProvider(Me.components)
+        Me.fdc = New System.Windows.Forms.Button()
+        Me.fdj = New System.Windows.Forms.TextBox()
+        Me.fdk = New System.Windows.Forms.Button()
+        Me.fdl = New System.Windows.Forms.ComboBox()
+        Me.fdm = New System.Windows.Forms.Label()
         Me.guhjgfhg.SuspendLayout()
         Me.rdgrdgr.SuspendLayout()
-        Me.mvbvhvj.SuspendLayout()
+        Me.fbz.SuspendLayout()
         Me.ewruygy.SuspendLayout()
         Me.ctxDel.SuspendLayout()
         Me.yfjgvikgh.SuspendLayout()
         Me.Panel1.SuspendLayout()
-        Me.Panel2.SuspendLayout()
+        Me.faq.SuspendLayout()
         CType(Me.eqreea, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.yigvu, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.djhg.SuspendLayout()
-        CType(Me.eqwew, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.fbf, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.fcq.SuspendLayout()
+        CType(Me.fdb, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'uygfgzlk
+        'eqa
         '
-        Me.uygfgzlk.AutoSize = True
-        Me.uygfgzlk.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.uygfgzlk.ForeColor = System.Drawing.Color.White
-        Me.uygfgzlk.Location = New System.Drawing.Point(17, 130)
-        Me.uygfgzlk.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.uygfgzlk.Name = "uygfgzlk"
-        Me.uygfgzlk.Size = New System.Drawing.Size(139, 25)
-        Me.uygfgzlk.TabIndex = 414
-        Me.uygfgzlk.Text = "Branch Name"
+        Me.eqa.AutoSize = True
+        Me.eqa.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.eqa.ForeColor = System.Drawing.Color.White
+        Me.eqa.Location = New System.Drawing.Point(17, 130)
+        Me.eqa.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.eqa.Name = "eqa"
+        Me.eqa.Size = New System.Drawing.Size(139, 25)
+        Me.eqa.TabIndex = 414
+        Me.eqa.Text = "Branch Name"
         '
-        'iuyfugny
+        'eqb
         '
-        Me.iuyfugny.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.iuyfugny.Location = New System.Drawing.Point(168, 170)
-        Me.iuyfugny.Margin = New System.Windows.Forms.Padding(4)
-        Me.iuyfugny.MaxLength = 20
-        Me.iuyfugny.Name = "iuyfugny"
-        Me.iuyfugny.Size = New System.Drawing.Size(304, 30)
-        Me.iuyfugny.TabIndex = 413
+        Me.eqb.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.eqb.Location = New System.Drawing.Point(168, 170)
+        Me.eqb.Margin = New System.Windows.Forms.Padding(4)
+        Me.eqb.MaxLength = 20
+        Me.eqb.Name = "eqb"
+        Me.eqb.Size = New System.Drawing.Size(304, 30)
+        Me.eqb.TabIndex = 413
         '
-        'glfgjgvj
+        'eqc
         '
-        Me.glfgjgvj.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
-        Me.glfgjgvj.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
-        Me.glfgjgvj.DropDownHeight = 350
-        Me.glfgjgvj.DropDownWidth = 300
-        Me.glfgjgvj.Enabled = False
-        Me.glfgjgvj.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me.glfgjgvj.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.glfgjgvj.FormattingEnabled = True
-        Me.glfgjgvj.IntegralHeight = False
-        Me.glfgjgvj.ItemHeight = 25
-        Me.glfgjgvj.Location = New System.Drawing.Point(169, 128)
-        Me.glfgjgvj.Margin = New System.Windows.Forms.Padding(4)
-        Me.glfgjgvj.Name = "glfgjgvj"
-        Me.glfgjgvj.Size = New System.Drawing.Size(303, 33)
-        Me.glfgjgvj.TabIndex = 412
+        Me.eqc.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
+        Me.eqc.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
+        Me.eqc.DropDownHeight = 350
+        Me.eqc.DropDownWidth = 300
+        Me.eqc.Enabled = False
+        Me.eqc.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.eqc.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.eqc.FormattingEnabled = True
+        Me.eqc.IntegralHeight = False
+        Me.eqc.ItemHeight = 25
+        Me.eqc.Location = New System.Drawing.Point(169, 128)
+        Me.eqc.Margin = New System.Windows.Forms.Padding(4)
+        Me.eqc.Name = "eqc"
+        Me.eqc.Size = New System.Drawing.Size(303, 33)
+        Me.eqc.TabIndex = 412
         '
         'vhdufuys
         '
@@ -425,22 +441,22 @@ Partial Public Class Frmtrx
         Me.vhdufuys.TabIndex = 411
         Me.vhdufuys.Text = "Branch Code"
         '
-        'giygyyfg
+        'eqe
         '
-        Me.giygyyfg.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
-        Me.giygyyfg.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
-        Me.giygyyfg.DropDownHeight = 400
-        Me.giygyyfg.DropDownWidth = 240
-        Me.giygyyfg.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me.giygyyfg.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.giygyyfg.FormattingEnabled = True
-        Me.giygyyfg.IntegralHeight = False
-        Me.giygyyfg.Items.AddRange(New Object() {"01", "02", "03", "04", "05", "06", "07", "08", "09", "10", "11", "12", "13", "14", "15"})
-        Me.giygyyfg.Location = New System.Drawing.Point(168, 85)
-        Me.giygyyfg.Margin = New System.Windows.Forms.Padding(4)
-        Me.giygyyfg.Name = "giygyyfg"
-        Me.giygyyfg.Size = New System.Drawing.Size(304, 33)
-        Me.giygyyfg.TabIndex = 410
+        Me.eqe.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
+        Me.eqe.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
+        Me.eqe.DropDownHeight = 400
+        Me.eqe.DropDownWidth = 240
+        Me.eqe.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.eqe.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.eqe.FormattingEnabled = True
+        Me.eqe.IntegralHeight = False
+        Me.eqe.Items.AddRange(New Object() {"01", "02", "03", "04", "05", "06", "07", "08", "09", "10", "11", "12", "13", "14", "15"})
+        Me.eqe.Location = New System.Drawing.Point(168, 85)
+        Me.eqe.Margin = New System.Windows.Forms.Padding(4)
+        Me.eqe.Name = "eqe"
+        Me.eqe.Size = New System.Drawing.Size(304, 33)
+        Me.eqe.TabIndex = 410
         '
         'ggghjfgy
         '
@@ -468,82 +484,82 @@ Partial Public Class Frmtrx
         '
         'rdgrdgr
         '
-        Me.rdgrdgr.Controls.Add(Me.fgvjfjvu)
-        Me.rdgrdgr.Controls.Add(Me.eugfjojy)
-        Me.rdgrdgr.Controls.Add(Me.giuiugvj)
-        Me.rdgrdgr.Controls.Add(Me.bvgfugyib)
-        Me.rdgrdgr.Controls.Add(Me.nbvyvygvj)
-        Me.rdgrdgr.Controls.Add(Me.fgjgvjgvj)
-        Me.rdgrdgr.Controls.Add(Me.fruguohfyg)
-        Me.rdgrdgr.Controls.Add(Me.ygvklhvh)
+        Me.rdgrdgr.Controls.Add(Me.erd)
+        Me.rdgrdgr.Controls.Add(Me.erf)
+        Me.rdgrdgr.Controls.Add(Me.erj)
+        Me.rdgrdgr.Controls.Add(Me.ert)
+        Me.rdgrdgr.Controls.Add(Me.erv)
+        Me.rdgrdgr.Controls.Add(Me.erw)
+        Me.rdgrdgr.Controls.Add(Me.erx)
+        Me.rdgrdgr.Controls.Add(Me.ery)
         Me.rdgrdgr.Controls.Add(Me.gbvhjvjh)
-        Me.rdgrdgr.Controls.Add(Me.gfigvihgl)
-        Me.rdgrdgr.Controls.Add(Me.rffguigg)
-        Me.rdgrdgr.Controls.Add(Me.khvvuvhv)
-        Me.rdgrdgr.Controls.Add(Me.fchgvjvj)
+        Me.rdgrdgr.Controls.Add(Me.erz)
+        Me.rdgrdgr.Controls.Add(Me.esb)
+        Me.rdgrdgr.Controls.Add(Me.esc)
+        Me.rdgrdgr.Controls.Add(Me.esd)
         Me.rdgrdgr.Controls.Add(Me.adas)
         Me.rdgrdgr.Controls.Add(Me.eqwd)
-        Me.rdgrdgr.Controls.Add(Me.cvjvhjv)
-        Me.rdgrdgr.Controls.Add(Me.ctfuguvoinj)
-        Me.rdgrdgr.Controls.Add(Me.efuhgmlh)
-        Me.rdgrdgr.Controls.Add(Me.jvhjvghjv)
-        Me.rdgrdgr.Controls.Add(Me.gjhgvjhvhj)
-        Me.rdgrdgr.Controls.Add(Me.tfuvljv)
+        Me.rdgrdgr.Controls.Add(Me.esf)
+        Me.rdgrdgr.Controls.Add(Me.esi)
+        Me.rdgrdgr.Controls.Add(Me.esm)
+        Me.rdgrdgr.Controls.Add(Me.eti)
+        Me.rdgrdgr.Controls.Add(Me.etm)
+        Me.rdgrdgr.Controls.Add(Me.eub)
         Me.rdgrdgr.Controls.Add(Me.uguhguoh)
-        Me.rdgrdgr.Controls.Add(Me.gvjhbvjh)
-        Me.rdgrdgr.Controls.Add(Me.tguygnjgh)
-        Me.rdgrdgr.Controls.Add(Me.mfyufvoivb)
-        Me.rdgrdgr.Controls.Add(Me.uvgyguygj)
-        Me.rdgrdgr.Controls.Add(Me.cvhvcvj)
-        Me.rdgrdgr.Controls.Add(Me.efugygy)
+        Me.rdgrdgr.Controls.Add(Me.euc)
+        Me.rdgrdgr.Controls.Add(Me.eud)
+        Me.rdgrdgr.Controls.Add(Me.eue)
+        Me.rdgrdgr.Controls.Add(Me.euf)
+        Me.rdgrdgr.Controls.Add(Me.eul)
+        Me.rdgrdgr.Controls.Add(Me.eun)
         Me.rdgrdgr.Controls.Add(Me.nvbvhgv)
-        Me.rdgrdgr.Controls.Add(Me.gjhgvhgv)
+        Me.rdgrdgr.Controls.Add(Me.euo)
         Me.rdgrdgr.Controls.Add(Me.rguyfouchgy)
         Me.rdgrdgr.Controls.Add(Me.vhkgbvhj)
-        Me.rdgrdgr.Controls.Add(Me.rcuhdig)
-        Me.rdgrdgr.Controls.Add(Me.fger)
-        Me.rdgrdgr.Controls.Add(Me.gfsd)
-        Me.rdgrdgr.Controls.Add(Me.nbfd)
-        Me.rdgrdgr.Controls.Add(Me.fged)
-        Me.rdgrdgr.Controls.Add(Me.bbg)
-        Me.rdgrdgr.Controls.Add(Me.rcuhidh)
-        Me.rdgrdgr.Controls.Add(Me.rtcif)
-        Me.rdgrdgr.Controls.Add(Me.rtuigjbvi)
-        Me.rdgrdgr.Controls.Add(Me.fyugvjvu)
-        Me.rdgrdgr.Controls.Add(Me.fguhjvig)
-        Me.rdgrdgr.Controls.Add(Me.fycgjlig)
-        Me.rdgrdgr.Controls.Add(Me.fhgvjhhjl)
-        Me.rdgrdgr.Controls.Add(Me.cfguhoigb)
-        Me.rdgrdgr.Controls.Add(Me.rctgvtg)
-        Me.rdgrdgr.Controls.Add(Me.rguohghu)
-        Me.rdgrdgr.Controls.Add(Me.hfgyguyu)
-        Me.rdgrdgr.Controls.Add(Me.rgchguhf)
-        Me.rdgrdgr.Controls.Add(Me.TextBox1)
-        Me.rdgrdgr.Controls.Add(Me.TextBox2)
-        Me.rdgrdgr.Controls.Add(Me.TextBox3)
+        Me.rdgrdgr.Controls.Add(Me.euu)
+        Me.rdgrdgr.Controls.Add(Me.ewv)
+        Me.rdgrdgr.Controls.Add(Me.eww)
+        Me.rdgrdgr.Controls.Add(Me.ewx)
+        Me.rdgrdgr.Controls.Add(Me.ewy)
+        Me.rdgrdgr.Controls.Add(Me.ewz)
+        Me.rdgrdgr.Controls.Add(Me.exi)
+        Me.rdgrdgr.Controls.Add(Me.exj)
+        Me.rdgrdgr.Controls.Add(Me.exk)
+        Me.rdgrdgr.Controls.Add(Me.ers)
+        Me.rdgrdgr.Controls.Add(Me.exo)
+        Me.rdgrdgr.Controls.Add(Me.exp)
+        Me.rdgrdgr.Controls.Add(Me.exq)
+        Me.rdgrdgr.Controls.Add(Me.exr)
+        Me.rdgrdgr.Controls.Add(Me.exs)
+        Me.rdgrdgr.Controls.Add(Me.ext)
+        Me.rdgrdgr.Controls.Add(Me.exu)
+        Me.rdgrdgr.Controls.Add(Me.exv)
+        Me.rdgrdgr.Controls.Add(Me.exw)
+        Me.rdgrdgr.Controls.Add(Me.exy)
+        Me.rdgrdgr.Controls.Add(Me.exz)
         Me.rdgrdgr.Controls.Add(Me.vuefogh)
-        Me.rdgrdgr.Controls.Add(Me.vhbvhvj)
-        Me.rdgrdgr.Controls.Add(Me.mfythvv)
-        Me.rdgrdgr.Controls.Add(Me.gvjhjgv)
-        Me.rdgrdgr.Controls.Add(Me.vhvhvjv)
-        Me.rdgrdgr.Controls.Add(Me.jvmhvj)
+        Me.rdgrdgr.Controls.Add(Me.eyb)
+        Me.rdgrdgr.Controls.Add(Me.eyc)
+        Me.rdgrdgr.Controls.Add(Me.eyd)
+        Me.rdgrdgr.Controls.Add(Me.eye)
+        Me.rdgrdgr.Controls.Add(Me.esn)
         Me.rdgrdgr.Controls.Add(Me.rguoyuyob)
-        Me.rdgrdgr.Controls.Add(Me.cijkhvuk)
-        Me.rdgrdgr.Controls.Add(Me.vjhvgjgh)
+        Me.rdgrdgr.Controls.Add(Me.eyf)
+        Me.rdgrdgr.Controls.Add(Me.eux)
         Me.rdgrdgr.Controls.Add(Me.nvhguoyogn)
         Me.rdgrdgr.Controls.Add(Me.hvghjvghjv)
-        Me.rdgrdgr.Controls.Add(Me.cuygyubvhv)
+        Me.rdgrdgr.Controls.Add(Me.eyg)
         Me.rdgrdgr.Controls.Add(Me.nhggcghj)
         Me.rdgrdgr.Controls.Add(Me.dgfuhgyin)
-        Me.rdgrdgr.Controls.Add(Me.cjvjhvuhj)
-        Me.rdgrdgr.Controls.Add(Me.dhcuhvuub)
-        Me.rdgrdgr.Controls.Add(Me.giguigoi)
-        Me.rdgrdgr.Controls.Add(Me.chjgjvhg)
-        Me.rdgrdgr.Controls.Add(Me.ferhgfhjhjo)
-        Me.rdgrdgr.Controls.Add(Me.ndddfe)
-        Me.rdgrdgr.Controls.Add(Me.ghjvhgjgv)
-        Me.rdgrdgr.Controls.Add(Me.dfugnyguy)
-        Me.rdgrdgr.Controls.Add(Me.jfgyvjgh)
+        Me.rdgrdgr.Controls.Add(Me.eyi)
+        Me.rdgrdgr.Controls.Add(Me.eyj)
+        Me.rdgrdgr.Controls.Add(Me.eyk)
+        Me.rdgrdgr.Controls.Add(Me.eyl)
+        Me.rdgrdgr.Controls.Add(Me.eyn)
+        Me.rdgrdgr.Controls.Add(Me.eyt)
+        Me.rdgrdgr.Controls.Add(Me.eyu)
+        Me.rdgrdgr.Controls.Add(Me.eyv)
+        Me.rdgrdgr.Controls.Add(Me.eyw)
         Me.rdgrdgr.Controls.Add(Me.ghuhgofjoidy)
         Me.rdgrdgr.Controls.Add(Me.hvkryklreu)
         Me.rdgrdgr.Controls.Add(Me.fcugyyvyy)
@@ -576,75 +592,75 @@ Partial Public Class Frmtrx
         Me.rdgrdgr.Text = "D.S"
         Me.rdgrdgr.UseVisualStyleBackColor = True
         '
-        'fgvjfjvu
+        'erd
         '
-        Me.fgvjfjvu.Location = New System.Drawing.Point(345, 46)
-        Me.fgvjfjvu.Name = "fgvjfjvu"
-        Me.fgvjfjvu.Size = New System.Drawing.Size(100, 22)
-        Me.fgvjfjvu.TabIndex = 532
-        Me.fgvjfjvu.Text = "255"
-        Me.fgvjfjvu.Visible = False
+        Me.erd.Location = New System.Drawing.Point(345, 46)
+        Me.erd.Name = "erd"
+        Me.erd.Size = New System.Drawing.Size(100, 22)
+        Me.erd.TabIndex = 532
+        Me.erd.Text = "255"
+        Me.erd.Visible = False
         '
-        'eugfjojy
+        'erf
         '
-        Me.eugfjojy.Location = New System.Drawing.Point(185, 78)
-        Me.eugfjojy.Name = "eugfjojy"
-        Me.eugfjojy.Size = New System.Drawing.Size(100, 22)
-        Me.eugfjojy.TabIndex = 531
-        Me.eugfjojy.Text = "255"
-        Me.eugfjojy.Visible = False
+        Me.erf.Location = New System.Drawing.Point(185, 78)
+        Me.erf.Name = "erf"
+        Me.erf.Size = New System.Drawing.Size(100, 22)
+        Me.erf.TabIndex = 531
+        Me.erf.Text = "255"
+        Me.erf.Visible = False
         '
-        'giuiugvj
+        'erj
         '
-        Me.giuiugvj.Location = New System.Drawing.Point(345, 203)
-        Me.giuiugvj.Name = "giuiugvj"
-        Me.giuiugvj.Size = New System.Drawing.Size(100, 22)
-        Me.giuiugvj.TabIndex = 530
-        Me.giuiugvj.Text = "204"
-        Me.giuiugvj.Visible = False
+        Me.erj.Location = New System.Drawing.Point(345, 203)
+        Me.erj.Name = "erj"
+        Me.erj.Size = New System.Drawing.Size(100, 22)
+        Me.erj.TabIndex = 530
+        Me.erj.Text = "204"
+        Me.erj.Visible = False
         '
-        'bvgfugyib
+        'ert
         '
-        Me.bvgfugyib.Location = New System.Drawing.Point(373, 88)
-        Me.bvgfugyib.Name = "bvgfugyib"
-        Me.bvgfugyib.Size = New System.Drawing.Size(100, 22)
-        Me.bvgfugyib.TabIndex = 529
-        Me.bvgfugyib.Visible = False
+        Me.ert.Location = New System.Drawing.Point(373, 88)
+        Me.ert.Name = "ert"
+        Me.ert.Size = New System.Drawing.Size(100, 22)
+        Me.ert.TabIndex = 529
+        Me.ert.Visible = False
         '
-        'nbvyvygvj
+        'erv
         '
-        Me.nbvyvygvj.Location = New System.Drawing.Point(322, 106)
-        Me.nbvyvygvj.Name = "nbvyvygvj"
-        Me.nbvyvygvj.Size = New System.Drawing.Size(100, 22)
-        Me.nbvyvygvj.TabIndex = 528
-        Me.nbvyvygvj.Visible = False
+        Me.erv.Location = New System.Drawing.Point(322, 106)
+        Me.erv.Name = "erv"
+        Me.erv.Size = New System.Drawing.Size(100, 22)
+        Me.erv.TabIndex = 528
+        Me.erv.Visible = False
         '
-        'fgjgvjgvj
+        'erw
         '
-        Me.fgjgvjgvj.Location = New System.Drawing.Point(173, 162)
-        Me.fgjgvjgvj.Name = "fgjgvjgvj"
-        Me.fgjgvjgvj.Size = New System.Drawing.Size(100, 22)
-        Me.fgjgvjgvj.TabIndex = 527
-        Me.fgjgvjgvj.Text = "51"
-        Me.fgjgvjgvj.Visible = False
+        Me.erw.Location = New System.Drawing.Point(173, 162)
+        Me.erw.Name = "erw"
+        Me.erw.Size = New System.Drawing.Size(100, 22)
+        Me.erw.TabIndex = 527
+        Me.erw.Text = "51"
+        Me.erw.Visible = False
         '
-        'fruguohfyg
+        'erx
         '
-        Me.fruguohfyg.Location = New System.Drawing.Point(195, 106)
-        Me.fruguohfyg.Name = "fruguohfyg"
-        Me.fruguohfyg.Size = New System.Drawing.Size(100, 22)
-        Me.fruguohfyg.TabIndex = 526
-        Me.fruguohfyg.Text = "87"
-        Me.fruguohfyg.Visible = False
+        Me.erx.Location = New System.Drawing.Point(195, 106)
+        Me.erx.Name = "erx"
+        Me.erx.Size = New System.Drawing.Size(100, 22)
+        Me.erx.TabIndex = 526
+        Me.erx.Text = "87"
+        Me.erx.Visible = False
         '
-        'ygvklhvh
+        'ery
         '
-        Me.ygvklhvh.Location = New System.Drawing.Point(173, 134)
-        Me.ygvklhvh.Name = "ygvklhvh"
-        Me.ygvklhvh.Size = New System.Drawing.Size(100, 22)
-        Me.ygvklhvh.TabIndex = 525
-        Me.ygvklhvh.Text = "85"
-        Me.ygvklhvh.Visible = False
+        Me.ery.Location = New System.Drawing.Point(173, 134)
+        Me.ery.Name = "ery"
+        Me.ery.Size = New System.Drawing.Size(100, 22)
+        Me.ery.TabIndex = 525
+        Me.ery.Text = "85"
+        Me.ery.Visible = False
         '
         'gbvhjvjh
         '
@@ -658,44 +674,44 @@ Partial Public Class Frmtrx
         Me.gbvhjvjh.UseVisualStyleBackColor = False
         Me.gbvhjvjh.Visible = False
         '
-        'gfigvihgl
+        'erz
         '
-        Me.gfigvihgl.Location = New System.Drawing.Point(1133, 398)
-        Me.gfigvihgl.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
-        Me.gfigvihgl.Name = "gfigvihgl"
-        Me.gfigvihgl.Size = New System.Drawing.Size(100, 22)
-        Me.gfigvihgl.TabIndex = 524
-        Me.gfigvihgl.Text = "0000"
-        Me.gfigvihgl.Visible = False
+        Me.erz.Location = New System.Drawing.Point(1133, 398)
+        Me.erz.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
+        Me.erz.Name = "erz"
+        Me.erz.Size = New System.Drawing.Size(100, 22)
+        Me.erz.TabIndex = 524
+        Me.erz.Text = "0000"
+        Me.erz.Visible = False
         '
-        'rffguigg
+        'esb
         '
-        Me.rffguigg.Location = New System.Drawing.Point(989, 78)
-        Me.rffguigg.Margin = New System.Windows.Forms.Padding(4)
-        Me.rffguigg.Name = "rffguigg"
-        Me.rffguigg.Size = New System.Drawing.Size(132, 22)
-        Me.rffguigg.TabIndex = 523
-        Me.rffguigg.Visible = False
+        Me.esb.Location = New System.Drawing.Point(989, 78)
+        Me.esb.Margin = New System.Windows.Forms.Padding(4)
+        Me.esb.Name = "esb"
+        Me.esb.Size = New System.Drawing.Size(132, 22)
+        Me.esb.TabIndex = 523
+        Me.esb.Visible = False
         '
-        'khvvuvhv
+        'esc
         '
-        Me.khvvuvhv.Location = New System.Drawing.Point(1193, 81)
-        Me.khvvuvhv.Margin = New System.Windows.Forms.Padding(4)
-        Me.khvvuvhv.Name = "khvvuvhv"
-        Me.khvvuvhv.Size = New System.Drawing.Size(132, 22)
-        Me.khvvuvhv.TabIndex = 522
-        Me.khvvuvhv.Text = "C:\?????????\logo2.bmp"
-        Me.khvvuvhv.Visible = False
+        Me.esc.Location = New System.Drawing.Point(1193, 81)
+        Me.esc.Margin = New System.Windows.Forms.Padding(4)
+        Me.esc.Name = "esc"
+        Me.esc.Size = New System.Drawing.Size(132, 22)
+        Me.esc.TabIndex = 522
+        Me.esc.Text = "C:\?????????\logo2.bmp"
+        Me.esc.Visible = False
         '
-        'fchgvjvj
+        'esd
         '
-        Me.fchgvjvj.Location = New System.Drawing.Point(1123, 46)
-        Me.fchgvjvj.Margin = New System.Windows.Forms.Padding(4)
-        Me.fchgvjvj.Name = "fchgvjvj"
-        Me.fchgvjvj.Size = New System.Drawing.Size(132, 22)
-        Me.fchgvjvj.TabIndex = 521
-        Me.fchgvjvj.Text = "0.01"
-        Me.fchgvjvj.Visible = False
+        Me.esd.Location = New System.Drawing.Point(1123, 46)
+        Me.esd.Margin = New System.Windows.Forms.Padding(4)
+        Me.esd.Name = "esd"
+        Me.esd.Size = New System.Drawing.Size(132, 22)
+        Me.esd.TabIndex = 521
+        Me.esd.Text = "0.01"
+        Me.esd.Visible = False
         '
         'adas
         '
@@ -719,65 +735,65 @@ Partial Public Class Frmtrx
         Me.eqwd.Text = "0"
         Me.eqwd.Visible = False
         '
-        'cvjvhjv
+        'esf
         '
-        Me.cvjvhjv.Location = New System.Drawing.Point(1123, 68)
-        Me.cvjvhjv.Margin = New System.Windows.Forms.Padding(4)
-        Me.cvjvhjv.Name = "cvjvhjv"
-        Me.cvjvhjv.Size = New System.Drawing.Size(132, 22)
-        Me.cvjvhjv.TabIndex = 518
-        Me.cvjvhjv.Text = "abcd0"
-        Me.cvjvhjv.Visible = False
+        Me.esf.Location = New System.Drawing.Point(1123, 68)
+        Me.esf.Margin = New System.Windows.Forms.Padding(4)
+        Me.esf.Name = "esf"
+        Me.esf.Size = New System.Drawing.Size(132, 22)
+        Me.esf.TabIndex = 518
+        Me.esf.Text = "abcd0"
+        Me.esf.Visible = False
         '
-        'ctfuguvoinj
+        'esi
         '
-        Me.ctfuguvoinj.Location = New System.Drawing.Point(1015, 302)
-        Me.ctfuguvoinj.Margin = New System.Windows.Forms.Padding(4)
-        Me.ctfuguvoinj.Name = "ctfuguvoinj"
-        Me.ctfuguvoinj.Size = New System.Drawing.Size(132, 22)
-        Me.ctfuguvoinj.TabIndex = 517
-        Me.ctfuguvoinj.Text = "1"
-        Me.ctfuguvoinj.Visible = False
+        Me.esi.Location = New System.Drawing.Point(1015, 302)
+        Me.esi.Margin = New System.Windows.Forms.Padding(4)
+        Me.esi.Name = "esi"
+        Me.esi.Size = New System.Drawing.Size(132, 22)
+        Me.esi.TabIndex = 517
+        Me.esi.Text = "1"
+        Me.esi.Visible = False
         '
-        'efuhgmlh
+        'esm
         '
-        Me.efuhgmlh.Location = New System.Drawing.Point(185, 199)
-        Me.efuhgmlh.Margin = New System.Windows.Forms.Padding(4)
-        Me.efuhgmlh.Name = "efuhgmlh"
-        Me.efuhgmlh.Size = New System.Drawing.Size(132, 22)
-        Me.efuhgmlh.TabIndex = 516
-        Me.efuhgmlh.Text = "qer.e.xrv"
-        Me.efuhgmlh.Visible = False
-        Me.efuhgmlh.WordWrap = False
+        Me.esm.Location = New System.Drawing.Point(185, 199)
+        Me.esm.Margin = New System.Windows.Forms.Padding(4)
+        Me.esm.Name = "esm"
+        Me.esm.Size = New System.Drawing.Size(132, 22)
+        Me.esm.TabIndex = 516
+        Me.esm.Text = "qer.e.xrv"
+        Me.esm.Visible = False
+        Me.esm.WordWrap = False
         '
-        'jvhjvghjv
+        'eti
         '
-        Me.jvhjvghjv.Location = New System.Drawing.Point(13, 190)
-        Me.jvhjvghjv.Margin = New System.Windows.Forms.Padding(4)
-        Me.jvhjvghjv.Name = "jvhjvghjv"
-        Me.jvhjvghjv.Size = New System.Drawing.Size(132, 22)
-        Me.jvhjvghjv.TabIndex = 515
-        Me.jvhjvghjv.Text = "0"
-        Me.jvhjvghjv.Visible = False
+        Me.eti.Location = New System.Drawing.Point(13, 190)
+        Me.eti.Margin = New System.Windows.Forms.Padding(4)
+        Me.eti.Name = "eti"
+        Me.eti.Size = New System.Drawing.Size(132, 22)
+        Me.eti.TabIndex = 515
+        Me.eti.Text = "0"
+        Me.eti.Visible = False
         '
-        'gjhgvjhvhj
+        'etm
         '
-        Me.gjhgvjhvhj.Location = New System.Drawing.Point(17, 158)
-        Me.gjhgvjhvhj.Margin = New System.Windows.Forms.Padding(4)
-        Me.gjhgvjhvhj.Name = "gjhgvjhvhj"
-        Me.gjhgvjhvhj.Size = New System.Drawing.Size(132, 22)
-        Me.gjhgvjhvhj.TabIndex = 514
-        Me.gjhgvjhvhj.Text = "0"
-        Me.gjhgvjhvhj.Visible = False
+        Me.etm.Location = New System.Drawing.Point(17, 158)
+        Me.etm.Margin = New System.Windows.Forms.Padding(4)
+        Me.etm.Name = "etm"
+        Me.etm.Size = New System.Drawing.Size(132, 22)
+        Me.etm.TabIndex = 514
+        Me.etm.Text = "0"
+        Me.etm.Visible = False
         '
-        'tfuvljv
+        'eub
         '
-        Me.tfuvljv.Location = New System.Drawing.Point(173, 49)
-        Me.tfuvljv.Margin = New System.Windows.Forms.Padding(4)
-        Me.tfuvljv.Name = "tfuvljv"
-        Me.tfuvljv.Size = New System.Drawing.Size(132, 22)
-        Me.tfuvljv.TabIndex = 513
-        Me.tfuvljv.Visible = False
+        Me.eub.Location = New System.Drawing.Point(173, 49)
+        Me.eub.Margin = New System.Windows.Forms.Padding(4)
+        Me.eub.Name = "eub"
+        Me.eub.Size = New System.Drawing.Size(132, 22)
+        Me.eub.TabIndex = 513
+        Me.eub.Visible = False
         '
         'uguhguoh
         '
@@ -790,65 +806,65 @@ Partial Public Class Frmtrx
         Me.uguhguoh.UseVisualStyleBackColor = True
         Me.uguhguoh.Visible = False
         '
-        'gvjhbvjh
+        'euc
         '
-        Me.gvjhbvjh.Location = New System.Drawing.Point(1123, 271)
-        Me.gvjhbvjh.Margin = New System.Windows.Forms.Padding(4)
-        Me.gvjhbvjh.Name = "gvjhbvjh"
-        Me.gvjhbvjh.Size = New System.Drawing.Size(132, 22)
-        Me.gvjhbvjh.TabIndex = 511
-        Me.gvjhbvjh.Text = "0000"
-        Me.gvjhbvjh.Visible = False
+        Me.euc.Location = New System.Drawing.Point(1123, 271)
+        Me.euc.Margin = New System.Windows.Forms.Padding(4)
+        Me.euc.Name = "euc"
+        Me.euc.Size = New System.Drawing.Size(132, 22)
+        Me.euc.TabIndex = 511
+        Me.euc.Text = "0000"
+        Me.euc.Visible = False
         '
-        'tguygnjgh
+        'eud
         '
-        Me.tguygnjgh.Location = New System.Drawing.Point(989, 271)
-        Me.tguygnjgh.Margin = New System.Windows.Forms.Padding(4)
-        Me.tguygnjgh.Name = "tguygnjgh"
-        Me.tguygnjgh.Size = New System.Drawing.Size(132, 22)
-        Me.tguygnjgh.TabIndex = 510
-        Me.tguygnjgh.Text = "0000"
-        Me.tguygnjgh.Visible = False
+        Me.eud.Location = New System.Drawing.Point(989, 271)
+        Me.eud.Margin = New System.Windows.Forms.Padding(4)
+        Me.eud.Name = "eud"
+        Me.eud.Size = New System.Drawing.Size(132, 22)
+        Me.eud.TabIndex = 510
+        Me.eud.Text = "0000"
+        Me.eud.Visible = False
         '
-        'mfyufvoivb
+        'eue
         '
-        Me.mfyufvoivb.Location = New System.Drawing.Point(1055, 241)
-        Me.mfyufvoivb.Margin = New System.Windows.Forms.Padding(4)
-        Me.mfyufvoivb.Name = "mfyufvoivb"
-        Me.mfyufvoivb.Size = New System.Drawing.Size(132, 22)
-        Me.mfyufvoivb.TabIndex = 509
-        Me.mfyufvoivb.Text = "0000"
-        Me.mfyufvoivb.Visible = False
+        Me.eue.Location = New System.Drawing.Point(1055, 241)
+        Me.eue.Margin = New System.Windows.Forms.Padding(4)
+        Me.eue.Name = "eue"
+        Me.eue.Size = New System.Drawing.Size(132, 22)
+        Me.eue.TabIndex = 509
+        Me.eue.Text = "0000"
+        Me.eue.Visible = False
         '
-        'uvgyguygj
+        'euf
         '
-        Me.uvgyguygj.Location = New System.Drawing.Point(921, 241)
-        Me.uvgyguygj.Margin = New System.Windows.Forms.Padding(4)
-        Me.uvgyguygj.Name = "uvgyguygj"
-        Me.uvgyguygj.Size = New System.Drawing.Size(132, 22)
-        Me.uvgyguygj.TabIndex = 508
-        Me.uvgyguygj.Text = "0000"
-        Me.uvgyguygj.Visible = False
+        Me.euf.Location = New System.Drawing.Point(921, 241)
+        Me.euf.Margin = New System.Windows.Forms.Padding(4)
+        Me.euf.Name = "euf"
+        Me.euf.Size = New System.Drawing.Size(132, 22)
+        Me.euf.TabIndex = 508
+        Me.euf.Text = "0000"
+        Me.euf.Visible = False
         '
-        'cvhvcvj
+        'eul
         '
-        Me.cvhvcvj.Location = New System.Drawing.Point(1055, 206)
-        Me.cvhvcvj.Margin = New System.Windows.Forms.Padding(4)
-        Me.cvhvcvj.Name = "cvhvcvj"
-        Me.cvhvcvj.Size = New System.Drawing.Size(132, 22)
-        Me.cvhvcvj.TabIndex = 507
-        Me.cvhvcvj.Text = "0000"
-        Me.cvhvcvj.Visible = False
+        Me.eul.Location = New System.Drawing.Point(1055, 206)
+        Me.eul.Margin = New System.Windows.Forms.Padding(4)
+        Me.eul.Name = "eul"
+        Me.eul.Size = New System.Drawing.Size(132, 22)
+        Me.eul.TabIndex = 507
+        Me.eul.Text = "0000"
+        Me.eul.Visible = False
         '
-        'efugygy
+        'eun
         '
-        Me.efugygy.Location = New System.Drawing.Point(921, 206)
-        Me.efugygy.Margin = New System.Windows.Forms.Padding(4)
-        Me.efugygy.Name = "efugygy"
-        Me.efugygy.Size = New System.Drawing.Size(132, 22)
-        Me.efugygy.TabIndex = 506
-        Me.efugygy.Text = "0000"
-        Me.efugygy.Visible = False
+        Me.eun.Location = New System.Drawing.Point(921, 206)
+        Me.eun.Margin = New System.Windows.Forms.Padding(4)
+        Me.eun.Name = "eun"
+        Me.eun.Size = New System.Drawing.Size(132, 22)
+        Me.eun.TabIndex = 506
+        Me.eun.Text = "0000"
+        Me.eun.Visible = False
         '
         'nvbvhgv
         '
@@ -861,15 +877,15 @@ Partial Public Class Frmtrx
         Me.nvbvhgv.UseVisualStyleBackColor = True
         Me.nvbvhgv.Visible = False
         '
-        'gjhgvhgv
+        'euo
         '
-        Me.gjhgvhgv.Location = New System.Drawing.Point(32, 65)
-        Me.gjhgvhgv.Margin = New System.Windows.Forms.Padding(4)
-        Me.gjhgvhgv.Name = "gjhgvhgv"
-        Me.gjhgvhgv.Size = New System.Drawing.Size(132, 22)
-        Me.gjhgvhgv.TabIndex = 503
-        Me.gjhgvhgv.Text = "0"
-        Me.gjhgvhgv.Visible = False
+        Me.euo.Location = New System.Drawing.Point(32, 65)
+        Me.euo.Margin = New System.Windows.Forms.Padding(4)
+        Me.euo.Name = "euo"
+        Me.euo.Size = New System.Drawing.Size(132, 22)
+        Me.euo.TabIndex = 503
+        Me.euo.Text = "0"
+        Me.euo.Visible = False
         '
         'rguyfouchgy
         '
@@ -893,212 +909,212 @@ Partial Public Class Frmtrx
         Me.vhkgbvhj.Text = "0"
         Me.vhkgbvhj.Visible = False
         '
-        'rcuhdig
+        'euu
         '
-        Me.rcuhdig.Location = New System.Drawing.Point(101, 325)
-        Me.rcuhdig.Margin = New System.Windows.Forms.Padding(4)
-        Me.rcuhdig.Name = "rcuhdig"
-        Me.rcuhdig.Size = New System.Drawing.Size(87, 22)
-        Me.rcuhdig.TabIndex = 494
-        Me.rcuhdig.Text = "00000"
-        Me.rcuhdig.Visible = False
+        Me.euu.Location = New System.Drawing.Point(101, 325)
+        Me.euu.Margin = New System.Windows.Forms.Padding(4)
+        Me.euu.Name = "euu"
+        Me.euu.Size = New System.Drawing.Size(87, 22)
+        Me.euu.TabIndex = 494
+        Me.euu.Text = "00000"
+        Me.euu.Visible = False
         '
-        'fger
+        'ewv
         '
-        Me.fger.Location = New System.Drawing.Point(1196, 129)
-        Me.fger.Margin = New System.Windows.Forms.Padding(4)
-        Me.fger.Name = "fger"
-        Me.fger.Size = New System.Drawing.Size(132, 22)
-        Me.fger.TabIndex = 493
-        Me.fger.Visible = False
+        Me.ewv.Location = New System.Drawing.Point(1196, 129)
+        Me.ewv.Margin = New System.Windows.Forms.Padding(4)
+        Me.ewv.Name = "ewv"
+        Me.ewv.Size = New System.Drawing.Size(132, 22)
+        Me.ewv.TabIndex = 493
+        Me.ewv.Visible = False
         '
-        'gfsd
+        'eww
         '
-        Me.gfsd.Location = New System.Drawing.Point(1149, 198)
-        Me.gfsd.Margin = New System.Windows.Forms.Padding(4)
-        Me.gfsd.Name = "gfsd"
-        Me.gfsd.Size = New System.Drawing.Size(132, 22)
-        Me.gfsd.TabIndex = 492
-        Me.gfsd.Text = "0000"
-        Me.gfsd.Visible = False
+        Me.eww.Location = New System.Drawing.Point(1149, 198)
+        Me.eww.Margin = New System.Windows.Forms.Padding(4)
+        Me.eww.Name = "eww"
+        Me.eww.Size = New System.Drawing.Size(132, 22)
+        Me.eww.TabIndex = 492
+        Me.eww.Text = "0000"
+        Me.eww.Visible = False
         '
-        'nbfd
+        'ewx
         '
-        Me.nbfd.Location = New System.Drawing.Point(921, 174)
-        Me.nbfd.Margin = New System.Windows.Forms.Padding(4)
-        Me.nbfd.Name = "nbfd"
-        Me.nbfd.Size = New System.Drawing.Size(132, 22)
-        Me.nbfd.TabIndex = 491
-        Me.nbfd.Text = "0 0 0"
-        Me.nbfd.Visible = False
+        Me.ewx.Location = New System.Drawing.Point(921, 174)
+        Me.ewx.Margin = New System.Windows.Forms.Padding(4)
+        Me.ewx.Name = "ewx"
+        Me.ewx.Size = New System.Drawing.Size(132, 22)
+        Me.ewx.TabIndex = 491
+        Me.ewx.Text = "0 0 0"
+        Me.ewx.Visible = False
         '
-        'fged
+        'ewy
         '
-        Me.fged.Location = New System.Drawing.Point(921, 143)
-        Me.fged.Margin = New System.Windows.Forms.Padding(4)
-        Me.fged.Name = "fged"
-        Me.fged.Size = New System.Drawing.Size(132, 22)
-        Me.fged.TabIndex = 490
-        Me.fged.Text = "NULL"
-        Me.fged.Visible = False
+        Me.ewy.Location = New System.Drawing.Point(921, 143)
+        Me.ewy.Margin = New System.Windows.Forms.Padding(4)
+        Me.ewy.Name = "ewy"
+        Me.ewy.Size = New System.Drawing.Size(132, 22)
+        Me.ewy.TabIndex = 490
+        Me.ewy.Text = "NULL"
+        Me.ewy.Visible = False
         '
-        'bbg
+        'ewz
         '
-        Me.bbg.Location = New System.Drawing.Point(921, 106)
-        Me.bbg.Margin = New System.Windows.Forms.Padding(4)
-        Me.bbg.Name = "bbg"
-        Me.bbg.Size = New System.Drawing.Size(132, 22)
-        Me.bbg.TabIndex = 489
-        Me.bbg.Text = "Signature not verified"
-        Me.bbg.Visible = False
+        Me.ewz.Location = New System.Drawing.Point(921, 106)
+        Me.ewz.Margin = New System.Windows.Forms.Padding(4)
+        Me.ewz.Name = "ewz"
+        Me.ewz.Size = New System.Drawing.Size(132, 22)
+        Me.ewz.TabIndex = 489
+        Me.ewz.Text = "Signature not verified"
+        Me.ewz.Visible = False
         '
-        'rcuhidh
+        'exi
         '
-        Me.rcuhidh.Location = New System.Drawing.Point(1072, 178)
-        Me.rcuhidh.Margin = New System.Windows.Forms.Padding(4)
-        Me.rcuhidh.Name = "rcuhidh"
-        Me.rcuhidh.Size = New System.Drawing.Size(132, 22)
-        Me.rcuhidh.TabIndex = 488
-        Me.rcuhidh.Text = "SAK000"
-        Me.rcuhidh.Visible = False
+        Me.exi.Location = New System.Drawing.Point(1072, 178)
+        Me.exi.Margin = New System.Windows.Forms.Padding(4)
+        Me.exi.Name = "exi"
+        Me.exi.Size = New System.Drawing.Size(132, 22)
+        Me.exi.TabIndex = 488
+        Me.exi.Text = "SAK000"
+        Me.exi.Visible = False
         '
-        'rtcif
+        'exj
         '
-        Me.rtcif.Location = New System.Drawing.Point(1072, 143)
-        Me.rtcif.Margin = New System.Windows.Forms.Padding(4)
-        Me.rtcif.Name = "rtcif"
-        Me.rtcif.Size = New System.Drawing.Size(132, 22)
-        Me.rtcif.TabIndex = 487
-        Me.rtcif.Text = "Verifying..."
-        Me.rtcif.Visible = False
+        Me.exj.Location = New System.Drawing.Point(1072, 143)
+        Me.exj.Margin = New System.Windows.Forms.Padding(4)
+        Me.exj.Name = "exj"
+        Me.exj.Size = New System.Drawing.Size(132, 22)
+        Me.exj.TabIndex = 487
+        Me.exj.Text = "Verifying..."
+        Me.exj.Visible = False
         '
-        'rtuigjbvi
+        'exk
         '
-        Me.rtuigjbvi.Location = New System.Drawing.Point(1072, 106)
-        Me.rtuigjbvi.Margin = New System.Windows.Forms.Padding(4)
-        Me.rtuigjbvi.Name = "rtuigjbvi"
-        Me.rtuigjbvi.Size = New System.Drawing.Size(132, 22)
-        Me.rtuigjbvi.TabIndex = 486
-        Me.rtuigjbvi.Text = "Fetching..."
-        Me.rtuigjbvi.Visible = False
+        Me.exk.Location = New System.Drawing.Point(1072, 106)
+        Me.exk.Margin = New System.Windows.Forms.Padding(4)
+        Me.exk.Name = "exk"
+        Me.exk.Size = New System.Drawing.Size(132, 22)
+        Me.exk.TabIndex = 486
+        Me.exk.Text = "Fetching..."
+        Me.exk.Visible = False
         '
-        'fyugvjvu
+        'ers
         '
-        Me.fyugvjvu.Location = New System.Drawing.Point(103, 126)
-        Me.fyugvjvu.Margin = New System.Windows.Forms.Padding(4)
-        Me.fyugvjvu.Multiline = True
-        Me.fyugvjvu.Name = "fyugvjvu"
-        Me.fyugvjvu.Size = New System.Drawing.Size(319, 66)
-        Me.fyugvjvu.TabIndex = 485
-        Me.fyugvjvu.Visible = False
+        Me.ers.Location = New System.Drawing.Point(103, 126)
+        Me.ers.Margin = New System.Windows.Forms.Padding(4)
+        Me.ers.Multiline = True
+        Me.ers.Name = "ers"
+        Me.ers.Size = New System.Drawing.Size(319, 66)
+        Me.ers.TabIndex = 485
+        Me.ers.Visible = False
         '
-        'fguhjvig
+        'exo
         '
-        Me.fguhjvig.Location = New System.Drawing.Point(147, 302)
-        Me.fguhjvig.Margin = New System.Windows.Forms.Padding(4)
-        Me.fguhjvig.Name = "fguhjvig"
-        Me.fguhjvig.Size = New System.Drawing.Size(87, 22)
-        Me.fguhjvig.TabIndex = 484
-        Me.fguhjvig.Text = "00000"
-        Me.fguhjvig.Visible = False
+        Me.exo.Location = New System.Drawing.Point(147, 302)
+        Me.exo.Margin = New System.Windows.Forms.Padding(4)
+        Me.exo.Name = "exo"
+        Me.exo.Size = New System.Drawing.Size(87, 22)
+        Me.exo.TabIndex = 484
+        Me.exo.Text = "00000"
+        Me.exo.Visible = False
         '
-        'fycgjlig
+        'exp
         '
-        Me.fycgjlig.Location = New System.Drawing.Point(32, 106)
-        Me.fycgjlig.Margin = New System.Windows.Forms.Padding(4)
-        Me.fycgjlig.Name = "fycgjlig"
-        Me.fycgjlig.Size = New System.Drawing.Size(132, 22)
-        Me.fycgjlig.TabIndex = 483
-        Me.fycgjlig.Text = "TFT7000TU"
-        Me.fycgjlig.Visible = False
+        Me.exp.Location = New System.Drawing.Point(32, 106)
+        Me.exp.Margin = New System.Windows.Forms.Padding(4)
+        Me.exp.Name = "exp"
+        Me.exp.Size = New System.Drawing.Size(132, 22)
+        Me.exp.TabIndex = 483
+        Me.exp.Text = "TFT7000TU"
+        Me.exp.Visible = False
         '
-        'fhgvjhhjl
+        'exq
         '
-        Me.fhgvjhhjl.Location = New System.Drawing.Point(995, 391)
-        Me.fhgvjhhjl.Margin = New System.Windows.Forms.Padding(4)
-        Me.fhgvjhhjl.Name = "fhgvjhhjl"
-        Me.fhgvjhhjl.Size = New System.Drawing.Size(132, 22)
-        Me.fhgvjhhjl.TabIndex = 481
-        Me.fhgvjhhjl.Text = "Null"
-        Me.fhgvjhhjl.Visible = False
+        Me.exq.Location = New System.Drawing.Point(995, 391)
+        Me.exq.Margin = New System.Windows.Forms.Padding(4)
+        Me.exq.Name = "exq"
+        Me.exq.Size = New System.Drawing.Size(132, 22)
+        Me.exq.TabIndex = 481
+        Me.exq.Text = "Null"
+        Me.exq.Visible = False
         '
-        'cfguhoigb
+        'exr
         '
-        Me.cfguhoigb.Location = New System.Drawing.Point(1223, 334)
-        Me.cfguhoigb.Margin = New System.Windows.Forms.Padding(4)
-        Me.cfguhoigb.Name = "cfguhoigb"
-        Me.cfguhoigb.Size = New System.Drawing.Size(132, 22)
-        Me.cfguhoigb.TabIndex = 480
-        Me.cfguhoigb.Text = "1"
-        Me.cfguhoigb.Visible = False
+        Me.exr.Location = New System.Drawing.Point(1223, 334)
+        Me.exr.Margin = New System.Windows.Forms.Padding(4)
+        Me.exr.Name = "exr"
+        Me.exr.Size = New System.Drawing.Size(132, 22)
+        Me.exr.TabIndex = 480
+        Me.exr.Text = "1"
+        Me.exr.Visible = False
         '
-        'rctgvtg
+        'exs
         '
-        Me.rctgvtg.Location = New System.Drawing.Point(1216, 378)
-        Me.rctgvtg.Margin = New System.Windows.Forms.Padding(4)
-        Me.rctgvtg.Name = "rctgvtg"
-        Me.rctgvtg.Size = New System.Drawing.Size(132, 22)
-        Me.rctgvtg.TabIndex = 479
-        Me.rctgvtg.Text = "0.00"
-        Me.rctgvtg.Visible = False
+        Me.exs.Location = New System.Drawing.Point(1216, 378)
+        Me.exs.Margin = New System.Windows.Forms.Padding(4)
+        Me.exs.Name = "exs"
+        Me.exs.Size = New System.Drawing.Size(132, 22)
+        Me.exs.TabIndex = 479
+        Me.exs.Text = "0.00"
+        Me.exs.Visible = False
         '
-        'rguohghu
+        'ext
         '
-        Me.rguohghu.Location = New System.Drawing.Point(1216, 350)
-        Me.rguohghu.Margin = New System.Windows.Forms.Padding(4)
-        Me.rguohghu.Name = "rguohghu"
-        Me.rguohghu.Size = New System.Drawing.Size(132, 22)
-        Me.rguohghu.TabIndex = 478
-        Me.rguohghu.Text = "0"
-        Me.rguohghu.Visible = False
+        Me.ext.Location = New System.Drawing.Point(1216, 350)
+        Me.ext.Margin = New System.Windows.Forms.Padding(4)
+        Me.ext.Name = "ext"
+        Me.ext.Size = New System.Drawing.Size(132, 22)
+        Me.ext.TabIndex = 478
+        Me.ext.Text = "0"
+        Me.ext.Visible = False
         '
-        'hfgyguyu
+        'exu
         '
-        Me.hfgyguyu.Location = New System.Drawing.Point(255, 254)
-        Me.hfgyguyu.Margin = New System.Windows.Forms.Padding(4)
-        Me.hfgyguyu.Name = "hfgyguyu"
-        Me.hfgyguyu.Size = New System.Drawing.Size(87, 22)
-        Me.hfgyguyu.TabIndex = 477
-        Me.hfgyguyu.Text = "00000"
-        Me.hfgyguyu.Visible = False
+        Me.exu.Location = New System.Drawing.Point(255, 254)
+        Me.exu.Margin = New System.Windows.Forms.Padding(4)
+        Me.exu.Name = "exu"
+        Me.exu.Size = New System.Drawing.Size(87, 22)
+        Me.exu.TabIndex = 477
+        Me.exu.Text = "00000"
+        Me.exu.Visible = False
         '
-        'rgchguhf
+        'exv
         '
-        Me.rgchguhf.Location = New System.Drawing.Point(27, 363)
-        Me.rgchguhf.Margin = New System.Windows.Forms.Padding(4)
-        Me.rgchguhf.Name = "rgchguhf"
-        Me.rgchguhf.Size = New System.Drawing.Size(132, 22)
-        Me.rgchguhf.TabIndex = 476
-        Me.rgchguhf.Text = "000"
-        Me.rgchguhf.Visible = False
+        Me.exv.Location = New System.Drawing.Point(27, 363)
+        Me.exv.Margin = New System.Windows.Forms.Padding(4)
+        Me.exv.Name = "exv"
+        Me.exv.Size = New System.Drawing.Size(132, 22)
+        Me.exv.TabIndex = 476
+        Me.exv.Text = "000"
+        Me.exv.Visible = False
         '
-        'TextBox1
+        'exw
         '
-        Me.TextBox1.Location = New System.Drawing.Point(8, 378)
-        Me.TextBox1.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox1.TabIndex = 475
-        Me.TextBox1.Text = "0000000000000"
-        Me.TextBox1.Visible = False
+        Me.exw.Location = New System.Drawing.Point(8, 378)
+        Me.exw.Margin = New System.Windows.Forms.Padding(4)
+        Me.exw.Name = "exw"
+        Me.exw.Size = New System.Drawing.Size(132, 22)
+        Me.exw.TabIndex = 475
+        Me.exw.Text = "0000000000000"
+        Me.exw.Visible = False
         '
-        'TextBox2
+        'exy
         '
-        Me.TextBox2.Location = New System.Drawing.Point(199, 334)
-        Me.TextBox2.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox2.TabIndex = 474
-        Me.TextBox2.Visible = False
+        Me.exy.Location = New System.Drawing.Point(199, 334)
+        Me.exy.Margin = New System.Windows.Forms.Padding(4)
+        Me.exy.Name = "exy"
+        Me.exy.Size = New System.Drawing.Size(132, 22)
+        Me.exy.TabIndex = 474
+        Me.exy.Visible = False
         '
-        'TextBox3
+        'exz
         '
-        Me.TextBox3.Location = New System.Drawing.Point(827, 383)
-        Me.TextBox3.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox3.Name = "TextBox3"
-        Me.TextBox3.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox3.TabIndex = 473
-        Me.TextBox3.Visible = False
+        Me.exz.Location = New System.Drawing.Point(827, 383)
+        Me.exz.Margin = New System.Windows.Forms.Padding(4)
+        Me.exz.Name = "exz"
+        Me.exz.Size = New System.Drawing.Size(132, 22)
+        Me.exz.TabIndex = 473
+        Me.exz.Visible = False
         '
         'vuefogh
         '
@@ -1134,68 +1150,68 @@ Partial Public Class Frmtrx
         Me.xfhguyhnoi.Text = "fcufyuk"
         Me.xfhguyhnoi.Width = 200
         '
-        'vhbvhvj
+        'eyb
         '
-        Me.vhbvhvj.Location = New System.Drawing.Point(215, 378)
-        Me.vhbvhvj.Margin = New System.Windows.Forms.Padding(4)
-        Me.vhbvhvj.Name = "vhbvhvj"
-        Me.vhbvhvj.Size = New System.Drawing.Size(132, 22)
-        Me.vhbvhvj.TabIndex = 472
-        Me.vhbvhvj.Text = "atm"
-        Me.vhbvhvj.Visible = False
+        Me.eyb.Location = New System.Drawing.Point(215, 378)
+        Me.eyb.Margin = New System.Windows.Forms.Padding(4)
+        Me.eyb.Name = "eyb"
+        Me.eyb.Size = New System.Drawing.Size(132, 22)
+        Me.eyb.TabIndex = 472
+        Me.eyb.Text = "atm"
+        Me.eyb.Visible = False
         '
-        'mfythvv
+        'eyc
         '
-        Me.mfythvv.Location = New System.Drawing.Point(396, 388)
-        Me.mfythvv.Margin = New System.Windows.Forms.Padding(4)
-        Me.mfythvv.Name = "mfythvv"
-        Me.mfythvv.Size = New System.Drawing.Size(132, 22)
-        Me.mfythvv.TabIndex = 471
-        Me.mfythvv.Text = "0000"
-        Me.mfythvv.Visible = False
+        Me.eyc.Location = New System.Drawing.Point(396, 388)
+        Me.eyc.Margin = New System.Windows.Forms.Padding(4)
+        Me.eyc.Name = "eyc"
+        Me.eyc.Size = New System.Drawing.Size(132, 22)
+        Me.eyc.TabIndex = 471
+        Me.eyc.Text = "0000"
+        Me.eyc.Visible = False
         '
-        'gvjhjgv
+        'eyd
         '
-        Me.gvjhjgv.Location = New System.Drawing.Point(685, 383)
-        Me.gvjhjgv.Margin = New System.Windows.Forms.Padding(4)
-        Me.gvjhjgv.Name = "gvjhjgv"
-        Me.gvjhjgv.Size = New System.Drawing.Size(132, 22)
-        Me.gvjhjgv.TabIndex = 470
-        Me.gvjhjgv.Text = "Null"
-        Me.gvjhjgv.Visible = False
+        Me.eyd.Location = New System.Drawing.Point(685, 383)
+        Me.eyd.Margin = New System.Windows.Forms.Padding(4)
+        Me.eyd.Name = "eyd"
+        Me.eyd.Size = New System.Drawing.Size(132, 22)
+        Me.eyd.TabIndex = 470
+        Me.eyd.Text = "Null"
+        Me.eyd.Visible = False
         '
-        'vhvhvjv
+        'eye
         '
-        Me.vhvhvjv.Location = New System.Drawing.Point(703, 354)
-        Me.vhvhvjv.Margin = New System.Windows.Forms.Padding(4)
-        Me.vhvhvjv.Name = "vhvhvjv"
-        Me.vhvhvjv.Size = New System.Drawing.Size(132, 22)
-        Me.vhvhvjv.TabIndex = 469
-        Me.vhvhvjv.Text = "NULL"
-        Me.vhvhvjv.Visible = False
+        Me.eye.Location = New System.Drawing.Point(703, 354)
+        Me.eye.Margin = New System.Windows.Forms.Padding(4)
+        Me.eye.Name = "eye"
+        Me.eye.Size = New System.Drawing.Size(132, 22)
+        Me.eye.TabIndex = 469
+        Me.eye.Text = "NULL"
+        Me.eye.Visible = False
         '
-        'jvmhvj
+        'esn
         '
-        Me.jvmhvj.Activation = System.Windows.Forms.ItemActivation.OneClick
-        Me.jvmhvj.BackColor = System.Drawing.Color.White
-        Me.jvmhvj.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.jvmhvj.CheckBoxes = True
-        Me.jvmhvj.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.cgvuygvoij, Me.VHYFYG, Me.fxhjgkiuhvij, Me.xfyguyguj, Me.cimuivh, Me.vhvkuvj, Me.vyfgvjvw, Me.gfycgjhvjh, Me.ufygugyf, Me.fdtfuhu, Me.fgyvghjvg, Me.cyhggvj, Me.vfjgh, Me.hgcyguyg, Me.gjhkggy, Me.fchgyguhnoi, Me.vhgkfdiyguoi, Me.gnuohiu, Me.gyufgvjhb, Me.gftyvuoybiu})
-        Me.jvmhvj.ContextMenuStrip = Me.mvbvhvj
-        Me.jvmhvj.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.jvmhvj.ForeColor = System.Drawing.Color.Black
-        Me.jvmhvj.FullRowSelect = True
-        Me.jvmhvj.GridLines = True
-        Me.jvmhvj.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.None
-        Me.jvmhvj.HoverSelection = True
-        Me.jvmhvj.LabelWrap = False
-        Me.jvmhvj.Location = New System.Drawing.Point(-3, 41)
-        Me.jvmhvj.Margin = New System.Windows.Forms.Padding(4)
-        Me.jvmhvj.Name = "jvmhvj"
-        Me.jvmhvj.Size = New System.Drawing.Size(1307, 211)
-        Me.jvmhvj.TabIndex = 468
-        Me.jvmhvj.UseCompatibleStateImageBehavior = False
-        Me.jvmhvj.View = System.Windows.Forms.View.Details
+        Me.esn.Activation = System.Windows.Forms.ItemActivation.OneClick
+        Me.esn.BackColor = System.Drawing.Color.White
+        Me.esn.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.esn.CheckBoxes = True
+        Me.esn.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.cgvuygvoij, Me.VHYFYG, Me.fxhjgkiuhvij, Me.xfyguyguj, Me.cimuivh, Me.vhvkuvj, Me.vyfgvjvw, Me.gfycgjhvjh, Me.ufygugyf, Me.fdtfuhu, Me.fgyvghjvg, Me.cyhggvj, Me.vfjgh, Me.hgcyguyg, Me.gjhkggy, Me.fchgyguhnoi, Me.vhgkfdiyguoi, Me.gnuohiu, Me.gyufgvjhb, Me.gftyvuoybiu})
+        Me.esn.ContextMenuStrip = Me.fbz
+        Me.esn.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.esn.ForeColor = System.Drawing.Color.Black
+        Me.esn.FullRowSelect = True
+        Me.esn.GridLines = True
+        Me.esn.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.None
+        Me.esn.HoverSelection = True
+        Me.esn.LabelWrap = False
+        Me.esn.Location = New System.Drawing.Point(-3, 41)
+        Me.esn.Margin = New System.Windows.Forms.Padding(4)
+        Me.esn.Name = "esn"
+        Me.esn.Size = New System.Drawing.Size(1307, 211)
+        Me.esn.TabIndex = 468
+        Me.esn.UseCompatibleStateImageBehavior = False
+        Me.esn.View = System.Windows.Forms.View.Details
         '
         'VHYFYG
         '
@@ -1270,18 +1286,18 @@ Partial Public Class Frmtrx
         '
         Me.gftyvuoybiu.Width = 0
         '
-        'mvbvhvj
+        'fbz
         '
-        Me.mvbvhvj.ImageScalingSize = New System.Drawing.Size(20, 20)
-        Me.mvbvhvj.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.vhvkgygyifk})
-        Me.mvbvhvj.Name = "mvbvhvj"
-        Me.mvbvhvj.Size = New System.Drawing.Size(221, 28)
+        Me.fbz.ImageScalingSize = New System.Drawing.Size(20, 20)
+        Me.fbz.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.fca})
+        Me.fbz.Name = "fbz"
+        Me.fbz.Size = New System.Drawing.Size(221, 28)
         '
-        'vhvkgygyifk
+        'fca
         '
-        Me.vhvkgygyifk.Name = "vhvkgygyifk"
-        Me.vhvkgygyifk.Size = New System.Drawing.Size(220, 24)
-        Me.vhvkgygyifk.Text = "Copy Transaction to Clipboard"
+        Me.fca.Name = "fca"
+        Me.fca.Size = New System.Drawing.Size(220, 24)
+        Me.fca.Text = "Copy Transaction to Clipboard"
         '
         'rguoyuyob
         '
@@ -1294,37 +1310,37 @@ Partial Public Class Frmtrx
         Me.rguoyuyob.Text = "0"
         Me.rguoyuyob.Visible = False
         '
-        'cijkhvuk
+        'eyf
         '
-        Me.cijkhvuk.Location = New System.Drawing.Point(715, 320)
-        Me.cijkhvuk.Margin = New System.Windows.Forms.Padding(4)
-        Me.cijkhvuk.Name = "cijkhvuk"
-        Me.cijkhvuk.Size = New System.Drawing.Size(132, 22)
-        Me.cijkhvuk.TabIndex = 467
-        Me.cijkhvuk.Text = "0000"
-        Me.cijkhvuk.Visible = False
+        Me.eyf.Location = New System.Drawing.Point(715, 320)
+        Me.eyf.Margin = New System.Windows.Forms.Padding(4)
+        Me.eyf.Name = "eyf"
+        Me.eyf.Size = New System.Drawing.Size(132, 22)
+        Me.eyf.TabIndex = 467
+        Me.eyf.Text = "0000"
+        Me.eyf.Visible = False
         '
-        'vjhvgjgh
+        'eux
         '
-        Me.vjhvgjgh.BackColor = System.Drawing.Color.White
-        Me.vjhvgjgh.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.vjhvgjgh.CheckBoxes = True
-        Me.vjhvgjgh.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.rgcyufiu, Me.zzz, Me.xxx, Me.CCC, Me.KKK, Me.JJJ, Me.FTYUGKBUHI, Me.NVJHVBJHGV, Me.jbgvguy, Me.MHGfc, Me.JGV, Me.NMBHGVJG, Me.VHKHFJVK, Me.NCHVJVJHV, Me.NFBMJVKG, Me.NMJHFVJVG, Me.hgfybiu, Me.jgugyu, Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3, Me.ColumnHeader4, Me.ColumnHeader5})
-        Me.vjhvgjgh.ContextMenuStrip = Me.mvbvhvj
-        Me.vjhvgjgh.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.vjhvgjgh.ForeColor = System.Drawing.Color.Black
-        Me.vjhvgjgh.FullRowSelect = True
-        Me.vjhvgjgh.GridLines = True
-        Me.vjhvgjgh.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.None
-        Me.vjhvgjgh.HideSelection = False
-        Me.vjhvgjgh.HoverSelection = True
-        Me.vjhvgjgh.Location = New System.Drawing.Point(4, 46)
-        Me.vjhvgjgh.Margin = New System.Windows.Forms.Padding(4)
-        Me.vjhvgjgh.Name = "vjhvgjgh"
-        Me.vjhvgjgh.Size = New System.Drawing.Size(1041, 113)
-        Me.vjhvgjgh.TabIndex = 466
-        Me.vjhvgjgh.UseCompatibleStateImageBehavior = False
-        Me.vjhvgjgh.View = System.Windows.Forms.View.Details
+        Me.eux.BackColor = System.Drawing.Color.White
+        Me.eux.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.eux.CheckBoxes = True
+        Me.eux.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.rgcyufiu, Me.zzz, Me.xxx, Me.CCC, Me.KKK, Me.JJJ, Me.FTYUGKBUHI, Me.NVJHVBJHGV, Me.jbgvguy, Me.MHGfc, Me.JGV, Me.NMBHGVJG, Me.VHKHFJVK, Me.NCHVJVJHV, Me.NFBMJVKG, Me.NMJHFVJVG, Me.hgfybiu, Me.jgugyu, Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3, Me.ColumnHeader4, Me.ColumnHeader5})
+        Me.eux.ContextMenuStrip = Me.fbz
+        Me.eux.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.eux.ForeColor = System.Drawing.Color.Black
+        Me.eux.FullRowSelect = True
+        Me.eux.GridLines = True
+        Me.eux.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.None
+        Me.eux.HideSelection = False
+        Me.eux.HoverSelection = True
+        Me.eux.Location = New System.Drawing.Point(4, 46)
+        Me.eux.Margin = New System.Windows.Forms.Padding(4)
+        Me.eux.Name = "eux"
+        Me.eux.Size = New System.Drawing.Size(1041, 113)
+        Me.eux.TabIndex = 466
+        Me.eux.UseCompatibleStateImageBehavior = False
+        Me.eux.View = System.Windows.Forms.View.Details
         '
         'nvhguoyogn
         '
@@ -1334,7 +1350,7 @@ Partial Public Class Frmtrx
         Me.nvhguoyogn.Name = "nvhguoyogn"
         Me.nvhguoyogn.Size = New System.Drawing.Size(50, 17)
         Me.nvhguoyogn.TabIndex = 465
-        Me.nvhguoyogn.Text = "Label5"
+        Me.nvhguoyogn.Text = "fci"
         Me.nvhguoyogn.Visible = False
         '
         'hvghjvghjv
@@ -1348,15 +1364,15 @@ Partial Public Class Frmtrx
         Me.hvghjvghjv.Text = "REFRESH"
         Me.hvghjvghjv.UseVisualStyleBackColor = True
         '
-        'cuygyubvhv
+        'eyg
         '
-        Me.cuygyubvhv.Location = New System.Drawing.Point(703, 288)
-        Me.cuygyubvhv.Margin = New System.Windows.Forms.Padding(4)
-        Me.cuygyubvhv.Name = "cuygyubvhv"
-        Me.cuygyubvhv.Size = New System.Drawing.Size(132, 22)
-        Me.cuygyubvhv.TabIndex = 463
-        Me.cuygyubvhv.Text = "Multiple Items"
-        Me.cuygyubvhv.Visible = False
+        Me.eyg.Location = New System.Drawing.Point(703, 288)
+        Me.eyg.Margin = New System.Windows.Forms.Padding(4)
+        Me.eyg.Name = "eyg"
+        Me.eyg.Size = New System.Drawing.Size(132, 22)
+        Me.eyg.TabIndex = 463
+        Me.eyg.Text = "Multiple Items"
+        Me.eyg.Visible = False
         '
         'nhggcghj
         '
@@ -1377,98 +1393,98 @@ Partial Public Class Frmtrx
         Me.dgfuhgyin.Name = "dgfuhgyin"
         Me.dgfuhgyin.Size = New System.Drawing.Size(50, 17)
         Me.dgfuhgyin.TabIndex = 461
-        Me.dgfuhgyin.Text = "Label5"
+        Me.dgfuhgyin.Text = "fci"
         Me.dgfuhgyin.Visible = False
         '
-        'cjvjhvuhj
+        'eyi
         '
-        Me.cjvjhvuhj.Location = New System.Drawing.Point(255, 304)
-        Me.cjvjhvuhj.Margin = New System.Windows.Forms.Padding(4)
-        Me.cjvjhvuhj.Name = "cjvjhvuhj"
-        Me.cjvjhvuhj.Size = New System.Drawing.Size(132, 22)
-        Me.cjvjhvuhj.TabIndex = 460
-        Me.cjvjhvuhj.Text = "Jordan"
-        Me.cjvjhvuhj.Visible = False
+        Me.eyi.Location = New System.Drawing.Point(255, 304)
+        Me.eyi.Margin = New System.Windows.Forms.Padding(4)
+        Me.eyi.Name = "eyi"
+        Me.eyi.Size = New System.Drawing.Size(132, 22)
+        Me.eyi.TabIndex = 460
+        Me.eyi.Text = "Jordan"
+        Me.eyi.Visible = False
         '
-        'dhcuhvuub
+        'eyj
         '
-        Me.dhcuhvuub.Location = New System.Drawing.Point(248, 277)
-        Me.dhcuhvuub.Margin = New System.Windows.Forms.Padding(4)
-        Me.dhcuhvuub.Name = "dhcuhvuub"
-        Me.dhcuhvuub.Size = New System.Drawing.Size(132, 22)
-        Me.dhcuhvuub.TabIndex = 459
-        Me.dhcuhvuub.Text = "ATM"
-        Me.dhcuhvuub.Visible = False
+        Me.eyj.Location = New System.Drawing.Point(248, 277)
+        Me.eyj.Margin = New System.Windows.Forms.Padding(4)
+        Me.eyj.Name = "eyj"
+        Me.eyj.Size = New System.Drawing.Size(132, 22)
+        Me.eyj.TabIndex = 459
+        Me.eyj.Text = "ATM"
+        Me.eyj.Visible = False
         '
-        'giguigoi
+        'eyk
         '
-        Me.giguigoi.Location = New System.Drawing.Point(552, 324)
-        Me.giguigoi.Margin = New System.Windows.Forms.Padding(4)
-        Me.giguigoi.Name = "giguigoi"
-        Me.giguigoi.Size = New System.Drawing.Size(132, 22)
-        Me.giguigoi.TabIndex = 458
-        Me.giguigoi.Text = "0000"
-        Me.giguigoi.Visible = False
+        Me.eyk.Location = New System.Drawing.Point(552, 324)
+        Me.eyk.Margin = New System.Windows.Forms.Padding(4)
+        Me.eyk.Name = "eyk"
+        Me.eyk.Size = New System.Drawing.Size(132, 22)
+        Me.eyk.TabIndex = 458
+        Me.eyk.Text = "0000"
+        Me.eyk.Visible = False
         '
-        'chjgjvhg
+        'eyl
         '
-        Me.chjgjvhg.Location = New System.Drawing.Point(552, 292)
-        Me.chjgjvhg.Margin = New System.Windows.Forms.Padding(4)
-        Me.chjgjvhg.Name = "chjgjvhg"
-        Me.chjgjvhg.Size = New System.Drawing.Size(132, 22)
-        Me.chjgjvhg.TabIndex = 457
-        Me.chjgjvhg.Text = "0"
-        Me.chjgjvhg.Visible = False
+        Me.eyl.Location = New System.Drawing.Point(552, 292)
+        Me.eyl.Margin = New System.Windows.Forms.Padding(4)
+        Me.eyl.Name = "eyl"
+        Me.eyl.Size = New System.Drawing.Size(132, 22)
+        Me.eyl.TabIndex = 457
+        Me.eyl.Text = "0"
+        Me.eyl.Visible = False
         '
-        'ferhgfhjhjo
+        'eyn
         '
-        Me.ferhgfhjhjo.Location = New System.Drawing.Point(552, 260)
-        Me.ferhgfhjhjo.Margin = New System.Windows.Forms.Padding(4)
-        Me.ferhgfhjhjo.Name = "ferhgfhjhjo"
-        Me.ferhgfhjhjo.Size = New System.Drawing.Size(132, 22)
-        Me.ferhgfhjhjo.TabIndex = 456
-        Me.ferhgfhjhjo.Text = "0"
-        Me.ferhgfhjhjo.Visible = False
+        Me.eyn.Location = New System.Drawing.Point(552, 260)
+        Me.eyn.Margin = New System.Windows.Forms.Padding(4)
+        Me.eyn.Name = "eyn"
+        Me.eyn.Size = New System.Drawing.Size(132, 22)
+        Me.eyn.TabIndex = 456
+        Me.eyn.Text = "0"
+        Me.eyn.Visible = False
         '
-        'ndddfe
+        'eyt
         '
-        Me.ndddfe.Location = New System.Drawing.Point(396, 354)
-        Me.ndddfe.Margin = New System.Windows.Forms.Padding(4)
-        Me.ndddfe.Name = "ndddfe"
-        Me.ndddfe.Size = New System.Drawing.Size(132, 22)
-        Me.ndddfe.TabIndex = 455
-        Me.ndddfe.Text = "NULL"
-        Me.ndddfe.Visible = False
+        Me.eyt.Location = New System.Drawing.Point(396, 354)
+        Me.eyt.Margin = New System.Windows.Forms.Padding(4)
+        Me.eyt.Name = "eyt"
+        Me.eyt.Size = New System.Drawing.Size(132, 22)
+        Me.eyt.TabIndex = 455
+        Me.eyt.Text = "NULL"
+        Me.eyt.Visible = False
         '
-        'ghjvhgjgv
+        'eyu
         '
-        Me.ghjvhgjgv.Location = New System.Drawing.Point(396, 324)
-        Me.ghjvhgjgv.Margin = New System.Windows.Forms.Padding(4)
-        Me.ghjvhgjgv.Name = "ghjvhgjgv"
-        Me.ghjvhgjgv.Size = New System.Drawing.Size(132, 22)
-        Me.ghjvhgjgv.TabIndex = 454
-        Me.ghjvhgjgv.Text = "0000"
-        Me.ghjvhgjgv.Visible = False
+        Me.eyu.Location = New System.Drawing.Point(396, 324)
+        Me.eyu.Margin = New System.Windows.Forms.Padding(4)
+        Me.eyu.Name = "eyu"
+        Me.eyu.Size = New System.Drawing.Size(132, 22)
+        Me.eyu.TabIndex = 454
+        Me.eyu.Text = "0000"
+        Me.eyu.Visible = False
         '
-        'dfugnyguy
+        'eyv
         '
-        Me.dfugnyguy.Location = New System.Drawing.Point(396, 292)
-        Me.dfugnyguy.Margin = New System.Windows.Forms.Padding(4)
-        Me.dfugnyguy.Name = "dfugnyguy"
-        Me.dfugnyguy.Size = New System.Drawing.Size(132, 22)
-        Me.dfugnyguy.TabIndex = 453
-        Me.dfugnyguy.Text = "0000"
-        Me.dfugnyguy.Visible = False
+        Me.eyv.Location = New System.Drawing.Point(396, 292)
+        Me.eyv.Margin = New System.Windows.Forms.Padding(4)
+        Me.eyv.Name = "eyv"
+        Me.eyv.Size = New System.Drawing.Size(132, 22)
+        Me.eyv.TabIndex = 453
+        Me.eyv.Text = "0000"
+        Me.eyv.Visible = False
         '
-        'jfgyvjgh
+        'eyw
         '
-        Me.jfgyvjgh.Location = New System.Drawing.Point(396, 260)
-        Me.jfgyvjgh.Margin = New System.Windows.Forms.Padding(4)
-        Me.jfgyvjgh.Name = "jfgyvjgh"
-        Me.jfgyvjgh.Size = New System.Drawing.Size(132, 22)
-        Me.jfgyvjgh.TabIndex = 452
-        Me.jfgyvjgh.Text = "0000"
-        Me.jfgyvjgh.Visible = False
+        Me.eyw.Location = New System.Drawing.Point(396, 260)
+        Me.eyw.Margin = New System.Windows.Forms.Padding(4)
+        Me.eyw.Name = "eyw"
+        Me.eyw.Size = New System.Drawing.Size(132, 22)
+        Me.eyw.TabIndex = 452
+        Me.eyw.Text = "0000"
+        Me.eyw.Visible = False
         '
         'ghuhgofjoidy
         '
@@ -1731,17 +1747,17 @@ Partial Public Class Frmtrx
         'ewruygy
         '
         Me.ewruygy.BackColor = System.Drawing.Color.Silver
-        Me.ewruygy.Controls.Add(Me.ghvjfjh)
-        Me.ewruygy.Controls.Add(Me.cvjhvgv)
+        Me.ewruygy.Controls.Add(Me.eyx)
+        Me.ewruygy.Controls.Add(Me.eyy)
         Me.ewruygy.Controls.Add(Me.cvbhvhjv)
         Me.ewruygy.Controls.Add(Me.rwryfyug)
-        Me.ewruygy.Controls.Add(Me.gjyguhoy)
-        Me.ewruygy.Controls.Add(Me.gjyguhoy1)
+        Me.ewruygy.Controls.Add(Me.eug)
+        Me.ewruygy.Controls.Add(Me.evv)
         Me.ewruygy.Controls.Add(Me.fdjhvgyu)
         Me.ewruygy.Controls.Add(Me.jdbvhgyvbh)
         Me.ewruygy.Controls.Add(Me.mvnhbvhbjvjh)
-        Me.ewruygy.Controls.Add(Me.Button1)
-        Me.ewruygy.Controls.Add(Me.Button2)
+        Me.ewruygy.Controls.Add(Me.fcp)
+        Me.ewruygy.Controls.Add(Me.fcb)
         Me.ewruygy.Controls.Add(Me.Label3)
         Me.ewruygy.Controls.Add(Me.Button3)
         Me.ewruygy.Controls.Add(Me.TextBox4)
@@ -1756,21 +1772,21 @@ Partial Public Class Frmtrx
         Me.ewruygy.TabIndex = 1
         Me.ewruygy.Text = "T.L"
         '
-        'ghvjfjh
+        'eyx
         '
-        Me.ghvjfjh.Location = New System.Drawing.Point(889, 307)
-        Me.ghvjfjh.Name = "ghvjfjh"
-        Me.ghvjfjh.Size = New System.Drawing.Size(100, 26)
-        Me.ghvjfjh.TabIndex = 473
-        Me.ghvjfjh.Visible = False
+        Me.eyx.Location = New System.Drawing.Point(889, 307)
+        Me.eyx.Name = "eyx"
+        Me.eyx.Size = New System.Drawing.Size(100, 26)
+        Me.eyx.TabIndex = 473
+        Me.eyx.Visible = False
         '
-        'cvjhvgv
+        'eyy
         '
-        Me.cvjhvgv.Location = New System.Drawing.Point(764, 307)
-        Me.cvjhvgv.Name = "cvjhvgv"
-        Me.cvjhvgv.Size = New System.Drawing.Size(100, 26)
-        Me.cvjhvgv.TabIndex = 472
-        Me.cvjhvgv.Visible = False
+        Me.eyy.Location = New System.Drawing.Point(764, 307)
+        Me.eyy.Name = "eyy"
+        Me.eyy.Size = New System.Drawing.Size(100, 26)
+        Me.eyy.TabIndex = 472
+        Me.eyy.Visible = False
         '
         'cvbhvhjv
         '
@@ -1794,23 +1810,23 @@ Partial Public Class Frmtrx
         Me.rwryfyug.UseVisualStyleBackColor = True
         Me.rwryfyug.Visible = False
         '
-        'gjyguhoy
+        'eug
         '
-        Me.gjyguhoy.BackColor = System.Drawing.Color.White
-        Me.gjyguhoy.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.gjyguhoy.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.splSN, Me.ColumnHeader8, Me.ColumnHeader10, Me.ColumnHeader12, Me.ColumnHeader9, Me.btnENA, Me.ColumnHeader11, Me.ColumnHeader14, Me.ColumnHeader16, Me.ColumnHeader18, Me.ColumnHeader20, Me.ColumnHeader17, Me.ColumnHeader15, Me.ColumnHeader13, Me.ColumnHeader21, Me.ColumnHeader19, Me.ColumnHeader23, Me.ColumnHeader27, Me.ColumnHeader24, Me.ColumnHeader26, Me.ColumnHeader22, Me.ColumnHeader28, Me.ColumnHeader25})
-        Me.gjyguhoy.ContextMenuStrip = Me.ctxDel
-        Me.gjyguhoy.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gjyguhoy.ForeColor = System.Drawing.Color.Black
-        Me.gjyguhoy.FullRowSelect = True
-        Me.gjyguhoy.HideSelection = False
-        Me.gjyguhoy.Location = New System.Drawing.Point(3, 128)
-        Me.gjyguhoy.Margin = New System.Windows.Forms.Padding(4)
-        Me.gjyguhoy.Name = "gjyguhoy"
-        Me.gjyguhoy.Size = New System.Drawing.Size(1237, 146)
-        Me.gjyguhoy.TabIndex = 469
-        Me.gjyguhoy.UseCompatibleStateImageBehavior = False
-        Me.gjyguhoy.View = System.Windows.Forms.View.Details
+        Me.eug.BackColor = System.Drawing.Color.White
+        Me.eug.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.eug.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.splSN, Me.ColumnHeader8, Me.ColumnHeader10, Me.ColumnHeader12, Me.ColumnHeader9, Me.btnENA, Me.ColumnHeader11, Me.ColumnHeader14, Me.ColumnHeader16, Me.ColumnHeader18, Me.ColumnHeader20, Me.ColumnHeader17, Me.ColumnHeader15, Me.ColumnHeader13, Me.ColumnHeader21, Me.ColumnHeader19, Me.ColumnHeader23, Me.ColumnHeader27, Me.ColumnHeader24, Me.ColumnHeader26, Me.ColumnHeader22, Me.ColumnHeader28, Me.ColumnHeader25})
+        Me.eug.ContextMenuStrip = Me.ctxDel
+        Me.eug.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.eug.ForeColor = System.Drawing.Color.Black
+        Me.eug.FullRowSelect = True
+        Me.eug.HideSelection = False
+        Me.eug.Location = New System.Drawing.Point(3, 128)
+        Me.eug.Margin = New System.Windows.Forms.Padding(4)
+        Me.eug.Name = "eug"
+        Me.eug.Size = New System.Drawing.Size(1237, 146)
+        Me.eug.TabIndex = 469
+        Me.eug.UseCompatibleStateImageBehavior = False
+        Me.eug.View = System.Windows.Forms.View.Details
         '
         'splSN
         '
@@ -1937,23 +1953,23 @@ Partial Public Class Frmtrx
         Me.mnuCopy.Text = "Copy to Clipboard"
         Me.mnuCopy.Visible = False
         '
-        'gjyguhoy1
+        'evv
         '
-        Me.gjyguhoy1.BackColor = System.Drawing.Color.White
-        Me.gjyguhoy1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.gjyguhoy1.CheckBoxes = True
-        Me.gjyguhoy1.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.SERIALNO, Me.COLUMN1, Me.COLUMN2, Me.COLUMN3, Me.COLUMN4, Me.COLUMN5, Me.COLUMN6, Me.COLUMN7, Me.COLUMN8, Me.COLUMN9, Me.COLUMN10, Me.COLUMN11, Me.COLUMN12, Me.COLUMN13, Me.COLUMN14, Me.COLUMN15, Me.COLUMN16, Me.COLUMN17, Me.COLUMN18, Me.COLUMN19, Me.COLUMN20, Me.COLUMN21, Me.COLUMN22})
-        Me.gjyguhoy1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gjyguhoy1.ForeColor = System.Drawing.Color.Black
-        Me.gjyguhoy1.FullRowSelect = True
-        Me.gjyguhoy1.HideSelection = False
-        Me.gjyguhoy1.Location = New System.Drawing.Point(8, 130)
-        Me.gjyguhoy1.Margin = New System.Windows.Forms.Padding(4)
-        Me.gjyguhoy1.Name = "gjyguhoy1"
-        Me.gjyguhoy1.Size = New System.Drawing.Size(947, 144)
-        Me.gjyguhoy1.TabIndex = 468
-        Me.gjyguhoy1.UseCompatibleStateImageBehavior = False
-        Me.gjyguhoy1.View = System.Windows.Forms.View.Details
+        Me.evv.BackColor = System.Drawing.Color.White
+        Me.evv.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.evv.CheckBoxes = True
+        Me.evv.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.SERIALNO, Me.COLUMN1, Me.COLUMN2, Me.COLUMN3, Me.COLUMN4, Me.COLUMN5, Me.COLUMN6, Me.COLUMN7, Me.COLUMN8, Me.COLUMN9, Me.COLUMN10, Me.COLUMN11, Me.COLUMN12, Me.COLUMN13, Me.COLUMN14, Me.COLUMN15, Me.COLUMN16, Me.COLUMN17, Me.COLUMN18, Me.COLUMN19, Me.COLUMN20, Me.COLUMN21, Me.COLUMN22})
+        Me.evv.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.evv.ForeColor = System.Drawing.Color.Black
+        Me.evv.FullRowSelect = True
+        Me.evv.HideSelection = False
+        Me.evv.Location = New System.Drawing.Point(8, 130)
+        Me.evv.Margin = New System.Windows.Forms.Padding(4)
+        Me.evv.Name = "evv"
+        Me.evv.Size = New System.Drawing.Size(947, 144)
+        Me.evv.TabIndex = 468
+        Me.evv.UseCompatibleStateImageBehavior = False
+        Me.evv.View = System.Windows.Forms.View.Details
         '
         'SERIALNO
         '
@@ -2102,32 +2118,32 @@ Partial Public Class Frmtrx
         Me.mvnhbvhbjvjh.Name = "mvnhbvhbjvjh"
         Me.mvnhbvhbjvjh.Size = New System.Drawing.Size(65, 20)
         Me.mvnhbvhbjvjh.TabIndex = 358
-        Me.mvnhbvhbjvjh.Text = "Button2"
+        Me.mvnhbvhbjvjh.Text = "fcb"
         Me.mvnhbvhbjvjh.Visible = False
         '
-        'Button1
+        'fcp
         '
-        Me.Button1.BackColor = System.Drawing.Color.Red
-        Me.Button1.ForeColor = System.Drawing.Color.White
-        Me.Button1.Location = New System.Drawing.Point(100, 282)
-        Me.Button1.Margin = New System.Windows.Forms.Padding(4)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(92, 31)
-        Me.Button1.TabIndex = 357
-        Me.Button1.Text = ""
-        Me.Button1.UseVisualStyleBackColor = False
+        Me.fcp.BackColor = System.Drawing.Color.Red
+        Me.fcp.ForeColor = System.Drawing.Color.White
+        Me.fcp.Location = New System.Drawing.Point(100, 282)
+        Me.fcp.Margin = New System.Windows.Forms.Padding(4)
+        Me.fcp.Name = "fcp"
+        Me.fcp.Size = New System.Drawing.Size(92, 31)
+        Me.fcp.TabIndex = 357
+        Me.fcp.Text = ""
+        Me.fcp.UseVisualStyleBackColor = False
         '
-        'Button2
+        'fcb
         '
-        Me.Button2.BackColor = System.Drawing.Color.Red
-        Me.Button2.ForeColor = System.Drawing.Color.White
-        Me.Button2.Location = New System.Drawing.Point(8, 282)
-        Me.Button2.Margin = New System.Windows.Forms.Padding(4)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(92, 31)
-        Me.Button2.TabIndex = 356
-        Me.Button2.Text = ""
-        Me.Button2.UseVisualStyleBackColor = False
+        Me.fcb.BackColor = System.Drawing.Color.Red
+        Me.fcb.ForeColor = System.Drawing.Color.White
+        Me.fcb.Location = New System.Drawing.Point(8, 282)
+        Me.fcb.Margin = New System.Windows.Forms.Padding(4)
+        Me.fcb.Name = "fcb"
+        Me.fcb.Size = New System.Drawing.Size(92, 31)
+        Me.fcb.TabIndex = 356
+        Me.fcb.Text = ""
+        Me.fcb.UseVisualStyleBackColor = False
         '
         'Label3
         '
@@ -2192,19 +2208,19 @@ Partial Public Class Frmtrx
         '
         'yfjgvikgh
         '
-        Me.yfjgvikgh.Controls.Add(Me.Button4)
-        Me.yfjgvikgh.Controls.Add(Me.TextBox5)
-        Me.yfjgvikgh.Controls.Add(Me.TextBox6)
-        Me.yfjgvikgh.Controls.Add(Me.TextBox7)
-        Me.yfjgvikgh.Controls.Add(Me.TextBox8)
-        Me.yfjgvikgh.Controls.Add(Me.TextBox9)
-        Me.yfjgvikgh.Controls.Add(Me.Button5)
-        Me.yfjgvikgh.Controls.Add(Me.Button6)
-        Me.yfjgvikgh.Controls.Add(Me.ListView1)
+        Me.yfjgvikgh.Controls.Add(Me.erq)
+        Me.yfjgvikgh.Controls.Add(Me.fcc)
+        Me.yfjgvikgh.Controls.Add(Me.fcd)
+        Me.yfjgvikgh.Controls.Add(Me.fce)
+        Me.yfjgvikgh.Controls.Add(Me.fcf)
+        Me.yfjgvikgh.Controls.Add(Me.fcg)
+        Me.yfjgvikgh.Controls.Add(Me.eqk)
+        Me.yfjgvikgh.Controls.Add(Me.ern)
+        Me.yfjgvikgh.Controls.Add(Me.fco)
         Me.yfjgvikgh.Controls.Add(Me.ComboBox1)
-        Me.yfjgvikgh.Controls.Add(Me.Label5)
-        Me.yfjgvikgh.Controls.Add(Me.TextBox10)
-        Me.yfjgvikgh.Controls.Add(Me.Label6)
+        Me.yfjgvikgh.Controls.Add(Me.fci)
+        Me.yfjgvikgh.Controls.Add(Me.fch)
+        Me.yfjgvikgh.Controls.Add(Me.fcj)
         Me.yfjgvikgh.Location = New System.Drawing.Point(4, 25)
         Me.yfjgvikgh.Margin = New System.Windows.Forms.Padding(4)
         Me.yfjgvikgh.Name = "yfjgvikgh"
@@ -2214,111 +2230,111 @@ Partial Public Class Frmtrx
         Me.yfjgvikgh.Text = "T.D"
         Me.yfjgvikgh.UseVisualStyleBackColor = True
         '
-        'Button4
+        'erq
         '
-        Me.Button4.BackColor = System.Drawing.Color.Red
-        Me.Button4.Enabled = False
-        Me.Button4.ForeColor = System.Drawing.Color.White
-        Me.Button4.Location = New System.Drawing.Point(481, 62)
-        Me.Button4.Margin = New System.Windows.Forms.Padding(4)
-        Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(92, 31)
-        Me.Button4.TabIndex = 484
-        Me.Button4.Text = ""
-        Me.Button4.UseVisualStyleBackColor = False
+        Me.erq.BackColor = System.Drawing.Color.Red
+        Me.erq.Enabled = False
+        Me.erq.ForeColor = System.Drawing.Color.White
+        Me.erq.Location = New System.Drawing.Point(481, 62)
+        Me.erq.Margin = New System.Windows.Forms.Padding(4)
+        Me.erq.Name = "erq"
+        Me.erq.Size = New System.Drawing.Size(92, 31)
+        Me.erq.TabIndex = 484
+        Me.erq.Text = ""
+        Me.erq.UseVisualStyleBackColor = False
         '
-        'TextBox5
+        'fcc
         '
-        Me.TextBox5.Location = New System.Drawing.Point(1196, 85)
-        Me.TextBox5.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox5.Name = "TextBox5"
-        Me.TextBox5.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox5.TabIndex = 483
-        Me.TextBox5.Text = ""
-        Me.TextBox5.Visible = False
+        Me.fcc.Location = New System.Drawing.Point(1196, 85)
+        Me.fcc.Margin = New System.Windows.Forms.Padding(4)
+        Me.fcc.Name = "fcc"
+        Me.fcc.Size = New System.Drawing.Size(132, 22)
+        Me.fcc.TabIndex = 483
+        Me.fcc.Text = ""
+        Me.fcc.Visible = False
         '
-        'TextBox6
+        'fcd
         '
-        Me.TextBox6.Location = New System.Drawing.Point(1196, 18)
-        Me.TextBox6.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox6.Name = "TextBox6"
-        Me.TextBox6.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox6.TabIndex = 482
-        Me.TextBox6.Text = ""
-        Me.TextBox6.Visible = False
+        Me.fcd.Location = New System.Drawing.Point(1196, 18)
+        Me.fcd.Margin = New System.Windows.Forms.Padding(4)
+        Me.fcd.Name = "fcd"
+        Me.fcd.Size = New System.Drawing.Size(132, 22)
+        Me.fcd.TabIndex = 482
+        Me.fcd.Text = ""
+        Me.fcd.Visible = False
         '
-        'TextBox7
+        'fce
         '
-        Me.TextBox7.Location = New System.Drawing.Point(1055, 53)
-        Me.TextBox7.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox7.Name = "TextBox7"
-        Me.TextBox7.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox7.TabIndex = 481
-        Me.TextBox7.Text = ""
-        Me.TextBox7.Visible = False
+        Me.fce.Location = New System.Drawing.Point(1055, 53)
+        Me.fce.Margin = New System.Windows.Forms.Padding(4)
+        Me.fce.Name = "fce"
+        Me.fce.Size = New System.Drawing.Size(132, 22)
+        Me.fce.TabIndex = 481
+        Me.fce.Text = ""
+        Me.fce.Visible = False
         '
-        'TextBox8
+        'fcf
         '
-        Me.TextBox8.Location = New System.Drawing.Point(1196, 53)
-        Me.TextBox8.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox8.Name = "TextBox8"
-        Me.TextBox8.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox8.TabIndex = 480
-        Me.TextBox8.Text = ""
-        Me.TextBox8.Visible = False
+        Me.fcf.Location = New System.Drawing.Point(1196, 53)
+        Me.fcf.Margin = New System.Windows.Forms.Padding(4)
+        Me.fcf.Name = "fcf"
+        Me.fcf.Size = New System.Drawing.Size(132, 22)
+        Me.fcf.TabIndex = 480
+        Me.fcf.Text = ""
+        Me.fcf.Visible = False
         '
-        'TextBox9
+        'fcg
         '
-        Me.TextBox9.Location = New System.Drawing.Point(1055, 21)
-        Me.TextBox9.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox9.Name = "TextBox9"
-        Me.TextBox9.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox9.TabIndex = 479
-        Me.TextBox9.Text = ""
-        Me.TextBox9.Visible = False
+        Me.fcg.Location = New System.Drawing.Point(1055, 21)
+        Me.fcg.Margin = New System.Windows.Forms.Padding(4)
+        Me.fcg.Name = "fcg"
+        Me.fcg.Size = New System.Drawing.Size(132, 22)
+        Me.fcg.TabIndex = 479
+        Me.fcg.Text = ""
+        Me.fcg.Visible = False
         '
-        'Button5
+        'eqk
         '
-        Me.Button5.BackColor = System.Drawing.Color.Red
-        Me.Button5.Enabled = False
-        Me.Button5.ForeColor = System.Drawing.Color.White
-        Me.Button5.Location = New System.Drawing.Point(107, 294)
-        Me.Button5.Margin = New System.Windows.Forms.Padding(4)
-        Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(92, 31)
-        Me.Button5.TabIndex = 478
-        Me.Button5.Text = ""
-        Me.Button5.UseVisualStyleBackColor = False
+        Me.eqk.BackColor = System.Drawing.Color.Red
+        Me.eqk.Enabled = False
+        Me.eqk.ForeColor = System.Drawing.Color.White
+        Me.eqk.Location = New System.Drawing.Point(107, 294)
+        Me.eqk.Margin = New System.Windows.Forms.Padding(4)
+        Me.eqk.Name = "eqk"
+        Me.eqk.Size = New System.Drawing.Size(92, 31)
+        Me.eqk.TabIndex = 478
+        Me.eqk.Text = ""
+        Me.eqk.UseVisualStyleBackColor = False
         '
-        'Button6
+        'ern
         '
-        Me.Button6.BackColor = System.Drawing.Color.Red
-        Me.Button6.Enabled = False
-        Me.Button6.ForeColor = System.Drawing.Color.White
-        Me.Button6.Location = New System.Drawing.Point(15, 294)
-        Me.Button6.Margin = New System.Windows.Forms.Padding(4)
-        Me.Button6.Name = "Button6"
-        Me.Button6.Size = New System.Drawing.Size(92, 31)
-        Me.Button6.TabIndex = 477
-        Me.Button6.Text = ""
-        Me.Button6.UseVisualStyleBackColor = False
+        Me.ern.BackColor = System.Drawing.Color.Red
+        Me.ern.Enabled = False
+        Me.ern.ForeColor = System.Drawing.Color.White
+        Me.ern.Location = New System.Drawing.Point(15, 294)
+        Me.ern.Margin = New System.Windows.Forms.Padding(4)
+        Me.ern.Name = "ern"
+        Me.ern.Size = New System.Drawing.Size(92, 31)
+        Me.ern.TabIndex = 477
+        Me.ern.Text = ""
+        Me.ern.UseVisualStyleBackColor = False
         '
-        'ListView1
+        'fco
         '
-        Me.ListView1.BackColor = System.Drawing.Color.White
-        Me.ListView1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.ListView1.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader29, Me.ColumnHeader30, Me.ColumnHeader31, Me.ColumnHeader32, Me.ColumnHeader33, Me.ColumnHeader34, Me.ColumnHeader35, Me.ColumnHeader36, Me.ColumnHeader37, Me.ColumnHeader38, Me.ColumnHeader39, Me.ColumnHeader40, Me.ColumnHeader41, Me.ColumnHeader42, Me.ColumnHeader43, Me.ColumnHeader44, Me.ColumnHeader45, Me.ColumnHeader46, Me.ColumnHeader47, Me.ColumnHeader48, Me.ColumnHeader49, Me.ColumnHeader50, Me.ColumnHeader51})
-        Me.ListView1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ListView1.ForeColor = System.Drawing.Color.Black
-        Me.ListView1.FullRowSelect = True
-        Me.ListView1.HideSelection = False
-        Me.ListView1.Location = New System.Drawing.Point(12, 112)
-        Me.ListView1.Margin = New System.Windows.Forms.Padding(4)
-        Me.ListView1.Name = "ListView1"
-        Me.ListView1.Size = New System.Drawing.Size(1237, 146)
-        Me.ListView1.TabIndex = 476
-        Me.ListView1.UseCompatibleStateImageBehavior = False
-        Me.ListView1.View = System.Windows.Forms.View.Details
+        Me.fco.BackColor = System.Drawing.Color.White
+        Me.fco.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.fco.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader29, Me.ColumnHeader30, Me.ColumnHeader31, Me.ColumnHeader32, Me.ColumnHeader33, Me.ColumnHeader34, Me.ColumnHeader35, Me.ColumnHeader36, Me.ColumnHeader37, Me.ColumnHeader38, Me.ColumnHeader39, Me.ColumnHeader40, Me.ColumnHeader41, Me.ColumnHeader42, Me.ColumnHeader43, Me.ColumnHeader44, Me.ColumnHeader45, Me.ColumnHeader46, Me.ColumnHeader47, Me.ColumnHeader48, Me.ColumnHeader49, Me.ColumnHeader50, Me.ColumnHeader51})
+        Me.fco.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fco.ForeColor = System.Drawing.Color.Black
+        Me.fco.FullRowSelect = True
+        Me.fco.HideSelection = False
+        Me.fco.Location = New System.Drawing.Point(12, 112)
+        Me.fco.Margin = New System.Windows.Forms.Padding(4)
+        Me.fco.Name = "fco"
+        Me.fco.Size = New System.Drawing.Size(1237, 146)
+        Me.fco.TabIndex = 476
+        Me.fco.UseCompatibleStateImageBehavior = False
+        Me.fco.View = System.Windows.Forms.View.Details
         '
         'ColumnHeader29
         '
@@ -2448,214 +2464,214 @@ Partial Public Class Frmtrx
         Me.ComboBox1.Size = New System.Drawing.Size(289, 28)
         Me.ComboBox1.TabIndex = 475
         '
-        'Label5
+        'fci
         '
-        Me.Label5.AutoSize = True
-        Me.Label5.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label5.Location = New System.Drawing.Point(9, 21)
-        Me.Label5.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(200, 20)
-        Me.Label5.TabIndex = 474
-        Me.Label5.Text = ""
+        Me.fci.AutoSize = True
+        Me.fci.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fci.Location = New System.Drawing.Point(9, 21)
+        Me.fci.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.fci.Name = "fci"
+        Me.fci.Size = New System.Drawing.Size(200, 20)
+        Me.fci.TabIndex = 474
+        Me.fci.Text = ""
         '
-        'TextBox10
+        'fch
         '
-        Me.TextBox10.BackColor = System.Drawing.Color.White
-        Me.TextBox10.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TextBox10.ForeColor = System.Drawing.Color.Red
-        Me.TextBox10.Location = New System.Drawing.Point(191, 62)
-        Me.TextBox10.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox10.MaxLength = 20
-        Me.TextBox10.Name = "TextBox10"
-        Me.TextBox10.Size = New System.Drawing.Size(289, 26)
-        Me.TextBox10.TabIndex = 471
+        Me.fch.BackColor = System.Drawing.Color.White
+        Me.fch.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fch.ForeColor = System.Drawing.Color.Red
+        Me.fch.Location = New System.Drawing.Point(191, 62)
+        Me.fch.Margin = New System.Windows.Forms.Padding(4)
+        Me.fch.MaxLength = 20
+        Me.fch.Name = "fch"
+        Me.fch.Size = New System.Drawing.Size(289, 26)
+        Me.fch.TabIndex = 471
         '
-        'Label6
+        'fcj
         '
-        Me.Label6.AutoSize = True
-        Me.Label6.BackColor = System.Drawing.Color.Transparent
-        Me.Label6.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label6.ForeColor = System.Drawing.Color.Black
-        Me.Label6.Location = New System.Drawing.Point(8, 65)
-        Me.Label6.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(165, 20)
-        Me.Label6.TabIndex = 470
-        Me.Label6.Text = ""
+        Me.fcj.AutoSize = True
+        Me.fcj.BackColor = System.Drawing.Color.Transparent
+        Me.fcj.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fcj.ForeColor = System.Drawing.Color.Black
+        Me.fcj.Location = New System.Drawing.Point(8, 65)
+        Me.fcj.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.fcj.Name = "fcj"
+        Me.fcj.Size = New System.Drawing.Size(165, 20)
+        Me.fcj.TabIndex = 470
+        Me.fcj.Text = ""
         '
         'Panel1
         '
         Me.Panel1.BackColor = System.Drawing.Color.Black
-        Me.Panel1.Controls.Add(Me.TextBox11)
-        Me.Panel1.Controls.Add(Me.TextBox12)
-        Me.Panel1.Controls.Add(Me.TextBox13)
-        Me.Panel1.Controls.Add(Me.TextBox14)
-        Me.Panel1.Controls.Add(Me.TextBox15)
-        Me.Panel1.Controls.Add(Me.TextBox16)
-        Me.Panel1.Controls.Add(Me.TextBox17)
-        Me.Panel1.Controls.Add(Me.TextBox18)
-        Me.Panel1.Controls.Add(Me.Button7)
-        Me.Panel1.Controls.Add(Me.Label7)
-        Me.Panel1.Controls.Add(Me.Label8)
+        Me.Panel1.Controls.Add(Me.fbt)
+        Me.Panel1.Controls.Add(Me.fbu)
+        Me.Panel1.Controls.Add(Me.fbv)
+        Me.Panel1.Controls.Add(Me.fbw)
+        Me.Panel1.Controls.Add(Me.fbx)
+        Me.Panel1.Controls.Add(Me.fby)
+        Me.Panel1.Controls.Add(Me.fbr)
+        Me.Panel1.Controls.Add(Me.fbn)
+        Me.Panel1.Controls.Add(Me.fbo)
+        Me.Panel1.Controls.Add(Me.fbp)
+        Me.Panel1.Controls.Add(Me.fbq)
         Me.Panel1.Location = New System.Drawing.Point(3, 217)
         Me.Panel1.Margin = New System.Windows.Forms.Padding(4)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(1461, 49)
         Me.Panel1.TabIndex = 451
         '
-        'TextBox11
+        'fbt
         '
-        Me.TextBox11.Location = New System.Drawing.Point(452, 25)
-        Me.TextBox11.Name = "TextBox11"
-        Me.TextBox11.Size = New System.Drawing.Size(122, 22)
-        Me.TextBox11.TabIndex = 529
-        Me.TextBox11.Text = ""
-        Me.TextBox11.Visible = False
+        Me.fbt.Location = New System.Drawing.Point(452, 25)
+        Me.fbt.Name = "fbt"
+        Me.fbt.Size = New System.Drawing.Size(122, 22)
+        Me.fbt.TabIndex = 529
+        Me.fbt.Text = ""
+        Me.fbt.Visible = False
         '
-        'TextBox12
+        'fbu
         '
-        Me.TextBox12.Location = New System.Drawing.Point(338, 25)
-        Me.TextBox12.Name = "TextBox12"
-        Me.TextBox12.Size = New System.Drawing.Size(122, 22)
-        Me.TextBox12.TabIndex = 528
-        Me.TextBox12.Text = ""
-        Me.TextBox12.Visible = False
+        Me.fbu.Location = New System.Drawing.Point(338, 25)
+        Me.fbu.Name = "fbu"
+        Me.fbu.Size = New System.Drawing.Size(122, 22)
+        Me.fbu.TabIndex = 528
+        Me.fbu.Text = ""
+        Me.fbu.Visible = False
         '
-        'TextBox13
+        'fbv
         '
-        Me.TextBox13.Location = New System.Drawing.Point(338, 0)
-        Me.TextBox13.Name = "TextBox13"
-        Me.TextBox13.Size = New System.Drawing.Size(122, 22)
-        Me.TextBox13.TabIndex = 527
-        Me.TextBox13.Text = ""
-        Me.TextBox13.Visible = False
+        Me.fbv.Location = New System.Drawing.Point(338, 0)
+        Me.fbv.Name = "fbv"
+        Me.fbv.Size = New System.Drawing.Size(122, 22)
+        Me.fbv.TabIndex = 527
+        Me.fbv.Text = ""
+        Me.fbv.Visible = False
         '
-        'TextBox14
+        'fbw
         '
-        Me.TextBox14.Location = New System.Drawing.Point(107, 12)
-        Me.TextBox14.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox14.Name = "TextBox14"
-        Me.TextBox14.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox14.TabIndex = 473
-        Me.TextBox14.Text = ""
-        Me.TextBox14.Visible = False
+        Me.fbw.Location = New System.Drawing.Point(107, 12)
+        Me.fbw.Margin = New System.Windows.Forms.Padding(4)
+        Me.fbw.Name = "fbw"
+        Me.fbw.Size = New System.Drawing.Size(132, 22)
+        Me.fbw.TabIndex = 473
+        Me.fbw.Text = ""
+        Me.fbw.Visible = False
         '
-        'TextBox15
+        'fbx
         '
-        Me.TextBox15.Location = New System.Drawing.Point(107, -7)
-        Me.TextBox15.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox15.Name = "TextBox15"
-        Me.TextBox15.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox15.TabIndex = 472
-        Me.TextBox15.Text = ""
-        Me.TextBox15.Visible = False
+        Me.fbx.Location = New System.Drawing.Point(107, -7)
+        Me.fbx.Margin = New System.Windows.Forms.Padding(4)
+        Me.fbx.Name = "fbx"
+        Me.fbx.Size = New System.Drawing.Size(132, 22)
+        Me.fbx.TabIndex = 472
+        Me.fbx.Text = ""
+        Me.fbx.Visible = False
         '
-        'TextBox16
+        'fby
         '
-        Me.TextBox16.Location = New System.Drawing.Point(720, 10)
-        Me.TextBox16.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox16.Name = "TextBox16"
-        Me.TextBox16.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox16.TabIndex = 471
-        Me.TextBox16.Text = ""
-        Me.TextBox16.Visible = False
+        Me.fby.Location = New System.Drawing.Point(720, 10)
+        Me.fby.Margin = New System.Windows.Forms.Padding(4)
+        Me.fby.Name = "fby"
+        Me.fby.Size = New System.Drawing.Size(132, 22)
+        Me.fby.TabIndex = 471
+        Me.fby.Text = ""
+        Me.fby.Visible = False
         '
-        'TextBox17
+        'fbr
         '
-        Me.TextBox17.Location = New System.Drawing.Point(604, 12)
-        Me.TextBox17.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox17.Name = "TextBox17"
-        Me.TextBox17.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox17.TabIndex = 470
-        Me.TextBox17.Text = ""
-        Me.TextBox17.Visible = False
+        Me.fbr.Location = New System.Drawing.Point(604, 12)
+        Me.fbr.Margin = New System.Windows.Forms.Padding(4)
+        Me.fbr.Name = "fbr"
+        Me.fbr.Size = New System.Drawing.Size(132, 22)
+        Me.fbr.TabIndex = 470
+        Me.fbr.Text = ""
+        Me.fbr.Visible = False
         '
-        'TextBox18
+        'fbn
         '
-        Me.TextBox18.Location = New System.Drawing.Point(167, 4)
-        Me.TextBox18.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox18.Name = "TextBox18"
-        Me.TextBox18.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox18.TabIndex = 469
-        Me.TextBox18.Visible = False
+        Me.fbn.Location = New System.Drawing.Point(167, 4)
+        Me.fbn.Margin = New System.Windows.Forms.Padding(4)
+        Me.fbn.Name = "fbn"
+        Me.fbn.Size = New System.Drawing.Size(132, 22)
+        Me.fbn.TabIndex = 469
+        Me.fbn.Visible = False
         '
-        'Button7
+        'fbo
         '
-        Me.Button7.BackColor = System.Drawing.Color.Khaki
-        Me.Button7.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button7.ForeColor = System.Drawing.Color.Black
-        Me.Button7.Location = New System.Drawing.Point(1201, 2)
-        Me.Button7.Margin = New System.Windows.Forms.Padding(4)
-        Me.Button7.Name = "Button7"
-        Me.Button7.Size = New System.Drawing.Size(87, 43)
-        Me.Button7.TabIndex = 398
-        Me.Button7.Text = ""
-        Me.Button7.UseVisualStyleBackColor = False
+        Me.fbo.BackColor = System.Drawing.Color.Khaki
+        Me.fbo.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fbo.ForeColor = System.Drawing.Color.Black
+        Me.fbo.Location = New System.Drawing.Point(1201, 2)
+        Me.fbo.Margin = New System.Windows.Forms.Padding(4)
+        Me.fbo.Name = "fbo"
+        Me.fbo.Size = New System.Drawing.Size(87, 43)
+        Me.fbo.TabIndex = 398
+        Me.fbo.Text = ""
+        Me.fbo.UseVisualStyleBackColor = False
         '
-        'Label7
+        'fbp
         '
-        Me.Label7.AutoSize = True
-        Me.Label7.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label7.ForeColor = System.Drawing.Color.Lime
-        Me.Label7.Location = New System.Drawing.Point(1028, 10)
-        Me.Label7.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(157, 29)
-        Me.Label7.TabIndex = 0
-        Me.Label7.Text = ""
+        Me.fbp.AutoSize = True
+        Me.fbp.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fbp.ForeColor = System.Drawing.Color.Lime
+        Me.fbp.Location = New System.Drawing.Point(1028, 10)
+        Me.fbp.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.fbp.Name = "fbp"
+        Me.fbp.Size = New System.Drawing.Size(157, 29)
+        Me.fbp.TabIndex = 0
+        Me.fbp.Text = ""
         '
-        'Label8
+        'fbq
         '
-        Me.Label8.AutoSize = True
-        Me.Label8.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label8.ForeColor = System.Drawing.Color.White
-        Me.Label8.Location = New System.Drawing.Point(8, 10)
-        Me.Label8.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label8.Name = "Label8"
-        Me.Label8.Size = New System.Drawing.Size(68, 25)
-        Me.Label8.TabIndex = 391
-        Me.Label8.Text = ""
+        Me.fbq.AutoSize = True
+        Me.fbq.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fbq.ForeColor = System.Drawing.Color.White
+        Me.fbq.Location = New System.Drawing.Point(8, 10)
+        Me.fbq.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.fbq.Name = "fbq"
+        Me.fbq.Size = New System.Drawing.Size(68, 25)
+        Me.fbq.TabIndex = 391
+        Me.fbq.Text = ""
         '
-        'Button8
+        'fbs
         '
-        Me.Button8.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button8.Location = New System.Drawing.Point(116, 2)
-        Me.Button8.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
-        Me.Button8.Name = "Button8"
-        Me.Button8.Size = New System.Drawing.Size(103, 42)
-        Me.Button8.TabIndex = 323
-        Me.Button8.Text = ""
-        Me.Button8.UseVisualStyleBackColor = True
+        Me.fbs.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fbs.Location = New System.Drawing.Point(116, 2)
+        Me.fbs.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
+        Me.fbs.Name = "fbs"
+        Me.fbs.Size = New System.Drawing.Size(103, 42)
+        Me.fbs.TabIndex = 323
+        Me.fbs.Text = ""
+        Me.fbs.UseVisualStyleBackColor = True
         '
-        'Button9
+        'ezb
         '
-        Me.Button9.BackColor = System.Drawing.Color.Khaki
-        Me.Button9.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button9.Location = New System.Drawing.Point(472, 166)
-        Me.Button9.Margin = New System.Windows.Forms.Padding(4)
-        Me.Button9.Name = "Button9"
-        Me.Button9.Size = New System.Drawing.Size(79, 36)
-        Me.Button9.TabIndex = 452
-        Me.Button9.Text = ""
-        Me.Button9.UseVisualStyleBackColor = False
-        Me.Button9.Visible = False
+        Me.ezb.BackColor = System.Drawing.Color.Khaki
+        Me.ezb.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ezb.Location = New System.Drawing.Point(472, 166)
+        Me.ezb.Margin = New System.Windows.Forms.Padding(4)
+        Me.ezb.Name = "ezb"
+        Me.ezb.Size = New System.Drawing.Size(79, 36)
+        Me.ezb.TabIndex = 452
+        Me.ezb.Text = ""
+        Me.ezb.UseVisualStyleBackColor = False
+        Me.ezb.Visible = False
         '
-        'TextBox19
+        'eyz
         '
-        Me.TextBox19.Location = New System.Drawing.Point(929, 96)
-        Me.TextBox19.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox19.Multiline = True
-        Me.TextBox19.Name = "TextBox19"
-        Me.TextBox19.Size = New System.Drawing.Size(282, 115)
-        Me.TextBox19.TabIndex = 453
-        Me.TextBox19.Text = resources.GetString("TextBox19.Text")
-        Me.TextBox19.Visible = False
+        Me.eyz.Location = New System.Drawing.Point(929, 96)
+        Me.eyz.Margin = New System.Windows.Forms.Padding(4)
+        Me.eyz.Multiline = True
+        Me.eyz.Name = "eyz"
+        Me.eyz.Size = New System.Drawing.Size(282, 115)
+        Me.eyz.TabIndex = 453
+        Me.eyz.Text = resources.GetString("eyz.Text")
+        Me.eyz.Visible = False
         '
-        'gvhvhjy
+        'esa
         '
-        Me.gvhvhjy.WorkerReportsProgress = True
-        Me.gvhvhjy.WorkerSupportsCancellation = True
+        Me.esa.WorkerReportsProgress = True
+        Me.esa.WorkerSupportsCancellation = True
         '
         'imgListView
         '
@@ -2673,160 +2689,160 @@ Partial Public Class Frmtrx
         Me.hffjhfjhg.WorkerReportsProgress = True
         Me.hffjhfjhg.WorkerSupportsCancellation = True
         '
-        'mhgcfghcg
+        'eza
         '
-        Me.mhgcfghcg.Location = New System.Drawing.Point(481, 127)
-        Me.mhgcfghcg.Margin = New System.Windows.Forms.Padding(4)
-        Me.mhgcfghcg.Name = "mhgcfghcg"
-        Me.mhgcfghcg.Size = New System.Drawing.Size(69, 28)
-        Me.mhgcfghcg.TabIndex = 462
-        Me.mhgcfghcg.Text = ""
-        Me.mhgcfghcg.UseVisualStyleBackColor = True
-        Me.mhgcfghcg.Visible = False
+        Me.eza.Location = New System.Drawing.Point(481, 127)
+        Me.eza.Margin = New System.Windows.Forms.Padding(4)
+        Me.eza.Name = "eza"
+        Me.eza.Size = New System.Drawing.Size(69, 28)
+        Me.eza.TabIndex = 462
+        Me.eza.Text = ""
+        Me.eza.UseVisualStyleBackColor = True
+        Me.eza.Visible = False
         '
-        'mnhgvhvm
+        'eup
         '
-        Me.mnhgvhvm.AutoSize = True
-        Me.mnhgvhvm.Location = New System.Drawing.Point(323, 30)
-        Me.mnhgvhvm.Margin = New System.Windows.Forms.Padding(4)
-        Me.mnhgvhvm.Name = "mnhgvhvm"
-        Me.mnhgvhvm.Size = New System.Drawing.Size(100, 21)
-        Me.mnhgvhvm.TabIndex = 463
-        Me.mnhgvhvm.Text = ""
-        Me.mnhgvhvm.UseVisualStyleBackColor = True
-        Me.mnhgvhvm.Visible = False
+        Me.eup.AutoSize = True
+        Me.eup.Location = New System.Drawing.Point(323, 30)
+        Me.eup.Margin = New System.Windows.Forms.Padding(4)
+        Me.eup.Name = "eup"
+        Me.eup.Size = New System.Drawing.Size(100, 21)
+        Me.eup.TabIndex = 463
+        Me.eup.Text = ""
+        Me.eup.UseVisualStyleBackColor = True
+        Me.eup.Visible = False
         '
-        'hjbvhvh
+        'fck
         '
-        Me.hjbvhvh.Location = New System.Drawing.Point(1231, -1)
-        Me.hjbvhvh.Margin = New System.Windows.Forms.Padding(4)
-        Me.hjbvhvh.Name = "hjbvhvh"
-        Me.hjbvhvh.Size = New System.Drawing.Size(132, 22)
-        Me.hjbvhvh.TabIndex = 464
-        Me.hjbvhvh.Text = ""
-        Me.hjbvhvh.Visible = False
+        Me.fck.Location = New System.Drawing.Point(1231, -1)
+        Me.fck.Margin = New System.Windows.Forms.Padding(4)
+        Me.fck.Name = "fck"
+        Me.fck.Size = New System.Drawing.Size(132, 22)
+        Me.fck.TabIndex = 464
+        Me.fck.Text = ""
+        Me.fck.Visible = False
         '
-        'vvhfvhgv
+        'fcl
         '
-        Me.vvhfvhgv.Location = New System.Drawing.Point(1231, 30)
-        Me.vvhfvhgv.Margin = New System.Windows.Forms.Padding(4)
-        Me.vvhfvhgv.Name = "vvhfvhgv"
-        Me.vvhfvhgv.Size = New System.Drawing.Size(132, 22)
-        Me.vvhfvhgv.TabIndex = 465
-        Me.vvhfvhgv.Text = ""
-        Me.vvhfvhgv.Visible = False
+        Me.fcl.Location = New System.Drawing.Point(1231, 30)
+        Me.fcl.Margin = New System.Windows.Forms.Padding(4)
+        Me.fcl.Name = "fcl"
+        Me.fcl.Size = New System.Drawing.Size(132, 22)
+        Me.fcl.TabIndex = 465
+        Me.fcl.Text = ""
+        Me.fcl.Visible = False
         '
-        'ghvgjh
+        'fcm
         '
-        Me.ghvgjh.Location = New System.Drawing.Point(1231, 62)
-        Me.ghvgjh.Margin = New System.Windows.Forms.Padding(4)
-        Me.ghvgjh.Name = "ghvgjh"
-        Me.ghvgjh.Size = New System.Drawing.Size(132, 22)
-        Me.ghvgjh.TabIndex = 466
-        Me.ghvgjh.Text = ""
-        Me.ghvgjh.Visible = False
+        Me.fcm.Location = New System.Drawing.Point(1231, 62)
+        Me.fcm.Margin = New System.Windows.Forms.Padding(4)
+        Me.fcm.Name = "fcm"
+        Me.fcm.Size = New System.Drawing.Size(132, 22)
+        Me.fcm.TabIndex = 466
+        Me.fcm.Text = ""
+        Me.fcm.Visible = False
         '
         'ghjgbhj
         '
         Me.ghjgbhj.WorkerReportsProgress = True
         Me.ghjgbhj.WorkerSupportsCancellation = True
         '
-        'otuyyoug
+        'eqo
         '
-        Me.otuyyoug.AutoSize = True
-        Me.otuyyoug.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.otuyyoug.ForeColor = System.Drawing.Color.White
-        Me.otuyyoug.Location = New System.Drawing.Point(475, 137)
-        Me.otuyyoug.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.otuyyoug.Name = "otuyyoug"
-        Me.otuyyoug.Size = New System.Drawing.Size(125, 25)
-        Me.otuyyoug.TabIndex = 468
-        Me.otuyyoug.Text = ""
-        Me.otuyyoug.Visible = False
+        Me.eqo.AutoSize = True
+        Me.eqo.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.eqo.ForeColor = System.Drawing.Color.White
+        Me.eqo.Location = New System.Drawing.Point(475, 137)
+        Me.eqo.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.eqo.Name = "eqo"
+        Me.eqo.Size = New System.Drawing.Size(125, 25)
+        Me.eqo.TabIndex = 468
+        Me.eqo.Text = ""
+        Me.eqo.Visible = False
         '
-        'khgfkfhfjyin
+        'equ
         '
-        Me.khgfkfhfjyin.DropDownHeight = 500
-        Me.khgfkfhfjyin.DropDownWidth = 100
-        Me.khgfkfhfjyin.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.khgfkfhfjyin.FormattingEnabled = True
-        Me.khgfkfhfjyin.IntegralHeight = False
-        Me.khgfkfhfjyin.ItemHeight = 25
-        Me.khgfkfhfjyin.Items.AddRange(New Object() {"1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "11", "12"})
-        Me.khgfkfhfjyin.Location = New System.Drawing.Point(595, 130)
-        Me.khgfkfhfjyin.Margin = New System.Windows.Forms.Padding(4)
-        Me.khgfkfhfjyin.Name = "khgfkfhfjyin"
-        Me.khgfkfhfjyin.Size = New System.Drawing.Size(85, 33)
-        Me.khgfkfhfjyin.TabIndex = 467
-        Me.khgfkfhfjyin.Text = "1"
-        Me.khgfkfhfjyin.Visible = False
+        Me.equ.DropDownHeight = 500
+        Me.equ.DropDownWidth = 100
+        Me.equ.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.equ.FormattingEnabled = True
+        Me.equ.IntegralHeight = False
+        Me.equ.ItemHeight = 25
+        Me.equ.Items.AddRange(New Object() {"1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "11", "12"})
+        Me.equ.Location = New System.Drawing.Point(595, 130)
+        Me.equ.Margin = New System.Windows.Forms.Padding(4)
+        Me.equ.Name = "equ"
+        Me.equ.Size = New System.Drawing.Size(85, 33)
+        Me.equ.TabIndex = 467
+        Me.equ.Text = "1"
+        Me.equ.Visible = False
         '
-        'cvjgvhjh
+        'exd
         '
-        Me.cvjgvhjh.Location = New System.Drawing.Point(573, 185)
-        Me.cvjgvhjh.Margin = New System.Windows.Forms.Padding(4)
-        Me.cvjgvhjh.Name = "cvjgvhjh"
-        Me.cvjgvhjh.Size = New System.Drawing.Size(132, 22)
-        Me.cvjgvhjh.TabIndex = 469
-        Me.cvjgvhjh.Text = ""
-        Me.cvjgvhjh.Visible = False
+        Me.exd.Location = New System.Drawing.Point(573, 185)
+        Me.exd.Margin = New System.Windows.Forms.Padding(4)
+        Me.exd.Name = "exd"
+        Me.exd.Size = New System.Drawing.Size(132, 22)
+        Me.exd.TabIndex = 469
+        Me.exd.Text = ""
+        Me.exd.Visible = False
         '
-        'cbuhbvjbcj
+        'exa
         '
-        Me.cbuhbvjbcj.Location = New System.Drawing.Point(508, 59)
-        Me.cbuhbvjbcj.Margin = New System.Windows.Forms.Padding(4)
-        Me.cbuhbvjbcj.Name = "cbuhbvjbcj"
-        Me.cbuhbvjbcj.Size = New System.Drawing.Size(157, 22)
-        Me.cbuhbvjbcj.TabIndex = 470
-        Me.cbuhbvjbcj.Visible = False
+        Me.exa.Location = New System.Drawing.Point(508, 59)
+        Me.exa.Margin = New System.Windows.Forms.Padding(4)
+        Me.exa.Name = "exa"
+        Me.exa.Size = New System.Drawing.Size(157, 22)
+        Me.exa.TabIndex = 470
+        Me.exa.Visible = False
         '
-        'jvhjbvhv
+        'ewu
         '
-        Me.jvhjbvhv.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.jvhjbvhv.Location = New System.Drawing.Point(479, 169)
-        Me.jvhjbvhv.Margin = New System.Windows.Forms.Padding(4)
-        Me.jvhjbvhv.MaxLength = 20
-        Me.jvhjbvhv.Name = "jvhjbvhv"
-        Me.jvhjbvhv.Size = New System.Drawing.Size(304, 30)
-        Me.jvhjbvhv.TabIndex = 471
-        Me.jvhjbvhv.Text = "0"
-        Me.jvhjbvhv.Visible = False
+        Me.ewu.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ewu.Location = New System.Drawing.Point(479, 169)
+        Me.ewu.Margin = New System.Windows.Forms.Padding(4)
+        Me.ewu.MaxLength = 20
+        Me.ewu.Name = "ewu"
+        Me.ewu.Size = New System.Drawing.Size(304, 30)
+        Me.ewu.TabIndex = 471
+        Me.ewu.Text = "0"
+        Me.ewu.Visible = False
         '
-        'nvhjvhvhvj
+        'ewt
         '
-        Me.nvhjvhvhvj.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.nvhjvhvhvj.Location = New System.Drawing.Point(481, 201)
-        Me.nvhjvhvhvj.Margin = New System.Windows.Forms.Padding(4)
-        Me.nvhjvhvhvj.MaxLength = 20
-        Me.nvhjvhvhvj.Name = "nvhjvhvhvj"
-        Me.nvhjvhvhvj.Size = New System.Drawing.Size(304, 30)
-        Me.nvhjvhvhvj.TabIndex = 472
-        Me.nvhjvhvhvj.Text = ""
-        Me.nvhjvhvhvj.Visible = False
+        Me.ewt.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ewt.Location = New System.Drawing.Point(481, 201)
+        Me.ewt.Margin = New System.Windows.Forms.Padding(4)
+        Me.ewt.MaxLength = 20
+        Me.ewt.Name = "ewt"
+        Me.ewt.Size = New System.Drawing.Size(304, 30)
+        Me.ewt.TabIndex = 472
+        Me.ewt.Text = ""
+        Me.ewt.Visible = False
         '
-        'tfyugyu
+        'exb
         '
-        Me.tfyugyu.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.tfyugyu.Location = New System.Drawing.Point(537, 94)
-        Me.tfyugyu.Margin = New System.Windows.Forms.Padding(4)
-        Me.tfyugyu.MaxLength = 20
-        Me.tfyugyu.Name = "tfyugyu"
-        Me.tfyugyu.Size = New System.Drawing.Size(239, 30)
-        Me.tfyugyu.TabIndex = 473
-        Me.tfyugyu.Visible = False
+        Me.exb.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.exb.Location = New System.Drawing.Point(537, 94)
+        Me.exb.Margin = New System.Windows.Forms.Padding(4)
+        Me.exb.MaxLength = 20
+        Me.exb.Name = "exb"
+        Me.exb.Size = New System.Drawing.Size(239, 30)
+        Me.exb.TabIndex = 473
+        Me.exb.Visible = False
         '
-        'upjgtyu
+        'exe
         '
-        Me.upjgtyu.AutoSize = True
-        Me.upjgtyu.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.upjgtyu.ForeColor = System.Drawing.Color.White
-        Me.upjgtyu.Location = New System.Drawing.Point(475, 96)
-        Me.upjgtyu.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.upjgtyu.Name = "upjgtyu"
-        Me.upjgtyu.Size = New System.Drawing.Size(60, 25)
-        Me.upjgtyu.TabIndex = 474
-        Me.upjgtyu.Text = ""
-        Me.upjgtyu.Visible = False
+        Me.exe.AutoSize = True
+        Me.exe.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.exe.ForeColor = System.Drawing.Color.White
+        Me.exe.Location = New System.Drawing.Point(475, 96)
+        Me.exe.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.exe.Name = "exe"
+        Me.exe.Size = New System.Drawing.Size(60, 25)
+        Me.exe.TabIndex = 474
+        Me.exe.Text = ""
+        Me.exe.Visible = False
         '
         'rtoy
         '
@@ -2842,176 +2858,176 @@ Partial Public Class Frmtrx
         Me.rtoy.UseVisualStyleBackColor = True
         Me.rtoy.Visible = False
         '
-        'vgjyoygo
+        'exf
         '
-        Me.vgjyoygo.Location = New System.Drawing.Point(1036, 194)
-        Me.vgjyoygo.Margin = New System.Windows.Forms.Padding(4)
-        Me.vgjyoygo.Name = "vgjyoygo"
-        Me.vgjyoygo.Size = New System.Drawing.Size(100, 28)
-        Me.vgjyoygo.TabIndex = 476
-        Me.vgjyoygo.Text = ""
-        Me.vgjyoygo.UseVisualStyleBackColor = True
-        Me.vgjyoygo.Visible = False
+        Me.exf.Location = New System.Drawing.Point(1036, 194)
+        Me.exf.Margin = New System.Windows.Forms.Padding(4)
+        Me.exf.Name = "exf"
+        Me.exf.Size = New System.Drawing.Size(100, 28)
+        Me.exf.TabIndex = 476
+        Me.exf.Text = ""
+        Me.exf.UseVisualStyleBackColor = True
+        Me.exf.Visible = False
         '
-        'tgjhjguip
+        'fcn
         '
-        Me.tgjhjguip.Location = New System.Drawing.Point(880, 208)
-        Me.tgjhjguip.Margin = New System.Windows.Forms.Padding(4)
-        Me.tgjhjguip.Name = "tgjhjguip"
-        Me.tgjhjguip.Size = New System.Drawing.Size(132, 22)
-        Me.tgjhjguip.TabIndex = 476
-        Me.tgjhjguip.Text = ""
-        Me.tgjhjguip.Visible = False
-        Me.tgjhjguip.WordWrap = False
+        Me.fcn.Location = New System.Drawing.Point(880, 208)
+        Me.fcn.Margin = New System.Windows.Forms.Padding(4)
+        Me.fcn.Name = "fcn"
+        Me.fcn.Size = New System.Drawing.Size(132, 22)
+        Me.fcn.TabIndex = 476
+        Me.fcn.Text = ""
+        Me.fcn.Visible = False
+        Me.fcn.WordWrap = False
         '
-        'gnyguojfg
+        'fcu
         '
-        Me.gnyguojfg.Location = New System.Drawing.Point(880, 177)
-        Me.gnyguojfg.Margin = New System.Windows.Forms.Padding(4)
-        Me.gnyguojfg.Name = "gnyguojfg"
-        Me.gnyguojfg.Size = New System.Drawing.Size(132, 22)
-        Me.gnyguojfg.TabIndex = 477
-        Me.gnyguojfg.Text = ""
-        Me.gnyguojfg.Visible = False
+        Me.fcu.Location = New System.Drawing.Point(880, 177)
+        Me.fcu.Margin = New System.Windows.Forms.Padding(4)
+        Me.fcu.Name = "fcu"
+        Me.fcu.Size = New System.Drawing.Size(132, 22)
+        Me.fcu.TabIndex = 477
+        Me.fcu.Text = ""
+        Me.fcu.Visible = False
         '
-        'tfytoygo
+        'fcv
         '
-        Me.tfytoygo.Location = New System.Drawing.Point(93, 5)
-        Me.tfytoygo.Margin = New System.Windows.Forms.Padding(4)
-        Me.tfytoygo.Name = "tfytoygo"
-        Me.tfytoygo.Size = New System.Drawing.Size(132, 22)
-        Me.tfytoygo.TabIndex = 478
-        Me.tfytoygo.Text = "00"
-        Me.tfytoygo.Visible = False
+        Me.fcv.Location = New System.Drawing.Point(93, 5)
+        Me.fcv.Margin = New System.Windows.Forms.Padding(4)
+        Me.fcv.Name = "fcv"
+        Me.fcv.Size = New System.Drawing.Size(132, 22)
+        Me.fcv.TabIndex = 478
+        Me.fcv.Text = "00"
+        Me.fcv.Visible = False
         '
-        'btxtr
+        'fcw
         '
-        Me.btxtr.Location = New System.Drawing.Point(111, 27)
-        Me.btxtr.Margin = New System.Windows.Forms.Padding(4)
-        Me.btxtr.Name = "btxtr"
-        Me.btxtr.Size = New System.Drawing.Size(132, 22)
-        Me.btxtr.TabIndex = 479
-        Me.btxtr.Text = ""
-        Me.btxtr.Visible = False
+        Me.fcw.Location = New System.Drawing.Point(111, 27)
+        Me.fcw.Margin = New System.Windows.Forms.Padding(4)
+        Me.fcw.Name = "fcw"
+        Me.fcw.Size = New System.Drawing.Size(132, 22)
+        Me.fcw.TabIndex = 479
+        Me.fcw.Text = ""
+        Me.fcw.Visible = False
         '
-        'rftyuvbguui
+        'fcx
         '
-        Me.rftyuvbguui.Location = New System.Drawing.Point(16, 26)
-        Me.rftyuvbguui.Margin = New System.Windows.Forms.Padding(4)
-        Me.rftyuvbguui.Name = "rftyuvbguui"
-        Me.rftyuvbguui.Size = New System.Drawing.Size(132, 22)
-        Me.rftyuvbguui.TabIndex = 481
-        Me.rftyuvbguui.Text = ""
-        Me.rftyuvbguui.Visible = False
+        Me.fcx.Location = New System.Drawing.Point(16, 26)
+        Me.fcx.Margin = New System.Windows.Forms.Padding(4)
+        Me.fcx.Name = "fcx"
+        Me.fcx.Size = New System.Drawing.Size(132, 22)
+        Me.fcx.TabIndex = 481
+        Me.fcx.Text = ""
+        Me.fcx.Visible = False
         '
-        'ftyuvguvhjo
+        'fcy
         '
-        Me.ftyuvguvhjo.Location = New System.Drawing.Point(13, -1)
-        Me.ftyuvguvhjo.Margin = New System.Windows.Forms.Padding(4)
-        Me.ftyuvguvhjo.Name = "ftyuvguvhjo"
-        Me.ftyuvguvhjo.Size = New System.Drawing.Size(132, 22)
-        Me.ftyuvguvhjo.TabIndex = 480
-        Me.ftyuvguvhjo.Text = ""
-        Me.ftyuvguvhjo.Visible = False
+        Me.fcy.Location = New System.Drawing.Point(13, -1)
+        Me.fcy.Margin = New System.Windows.Forms.Padding(4)
+        Me.fcy.Name = "fcy"
+        Me.fcy.Size = New System.Drawing.Size(132, 22)
+        Me.fcy.TabIndex = 480
+        Me.fcy.Text = ""
+        Me.fcy.Visible = False
         '
-        'ktfglbyity
+        'fcz
         '
-        Me.ktfglbyity.Location = New System.Drawing.Point(252, 32)
-        Me.ktfglbyity.Margin = New System.Windows.Forms.Padding(4)
-        Me.ktfglbyity.Name = "ktfglbyity"
-        Me.ktfglbyity.Size = New System.Drawing.Size(132, 22)
-        Me.ktfglbyity.TabIndex = 483
-        Me.ktfglbyity.Text = ""
-        Me.ktfglbyity.Visible = False
+        Me.fcz.Location = New System.Drawing.Point(252, 32)
+        Me.fcz.Margin = New System.Windows.Forms.Padding(4)
+        Me.fcz.Name = "fcz"
+        Me.fcz.Size = New System.Drawing.Size(132, 22)
+        Me.fcz.TabIndex = 483
+        Me.fcz.Text = ""
+        Me.fcz.Visible = False
         '
-        'besduf
+        'fda
         '
-        Me.besduf.Location = New System.Drawing.Point(252, 5)
-        Me.besduf.Margin = New System.Windows.Forms.Padding(4)
-        Me.besduf.Name = "besduf"
-        Me.besduf.Size = New System.Drawing.Size(132, 22)
-        Me.besduf.TabIndex = 482
-        Me.besduf.Text = "00"
-        Me.besduf.Visible = False
+        Me.fda.Location = New System.Drawing.Point(252, 5)
+        Me.fda.Margin = New System.Windows.Forms.Padding(4)
+        Me.fda.Name = "fda"
+        Me.fda.Size = New System.Drawing.Size(132, 22)
+        Me.fda.TabIndex = 482
+        Me.fda.Text = "00"
+        Me.fda.Visible = False
         '
-        'fhcddezfd
+        'fdd
         '
-        Me.fhcddezfd.Location = New System.Drawing.Point(491, 26)
-        Me.fhcddezfd.Margin = New System.Windows.Forms.Padding(4)
-        Me.fhcddezfd.Name = "fhcddezfd"
-        Me.fhcddezfd.Size = New System.Drawing.Size(132, 22)
-        Me.fhcddezfd.TabIndex = 485
-        Me.fhcddezfd.Text = ""
-        Me.fhcddezfd.Visible = False
+        Me.fdd.Location = New System.Drawing.Point(491, 26)
+        Me.fdd.Margin = New System.Windows.Forms.Padding(4)
+        Me.fdd.Name = "fdd"
+        Me.fdd.Size = New System.Drawing.Size(132, 22)
+        Me.fdd.TabIndex = 485
+        Me.fdd.Text = ""
+        Me.fdd.Visible = False
         '
-        'kjbrfeise
+        'fde
         '
-        Me.kjbrfeise.Location = New System.Drawing.Point(491, -1)
-        Me.kjbrfeise.Margin = New System.Windows.Forms.Padding(4)
-        Me.kjbrfeise.Name = "kjbrfeise"
-        Me.kjbrfeise.Size = New System.Drawing.Size(132, 22)
-        Me.kjbrfeise.TabIndex = 484
-        Me.kjbrfeise.Text = "00"
-        Me.kjbrfeise.Visible = False
+        Me.fde.Location = New System.Drawing.Point(491, -1)
+        Me.fde.Margin = New System.Windows.Forms.Padding(4)
+        Me.fde.Name = "fde"
+        Me.fde.Size = New System.Drawing.Size(132, 22)
+        Me.fde.TabIndex = 484
+        Me.fde.Text = "00"
+        Me.fde.Visible = False
         '
-        'kabseur
+        'fdf
         '
-        Me.kabseur.Location = New System.Drawing.Point(155, 57)
-        Me.kabseur.Margin = New System.Windows.Forms.Padding(4)
-        Me.kabseur.Name = "kabseur"
-        Me.kabseur.Size = New System.Drawing.Size(243, 22)
-        Me.kabseur.TabIndex = 477
-        Me.kabseur.Visible = False
+        Me.fdf.Location = New System.Drawing.Point(155, 57)
+        Me.fdf.Margin = New System.Windows.Forms.Padding(4)
+        Me.fdf.Name = "fdf"
+        Me.fdf.Size = New System.Drawing.Size(243, 22)
+        Me.fdf.TabIndex = 477
+        Me.fdf.Visible = False
         '
-        'dhruif
+        'fdg
         '
-        Me.dhruif.Location = New System.Drawing.Point(13, 57)
-        Me.dhruif.Margin = New System.Windows.Forms.Padding(4)
-        Me.dhruif.Name = "dhruif"
-        Me.dhruif.Size = New System.Drawing.Size(132, 22)
-        Me.dhruif.TabIndex = 470
-        Me.dhruif.Text = ""
-        Me.dhruif.Visible = False
+        Me.fdg.Location = New System.Drawing.Point(13, 57)
+        Me.fdg.Margin = New System.Windows.Forms.Padding(4)
+        Me.fdg.Name = "fdg"
+        Me.fdg.Size = New System.Drawing.Size(132, 22)
+        Me.fdg.TabIndex = 470
+        Me.fdg.Text = ""
+        Me.fdg.Visible = False
         '
-        'ldfhgyr
+        'fdh
         '
-        Me.ldfhgyr.Location = New System.Drawing.Point(735, 5)
-        Me.ldfhgyr.Margin = New System.Windows.Forms.Padding(4)
-        Me.ldfhgyr.Name = "ldfhgyr"
-        Me.ldfhgyr.Size = New System.Drawing.Size(185, 22)
-        Me.ldfhgyr.TabIndex = 486
-        Me.ldfhgyr.Text = ""
-        Me.ldfhgyr.Visible = False
+        Me.fdh.Location = New System.Drawing.Point(735, 5)
+        Me.fdh.Margin = New System.Windows.Forms.Padding(4)
+        Me.fdh.Name = "fdh"
+        Me.fdh.Size = New System.Drawing.Size(185, 22)
+        Me.fdh.TabIndex = 486
+        Me.fdh.Text = ""
+        Me.fdh.Visible = False
         '
-        'txaxxu
+        'fdi
         '
-        Me.txaxxu.Location = New System.Drawing.Point(735, 37)
-        Me.txaxxu.Margin = New System.Windows.Forms.Padding(4)
-        Me.txaxxu.Name = "txaxxu"
-        Me.txaxxu.Size = New System.Drawing.Size(185, 22)
-        Me.txaxxu.TabIndex = 487
-        Me.txaxxu.Text = ""
-        Me.txaxxu.Visible = False
+        Me.fdi.Location = New System.Drawing.Point(735, 37)
+        Me.fdi.Margin = New System.Windows.Forms.Padding(4)
+        Me.fdi.Name = "fdi"
+        Me.fdi.Size = New System.Drawing.Size(185, 22)
+        Me.fdi.TabIndex = 487
+        Me.fdi.Text = ""
+        Me.fdi.Visible = False
         '
-        'mbfilnkjniue
+        'ezc
         '
-        Me.mbfilnkjniue.Location = New System.Drawing.Point(929, 5)
-        Me.mbfilnkjniue.Margin = New System.Windows.Forms.Padding(4)
-        Me.mbfilnkjniue.Name = "mbfilnkjniue"
-        Me.mbfilnkjniue.Size = New System.Drawing.Size(185, 22)
-        Me.mbfilnkjniue.TabIndex = 488
-        Me.mbfilnkjniue.Text = ""
-        Me.mbfilnkjniue.Visible = False
+        Me.ezc.Location = New System.Drawing.Point(929, 5)
+        Me.ezc.Margin = New System.Windows.Forms.Padding(4)
+        Me.ezc.Name = "ezc"
+        Me.ezc.Size = New System.Drawing.Size(185, 22)
+        Me.ezc.TabIndex = 488
+        Me.ezc.Text = ""
+        Me.ezc.Visible = False
         '
-        'tfytbuguk
+        'ezd
         '
-        Me.tfytbuguk.Location = New System.Drawing.Point(929, 37)
-        Me.tfytbuguk.Margin = New System.Windows.Forms.Padding(4)
-        Me.tfytbuguk.Name = "tfytbuguk"
-        Me.tfytbuguk.Size = New System.Drawing.Size(185, 22)
-        Me.tfytbuguk.TabIndex = 489
-        Me.tfytbuguk.Text = ""
-        Me.tfytbuguk.Visible = False
+        Me.ezd.Location = New System.Drawing.Point(929, 37)
+        Me.ezd.Margin = New System.Windows.Forms.Padding(4)
+        Me.ezd.Name = "ezd"
+        Me.ezd.Size = New System.Drawing.Size(185, 22)
+        Me.ezd.TabIndex = 489
+        Me.ezd.Text = ""
+        Me.ezd.Visible = False
         '
         'twfiuyfgku
         '
@@ -3063,68 +3079,68 @@ Partial Public Class Frmtrx
         Me.TextBox22.TabIndex = 494
         Me.TextBox22.Visible = False
         '
-        'ComboBox2
+        'eqt
         '
-        Me.ComboBox2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.ComboBox2.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ComboBox2.FormattingEnabled = True
-        Me.ComboBox2.Items.AddRange(New Object() {"", "", "", "", "", "", "", "", ""})
-        Me.ComboBox2.Location = New System.Drawing.Point(593, 130)
-        Me.ComboBox2.Margin = New System.Windows.Forms.Padding(4)
-        Me.ComboBox2.Name = "ComboBox2"
-        Me.ComboBox2.Size = New System.Drawing.Size(284, 32)
-        Me.ComboBox2.TabIndex = 495
-        Me.ComboBox2.Visible = False
+        Me.eqt.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.eqt.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.eqt.FormattingEnabled = True
+        Me.eqt.Items.AddRange(New Object() {"", "", "", "", "", "", "", "", ""})
+        Me.eqt.Location = New System.Drawing.Point(593, 130)
+        Me.eqt.Margin = New System.Windows.Forms.Padding(4)
+        Me.eqt.Name = "eqt"
+        Me.eqt.Size = New System.Drawing.Size(284, 32)
+        Me.eqt.TabIndex = 495
+        Me.eqt.Visible = False
         '
-        'Label9
+        'eqv
         '
-        Me.Label9.AutoSize = True
-        Me.Label9.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label9.ForeColor = System.Drawing.Color.White
-        Me.Label9.Location = New System.Drawing.Point(483, 134)
-        Me.Label9.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label9.Name = "Label9"
-        Me.Label9.Size = New System.Drawing.Size(104, 25)
-        Me.Label9.TabIndex = 496
-        Me.Label9.Text = ""
-        Me.Label9.Visible = False
+        Me.eqv.AutoSize = True
+        Me.eqv.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.eqv.ForeColor = System.Drawing.Color.White
+        Me.eqv.Location = New System.Drawing.Point(483, 134)
+        Me.eqv.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.eqv.Name = "eqv"
+        Me.eqv.Size = New System.Drawing.Size(104, 25)
+        Me.eqv.TabIndex = 496
+        Me.eqv.Text = ""
+        Me.eqv.Visible = False
         '
-        'TextBox23
+        'eqs
         '
-        Me.TextBox23.Location = New System.Drawing.Point(711, 134)
-        Me.TextBox23.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox23.Name = "TextBox23"
-        Me.TextBox23.Size = New System.Drawing.Size(132, 22)
-        Me.TextBox23.TabIndex = 497
-        Me.TextBox23.Visible = False
+        Me.eqs.Location = New System.Drawing.Point(711, 134)
+        Me.eqs.Margin = New System.Windows.Forms.Padding(4)
+        Me.eqs.Name = "eqs"
+        Me.eqs.Size = New System.Drawing.Size(132, 22)
+        Me.eqs.TabIndex = 497
+        Me.eqs.Visible = False
         '
         'ttrusiri
         '
         Me.ttrusiri.WorkerReportsProgress = True
         Me.ttrusiri.WorkerSupportsCancellation = True
         '
-        'Panel2
+        'faq
         '
-        Me.Panel2.BackColor = System.Drawing.Color.GreenYellow
-        Me.Panel2.BackgroundImage = CType(resources.GetObject("Panel2.BackgroundImage"), System.Drawing.Image)
-        Me.Panel2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Panel2.Controls.Add(Me.utidydi)
-        Me.Panel2.Controls.Add(Me.tydud)
-        Me.Panel2.Controls.Add(Me.fwego)
-        Me.Panel2.Controls.Add(Me.eqreea)
-        Me.Panel2.Controls.Add(Me.grrgga)
-        Me.Panel2.Controls.Add(Me.qeqerq)
-        Me.Panel2.Controls.Add(Me.ipinu)
-        Me.Panel2.Controls.Add(Me.hjcyfyc)
-        Me.Panel2.Controls.Add(Me.yigvu)
-        Me.Panel2.Controls.Add(Me.gydguy)
-        Me.Panel2.Location = New System.Drawing.Point(505, 271)
-        Me.Panel2.Margin = New System.Windows.Forms.Padding(4)
-        Me.Panel2.Name = "Panel2"
-        Me.Panel2.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-        Me.Panel2.Size = New System.Drawing.Size(451, 232)
-        Me.Panel2.TabIndex = 499
-        Me.Panel2.Visible = False
+        Me.faq.BackColor = System.Drawing.Color.GreenYellow
+        Me.faq.BackgroundImage = CType(resources.GetObject("faq.BackgroundImage"), System.Drawing.Image)
+        Me.faq.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.faq.Controls.Add(Me.utidydi)
+        Me.faq.Controls.Add(Me.tydud)
+        Me.faq.Controls.Add(Me.fwego)
+        Me.faq.Controls.Add(Me.eqreea)
+        Me.faq.Controls.Add(Me.grrgga)
+        Me.faq.Controls.Add(Me.fbc)
+        Me.faq.Controls.Add(Me.fbd)
+        Me.faq.Controls.Add(Me.fbe)
+        Me.faq.Controls.Add(Me.fbf)
+        Me.faq.Controls.Add(Me.fbg)
+        Me.faq.Location = New System.Drawing.Point(505, 271)
+        Me.faq.Margin = New System.Windows.Forms.Padding(4)
+        Me.faq.Name = "faq"
+        Me.faq.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.faq.Size = New System.Drawing.Size(451, 232)
+        Me.faq.TabIndex = 499
+        Me.faq.Visible = False
         '
         'utidydi
         '
@@ -3173,7 +3189,7 @@ Partial Public Class Frmtrx
         'grrgga
         '
         Me.grrgga.CheckBoxes = True
-        Me.grrgga.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.vdseraf, Me.ewew, Me.gdgtd, Me.etyutej, Me.riertw, Me.sdesr})
+        Me.grrgga.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.vdseraf, Me.ewew, Me.fay, Me.faz, Me.fba, Me.fbb})
         Me.grrgga.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.grrgga.FullRowSelect = True
         Me.grrgga.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
@@ -3198,228 +3214,228 @@ Partial Public Class Frmtrx
         Me.ewew.Text = "TRXxx"
         Me.ewew.Width = 130
         '
-        'gdgtd
+        'fay
         '
-        Me.gdgtd.Text = "TRXxxIN"
-        Me.gdgtd.Width = 130
+        Me.fay.Text = "TRXxxIN"
+        Me.fay.Width = 130
         '
-        'etyutej
+        'faz
         '
-        Me.etyutej.Text = "REJECTCD"
-        Me.etyutej.Width = 111
+        Me.faz.Text = "REJECTCD"
+        Me.faz.Width = 111
         '
-        'riertw
+        'fba
         '
-        Me.riertw.Text = "STATUS"
-        Me.riertw.Width = 144
+        Me.fba.Text = "STATUS"
+        Me.fba.Width = 144
         '
-        'sdesr
+        'fbb
         '
-        Me.sdesr.Text = ""
+        Me.fbb.Text = ""
         '
-        'qeqerq
+        'fbc
         '
-        Me.qeqerq.AutoSize = True
-        Me.qeqerq.BackColor = System.Drawing.Color.Transparent
-        Me.qeqerq.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.qeqerq.ForeColor = System.Drawing.Color.Black
-        Me.qeqerq.Location = New System.Drawing.Point(55, 198)
-        Me.qeqerq.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.qeqerq.Name = "qeqerq"
-        Me.qeqerq.Size = New System.Drawing.Size(345, 20)
-        Me.qeqerq.TabIndex = 178
-        Me.qeqerq.Text = "Loading Data.....Pls close this message box"
+        Me.fbc.AutoSize = True
+        Me.fbc.BackColor = System.Drawing.Color.Transparent
+        Me.fbc.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fbc.ForeColor = System.Drawing.Color.Black
+        Me.fbc.Location = New System.Drawing.Point(55, 198)
+        Me.fbc.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.fbc.Name = "fbc"
+        Me.fbc.Size = New System.Drawing.Size(345, 20)
+        Me.fbc.TabIndex = 178
+        Me.fbc.Text = "Loading Data.....Pls close this message box"
         '
-        'ipinu
+        'fbd
         '
-        Me.ipinu.Location = New System.Drawing.Point(-1, 238)
-        Me.ipinu.Margin = New System.Windows.Forms.Padding(4)
-        Me.ipinu.Name = "ipinu"
-        Me.ipinu.Size = New System.Drawing.Size(600, 31)
-        Me.ipinu.Style = System.Windows.Forms.ProgressBarStyle.Continuous
-        Me.ipinu.TabIndex = 175
-        Me.ipinu.Visible = False
+        Me.fbd.Location = New System.Drawing.Point(-1, 238)
+        Me.fbd.Margin = New System.Windows.Forms.Padding(4)
+        Me.fbd.Name = "fbd"
+        Me.fbd.Size = New System.Drawing.Size(600, 31)
+        Me.fbd.Style = System.Windows.Forms.ProgressBarStyle.Continuous
+        Me.fbd.TabIndex = 175
+        Me.fbd.Visible = False
         '
-        'hjcyfyc
+        'fbe
         '
-        Me.hjcyfyc.AutoSize = True
-        Me.hjcyfyc.BackColor = System.Drawing.Color.Black
-        Me.hjcyfyc.ForeColor = System.Drawing.Color.White
-        Me.hjcyfyc.Location = New System.Drawing.Point(408, 238)
-        Me.hjcyfyc.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.hjcyfyc.Name = "hjcyfyc"
-        Me.hjcyfyc.Size = New System.Drawing.Size(51, 17)
-        Me.hjcyfyc.TabIndex = 184
-        Me.hjcyfyc.Text = "Copy"
-        Me.hjcyfyc.Visible = False
+        Me.fbe.AutoSize = True
+        Me.fbe.BackColor = System.Drawing.Color.Black
+        Me.fbe.ForeColor = System.Drawing.Color.White
+        Me.fbe.Location = New System.Drawing.Point(408, 238)
+        Me.fbe.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.fbe.Name = "fbe"
+        Me.fbe.Size = New System.Drawing.Size(51, 17)
+        Me.fbe.TabIndex = 184
+        Me.fbe.Text = "Copy"
+        Me.fbe.Visible = False
         '
-        'yigvu
+        'fbf
         '
-        Me.yigvu.BackgroundImage = CType(resources.GetObject("yigvu.BackgroundImage"), System.Drawing.Image)
-        Me.yigvu.Location = New System.Drawing.Point(8, 7)
-        Me.yigvu.Margin = New System.Windows.Forms.Padding(4)
-        Me.yigvu.Name = "yigvu"
-        Me.yigvu.Size = New System.Drawing.Size(423, 187)
-        Me.yigvu.TabIndex = 189
-        Me.yigvu.TabStop = False
-        Me.yigvu.Visible = False
+        Me.fbf.BackgroundImage = CType(resources.GetObject("fbf.BackgroundImage"), System.Drawing.Image)
+        Me.fbf.Location = New System.Drawing.Point(8, 7)
+        Me.fbf.Margin = New System.Windows.Forms.Padding(4)
+        Me.fbf.Name = "fbf"
+        Me.fbf.Size = New System.Drawing.Size(423, 187)
+        Me.fbf.TabIndex = 189
+        Me.fbf.TabStop = False
+        Me.fbf.Visible = False
         '
-        'gydguy
+        'fbg
         '
-        Me.gydguy.BackColor = System.Drawing.Color.White
-        Me.gydguy.CheckBoxes = True
-        Me.gydguy.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.auidu, Me.fdfjhf, Me.iotuuyp, Me.nmfghngg, Me.iyiuyyhd, Me.jhvjbhv})
-        Me.gydguy.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gydguy.ForeColor = System.Drawing.Color.Black
-        Me.gydguy.FullRowSelect = True
-        Me.gydguy.GridLines = True
-        Me.gydguy.HideSelection = False
-        Me.gydguy.Location = New System.Drawing.Point(-316, 183)
-        Me.gydguy.Margin = New System.Windows.Forms.Padding(4)
-        Me.gydguy.Name = "gydguy"
-        Me.gydguy.Size = New System.Drawing.Size(785, 168)
-        Me.gydguy.TabIndex = 482
-        Me.gydguy.UseCompatibleStateImageBehavior = False
-        Me.gydguy.View = System.Windows.Forms.View.Details
-        Me.gydguy.Visible = False
+        Me.fbg.BackColor = System.Drawing.Color.White
+        Me.fbg.CheckBoxes = True
+        Me.fbg.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.fbh, Me.fbi, Me.fbj, Me.fbk, Me.fbl, Me.fbm})
+        Me.fbg.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fbg.ForeColor = System.Drawing.Color.Black
+        Me.fbg.FullRowSelect = True
+        Me.fbg.GridLines = True
+        Me.fbg.HideSelection = False
+        Me.fbg.Location = New System.Drawing.Point(-316, 183)
+        Me.fbg.Margin = New System.Windows.Forms.Padding(4)
+        Me.fbg.Name = "fbg"
+        Me.fbg.Size = New System.Drawing.Size(785, 168)
+        Me.fbg.TabIndex = 482
+        Me.fbg.UseCompatibleStateImageBehavior = False
+        Me.fbg.View = System.Windows.Forms.View.Details
+        Me.fbg.Visible = False
         '
-        'auidu
+        'fbh
         '
-        Me.auidu.Text = "No"
-        Me.auidu.Width = 10
+        Me.fbh.Text = "No"
+        Me.fbh.Width = 10
         '
-        'fdfjhf
+        'fbi
         '
-        Me.fdfjhf.Text = "SESSION"
-        Me.fdfjhf.Width = 103
+        Me.fbi.Text = "SESSION"
+        Me.fbi.Width = 103
         '
-        'iotuuyp
+        'fbj
         '
-        Me.iotuuyp.Text = "USER NAME"
-        Me.iotuuyp.Width = 200
+        Me.fbj.Text = "USER NAME"
+        Me.fbj.Width = 200
         '
-        'nmfghngg
+        'fbk
         '
-        Me.nmfghngg.Text = "BRANCH NAME"
+        Me.fbk.Text = "BRANCH NAME"
         '
-        'iyiuyyhd
+        'fbl
         '
-        Me.iyiuyyhd.Text = "BRN"
+        Me.fbl.Text = "BRN"
         '
-        'jhvjbhv
+        'fbm
         '
-        Me.jhvjbhv.Text = "LOG IN DATE/TIME"
+        Me.fbm.Text = "LOG IN DATE/TIME"
         '
-        'djhg
+        'fcq
         '
-        Me.djhg.BackColor = System.Drawing.Color.Lime
-        Me.djhg.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.djhg.Controls.Add(Me.Button8)
-        Me.djhg.Controls.Add(Me.tuytfgtjyf)
-        Me.djhg.Controls.Add(Me.vjghjfyujy)
-        Me.djhg.Controls.Add(Me.cfgysf)
-        Me.djhg.Location = New System.Drawing.Point(995, 215)
-        Me.djhg.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
-        Me.djhg.Name = "djhg"
-        Me.djhg.Size = New System.Drawing.Size(31, 49)
-        Me.djhg.TabIndex = 500
+        Me.fcq.BackColor = System.Drawing.Color.Lime
+        Me.fcq.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.fcq.Controls.Add(Me.fbs)
+        Me.fcq.Controls.Add(Me.fcr)
+        Me.fcq.Controls.Add(Me.fcs)
+        Me.fcq.Controls.Add(Me.fct)
+        Me.fcq.Location = New System.Drawing.Point(995, 215)
+        Me.fcq.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
+        Me.fcq.Name = "fcq"
+        Me.fcq.Size = New System.Drawing.Size(31, 49)
+        Me.fcq.TabIndex = 500
         '
-        'tuytfgtjyf
+        'fcr
         '
-        Me.tuytfgtjyf.BackColor = System.Drawing.Color.Red
-        Me.tuytfgtjyf.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.tuytfgtjyf.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.2!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.tuytfgtjyf.ForeColor = System.Drawing.Color.White
-        Me.tuytfgtjyf.Location = New System.Drawing.Point(219, 2)
-        Me.tuytfgtjyf.Margin = New System.Windows.Forms.Padding(4)
-        Me.tuytfgtjyf.Name = "tuytfgtjyf"
-        Me.tuytfgtjyf.Size = New System.Drawing.Size(27, 46)
-        Me.tuytfgtjyf.TabIndex = 501
-        Me.tuytfgtjyf.Text = "<"
-        Me.tuytfgtjyf.UseVisualStyleBackColor = False
+        Me.fcr.BackColor = System.Drawing.Color.Red
+        Me.fcr.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.fcr.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.2!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fcr.ForeColor = System.Drawing.Color.White
+        Me.fcr.Location = New System.Drawing.Point(219, 2)
+        Me.fcr.Margin = New System.Windows.Forms.Padding(4)
+        Me.fcr.Name = "fcr"
+        Me.fcr.Size = New System.Drawing.Size(27, 46)
+        Me.fcr.TabIndex = 501
+        Me.fcr.Text = "<"
+        Me.fcr.UseVisualStyleBackColor = False
         '
-        'vjghjfyujy
+        'fcs
         '
-        Me.vjghjfyujy.BackColor = System.Drawing.Color.OrangeRed
-        Me.vjghjfyujy.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.vjghjfyujy.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.2!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.vjghjfyujy.ForeColor = System.Drawing.Color.White
-        Me.vjghjfyujy.Location = New System.Drawing.Point(1, 1)
-        Me.vjghjfyujy.Margin = New System.Windows.Forms.Padding(4)
-        Me.vjghjfyujy.Name = "vjghjfyujy"
-        Me.vjghjfyujy.Size = New System.Drawing.Size(28, 43)
-        Me.vjghjfyujy.TabIndex = 465
-        Me.vjghjfyujy.Text = ">"
-        Me.vjghjfyujy.UseVisualStyleBackColor = False
+        Me.fcs.BackColor = System.Drawing.Color.OrangeRed
+        Me.fcs.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.fcs.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.2!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fcs.ForeColor = System.Drawing.Color.White
+        Me.fcs.Location = New System.Drawing.Point(1, 1)
+        Me.fcs.Margin = New System.Windows.Forms.Padding(4)
+        Me.fcs.Name = "fcs"
+        Me.fcs.Size = New System.Drawing.Size(28, 43)
+        Me.fcs.TabIndex = 465
+        Me.fcs.Text = ">"
+        Me.fcs.UseVisualStyleBackColor = False
         '
-        'cfgysf
+        'fct
         '
-        Me.cfgysf.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.8!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cfgysf.Location = New System.Drawing.Point(8, 2)
-        Me.cfgysf.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
-        Me.cfgysf.Name = "cfgysf"
-        Me.cfgysf.Size = New System.Drawing.Size(103, 42)
-        Me.cfgysf.TabIndex = 449
-        Me.cfgysf.Text = "2"
-        Me.cfgysf.UseVisualStyleBackColor = True
+        Me.fct.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.8!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fct.Location = New System.Drawing.Point(8, 2)
+        Me.fct.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
+        Me.fct.Name = "fct"
+        Me.fct.Size = New System.Drawing.Size(103, 42)
+        Me.fct.TabIndex = 449
+        Me.fct.Text = "2"
+        Me.fct.UseVisualStyleBackColor = True
         '
-        'eqwew
+        'fdb
         '
-        Me.eqwew.ContainerControl = Me
+        Me.fdb.ContainerControl = Me
         '
-        'fdjhcfg
+        'fdc
         '
-        Me.fdjhcfg.Location = New System.Drawing.Point(653, 25)
-        Me.fdjhcfg.Name = "fdjhcfg"
-        Me.fdjhcfg.Size = New System.Drawing.Size(75, 23)
-        Me.fdjhcfg.TabIndex = 501
-        Me.fdjhcfg.Text = "Button1"
-        Me.fdjhcfg.UseVisualStyleBackColor = True
-        Me.fdjhcfg.Visible = False
+        Me.fdc.Location = New System.Drawing.Point(653, 25)
+        Me.fdc.Name = "fdc"
+        Me.fdc.Size = New System.Drawing.Size(75, 23)
+        Me.fdc.TabIndex = 501
+        Me.fdc.Text = "fcp"
+        Me.fdc.UseVisualStyleBackColor = True
+        Me.fdc.Visible = False
         '
-        'iuyfuytibiu
+        'fdj
         '
-        Me.iuyfuytibiu.Location = New System.Drawing.Point(882, 86)
-        Me.iuyfuytibiu.Name = "iuyfuytibiu"
-        Me.iuyfuytibiu.Size = New System.Drawing.Size(100, 22)
-        Me.iuyfuytibiu.TabIndex = 502
-        Me.iuyfuytibiu.Visible = False
+        Me.fdj.Location = New System.Drawing.Point(882, 86)
+        Me.fdj.Name = "fdj"
+        Me.fdj.Size = New System.Drawing.Size(100, 22)
+        Me.fdj.TabIndex = 502
+        Me.fdj.Visible = False
         '
-        'ghfhgyfh
+        'fdk
         '
-        Me.ghfhgyfh.Location = New System.Drawing.Point(1119, 170)
-        Me.ghfhgyfh.Name = "ghfhgyfh"
-        Me.ghfhgyfh.Size = New System.Drawing.Size(75, 23)
-        Me.ghfhgyfh.TabIndex = 503
-        Me.ghfhgyfh.Text = "Button2"
-        Me.ghfhgyfh.UseVisualStyleBackColor = True
-        Me.ghfhgyfh.Visible = False
+        Me.fdk.Location = New System.Drawing.Point(1119, 170)
+        Me.fdk.Name = "fdk"
+        Me.fdk.Size = New System.Drawing.Size(75, 23)
+        Me.fdk.TabIndex = 503
+        Me.fdk.Text = "fcb"
+        Me.fdk.UseVisualStyleBackColor = True
+        Me.fdk.Visible = False
         '
-        'ytfutyu
+        'fdl
         '
-        Me.ytfutyu.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.ytfutyu.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ytfutyu.FormattingEnabled = True
-        Me.ytfutyu.Items.AddRange(New Object() {"All", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "11", "12"})
-        Me.ytfutyu.Location = New System.Drawing.Point(577, 129)
-        Me.ytfutyu.Margin = New System.Windows.Forms.Padding(4)
-        Me.ytfutyu.Name = "ytfutyu"
-        Me.ytfutyu.Size = New System.Drawing.Size(284, 32)
-        Me.ytfutyu.TabIndex = 509
-        Me.ytfutyu.Visible = False
+        Me.fdl.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.fdl.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fdl.FormattingEnabled = True
+        Me.fdl.Items.AddRange(New Object() {"All", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "11", "12"})
+        Me.fdl.Location = New System.Drawing.Point(577, 129)
+        Me.fdl.Margin = New System.Windows.Forms.Padding(4)
+        Me.fdl.Name = "fdl"
+        Me.fdl.Size = New System.Drawing.Size(284, 32)
+        Me.fdl.TabIndex = 509
+        Me.fdl.Visible = False
         '
-        'ytuyg
+        'fdm
         '
-        Me.ytuyg.AutoSize = True
-        Me.ytuyg.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ytuyg.ForeColor = System.Drawing.Color.White
-        Me.ytuyg.Location = New System.Drawing.Point(478, 132)
-        Me.ytuyg.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.ytuyg.Name = "ytuyg"
-        Me.ytuyg.Size = New System.Drawing.Size(99, 25)
-        Me.ytuyg.TabIndex = 508
-        Me.ytuyg.Text = "MONTH: "
-        Me.ytuyg.Visible = False
+        Me.fdm.AutoSize = True
+        Me.fdm.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fdm.ForeColor = System.Drawing.Color.White
+        Me.fdm.Location = New System.Drawing.Point(478, 132)
+        Me.fdm.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.fdm.Name = "fdm"
+        Me.fdm.Size = New System.Drawing.Size(99, 25)
+        Me.fdm.TabIndex = 508
+        Me.fdm.Text = "MONTH: "
+        Me.fdm.Visible = False
         '
         'Frmtrx
         '
@@ -3430,61 +3446,61 @@ Partial Public Class Frmtrx
         Me.BackgroundImage = CType(resources.GetObject("$this.BackgroundImage"), System.Drawing.Image)
         Me.ClientSize = New System.Drawing.Size(1222, 731)
         Me.ControlBox = False
-        Me.Controls.Add(Me.ytfutyu)
-        Me.Controls.Add(Me.ytuyg)
-        Me.Controls.Add(Me.ghfhgyfh)
-        Me.Controls.Add(Me.iuyfuytibiu)
-        Me.Controls.Add(Me.fdjhcfg)
-        Me.Controls.Add(Me.djhg)
-        Me.Controls.Add(Me.Panel2)
-        Me.Controls.Add(Me.TextBox23)
-        Me.Controls.Add(Me.Label9)
-        Me.Controls.Add(Me.ComboBox2)
+        Me.Controls.Add(Me.fdl)
+        Me.Controls.Add(Me.fdm)
+        Me.Controls.Add(Me.fdk)
+        Me.Controls.Add(Me.fdj)
+        Me.Controls.Add(Me.fdc)
+        Me.Controls.Add(Me.fcq)
+        Me.Controls.Add(Me.faq)
+        Me.Controls.Add(Me.eqs)
+        Me.Controls.Add(Me.eqv)
+        Me.Controls.Add(Me.eqt)
         Me.Controls.Add(Me.TextBox22)
         Me.Controls.Add(Me.TextBox21)
         Me.Controls.Add(Me.TextBox20)
         Me.Controls.Add(Me.bfuygkjh)
         Me.Controls.Add(Me.twfiuyfgku)
-        Me.Controls.Add(Me.tfytbuguk)
-        Me.Controls.Add(Me.mbfilnkjniue)
-        Me.Controls.Add(Me.txaxxu)
-        Me.Controls.Add(Me.ldfhgyr)
-        Me.Controls.Add(Me.dhruif)
-        Me.Controls.Add(Me.kabseur)
-        Me.Controls.Add(Me.fhcddezfd)
-        Me.Controls.Add(Me.kjbrfeise)
-        Me.Controls.Add(Me.ktfglbyity)
-        Me.Controls.Add(Me.besduf)
-        Me.Controls.Add(Me.rftyuvbguui)
-        Me.Controls.Add(Me.ftyuvguvhjo)
-        Me.Controls.Add(Me.btxtr)
-        Me.Controls.Add(Me.tfytoygo)
-        Me.Controls.Add(Me.vgjyoygo)
-        Me.Controls.Add(Me.gnyguojfg)
-        Me.Controls.Add(Me.tgjhjguip)
+        Me.Controls.Add(Me.ezd)
+        Me.Controls.Add(Me.ezc)
+        Me.Controls.Add(Me.fdi)
+        Me.Controls.Add(Me.fdh)
+        Me.Controls.Add(Me.fdg)
+        Me.Controls.Add(Me.fdf)
+        Me.Controls.Add(Me.fdd)
+        Me.Controls.Add(Me.fde)
+        Me.Controls.Add(Me.fcz)
+        Me.Controls.Add(Me.fda)
+        Me.Controls.Add(Me.fcx)
+        Me.Controls.Add(Me.fcy)
+        Me.Controls.Add(Me.fcw)
+        Me.Controls.Add(Me.fcv)
+        Me.Controls.Add(Me.exf)
+        Me.Controls.Add(Me.fcu)
+        Me.Controls.Add(Me.fcn)
         Me.Controls.Add(Me.rtoy)
-        Me.Controls.Add(Me.upjgtyu)
-        Me.Controls.Add(Me.tfyugyu)
-        Me.Controls.Add(Me.nvhjvhvhvj)
-        Me.Controls.Add(Me.jvhjbvhv)
-        Me.Controls.Add(Me.cbuhbvjbcj)
-        Me.Controls.Add(Me.cvjgvhjh)
-        Me.Controls.Add(Me.otuyyoug)
-        Me.Controls.Add(Me.khgfkfhfjyin)
-        Me.Controls.Add(Me.ghvgjh)
-        Me.Controls.Add(Me.vvhfvhgv)
-        Me.Controls.Add(Me.hjbvhvh)
-        Me.Controls.Add(Me.mnhgvhvm)
-        Me.Controls.Add(Me.mhgcfghcg)
-        Me.Controls.Add(Me.TextBox19)
-        Me.Controls.Add(Me.Button9)
+        Me.Controls.Add(Me.exe)
+        Me.Controls.Add(Me.exb)
+        Me.Controls.Add(Me.ewt)
+        Me.Controls.Add(Me.ewu)
+        Me.Controls.Add(Me.exa)
+        Me.Controls.Add(Me.exd)
+        Me.Controls.Add(Me.eqo)
+        Me.Controls.Add(Me.equ)
+        Me.Controls.Add(Me.fcm)
+        Me.Controls.Add(Me.fcl)
+        Me.Controls.Add(Me.fck)
+        Me.Controls.Add(Me.eup)
+        Me.Controls.Add(Me.eza)
+        Me.Controls.Add(Me.eyz)
+        Me.Controls.Add(Me.ezb)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.guhjgfhg)
-        Me.Controls.Add(Me.uygfgzlk)
-        Me.Controls.Add(Me.iuyfugny)
-        Me.Controls.Add(Me.glfgjgvj)
+        Me.Controls.Add(Me.eqa)
+        Me.Controls.Add(Me.eqb)
+        Me.Controls.Add(Me.eqc)
         Me.Controls.Add(Me.vhdufuys)
-        Me.Controls.Add(Me.giygyyfg)
+        Me.Controls.Add(Me.eqe)
         Me.Controls.Add(Me.ggghjfgy)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Margin = New System.Windows.Forms.Padding(4)
@@ -3494,7 +3510,7 @@ Partial Public Class Frmtrx
         Me.guhjgfhg.ResumeLayout(False)
         Me.rdgrdgr.ResumeLayout(False)
         Me.rdgrdgr.PerformLayout()
-        Me.mvbvhvj.ResumeLayout(False)
+        Me.fbz.ResumeLayout(False)
         Me.ewruygy.ResumeLayout(False)
         Me.ewruygy.PerformLayout()
         Me.ctxDel.ResumeLayout(False)
@@ -3502,14 +3518,298 @@ Partial Public Class Frmtrx
         Me.yfjgvikgh.PerformLayout()
         Me.Panel1.ResumeLayout(False)
         Me.Panel1.PerformLayout()
-        Me.Panel2.ResumeLayout(False)
-        Me.Panel2.PerformLayout()
+        Me.faq.ResumeLayout(False)
+        Me.faq.PerformLayout()
         CType(Me.eqreea, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.yigvu, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.djhg.ResumeLayout(False)
-        CType(Me.eqwew, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.fbf, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.fcq.ResumeLayout(False)
+        CType(Me.fdb, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents eqa As System.Windows.Forms.Label
+    Friend WithEvents eqb As System.Windows.Forms.TextBox
+    Friend WithEvents eqc As System.Windows.Forms.ComboBox
+    Friend WithEvents vhdufuys As System.Windows.Forms.Label
+    Friend WithEvents eqe As System.Windows.Forms.ComboBox
+    Friend WithEvents ggghjfgy As System.Windows.Forms.Label
+    Friend WithEvents guhjgfhg As System.Windows.Forms.TabControl
+    Friend WithEvents rdgrdgr As System.Windows.Forms.TabPage
+    Friend WithEvents erd As System.Windows.Forms.TextBox
+    Friend WithEvents erf As System.Windows.Forms.TextBox
+    Friend WithEvents erj As System.Windows.Forms.TextBox
+    Friend WithEvents ert As System.Windows.Forms.TextBox
+    Friend WithEvents erv As System.Windows.Forms.TextBox
+    Friend WithEvents erw As System.Windows.Forms.TextBox
+    Friend WithEvents erx As System.Windows.Forms.TextBox
+    Friend WithEvents ery As System.Windows.Forms.TextBox
+    Friend WithEvents gbvhjvjh As System.Windows.Forms.Button
+    Friend WithEvents erz As System.Windows.Forms.TextBox
+    Friend WithEvents esb As System.Windows.Forms.TextBox
+    Friend WithEvents esc As System.Windows.Forms.TextBox
+    Friend WithEvents esd As System.Windows.Forms.TextBox
+    Friend WithEvents adas As System.Windows.Forms.Label
+    Friend WithEvents eqwd As System.Windows.Forms.Label
+    Friend WithEvents esf As System.Windows.Forms.TextBox
+    Friend WithEvents esi As System.Windows.Forms.TextBox
+    Friend WithEvents esm As System.Windows.Forms.TextBox
+    Friend WithEvents eti As System.Windows.Forms.TextBox
+    Friend WithEvents etm As System.Windows.Forms.TextBox
+    Friend WithEvents eub As System.Windows.Forms.TextBox
+    Friend WithEvents uguhguoh As System.Windows.Forms.Button
+    Friend WithEvents euc As System.Windows.Forms.TextBox
+    Friend WithEvents eud As System.Windows.Forms.TextBox
+    Friend WithEvents eue As System.Windows.Forms.TextBox
+    Friend WithEvents euf As System.Windows.Forms.TextBox
+    Friend WithEvents eul As System.Windows.Forms.TextBox
+    Friend WithEvents eun As System.Windows.Forms.TextBox
+    Friend WithEvents nvbvhgv As System.Windows.Forms.Button
+    Friend WithEvents euo As System.Windows.Forms.TextBox
+    Friend WithEvents rguyfouchgy As System.Windows.Forms.Label
+    Friend WithEvents vhkgbvhj As System.Windows.Forms.Label
+    Friend WithEvents euu As System.Windows.Forms.TextBox
+    Friend WithEvents ewv As System.Windows.Forms.TextBox
+    Friend WithEvents eww As System.Windows.Forms.TextBox
+    Friend WithEvents ewx As System.Windows.Forms.TextBox
+    Friend WithEvents ewy As System.Windows.Forms.TextBox
+    Friend WithEvents ewz As System.Windows.Forms.TextBox
+    Friend WithEvents exi As System.Windows.Forms.TextBox
+    Friend WithEvents exj As System.Windows.Forms.TextBox
+    Friend WithEvents exk As System.Windows.Forms.TextBox
+    Friend WithEvents ers As System.Windows.Forms.TextBox
+    Friend WithEvents exo As System.Windows.Forms.TextBox
+    Friend WithEvents exp As System.Windows.Forms.TextBox
+    Friend WithEvents exq As System.Windows.Forms.TextBox
+    Friend WithEvents exr As System.Windows.Forms.TextBox
+    Friend WithEvents exs As System.Windows.Forms.TextBox
+    Friend WithEvents ext As System.Windows.Forms.TextBox
+    Friend WithEvents exu As System.Windows.Forms.TextBox
+    Friend WithEvents exv As System.Windows.Forms.TextBox
+    Friend WithEvents exw As System.Windows.Forms.TextBox
+    Friend WithEvents exy As System.Windows.Forms.TextBox
+    Friend WithEvents exz As System.Windows.Forms.TextBox
+    Friend WithEvents vuefogh As System.Windows.Forms.ListView
+    Friend WithEvents hgfybvgy As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chgvgjg As System.Windows.Forms.ColumnHeader
+    Friend WithEvents xfhguyhnoi As System.Windows.Forms.ColumnHeader
+    Friend WithEvents eyb As System.Windows.Forms.TextBox
+    Friend WithEvents eyc As System.Windows.Forms.TextBox
+    Friend WithEvents eyd As System.Windows.Forms.TextBox
+    Friend WithEvents eye As System.Windows.Forms.TextBox
+    Friend WithEvents esn As System.Windows.Forms.ListView
+    Friend WithEvents cgvuygvoij As System.Windows.Forms.ColumnHeader
+    Friend WithEvents VHYFYG As System.Windows.Forms.ColumnHeader
+    Friend WithEvents fxhjgkiuhvij As System.Windows.Forms.ColumnHeader
+    Friend WithEvents xfyguyguj As System.Windows.Forms.ColumnHeader
+    Friend WithEvents cimuivh As System.Windows.Forms.ColumnHeader
+    Friend WithEvents vhvkuvj As System.Windows.Forms.ColumnHeader
+    Friend WithEvents vyfgvjvw As System.Windows.Forms.ColumnHeader
+    Friend WithEvents gfycgjhvjh As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ufygugyf As System.Windows.Forms.ColumnHeader
+    Friend WithEvents fdtfuhu As System.Windows.Forms.ColumnHeader
+    Friend WithEvents fgyvghjvg As System.Windows.Forms.ColumnHeader
+    Friend WithEvents cyhggvj As System.Windows.Forms.ColumnHeader
+    Friend WithEvents vfjgh As System.Windows.Forms.ColumnHeader
+    Friend WithEvents hgcyguyg As System.Windows.Forms.ColumnHeader
+    Friend WithEvents gjhkggy As System.Windows.Forms.ColumnHeader
+    Friend WithEvents fchgyguhnoi As System.Windows.Forms.ColumnHeader
+    Friend WithEvents vhgkfdiyguoi As System.Windows.Forms.ColumnHeader
+    Friend WithEvents gnuohiu As System.Windows.Forms.ColumnHeader
+    Friend WithEvents gyufgvjhb As System.Windows.Forms.ColumnHeader
+    Friend WithEvents gftyvuoybiu As System.Windows.Forms.ColumnHeader
+    Friend WithEvents rguoyuyob As System.Windows.Forms.Label
+    Friend WithEvents eyf As System.Windows.Forms.TextBox
+    Friend WithEvents eux As System.Windows.Forms.ListView
+    Friend WithEvents rgcyufiu As System.Windows.Forms.ColumnHeader
+    Friend WithEvents zzz As System.Windows.Forms.ColumnHeader
+    Friend WithEvents xxx As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CCC As System.Windows.Forms.ColumnHeader
+    Friend WithEvents KKK As System.Windows.Forms.ColumnHeader
+    Friend WithEvents JJJ As System.Windows.Forms.ColumnHeader
+    Friend WithEvents FTYUGKBUHI As System.Windows.Forms.ColumnHeader
+    Friend WithEvents NVJHVBJHGV As System.Windows.Forms.ColumnHeader
+    Friend WithEvents jbgvguy As System.Windows.Forms.ColumnHeader
+    Friend WithEvents MHGfc As System.Windows.Forms.ColumnHeader
+    Friend WithEvents JGV As System.Windows.Forms.ColumnHeader
+    Friend WithEvents NMBHGVJG As System.Windows.Forms.ColumnHeader
+    Friend WithEvents VHKHFJVK As System.Windows.Forms.ColumnHeader
+    Friend WithEvents NCHVJVJHV As System.Windows.Forms.ColumnHeader
+    Friend WithEvents NFBMJVKG As System.Windows.Forms.ColumnHeader
+    Friend WithEvents NMJHFVJVG As System.Windows.Forms.ColumnHeader
+    Friend WithEvents hgfybiu As System.Windows.Forms.ColumnHeader
+    Friend WithEvents jgugyu As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents nvhguoyogn As System.Windows.Forms.Label
+    Friend WithEvents hvghjvghjv As System.Windows.Forms.Button
+    Friend WithEvents eyg As System.Windows.Forms.TextBox
+    Friend WithEvents nhggcghj As System.Windows.Forms.Label
+    Friend WithEvents dgfuhgyin As System.Windows.Forms.Label
+    Friend WithEvents eyi As System.Windows.Forms.TextBox
+    Friend WithEvents eyj As System.Windows.Forms.TextBox
+    Friend WithEvents eyk As System.Windows.Forms.TextBox
+    Friend WithEvents eyl As System.Windows.Forms.TextBox
+    Friend WithEvents eyn As System.Windows.Forms.TextBox
+    Friend WithEvents eyt As System.Windows.Forms.TextBox
+    Friend WithEvents eyu As System.Windows.Forms.TextBox
+    Friend WithEvents eyv As System.Windows.Forms.TextBox
+    Friend WithEvents eyw As System.Windows.Forms.TextBox
+    Friend WithEvents ghuhgofjoidy As System.Windows.Forms.Button
+    Friend WithEvents hvkryklreu As System.Windows.Forms.Button
+    Friend WithEvents fcugyyvyy As System.Windows.Forms.Button
+    Friend WithEvents gvuygvhj As System.Windows.Forms.Button
+    Friend WithEvents lfkrtl As System.Windows.Forms.Button
+    Friend WithEvents otyrmbml As System.Windows.Forms.Button
+    Friend WithEvents iyyvgv As System.Windows.Forms.Button
+    Friend WithEvents tyuvhgvuh As System.Windows.Forms.Label
+    Friend WithEvents yrutt As System.Windows.Forms.TextBox
+    Friend WithEvents dgfkgfud As System.Windows.Forms.TextBox
+    Friend WithEvents rqetigi As System.Windows.Forms.Label
+    Friend WithEvents eqesgrfug As System.Windows.Forms.Button
+    Friend WithEvents fuyvgytff As System.Windows.Forms.Label
+    Friend WithEvents otyffndd As System.Windows.Forms.Label
+    Friend WithEvents odjfdjfs As System.Windows.Forms.Button
+    Friend WithEvents esdtgytf As System.Windows.Forms.Button
+    Friend WithEvents rwrfji As System.Windows.Forms.Button
+    Friend WithEvents ksrygu As System.Windows.Forms.Label
+    Friend WithEvents uwrkgv As System.Windows.Forms.Label
+    Friend WithEvents rfgrgtju As System.Windows.Forms.Button
+    Friend WithEvents rswydi As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents ewruygy As System.Windows.Forms.TabPage
+    Friend WithEvents eyx As System.Windows.Forms.TextBox
+    Friend WithEvents eyy As System.Windows.Forms.TextBox
+    Friend WithEvents cvbhvhjv As System.Windows.Forms.Button
+    Friend WithEvents rwryfyug As System.Windows.Forms.Button
+    Friend WithEvents eug As System.Windows.Forms.ListView
+    Friend WithEvents splSN As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader8 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader10 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader12 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader9 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents btnENA As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader11 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader14 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader16 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader18 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader20 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader17 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader15 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader13 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader21 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader19 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader23 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader27 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader24 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader26 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader22 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader28 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader25 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ctxDel As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents evv As System.Windows.Forms.ListView
+    Friend WithEvents SERIALNO As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COLUMN1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COLUMN2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COLUMN3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COLUMN4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COLUMN5 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COLUMN6 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COLUMN7 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COLUMN8 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COLUMN9 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COLUMN10 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COLUMN11 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COLUMN12 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COLUMN13 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COLUMN14 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COLUMN15 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COLUMN16 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COLUMN17 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COLUMN18 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COLUMN19 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COLUMN20 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COLUMN21 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COLUMN22 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents fdjhvgyu As System.Windows.Forms.ComboBox
+    Friend WithEvents jdbvhgyvbh As System.Windows.Forms.Label
+    Friend WithEvents mvnhbvhbjvjh As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents yfjgvikgh As System.Windows.Forms.TabPage
+    Friend WithEvents erq As System.Windows.Forms.Button
+    Friend WithEvents eqk As System.Windows.Forms.Button
+    Friend WithEvents ern As System.Windows.Forms.Button
+    Friend WithEvents ColumnHeader29 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader30 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader31 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader32 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader33 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader34 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader35 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader36 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader37 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader38 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader39 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader40 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader41 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader42 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader43 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader44 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader45 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader46 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader47 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader48 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader49 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader50 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader51 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents ezb As System.Windows.Forms.Button
+    Friend WithEvents eyz As System.Windows.Forms.TextBox
+    Friend WithEvents esa As System.ComponentModel.BackgroundWorker
+    Friend WithEvents imgListView As System.Windows.Forms.ImageList
+    Friend WithEvents gfhjfgyh As System.ComponentModel.BackgroundWorker
+    Friend WithEvents hffjhfjhg As System.ComponentModel.BackgroundWorker
+    Friend WithEvents eza As System.Windows.Forms.Button
+    Friend WithEvents eup As System.Windows.Forms.CheckBox
+    Friend WithEvents ghjgbhj As System.ComponentModel.BackgroundWorker
+    Friend WithEvents eqo As System.Windows.Forms.Label
+    Friend WithEvents equ As System.Windows.Forms.ComboBox
+    Friend WithEvents exd As System.Windows.Forms.TextBox
+    Friend WithEvents exa As System.Windows.Forms.TextBox
+    Friend WithEvents ewu As System.Windows.Forms.TextBox
+    Friend WithEvents ewt As System.Windows.Forms.TextBox
+    Friend WithEvents exb As System.Windows.Forms.TextBox
+    Friend WithEvents exe As System.Windows.Forms.Label
+    Friend WithEvents rtoy As System.Windows.Forms.CheckBox
+    Friend WithEvents exf As System.Windows.Forms.Button
+    Friend WithEvents ezc As System.Windows.Forms.TextBox
+    Friend WithEvents ezd As System.Windows.Forms.TextBox
+    Friend WithEvents twfiuyfgku As System.Windows.Forms.TextBox
+    Friend WithEvents bfuygkjh As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox20 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox21 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox22 As System.Windows.Forms.TextBox
+    Friend WithEvents uhbteyr As System.Windows.Forms.Timer
+    Friend WithEvents eqt As System.Windows.Forms.ComboBox
+    Friend WithEvents eqv As System.Windows.Forms.Label
+    Friend WithEvents eqs As System.Windows.Forms.TextBox
+    Friend WithEvents ttrusiri As System.ComponentModel.BackgroundWorker
+    Friend WithEvents faq As System.Windows.Forms.Panel
+    Friend WithEvents utidydi As System.Windows.Forms.Label
+    Friend WithEvents tydud As System.Windows.Forms.Label
+    Friend WithEvents fwego As System.Windows.Forms.Button
+    Friend WithEvents eqreea As System.Windows.Forms.PictureBox
+    Friend WithEvents grrgga As System.Windows.Forms.ListView
+    Friend WithEvents vdseraf As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ewew As System.Windows.Forms.ColumnHeader
 End Class
