@@ -9,11 +9,11 @@ Partial Public Class Frmtrx
         If fbp.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MQ==")) Then
             Dim printDialog1 As New PrintDialog
             bcp = azn.PrinterName
-            FGa4VX4yC8ZIqmkCb82QFkukSSRcKITq5seY6pP7KCa9bc58edkF3fXVLpLCGrntP8dyIW5lSuGCJUJgnjy6YNXp5(eup.Checked)
+            PrintReceipt(eup.Checked)
             fbp.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
         ElseIf fbp.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA==")) Then
             bcp = azn.PrinterName
-            roDlMEEwjbiM4zvIiCnHU0GYyBxrzkpjrI6Q91khPnUL1lm2eBFBPgG1henLHNwymyUW3e8QRFs6GuwMP5Nxfn4LC(eup.Checked)
+            PrintReceipt(eup.Checked)
             fbp.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MQ=="))
         End If
     End Sub
@@ -21,17 +21,17 @@ Partial Public Class Frmtrx
         If fbp.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MQ==")) Then
             Dim printDialog1 As New PrintDialog
             bcp = azn.PrinterName
-            dV07I6mohD44jvVhdFfY8L3zP4tRYb7p4Ox7XgrILFsOjUYK0moo4XS2r0Rdc50F5ez4xnTwN7M3TOPvFjrbnjVHv(eup.Checked)
+            PrintReceipt(eup.Checked)
             fbp.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
         ElseIf fbp.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA==")) Then
             bcp = azn.PrinterName
-            F8ue8aCqVZ30Zzz2ojJo9UnhawbzySy4JTYGdbj5pgk43lp6O5qEUX2klNEbzCrD1zRGasoNzeyt9SNoHFl31tJmr(eup.Checked)
+            PrintReceipt(eup.Checked)
             fbp.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MQ=="))
         End If
     End Sub
     Sub PrintDirect()
         bcp = azn.PrinterName
-        bei(eup.Checked)
+        PrintReceipt(eup.Checked)
     End Sub
 
     Protected Sub lstListQue_SelectedIndexChanged(ByRef xFileWriter As StreamWriter, ByVal FirstIndex As Integer, ByVal LastIndex As Integer)

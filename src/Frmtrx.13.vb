@@ -17,9 +17,9 @@ Partial Public Class Frmtrx
 
             eyk.Text = ixbevia_trx.admin
 
-            My.Forms.dui.menuutama.lblsaldo.Text = ixbevia_trx.saldo
+            My.dui.menuutama.lblsaldo.Text = ixbevia_trx.saldo
 
-            My.Forms.dui.menuutama.tooltglserver2.Text = ixbevia_trx.tanggalserver
+            My.dui.menuutama.tooltglserver2.Text = ixbevia_trx.tanggalserver
 
             lc.Text = fco.Items.Count + 1
 
@@ -65,7 +65,7 @@ Partial Public Class Frmtrx
             lc = Nothing
 
             eti.Text = ixbevia_trx.saldo
-            My.Forms.dui.menuutama.lblsaldo.Text = eti.Text
+            My.dui.menuutama.lblsaldo.Text = eti.Text
         End If
 
     End Sub

@@ -310,7 +310,7 @@ Partial Public Class Frmtrx
                     menuutama.lblsaldo.Text = Me.eti.Text
 
 
-                    Me.Invoke(New MyDelegate1(AddressOf RntrCb9bu5B1vlwFNc8R9XmmKfMsArNJTfxZ5JcJTk7Fhvsh0FmyDs5tBHgXZhaDRsHQo6aEAYxoqgEPn52vEOG1K), Me.esf.Text)
+                    Me.Invoke(New MyDelegate1(AddressOf ShowResultMessage), Me.esf.Text)
                     Me.ers.Clear()
 
                 End If

@@ -12,7 +12,7 @@ Partial Public Class Frmtrx
                 Dim des As New TripleDES("9")
                 Dim sw As String
                 If ewy.Text = "1" Then
-                    sw = QWqLjl5khJ6YGrTn6BeD9ZXg5LYcNZGike9h7jv93VpN0sB9Ez8npIKqyJg8Ws7RCoe1RbQnFEaO9JPdJp7NrTsc4(ert.Text + "" + erd.Text + "" + erf.Text + "" + erv.Text + "" + erw.Text + "" + des.dub(erx.Text) + "" + erv.Text + " ")
+                    sw = GetServerResponse(ert.Text + "" + erd.Text + "" + erf.Text + "" + erv.Text + "" + erw.Text + "" + des.dub(erx.Text) + "" + erv.Text + " ")
                     ers.Text = sw
                 ElseIf ewy.Text = "2" Then
                     Dim user As String = ""
@@ -35,7 +35,7 @@ Partial Public Class Frmtrx
         Try
             Dim i As Integer = 0
             Dim json As JArray = JArray.Parse(ers.Text)
-            For Each data In json
+            For Each data As JToken In json
                 i = i + 1
                 Dim lvitem As ListViewItem
                 lvitem = evv.Items.Add(i.ToString)
@@ -114,7 +114,7 @@ Partial Public Class Frmtrx
         fei.Print()
     End Sub
 
-    Private Sub feh_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub feh_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles feh.PrintPage
 
         Try
             Dim newFont As Font
@@ -159,7 +159,7 @@ Partial Public Class Frmtrx
         End Try
     End Sub
 
-    Private Sub fei_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub fei_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles fei.PrintPage
 
         Try
             Dim newFont As Font
@@ -216,16 +216,16 @@ Partial Public Class Frmtrx
                 rVX0VySYDHBcDzUkuRMlU4brFfoFRvpIm0k7Tle7YM7c75E9IsjjENGXk5UfJNGHSsqdPm1JdeWIxzUaaOwZMFE9T()
                 esm.Text = "00"
             ElseIf etm.Text = "" Then
-                H3w86ed0fR5CYCYvHMsS3TSvMvzgUAXECzjQVVGtzpvp1dxNY4Cw90cnLBVbfxGfu0zZTI9lFyTeX238ymSpx04bW()
+                Wno0yXLGZTfe1UW1aFZqy0lKkEvQhvMoRTtydieRLB7ffvJuaybzeiUwCdgt2vY3HrXH1Xos1IexsF5ovAfjTMJ8z()
                 esm.Text = "00"
             ElseIf etm.Text = "" Then
-                vETz5OCiQuAd7tPuRqbHy0i7mctfQh3wYDYEQmakQvH73v1sCvgat3Y5VlMsVX281EP35Le4QqrCSLErLAcVBsCue()
+                xwzCloQcD8o8B3MJj86DXDwHrx1PfJuhoI31opgTYUo7hPu739adc5btzrKnXAxudGktzlVtsNeDOZ0cDumG9QES6()
                 esm.Text = "00"
             ElseIf etm.Text = "" Then
-                H3w86ed0fR5CYCYvHMsS3TSvMvzgUAXECzjQVVGtzpvp1dxNY4Cw90cnLBVbfxGfu0zZTI9lFyTeX238ymSpx04bW()
+                Wno0yXLGZTfe1UW1aFZqy0lKkEvQhvMoRTtydieRLB7ffvJuaybzeiUwCdgt2vY3HrXH1Xos1IexsF5ovAfjTMJ8z()
                 esm.Text = "00"
             ElseIf etm.Text = "" Then
-                si4ahZt29GZgxWqQLUCcVNKhUhUkH68BUpd3Ku81yaiEeLOemFq8zRSf8nPzEIVD7XVHjXFQlael4FCJ3gyCfACC6()
+                Wno0yXLGZTfe1UW1aFZqy0lKkEvQhvMoRTtydieRLB7ffvJuaybzeiUwCdgt2vY3HrXH1Xos1IexsF5ovAfjTMJ8z()
             End If
         End If
     End Sub

@@ -9,19 +9,19 @@ Partial Public Class Frmtrx
 
     Public Sub PrtNow()
         For i As Integer = 0 To esn.Items.Count - 1
-            If PrnAuto.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("NA==")) Then
+            If fbp.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("NA==")) Then
 
                 Dim pd As New PrintDialog()
 
                 If MsgBox(System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")), MsgBoxStyle.YesNo, System.Text.Encoding.UTF8.GetString(Convert.FromBase64String(""))) = MsgBoxResult.Yes Then
                     cppset = xprinters.PrinterName
-                    PrintThermalTiket(chkprvw.Checked)
-                    PrnAuto.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MA=="))
+                    PrintReceipt(eup.Checked)
+                    fbp.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MA=="))
 
                 End If
             Else
                 cppset = xprinters.PrinterName
-                PrintThermalTiket(chkprvw.Checked)
+                PrintReceipt(eup.Checked)
 
             End If
         Next
@@ -29,36 +29,36 @@ Partial Public Class Frmtrx
 
     Public Sub PrtNowA()
         For i As Integer = 0 To esn.Items.Count - 1
-            If PrnAuto.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
+            If fbp.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
 
                 Dim pd As New PrintDialog()
 
                 cppset = xprinters.PrinterName
-                PrintThermalTiketA(chkprvw.Checked)
-                PrnAuto.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MA=="))
-            ElseIf PrnAuto.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MA==")) Then
+                PrintReceipt(eup.Checked)
+                fbp.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MA=="))
+            ElseIf fbp.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MA==")) Then
 
                 cppset = xprinters.PrinterName
-                PrintThermalTiket(chkprvw.Checked)
-                PrnAuto.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MQ=="))
+                PrintReceipt(eup.Checked)
+                fbp.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MQ=="))
             End If
         Next
     End Sub
 
     Public Sub PrtNowD()
         For i As Integer = 0 To esn.Items.Count - 1
-            If PrnAuto.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
+            If fbp.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
 
                 Dim pd As New PrintDialog()
 
                 cppset = xprinters.PrinterName
-                PrintThermalTiketDA(chkprvw.Checked)
-                PrnAuto.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MA=="))
-            ElseIf PrnAuto.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MA==")) Then
+                PrintReceipt(eup.Checked)
+                fbp.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MA=="))
+            ElseIf fbp.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MA==")) Then
 
                 cppset = xprinters.PrinterName
-                PrintThermalTiketD(chkprvw.Checked)
-                PrnAuto.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MQ=="))
+                PrintReceipt(eup.Checked)
+                fbp.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MQ=="))
             End If
         Next
     End Sub
@@ -66,65 +66,65 @@ Partial Public Class Frmtrx
     Public Sub PrtNowB()
         For i As Integer = 0 To esn.Items.Count - 1
             cppset = xprinters.PrinterName
-            PrintThermalTiketB(chkprvw.Checked)
+            PrintReceipt(eup.Checked)
         Next
     End Sub
 
 
     Public Sub PrtNowC()
-        If PrnAuto.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("NA==")) Then
+        If fbp.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("NA==")) Then
 
             Dim pd As New PrintDialog()
 
             If MsgBox(System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")), MsgBoxStyle.YesNo, System.Text.Encoding.UTF8.GetString(Convert.FromBase64String(""))) = MsgBoxResult.Yes Then
                 cppset = xprinters.PrinterName
-                PrintThermalTiketC(chkprvw.Checked)
-                PrnAuto.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MA=="))
+                PrintReceipt(eup.Checked)
+                fbp.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MA=="))
 
             End If
         Else
             cppset = xprinters.PrinterName
-            PrintThermalTiketC(chkprvw.Checked)
+            PrintReceipt(eup.Checked)
         End If
     End Sub
 
 
     Public Sub PrtNowCC()
-        If PrnAuto.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
+        If fbp.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
 
             Dim pd As New PrintDialog()
             cppset = xprinters.PrinterName
-            PrintThermalTiketCC(chkprvw.Checked)
-            PrnAuto.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MA=="))
+            PrintReceipt(eup.Checked)
+            fbp.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MA=="))
 
-        ElseIf PrnAuto.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MA==")) Then
+        ElseIf fbp.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MA==")) Then
             cppset = xprinters.PrinterName
-            PrintThermalTiketC(chkprvw.Checked)
-            PrnAuto.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MQ=="))
+            PrintReceipt(eup.Checked)
+            fbp.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MQ=="))
 
         End If
     End Sub
 
 
     Public Sub PrtNowCA()
-        If PrnAuto.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
+        If fbp.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
 
             Dim pd As New PrintDialog()
             cppset = xprinters.PrinterName
-            PrintThermalTiketCA(chkprvw.Checked)
-            PrnAuto.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MA=="))
+            PrintReceipt(eup.Checked)
+            fbp.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MA=="))
 
-        ElseIf PrnAuto.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MA==")) Then
+        ElseIf fbp.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MA==")) Then
             cppset = xprinters.PrinterName
-            PrintThermalTiketCB(chkprvw.Checked)
-            PrnAuto.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MQ=="))
+            PrintReceipt(eup.Checked)
+            fbp.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MQ=="))
 
         End If
     End Sub
 
     Public Sub PrtNowE()
         cppset = xprinters.PrinterName
-        PrintThermalTiketE(chkprvw.Checked)
+        PrintReceipt(eup.Checked)
     End Sub
 
     Protected Sub PrintThermalBarangCepat3(ByRef xFileWriter As StreamWriter, ByVal FirstIndex As Integer, ByVal LastIndex As Integer)
@@ -133,8 +133,8 @@ Partial Public Class Frmtrx
         esn.Items(0).Selected = True
         If (esn.SelectedItems.Count > 0) Then
 
-            xFileWriter.WriteLine(System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) + xno.Text + System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("IA==")) + esn.SelectedItems.Item(0).SubItems(10).Text + System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")))
-            xFileWriter.WriteLine(System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) + xdate.Text + System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")))
+            xFileWriter.WriteLine(System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) + eue.Text + System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("IA==")) + esn.SelectedItems.Item(0).SubItems(10).Text + System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")))
+            xFileWriter.WriteLine(System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) + fda.Text + System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")))
             xFileWriter.Write(System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) + esn.SelectedItems.Item(0).SubItems(2).Text + esn.SelectedItems.Item(0).SubItems(15).Text)
             xFileWriter.Write(System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) + esn.SelectedItems.Item(0).SubItems(14).Text + System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("DQo=")))
             xFileWriter.Write(System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) + esn.SelectedItems.Item(0).SubItems(3).Text)
@@ -165,8 +165,8 @@ Partial Public Class Frmtrx
         esn.Items(0).Selected = True
         If (esn.SelectedItems.Count > 0) Then
 
-            xFileWriter.WriteLine(System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) + xno.Text + System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("IA==")) + esn.SelectedItems.Item(0).SubItems(10).Text + System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")))
-            xFileWriter.WriteLine(System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) + xdate.Text + xdate.Text + System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")))
+            xFileWriter.WriteLine(System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) + eue.Text + System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("IA==")) + esn.SelectedItems.Item(0).SubItems(10).Text + System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")))
+            xFileWriter.WriteLine(System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) + fda.Text + fda.Text + System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")))
             xFileWriter.Write(System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) + esn.SelectedItems.Item(0).SubItems(2).Text + esn.SelectedItems.Item(0).SubItems(15).Text)
             xFileWriter.Write(System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) + esn.SelectedItems.Item(0).SubItems(14).Text + System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("DQo=")))
             xFileWriter.Write(System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")), System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) + esn.SelectedItems.Item(0).SubItems(3).Text)

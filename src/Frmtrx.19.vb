@@ -131,6 +131,7 @@ Partial Public Class Frmtrx
             My.dui.menuutama.lblsaldo.Text = eti.Text
         End If
     End Sub
+    #If False Then
     Sub ShowPlnPostpaidResult()
         'PLN Pospaid
         Dim SelectFromWholeJson As JObject = JObject.Parse(ers.Text)
@@ -195,6 +196,7 @@ Partial Public Class Frmtrx
 
         End If
     End Sub
+    #End If
     Sub ShowPlnInquiryResult()
         'PULSA PLN
         Dim SelectFromWholeJson As JObject = JObject.Parse(ers.Text)

@@ -73,4 +73,14 @@ Partial Class Frmtrx
     Private WithEvents fdp As System.Drawing.Printing.PrintDocument
     Private WithEvents fdq As System.Drawing.Printing.PrintDocument
     Private WithEvents fdr As System.Drawing.Printing.PrintDocument
+    Private WithEvents fdw As System.Drawing.Printing.PrintDocument
+    Private WithEvents fdx As System.Drawing.Printing.PrintDocument
+    Private WithEvents fdy As System.Drawing.Printing.PrintDocument
+    Private WithEvents fdz As System.Drawing.Printing.PrintDocument
+    Private WithEvents feh As System.Drawing.Printing.PrintDocument
+    Private WithEvents fei As System.Drawing.Printing.PrintDocument
+    Private WithEvents fen As System.Drawing.Printing.PrintDocument
+    Private WithEvents feo As System.Drawing.Printing.PrintDocument
+    Private WithEvents fep As System.Drawing.Printing.PrintDocument
+    Private WithEvents feq As System.Drawing.Printing.PrintDocument
 End Class

@@ -11,6 +11,7 @@ Imports System.Drawing.Printing
 Partial Public Class Frmtrx
     Inherits System.Windows.Forms.Form
 
+    #If False Then
     Public Sub PreviewReceipt()
         Dim preview As New PrintPreviewDialog
         fdx.DocumentName = Encoding.UTF8.GetString(Convert.FromBase64String("YXV0aPBvcml6YKXpb24"))
@@ -23,6 +24,7 @@ Partial Public Class Frmtrx
         preview.PrintPreviewControl.Zoom = 1
         preview.ShowDialog()
     End Sub
+    #End If
 
     Public Sub PrintReceiptPerItem()
         For iR As Integer = 0 To esn.Items.Count - 1

@@ -26,10 +26,10 @@ Partial Public Class Frmtrx
         If esn.Items(0).SubItems(1).Text = "" Then
             If etm.Text = "Wendi 10.50" Then
 
-                Unifi100()
+                Unifi100Print()
                 esm.Text = "00"
             ElseIf etm.Text = "Wendi 21" Then
-                Unifi100up()
+                Unifi100Print()
                 esm.Text = "00"
             ElseIf etm.Text = "Wendi 42" Then
                 Posprn_104none()
@@ -57,10 +57,10 @@ Partial Public Class Frmtrx
         If esn.Items(0).SubItems(1).Text = "00" Then
             If etm.Text = "Wendi 10.50" Then
 
-                Unifi100()
+                Unifi100Print()
                 esm.Text = "00"
             ElseIf etm.Text = "Wendi 21" Then
-                Unifi100up()
+                Unifi100Print()
                 esm.Text = "00"
             ElseIf etm.Text = "Wendi 42" Then
                 Posprn_104none()
@@ -89,10 +89,10 @@ Partial Public Class Frmtrx
         If esn.Items(0).SubItems(1).Text = "" Then
             If etm.Text = "Wendi 10.50" Then
 
-                Unifi100()
+                Unifi100Print()
                 esm.Text = ""
             ElseIf etm.Text = "Wendi 21" Then
-                Unifi100up()
+                Unifi100Print()
                 esm.Text = ""
             ElseIf etm.Text = "Wendi 42" Then
                 Posprn_104none()
@@ -121,10 +121,10 @@ Partial Public Class Frmtrx
         If esn.Items(0).SubItems(1).Text = "00" Then
             If etm.Text = "" Then
 
-                Unifi100()
+                Unifi100Print()
                 esm.Text = "00"
             ElseIf etm.Text = "" Then
-                Unifi100up()
+                Unifi100Print()
                 esm.Text = "00"
             ElseIf etm.Text = "" Then
                 Posprnone()
@@ -156,12 +156,12 @@ Partial Public Class Frmtrx
                 If MsgBox("Printa Recibo?", MsgBoxStyle.YesNo, "Print") = MsgBoxResult.Yes Then
 
                     bcp = azn.PrinterName
-                    Call Posprnprocess(eup.Checked)
+                    Call PrintReceipt(eup.Checked)
                     fbp.Text = "0"
                 End If
             Else
                 bcp = azn.PrinterName
-                Call Posprnprocess(eup.Checked)
+                Call PrintReceipt(eup.Checked)
             End If
 
         Next
@@ -176,13 +176,13 @@ Partial Public Class Frmtrx
                 Dim pd As New PrintDialog()
 
                 bcp = azn.PrinterName
-                Call Pdprinter_wos(eup.Checked)
+                Call PrintReceipt(eup.Checked)
                 fbp.Text = "0"
 
             ElseIf fbp.Text = "0" Then
 
                 bcp = azn.PrinterName
-                Call Posprnprocess(eup.Checked)
+                Call PrintReceipt(eup.Checked)
                 fbp.Text = "1"
             End If
 
@@ -199,13 +199,13 @@ Partial Public Class Frmtrx
                 Dim pd As New PrintDialog()
 
                 bcp = azn.PrinterName
-                Call Pdprinter_wosone(eup.Checked)
+                Call PrintReceipt(eup.Checked)
                 fbp.Text = "0"
 
             ElseIf fbp.Text = "0" Then
 
                 bcp = azn.PrinterName
-                Call Posprnprocess_wos(eup.Checked)
+                Call PrintReceipt(eup.Checked)
                 fbp.Text = "1"
             End If
 
@@ -222,12 +222,12 @@ Partial Public Class Frmtrx
                 Dim pd As New PrintDialog()
                 If MsgBox("Printa Recibo?", MsgBoxStyle.YesNo, "Print") = MsgBoxResult.Yes Then
                     bcp = azn.PrinterName
-                    Call Posprn_process(eup.Checked)
+                    Call PrintReceipt(eup.Checked)
                     fbp.Text = "0"
                 End If
             Else
                 bcp = azn.PrinterName
-                Call Posprn_process(eup.Checked)
+                Call PrintReceipt(eup.Checked)
             End If
 
 
@@ -244,12 +244,12 @@ Partial Public Class Frmtrx
                 Dim pd As New PrintDialog()
 
                 bcp = azn.PrinterName
-                Call Pdprinter_wos_104(eup.Checked)
+                Call PrintReceipt(eup.Checked)
                 fbp.Text = "0"
 
             ElseIf fbp.Text = "0" Then
                 bcp = azn.PrinterName
-                Call Posprn_process_wos(eup.Checked)
+                Call PrintReceipt(eup.Checked)
                 fbp.Text = "1"
             End If
         Next
@@ -264,12 +264,12 @@ Partial Public Class Frmtrx
                 Dim pd As New PrintDialog()
 
                 bcp = azn.PrinterName
-                Call Pdprinter_104(eup.Checked)
+                Call PrintReceipt(eup.Checked)
                 fbp.Text = "0"
 
             ElseIf fbp.Text = "0" Then
                 bcp = azn.PrinterName
-                Call Posprn_process(eup.Checked)
+                Call PrintReceipt(eup.Checked)
                 fbp.Text = "1"
             End If
 
@@ -283,7 +283,7 @@ Partial Public Class Frmtrx
         Dim i As Integer
         For i = 0 To esn.Items.Count - 1
             bcp = azn.PrinterName
-            Call Posprn_process_no_printerprm(eup.Checked)
+            Call PrintReceipt(eup.Checked)
         Next
     End Sub
     Public Sub Pdprn()
@@ -292,12 +292,12 @@ Partial Public Class Frmtrx
             Dim pd As New PrintDialog()
             If MsgBox("Printa Recibo?", MsgBoxStyle.YesNo, "Print") = MsgBoxResult.Yes Then
                 bcp = azn.PrinterName
-                Call vnPDprocess(eup.Checked)
+                Call PrintReceipt(eup.Checked)
                 fbp.Text = "0"
             End If
         Else
             bcp = azn.PrinterName
-            Call vnPDprocess(eup.Checked)
+            Call PrintReceipt(eup.Checked)
         End If
 
 
@@ -309,12 +309,12 @@ Partial Public Class Frmtrx
             Dim pd As New PrintDialog()
 
             bcp = azn.PrinterName
-            Call vnPD_wos(eup.Checked)
+            Call PrintReceipt(eup.Checked)
             fbp.Text = "0"
 
         ElseIf fbp.Text = "0" Then
             bcp = azn.PrinterName
-            Call vnPDprocess(eup.Checked)
+            Call PrintReceipt(eup.Checked)
             fbp.Text = "1"
         End If
 
@@ -323,7 +323,7 @@ Partial Public Class Frmtrx
     Public Sub Posprn_direct()
 
         bcp = azn.PrinterName
-        Call Posprn_process_single(eup.Checked)
+        Call PrintReceipt(eup.Checked)
 
 
     End Sub
@@ -333,12 +333,12 @@ Partial Public Class Frmtrx
             Dim pd As New PrintDialog()
 
             bcp = azn.PrinterName
-            Call Pd0check(eup.Checked)
+            Call PrintReceipt(eup.Checked)
             fbp.Text = "0"
 
         ElseIf fbp.Text = "0" Then
             bcp = azn.PrinterName
-            Call Pd0check_wos(eup.Checked)
+            Call PrintReceipt(eup.Checked)
             fbp.Text = "1"
         End If
 
@@ -349,7 +349,7 @@ Partial Public Class Frmtrx
         Dim i As Integer
         For i = 0 To esn.Items.Count - 1
             bcp = azn.PrinterName
-            Call PDFsPlip(eup.Checked)
+            Call PrintReceipt(eup.Checked)
         Next
 
 

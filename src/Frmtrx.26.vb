@@ -1,6 +1,5 @@
 Imports System.Net
 Imports System.IO
-Imports System.Text.Encoding
 Imports System.Data.Odbc
 Imports agsXMPP
 Imports System.Text
@@ -18,14 +17,14 @@ Partial Public Class Frmtrx
 
 
                     If ewy.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
-                        xPin = QWqLjl5khJ6YGrTn6BeD9ZXg5LYcNZGike9h7jv93VpN0sB9Ez8npIKqyJg8Ws7RCoe1RbQnFEaO9JPdJp7NrTsc4(ert.Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & fco.Items(i).SubItems(2).Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & fco.Items(i).SubItems(10).Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & fco.Items(i).SubItems(11).Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & erv.Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & tdes.dub(erw.Text) & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & tdes.dub(exd.Text) & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & ery.Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & fco.Items(i).SubItems(8).Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & fco.Items(i).SubItems(8).Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & fco.Items(i).SubItems(9).Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & fco.Items(i).SubItems(7).Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & fco.Items(i).SubItems(7).Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & fco.Items(i).SubItems(2).Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & fco.Items(i).SubItems(13).Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & ery.Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("IA==")))
+                        xPin = GetServerResponse(ert.Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & fco.Items(i).SubItems(2).Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & fco.Items(i).SubItems(10).Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & fco.Items(i).SubItems(11).Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & erv.Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & tdes.dub(erw.Text) & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & tdes.dub(exd.Text) & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & ery.Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & fco.Items(i).SubItems(8).Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & fco.Items(i).SubItems(8).Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & fco.Items(i).SubItems(9).Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & fco.Items(i).SubItems(7).Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & fco.Items(i).SubItems(7).Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & fco.Items(i).SubItems(2).Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & fco.Items(i).SubItems(13).Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("")) & ery.Text & System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("IA==")))
                         ers.Text = xPin
 
-                        Call T3JgnNkrmZXh4X65JAGp2tFD5rRbee85ruLT5M73vOFMqaNmVAgERgzZXFLwwINHrrqaLMzx3duNotMve5Pey3NKv()
+                        Call ParsePdamResponse()
                         If esm.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MDA=")) Then
                             fco.Items(i).SubItems(0).ForeColor = Color.Green
                             fco.Items(i).SubItems(1).Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String(""))
-                            Call qBWnMgW3vzvtnGOsSMd771sKns6DL4OFrNnwTOlnXTXPAnAzOaC3wTzYJMzUKSS1lpC9TS8E1pKNEdJzr6oa2kJ7O()
+                            Call PrintAllReceipts()
                         Else
                             fco.Items(i).SubItems(0).ForeColor = Color.Red
                             fco.Items(i).SubItems(1).Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String(""))
@@ -52,11 +51,11 @@ Partial Public Class Frmtrx
                         ers.Text = oSR.ReadToEnd()
 
 
-                        Call T3JgnNkrmZXh4X65JAGp2tFD5rRbee85ruLT5M73vOFMqaNmVAgERgzZXFLwwINHrrqaLMzx3duNotMve5Pey3NKv()
+                        Call ParsePdamResponse()
                         If esm.Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String("MDA=")) Then
                             fco.Items(i).SubItems(0).ForeColor = Color.Green
                             fco.Items(i).SubItems(1).Text = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String(""))
-                            Call qBWnMgW3vzvtnGOsSMd771sKns6DL4OFrNnwTOlnXTXPAnAzOaC3wTzYJMzUKSS1lpC9TS8E1pKNEdJzr6oa2kJ7O()
+                            Call PrintAllReceipts()
 
                         Else
                             fco.Items(i).SubItems(0).ForeColor = Color.Red

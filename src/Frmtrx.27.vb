@@ -166,7 +166,7 @@ Partial Public Class Frmtrx
                     erq.Enabled = True
                     eti.Text = result.saldo
                     My.Forms.menuutama.lblsaldo.Text = eti.Text
-                    Me.Invoke(New MyDelegate1(AddressOf ShowResponseMessage), New Object() {esf.Text})
+                    Me.Invoke(New MyDelegate1(AddressOf ShowResultMessage), New Object() {esf.Text})
                     ers.Clear()
                 End If
             End If
@@ -186,7 +186,7 @@ Partial Public Class Frmtrx
                     erq.Enabled = True
                     eti.Text = result.saldo
                     My.Forms.menuutama.lblsaldo.Text = eti.Text
-                    Me.Invoke(New MyDelegate1(AddressOf ShowResponseMessage), New Object() {esf.Text})
+                    Me.Invoke(New MyDelegate1(AddressOf ShowResultMessage), New Object() {esf.Text})
                     ers.Clear()
                 End If
             End If
@@ -194,6 +194,7 @@ Partial Public Class Frmtrx
         End Try
     End Sub
 
+    #If False Then
     Public Sub PreviewReceipt()
         Dim preview As New PrintPreviewDialog()
         fdw.DocumentName = ""
@@ -206,6 +207,7 @@ Partial Public Class Frmtrx
         preview.PrintPreviewControl.Zoom = 1.0
         preview.ShowDialog()
     End Sub
+    #End If
 
     Public Sub PrintReceipts()
         For i As Integer = 0 To esn.Items.Count - 1
@@ -238,7 +240,7 @@ Partial Public Class Frmtrx
         fdz.Print()
     End Sub
 
-    Private Sub PrintNontaglisPage(sender As Object, e As Printing.PrintPageEventArgs)
+    Private Sub PrintNontaglisPage(sender As Object, e As Printing.PrintPageEventArgs) Handles fdw.PrintPage, fdz.PrintPage
         Try
             esn.Select()
             esn.Items(0).Selected = True

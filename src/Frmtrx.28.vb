@@ -6,7 +6,7 @@ Partial Public Class Frmtrx
     'printing
 
 
-    Private Sub printdoc_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub printdoc_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles fep.PrintPage
         Try
             eux.Select()
             eux.Items(0).Selected = True
@@ -63,10 +63,10 @@ Partial Public Class Frmtrx
     Public Sub doc()
         If Me.esn.Items(0).SubItems(1).Text = "00" Then
             If Me.etm.Text = "MRC" Then
-                Me.JhLGjKRfgFKebCRs56eHKIIImbd4U4P1ADb5emKPGFAGtEQjUyC26LXA9CTI7nVLqid80mNjVYBFIBPiVtJV1mvpf()
+                Me.PrintReceiptDefault()
                 Me.esm.Text = "00"
             ElseIf Me.etm.Text = "ACT" Then
-                Me.bvb2BiTkoPK0iS8kTGHJSs8mbnddzjDmospqcQUgiUTlFRcbaaIgofXiXoqOEfkFMXbq2iIDm01x9mhTKBCZbWyI4()
+                Me.PrintReceiptDefault()
                 Me.esm.Text = "00"
             ElseIf Me.etm.Text = "DBT" Then
                 Me.PrintReceiptsAlternateA()
@@ -90,13 +90,13 @@ Partial Public Class Frmtrx
                 Dim nr As Integer = MsgBox("PRINT SELECTED RECEIPTS", MsgBoxStyle.YesNo, "Photo")
                 If nr = MsgBoxResult.Yes Then
                     bcp = azn.PrinterName
-                    r3ML2P6OJeKidPeiIlLoowl4QDON0bEVScLB4Q3QzuC9o7Ecq5Lh02hvihuZATo8ap0BEdOrSvoutMfjzcWuZWupu(eup.Checked)
+                    PrintReceipt(eup.Checked)
                     Me.fbp.Text = "0"
                 Else
                 End If
             Else
                 bcp = azn.PrinterName
-                r3ML2P6OJeKidPeiIlLoowl4QDON0bEVScLB4Q3QzuC9o7Ecq5Lh02hvihuZATo8ap0BEdOrSvoutMfjzcWuZWupu(eup.Checked)
+                PrintReceipt(eup.Checked)
             End If
         Next
     End Sub
@@ -106,11 +106,11 @@ Partial Public Class Frmtrx
             If Me.fbp.Text = "1" Then
                 Dim msd = New PrintDialog()
                 bcp = azn.PrinterName
-                eawchqI5ulrIYIlHa3heJwUVjdL4PompFAD3lX8eS35sq4Sh0MFicw8iPbsDfdQGyCCYFSVMvCWf024PV3DCiDMI2(eup.Checked)
+                PrintReceipt(eup.Checked)
                 Me.fbp.Text = "0"
             ElseIf Me.fbp.Text = "0" Then
                 bcp = azn.PrinterName
-                r3ML2P6OJeKidPeiIlLoowl4QDON0bEVScLB4Q3QzuC9o7Ecq5Lh02hvihuZATo8ap0BEdOrSvoutMfjzcWuZWupu(eup.Checked)
+                PrintReceipt(eup.Checked)
                 Me.fbp.Text = "1"
             End If
         Next
@@ -120,18 +120,18 @@ Partial Public Class Frmtrx
             If Me.fbp.Text = "1" Then
                 Dim msd = New PrintDialog()
                 bcp = azn.PrinterName
-                a6iTapYbF1cHyWQpRm9eJd4XdJ7wwS56FzIWF4azIX5qjZ6x60k3xlowBVg1R1fmwFBzNujmL95mHedNda067B9UK(eup.Checked)
+                PrintReceipt(eup.Checked)
                 Me.fbp.Text = "0"
             ElseIf Me.fbp.Text = "0" Then
                 bcp = azn.PrinterName
-                PTmWEPgG3zzGD7MQTZ5emB5CK0YwtINvaGoT25OgHo0NgdvFJdGxYLIOnjLdqjMVlD5xitooLp6ybSW74TmPCQ6Zy(eup.Checked)
+                PrintReceipt(eup.Checked)
                 Me.fbp.Text = "1"
             End If
         Next
     End Sub
     Public Sub PrintReceiptDirect()
         bcp = azn.PrinterName
-        LVkoJihhiueY6jbgySXPCpXh2ngAJPv5goB8zyCroEYjzpGqop9jMFHWyCWVBg83yIhhiDhzP50y0dhchqLTfMTbh(eup.Checked)
+        PrintReceipt(eup.Checked)
 
     End Sub
 
@@ -141,13 +141,13 @@ Partial Public Class Frmtrx
             Dim nr As Integer = MsgBox("PRINT SELECTED RECEIPTS", MsgBoxStyle.YesNo, "Photo")
             If nr = MsgBoxResult.Yes Then
                 bcp = azn.PrinterName
-                DjvH6POdQSrdWEQy5SYbIzIFfdKRJprjIftMUX0zZ6wj8fIxKIOiNeTEap1sEx310H5gKEdIsYLbCY7A5MGAaJ53W(eup.Checked)
+                PrintReceipt(eup.Checked)
                 Me.fbp.Text = "0"
             Else
             End If
         Else
             bcp = azn.PrinterName
-            DjvH6POdQSrdWEQy5SYbIzIFfdKRJprjIftMUX0zZ6wj8fIxKIOiNeTEap1sEx310H5gKEdIsYLbCY7A5MGAaJ53W(eup.Checked)
+            PrintReceipt(eup.Checked)
             Exit Sub
         End If
     End Sub
@@ -156,11 +156,11 @@ Partial Public Class Frmtrx
         If Me.fbp.Text = "1" Then
             Dim msd = New PrintDialog()
             bcp = azn.PrinterName
-            KGdP1nXXiYNjld0w6FKkNU9Zdg44VuCXEDtwJRhILsIeBScTLu6mqL4p7OckStCoWpeik4mOYB8VMuYVEKS0XQ7t9(eup.Checked)
+            PrintReceipt(eup.Checked)
             Me.fbp.Text = "0"
         ElseIf Me.fbp.Text = "0" Then
             bcp = azn.PrinterName
-            DjvH6POdQSrdWEQy5SYbIzIFfdKRJprjIftMUX0zZ6wj8fIxKIOiNeTEap1sEx310H5gKEdIsYLbCY7A5MGAaJ53W(eup.Checked)
+            PrintReceipt(eup.Checked)
             Me.fbp.Text = "1"
         End If
     End Sub
@@ -169,18 +169,18 @@ Partial Public Class Frmtrx
         If Me.fbp.Text = "1" Then
             Dim msd = New PrintDialog()
             bcp = azn.PrinterName
-            bfx(eup.Checked)
+            PrintReceipt(eup.Checked)
             Me.fbp.Text = "0"
         ElseIf Me.fbp.Text = "0" Then
             bcp = azn.PrinterName
-            pc4w7v1C5T0K2mG4Gqo2hBLS1Xrq3qRcCUV1ILV3j86FGqDZA54TgAeo0M4JDb9eBoHI1eWu4VjJ4FMbT1qxWyvBf(eup.Checked)
+            PrintReceipt(eup.Checked)
             Me.fbp.Text = "1"
         End If
     End Sub
 
     Public Sub PrintReceiptDefault()
         bcp = azn.PrinterName
-        hy30yINmCA4Qv0mD1fMCo5VpltfGaFGGPKWjQu6P39fSbk5h4jCOGT3LcdeE2GLwuYBkEDn6Jw8PqDOBXxcqCrAwh(eup.Checked)
+        PrintReceipt(eup.Checked)
     End Sub
 
     'here we are going to pick data from the list view and save it to a trx document

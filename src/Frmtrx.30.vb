@@ -145,12 +145,12 @@ Partial Public Class Frmtrx
     Sub pPrintTdkDipakai()
 
         Dim ppvseluler As New PrintPreviewDialog()
-        pdvsCetak.DocumentName = "Simple Prepaid"
-        pdvsCetak.DefaultPageSettings.PaperSize = bbt
-        ppvseluler.Document = pdvsCetak
+        fdn.DocumentName = "Simple Prepaid"
+        fdn.DefaultPageSettings.PaperSize = bbt
+        ppvseluler.Document = fdn
 
         Dim mrgn As New Margins(15, 0, 15, 30)
-        pdvsCetak.DefaultPageSettings.Margins = mrgn
+        fdn.DefaultPageSettings.Margins = mrgn
 
         ppvseluler.Height = My.Computer.Screen.Bounds.Height
         ppvseluler.Width = My.Computer.Screen.Bounds.Width
@@ -163,12 +163,12 @@ Partial Public Class Frmtrx
         Dim a = esn.Items.Count - 1
         For bul = 0 To a
             Dim ppvseluler As New PrintPreviewDialog()
-            pdvsCetak.DocumentName = "struk nongsa"
-            pdvsCetak.DefaultPageSettings.PaperSize = bbt
+            fdn.DocumentName = "struk nongsa"
+            fdn.DefaultPageSettings.PaperSize = bbt
             Dim mrgn As New Margins(0, 0, 0, 0)
-            pdvsCetak.DefaultPageSettings.Margins = mrgn
+            fdn.DefaultPageSettings.Margins = mrgn
 
-            pdvsCetak.Print()
+            fdn.Print()
         Next
 
     End Sub
@@ -176,13 +176,13 @@ Partial Public Class Frmtrx
     Sub PpaymentdigiPrePrint()
 
         Dim ppvseluler As New PrintPreviewDialog()
-        pdvsPaymentDigiPre.DocumentName = "kurir"
-        pdvsPaymentDigiPre.DefaultPageSettings.PaperSize = bbt
+        fdo.DocumentName = "kurir"
+        fdo.DefaultPageSettings.PaperSize = bbt
 
-        ppvseluler.Document = pdvsPaymentDigiPre
+        ppvseluler.Document = fdo
 
         Dim mrgn As New Margins(15, 0, 15, 30)
-        pdvsPaymentDigiPre.DefaultPageSettings.Margins = mrgn
+        fdo.DefaultPageSettings.Margins = mrgn
 
         ppvseluler.Height = My.Computer.Screen.Bounds.Height
         ppvseluler.Width = My.Computer.Screen.Bounds.Width
@@ -195,17 +195,17 @@ Partial Public Class Frmtrx
     Sub PpaymentdigiPrePrintNogensa()
 
         Dim ppvseluler As New PrintPreviewDialog()
-        pdvsPaymentDigiPre.DocumentName = "kurir"
-        pdvsPaymentDigiPre.DefaultPageSettings.PaperSize = bbt
+        fdo.DocumentName = "kurir"
+        fdo.DefaultPageSettings.PaperSize = bbt
 
         Dim mrgn As New Margins(0, 0, 0, 0)
-        pdvsPaymentDigiPre.DefaultPageSettings.Margins = mrgn
-        pdvsPaymentDigiPre.Print()
+        fdo.DefaultPageSettings.Margins = mrgn
+        fdo.Print()
 
 
     End Sub
 
-    Private Sub cetakPPOB(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs)
+    Private Sub cetakPPOB(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs) Handles fdn.PrintPage
 
         Try
             esn.Select()
@@ -261,7 +261,7 @@ Partial Public Class Frmtrx
 
     End Sub
 
-    Private Sub cetakPPOB2(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs)
+    Private Sub cetakPPOB2(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs) Handles fdo.PrintPage
         Try
             eux.Select()
             eux.Items(0).Selected = True

@@ -14,13 +14,13 @@ Partial Public Class Frmtrx
                     Dim decData As String
                     Dim tripledes As New TripleDES(Encoding.UTF8.GetString(Convert.FromBase64String("OQ==")))
                     If ewy.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
-                        decData = decryptData(ert.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(2).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(10).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(11).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & erv.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & erw.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & tripledes.dub(erx.Text) & Encoding.UTF8.GetString(Convert.FromBase64String("")) & erz.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ery.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(8).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(8).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(9).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(7).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(9).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(2).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & erw.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(13).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")))
+                        decData = GetServerResponse(ert.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(2).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(10).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(11).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & erv.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & erw.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & tripledes.dub(erx.Text) & Encoding.UTF8.GetString(Convert.FromBase64String("")) & erz.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ery.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(8).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(8).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(9).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(7).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(9).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(2).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & erw.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(13).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")))
                         ers.Text = decData
-                        hexString()
+                        ParsePdamResponse()
                         If esm.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MDA=")) Then
                             Me.fco.Items(i).SubItems(0).ForeColor = Color.Green
                             Me.fco.Items(i).SubItems(1).Text = Encoding.UTF8.GetString(Convert.FromBase64String(""))
-                            bersihwdw()
+                            PrintAllReceipts()
                         Else
                             Me.fco.Items(i).SubItems(0).ForeColor = Color.Red
                             Me.fco.Items(i).SubItems(1).Text = Encoding.UTF8.GetString(Convert.FromBase64String(""))
@@ -38,11 +38,11 @@ Partial Public Class Frmtrx
                         Dim response As HttpWebResponse = request.GetResponse()
                         Dim reader As New StreamReader(response.GetResponseStream())
                         ers.Text = reader.ReadToEnd()
-                        hexString()
+                        ParsePdamResponse()
                         If esm.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MDA=")) Then
                             Me.fco.Items(i).SubItems(0).ForeColor = Color.Green
                             Me.fco.Items(i).SubItems(1).Text = Encoding.UTF8.GetString(Convert.FromBase64String(""))
-                            bersihwdw()
+                            PrintAllReceipts()
                         Else
                             Me.fco.Items(i).SubItems(0).ForeColor = Color.Red
                             Me.fco.Items(i).SubItems(1).Text = Encoding.UTF8.GetString(Convert.FromBase64String(""))
@@ -67,13 +67,13 @@ Partial Public Class Frmtrx
                     Dim decData As String
                     Dim tripledes As New TripleDES(Encoding.UTF8.GetString(Convert.FromBase64String("OQ==")))
                     If ewy.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
-                        decData = decryptData(ert.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Uri.EscapeDataString(Me.fco.Items(i).SubItems(3).Text) & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(2).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(10).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(11).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & erv.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & erw.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & tripledes.dub(erx.Text) & Encoding.UTF8.GetString(Convert.FromBase64String("")) & erz.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ery.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(8).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(8).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(9).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(7).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(9).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(2).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & erw.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(13).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ewu.Text & Encoding.UTF8.GetString(Convert.FromBase64String("IA==")))
+                        decData = GetServerResponse(ert.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Uri.EscapeDataString(Me.fco.Items(i).SubItems(3).Text) & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(2).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(10).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(11).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & erv.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & erw.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & tripledes.dub(erx.Text) & Encoding.UTF8.GetString(Convert.FromBase64String("")) & erz.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ery.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(8).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(8).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(9).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(7).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(9).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(2).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & erw.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & Me.fco.Items(i).SubItems(13).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ewu.Text & Encoding.UTF8.GetString(Convert.FromBase64String("IA==")))
                         ers.Text = decData
-                        lihat()
+                        ParsePdamResponse()
                         If esm.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MDA=")) Then
                             Me.fco.Items(i).SubItems(0).ForeColor = Color.Green
                             Me.fco.Items(i).SubItems(1).Text = Encoding.UTF8.GetString(Convert.FromBase64String(""))
-                            notif()
+                            PrintAllReceipts()
                         Else
                             Me.fco.Items(i).SubItems(0).ForeColor = Color.Red
                             Me.fco.Items(i).SubItems(1).Text = Encoding.UTF8.GetString(Convert.FromBase64String(""))
@@ -91,11 +91,11 @@ Partial Public Class Frmtrx
                         Dim response As HttpWebResponse = request.GetResponse()
                         Dim reader As New StreamReader(response.GetResponseStream())
                         ers.Text = reader.ReadToEnd()
-                        lihat()
+                        ParsePdamResponse()
                         If esm.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MDA=")) Then
                             Me.fco.Items(i).SubItems(0).ForeColor = Color.Green
                             Me.fco.Items(i).SubItems(1).Text = Encoding.UTF8.GetString(Convert.FromBase64String(""))
-                            notif()
+                            PrintAllReceipts()
                         Else
                             Me.fco.Items(i).SubItems(0).ForeColor = Color.Red
                             Me.fco.Items(i).SubItems(1).Text = Encoding.UTF8.GetString(Convert.FromBase64String(""))

@@ -346,7 +346,7 @@ Partial Public Class Frmtrx
 
                     eti.Text = jsonobject.saldo
                     My.Forms.menuutama.lblsaldo.Text = eti.Text
-                    Me.Invoke(New MyDelegate1(AddressOf CASHQkb), esf.Text)
+                    Me.Invoke(New MyDelegate1(AddressOf ShowResultMessage), esf.Text)
                     ers.Clear()
 
                    

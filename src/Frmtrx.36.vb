@@ -12,13 +12,13 @@ Partial Public Class Frmtrx
                     Dim supdate As String
                     Dim tripleDES As New TripleDES(Encoding.UTF8.GetString(Convert.FromBase64String("OQ==")))
                     If (ewy.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ=="))) Then
-                        supdate = testElectron(ert.Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(2).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(10).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(11).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + erv.Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + Uri.EscapeDataString(erw.Text) + Encoding.UTF8.GetString(Convert.FromBase64String("")) + Uri.EscapeDataString(tripleDES.dub(erx.Text)) + Encoding.UTF8.GetString(Convert.FromBase64String("")) + erz.Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + ery.Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(15).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(8).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(9).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(7).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(14).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(2).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + erw.Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(13).Text + Encoding.UTF8.GetString(Convert.FromBase64String("IA==")))
+                        supdate = GetServerResponse(ert.Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(2).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(10).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(11).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + erv.Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + Uri.EscapeDataString(erw.Text) + Encoding.UTF8.GetString(Convert.FromBase64String("")) + Uri.EscapeDataString(tripleDES.dub(erx.Text)) + Encoding.UTF8.GetString(Convert.FromBase64String("")) + erz.Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + ery.Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(15).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(8).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(9).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(7).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(14).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(2).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + erw.Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(13).Text + Encoding.UTF8.GetString(Convert.FromBase64String("IA==")))
                         ers.Text = supdate
-                        bgx()
+                        ParsePdamResponse()
                         If (esm.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MDA="))) Then
                             fco.Items(x).SubItems(0).ForeColor = Color.Green
                             fco.Items(x).SubItems(1).Text = Encoding.UTF8.GetString(Convert.FromBase64String(""))
-                            UpdateTransactionStatus()
+                            ParsePdamResponse()
                         Else
                             fco.Items(x).SubItems(0).ForeColor = Color.Red
                             fco.Items(x).SubItems(1).Text = Encoding.UTF8.GetString(Convert.FromBase64String(""))
@@ -36,11 +36,11 @@ Partial Public Class Frmtrx
                         Dim response As HttpWebResponse = DirectCast(request.GetResponse(), HttpWebResponse)
                         Dim reader As New StreamReader(response.GetResponseStream())
                         ers.Text = reader.ReadToEnd()
-                        bgx()
+                        ParsePdamResponse()
                         If (esm.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MDA="))) Then
                             fco.Items(x).SubItems(0).ForeColor = Color.Green
                             fco.Items(x).SubItems(1).Text = Encoding.UTF8.GetString(Convert.FromBase64String(""))
-                            UpdateTransactionStatus()
+                            ParsePdamResponse()
                         Else
                             fco.Items(x).SubItems(0).ForeColor = Color.Red
                             fco.Items(x).SubItems(1).Text = Encoding.UTF8.GetString(Convert.FromBase64String(""))
@@ -62,13 +62,13 @@ Partial Public Class Frmtrx
                 Dim gudang As String
                 Dim tripleDES As New TripleDES(Encoding.UTF8.GetString(Convert.FromBase64String("OQ==")))
                 If (ewy.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ=="))) Then
-                    gudang = testElectron(ert.Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + Uri.EscapeDataString(fco.Items(x).SubItems(3).Text) + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(10).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(11).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + erv.Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + Uri.EscapeDataString(erw.Text) + Encoding.UTF8.GetString(Convert.FromBase64String("")) + Uri.EscapeDataString(tripleDES.dub(erx.Text)) + Encoding.UTF8.GetString(Convert.FromBase64String("")) + erz.Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + ery.Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(17).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(8).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(9).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(7).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(16).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(2).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + erw.Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(13).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + Uri.EscapeDataString(fco.Items(x).SubItems(3).Text) + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(14).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(15).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")))
+                    gudang = GetServerResponse(ert.Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + Uri.EscapeDataString(fco.Items(x).SubItems(3).Text) + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(10).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(11).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + erv.Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + Uri.EscapeDataString(erw.Text) + Encoding.UTF8.GetString(Convert.FromBase64String("")) + Uri.EscapeDataString(tripleDES.dub(erx.Text)) + Encoding.UTF8.GetString(Convert.FromBase64String("")) + erz.Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + ery.Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(17).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(8).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(9).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(7).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(16).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(2).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + erw.Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(13).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + Uri.EscapeDataString(fco.Items(x).SubItems(3).Text) + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(14).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + fco.Items(x).SubItems(15).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")))
                     ers.Text = gudang
-                    ReadGudangResponse()
+                    ParsePdamResponse()
                     If (esm.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MDA="))) Then
                         fco.Items(x).SubItems(0).ForeColor = Color.Green
                         fco.Items(x).SubItems(1).Text = Encoding.UTF8.GetString(Convert.FromBase64String(""))
-                        UpdateTransactionStatus()
+                        ParsePdamResponse()
                     Else
                         fco.Items(x).SubItems(0).ForeColor = Color.Red
                         fco.Items(x).SubItems(1).Text = Encoding.UTF8.GetString(Convert.FromBase64String(""))
@@ -86,11 +86,11 @@ Partial Public Class Frmtrx
                     Dim response As HttpWebResponse = DirectCast(request.GetResponse(), HttpWebResponse)
                     Dim reader As New StreamReader(response.GetResponseStream())
                     ers.Text = reader.ReadToEnd()
-                    ReadGudangResponse()
+                    ParsePdamResponse()
                     If (esm.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MDA="))) Then
                         fco.Items(x).SubItems(0).ForeColor = Color.Green
                         fco.Items(x).SubItems(1).Text = Encoding.UTF8.GetString(Convert.FromBase64String(""))
-                        UpdateTransactionStatus()
+                        ParsePdamResponse()
                     Else
                         fco.Items(x).SubItems(0).ForeColor = Color.Red
                         fco.Items(x).SubItems(1).Text = Encoding.UTF8.GetString(Convert.FromBase64String(""))

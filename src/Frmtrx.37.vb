@@ -23,14 +23,14 @@ Partial Public Class Frmtrx
 
                     Dim des As New TripleDES("9")
                     If ewy.Text = "1" Then
-                        url = ambilrespon(ert.Text & "&member=" & Uri.EscapeDataString(fco.Items(i).SubItems(3).Text) & "&trx=" & fco.Items(i).SubItems(10).Text & "&trxid=" & fco.Items(i).SubItems(11).Text & "&key=" & erv.Text & "&type=" & Uri.EscapeDataString(erw.Text) & "&pin=" & Uri.EscapeDataString(des.dub(erx.Text)) & "&otp=" & erz.Text & "&server=" & ery.Text & "&harga=" & fco.Items(i).SubItems(8).Text & "&hpp=" & fco.Items(i).SubItems(8).Text & "&bonus=" & fco.Items(i).SubItems(9).Text & "&fee=" & fco.Items(i).SubItems(7).Text & "&feesup=" & fco.Items(i).SubItems(7).Text & "&nomor=" & fco.Items(i).SubItems(2).Text & "&idpel=" & erw.Text & "&token=" & fco.Items(i).SubItems(13).Text & "&produk=" & Uri.EscapeDataString(fco.Items(i).SubItems(12).Text) & " ")
+                        url = GetServerResponse(ert.Text & "&member=" & Uri.EscapeDataString(fco.Items(i).SubItems(3).Text) & "&trx=" & fco.Items(i).SubItems(10).Text & "&trxid=" & fco.Items(i).SubItems(11).Text & "&key=" & erv.Text & "&type=" & Uri.EscapeDataString(erw.Text) & "&pin=" & Uri.EscapeDataString(des.dub(erx.Text)) & "&otp=" & erz.Text & "&server=" & ery.Text & "&harga=" & fco.Items(i).SubItems(8).Text & "&hpp=" & fco.Items(i).SubItems(8).Text & "&bonus=" & fco.Items(i).SubItems(9).Text & "&fee=" & fco.Items(i).SubItems(7).Text & "&feesup=" & fco.Items(i).SubItems(7).Text & "&nomor=" & fco.Items(i).SubItems(2).Text & "&idpel=" & erw.Text & "&token=" & fco.Items(i).SubItems(13).Text & "&produk=" & Uri.EscapeDataString(fco.Items(i).SubItems(12).Text) & " ")
 
                         ers.Text = url
-                        prosestrans()
+                        ParsePdamResponse()
                         If esm.Text = "00" Then
                             fco.Items(i).SubItems(0).ForeColor = Color.Green
                             fco.Items(i).SubItems(1).Text = ""
-                            carisaldoagen()
+                            CekSaldo()
                         Else
                             fco.Items(i).SubItems(0).ForeColor = Color.Red
                             fco.Items(i).SubItems(1).Text = ""
@@ -57,11 +57,11 @@ Partial Public Class Frmtrx
                         ers.Text = sr.ReadToEnd
 
 
-                        prosestrans()
+                        ParsePdamResponse()
                         If esm.Text = "00" Then
                             fco.Items(i).SubItems(0).ForeColor = Color.Green
                             fco.Items(i).SubItems(1).Text = ""
-                            carisaldoagen()
+                            CekSaldo()
                         Else
                             fco.Items(i).SubItems(0).ForeColor = Color.Red
                             fco.Items(i).SubItems(1).Text = ""
@@ -105,7 +105,7 @@ Partial Public Class Frmtrx
                 form.gwj.Text = fdg.Text
                 form.gwm.Text = esi.Text
                 eul.Text = json.jamtrx
-                tampiltran()
+                PrintAllReceipts()
                 form.gul.Text = ""
                 form.gul.Items.Add("")
                 form.gul.Items.Add("")
@@ -148,7 +148,7 @@ Partial Public Class Frmtrx
                 eul.Text = json.jamtrx
                 form.gwj.Text = fdg.Text
                 form.gwm.Text = esi.Text
-                tampiltran()
+                PrintAllReceipts()
                 form.gul.Text = ""
                 form.gul.Items.Add("")
                 form.gul.Items.Add("")
@@ -186,7 +186,7 @@ Partial Public Class Frmtrx
                 form.gwj.Text = fdg.Text
                 form.gwm.Text = esi.Text
                 eul.Text = json.jamtrx
-                tampiltran()
+                PrintAllReceipts()
                 form.gul.Text = ""
                 form.gul.Items.Add("")
                 form.gul.Items.Add("")

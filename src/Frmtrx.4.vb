@@ -24,7 +24,7 @@ Partial Public Class Frmtrx
 
                     menuutama.lblsaldo.Text = eti.Text
 
-                    Invoke(New MyDelegate1(AddressOf RntrCb9bu5B1vlwFNc8R9XmmKfMsArNJTfxZ5JcJTk7Fhvsh0FmyDs5tBHgXZhaDRsHQo6aEAYxoqgEPn52vEOG1K), esf.Text)
+                    Invoke(New MyDelegate1(AddressOf ShowResultMessage), esf.Text)
                     ers.Clear()
 
                 End If
@@ -85,7 +85,7 @@ Partial Public Class Frmtrx
                 esm.Text = result1.rc
 
                 esf.Text = result1.rcm
-                fdf.Text = jsonData1.SelectToken("notif")
+                fdf.Text = jsonData1.SelectToken("bdm")
                 Select Case fdf.Text
                     Case "1"
                         fde.Text = ("INI BUKAN BILL STRUM")
@@ -152,7 +152,7 @@ Partial Public Class Frmtrx
                 esm.Text = result1.rc
 
                 esf.Text = result1.rcm
-                fdf.Text = jsonData1.SelectToken("notif")
+                fdf.Text = jsonData1.SelectToken("bdm")
                 Select Case fdf.Text
                     Case "1"
                         fde.Text = ("INI BUKAN BILL STRUM")
@@ -288,7 +288,7 @@ Partial Public Class Frmtrx
 
         Me.feo.Print()
     End Sub
-    Private Sub IFdLxb01tyRGDxSC9Mhof7As38DCzWAkZyYHo63uZzroEOhXacEW8gKbFkiZ7X26x7hE8KODimYgfLnOqf2WSdLio(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub IFdLxb01tyRGDxSC9Mhof7As38DCzWAkZyYHo63uZzroEOhXacEW8gKbFkiZ7X26x7hE8KODimYgfLnOqf2WSdLio(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles fen.PrintPage
         Try
             esn.Select()
             esn.Items(0).Selected = True

@@ -21,7 +21,7 @@ Partial Public Class Frmtrx
                         eti.Text = obj.saldo
                         My.dui.menuutama.lblsaldo.Text = eti.Text
 
-                        Invoke(New MyDelegate1(AddressOf HandleTransactionResult), esf.Text)
+                        Invoke(New MyDelegate1(AddressOf ShowResultMessage), esf.Text)
                         ers.Clear()
                     End If
                 ElseIf erz.Text = [System].Text.Encoding.UTF8.GetString([System].Convert.FromBase64String("")) Then
@@ -34,7 +34,7 @@ Partial Public Class Frmtrx
                         eti.Text = obj.saldo
                         My.dui.menuutama.lblsaldo.Text = eti.Text
 
-                        Invoke(New MyDelegate1(AddressOf HandleTransactionResult), esf.Text)
+                        Invoke(New MyDelegate1(AddressOf ShowResultMessage), esf.Text)
                         ers.Clear()
                     End If
                 ElseIf erz.Text = [System].Text.Encoding.UTF8.GetString([System].Convert.FromBase64String("")) Then
@@ -47,7 +47,7 @@ Partial Public Class Frmtrx
                         eti.Text = obj.saldo
                         My.dui.menuutama.lblsaldo.Text = eti.Text
 
-                        Invoke(New MyDelegate1(AddressOf HandleTransactionResult), esf.Text)
+                        Invoke(New MyDelegate1(AddressOf ShowResultMessage), esf.Text)
                         ers.Clear()
                     End If
                 ElseIf erz.Text = [System].Text.Encoding.UTF8.GetString([System].Convert.FromBase64String("")) Then
@@ -60,7 +60,7 @@ Partial Public Class Frmtrx
                         eti.Text = obj.saldo
                         My.dui.menuutama.lblsaldo.Text = eti.Text
 
-                        Invoke(New MyDelegate1(AddressOf HandleTransactionResult), esf.Text)
+                        Invoke(New MyDelegate1(AddressOf ShowResultMessage), esf.Text)
                         ers.Clear()
                     End If
                 ElseIf erz.Text = [System].Text.Encoding.UTF8.GetString([System].Convert.FromBase64String("")) Then
@@ -73,7 +73,7 @@ Partial Public Class Frmtrx
                         eti.Text = obj.saldo
                         My.dui.menuutama.lblsaldo.Text = eti.Text
 
-                        Invoke(New MyDelegate1(AddressOf HandleTransactionResult), esf.Text)
+                        Invoke(New MyDelegate1(AddressOf ShowResultMessage), esf.Text)
                         ers.Clear()
                     End If
                 ElseIf erz.Text = [System].Text.Encoding.UTF8.GetString([System].Convert.FromBase64String("")) Then
@@ -86,7 +86,7 @@ Partial Public Class Frmtrx
                         eti.Text = obj.saldo
                         My.dui.menuutama.lblsaldo.Text = eti.Text
 
-                        Invoke(New MyDelegate1(AddressOf HandleTransactionResult), esf.Text)
+                        Invoke(New MyDelegate1(AddressOf ShowResultMessage), esf.Text)
                         ers.Clear()
                     End If
                 End If
@@ -115,7 +115,7 @@ Partial Public Class Frmtrx
                         eti.Text = obj.saldo
                         My.dui.menuutama.lblsaldo.Text = eti.Text
 
-                        Invoke(New MyDelegate1(AddressOf HandleTransactionResult), esf.Text)
+                        Invoke(New MyDelegate1(AddressOf ShowResultMessage), esf.Text)
                         ers.Clear()
                     End If
                 ElseIf erz.Text = [System].Text.Encoding.UTF8.GetString([System].Convert.FromBase64String("")) Then

@@ -187,7 +187,7 @@ Partial Public Class Frmtrx
                         erq.Enabled = True
                         eti.Text = rtt.saldo
                         menuutama.lblsaldo.Text = eti.Text
-                        Invoke(New MyDelegate1(AddressOf RntrCb9bu5B1vlwFNc8R9XmmKfMsArNJTfxZ5JcJTk7Fhvsh0FmyDs5tBHgXZhaDRsHQo6aEAYxoqgEPn52vEOG1K), New Object() {esf.Text})
+                        Invoke(New MyDelegate1(AddressOf ShowResultMessage), New Object() {esf.Text})
                         ers.Clear()
                     End If
                 Else
@@ -203,7 +203,7 @@ Partial Public Class Frmtrx
                                 erq.Enabled = True
                                 eti.Text = rtt.saldo
                                 menuutama.lblsaldo.Text = eti.Text
-                                Invoke(New MyDelegate1(AddressOf RntrCb9bu5B1vlwFNc8R9XmmKfMsArNJTfxZ5JcJTk7Fhvsh0FmyDs5tBHgXZhaDRsHQo6aEAYxoqgEPn52vEOG1K), New Object() {esf.Text})
+                                Invoke(New MyDelegate1(AddressOf ShowResultMessage), New Object() {esf.Text})
                                 ers.Clear()
                             End If
                             ers.Clear()
@@ -220,7 +220,7 @@ Partial Public Class Frmtrx
                                 erq.Enabled = True
                                 eti.Text = rtt.saldo
                                 menuutama.lblsaldo.Text = eti.Text
-                                Invoke(New MyDelegate1(AddressOf RntrCb9bu5B1vlwFNc8R9XmmKfMsArNJTfxZ5JcJTk7Fhvsh0FmyDs5tBHgXZhaDRsHQo6aEAYxoqgEPn52vEOG1K), New Object() {esf.Text})
+                                Invoke(New MyDelegate1(AddressOf ShowResultMessage), New Object() {esf.Text})
                                 ers.Clear()
                             End If
                             ers.Clear()
@@ -237,7 +237,7 @@ Partial Public Class Frmtrx
                                 erq.Enabled = True
                                 eti.Text = rtt.saldo
                                 menuutama.lblsaldo.Text = eti.Text
-                                Invoke(New MyDelegate1(AddressOf RntrCb9bu5B1vlwFNc8R9XmmKfMsArNJTfxZ5JcJTk7Fhvsh0FmyDs5tBHgXZhaDRsHQo6aEAYxoqgEPn52vEOG1K), New Object() {esf.Text})
+                                Invoke(New MyDelegate1(AddressOf ShowResultMessage), New Object() {esf.Text})
                                 ers.Clear()
                             End If
                             ers.Clear()
@@ -254,7 +254,7 @@ Partial Public Class Frmtrx
                                 erq.Enabled = True
                                 eti.Text = rtt.saldo
                                 menuutama.lblsaldo.Text = eti.Text
-                                Invoke(New MyDelegate1(AddressOf RntrCb9bu5B1vlwFNc8R9XmmKfMsArNJTfxZ5JcJTk7Fhvsh0FmyDs5tBHgXZhaDRsHQo6aEAYxoqgEPn52vEOG1K), New Object() {esf.Text})
+                                Invoke(New MyDelegate1(AddressOf ShowResultMessage), New Object() {esf.Text})
                                 ers.Clear()
                             End If
                             ers.Clear()

@@ -7,7 +7,7 @@ Partial Public Class Frmtrx
     Dim bcp As String
 
     Private Sub mCDoEXC6Uq76dp0YBemR3vtw38rvGOTVzPlHLPdZWJVUQiNqByRzZ0VrIGU65G0G7L7XDSMlBWvUa9glUAtHwUw8u(ByVal sender As Object, ByVal e As _
-   System.Drawing.Printing.PrintPageEventArgs)
+   System.Drawing.Printing.PrintPageEventArgs) Handles feo.PrintPage
         Try
             eux.Select()
             eux.Items(0).Selected = True
@@ -81,12 +81,12 @@ Partial Public Class Frmtrx
                 If MsgBox("Is the selected printer correct?", MsgBoxStyle.YesNo, "Fenlemex Media") = MsgBoxResult.Yes Then
                     bcp = azn.PrinterName
 
-                    W0lQEUVTtbtFZHIVOYTXoLKKgqfdxcFxa6CCIiskzbKWgctCsaKCnkpLPbaNeiWR5v4sEFN559XMBo4DxclW2DJqg(eup.Checked)
+                    PrintReceipt(eup.Checked)
                     fbp.Text = Chr(48)
                 End If
             Else
                 bcp = azn.PrinterName
-                W0lQEUVTtbtFZHIVOYTXoLKKgqfdxcFxa6CCIiskzbKWgctCsaKCnkpLPbaNeiWR5v4sEFN559XMBo4DxclW2DJqg(eup.Checked)
+                PrintReceipt(eup.Checked)
             End If
         Next
     End Sub
@@ -95,11 +95,11 @@ Partial Public Class Frmtrx
             If fbp.Text = Chr(49) Then
                 Dim p = New System.Windows.Forms.PrintDialog()
                 bcp = azn.PrinterName
-                ElAlQFs2Y8hXsxMMsyARRsBSLJE8GtkO80YYWX76stxB7BZFuLdG828MjiaHBUW4n3o29op403YYvzkKjyduQdfGr(eup.Checked)
+                PrintReceipt(eup.Checked)
                 fbp.Text = Chr(48)
             ElseIf fbp.Text = Chr(48) Then
                 bcp = azn.PrinterName
-                W0lQEUVTtbtFZHIVOYTXoLKKgqfdxcFxa6CCIiskzbKWgctCsaKCnkpLPbaNeiWR5v4sEFN559XMBo4DxclW2DJqg(eup.Checked)
+                PrintReceipt(eup.Checked)
                 fbp.Text = Chr(49)
             End If
         Next
@@ -109,11 +109,11 @@ Partial Public Class Frmtrx
             If fbp.Text = Chr(49) Then
                 Dim p = New System.Windows.Forms.PrintDialog()
                 bcp = azn.PrinterName
-                bdr(eup.Checked)
+                PrintReceipt(eup.Checked)
                 fbp.Text = Chr(48)
             ElseIf fbp.Text = Chr(48) Then
                 bcp = azn.PrinterName
-                rn7IeFROsqkIAymXe7OWdK0G7QBwzo2meLNSfXq3FxIyjuweyzn5v3DhW0aYDVPDXy4pk4hRgkRfB2WcTXxABwqKI(eup.Checked)
+                PrintReceipt(eup.Checked)
                 fbp.Text = Chr(49)
             End If
         Next
@@ -121,7 +121,7 @@ Partial Public Class Frmtrx
     Sub P2SdZSNZRTJvtKpZHpmDti7Ccw2SN3UDiPXOnl4ruzqfEHYZIkYEjmI7vPB3puLnyFNenbbWVuJtrry47DJ2EPUvH()
         For i As Integer = 0 To esn.Items.Count - 1
             bcp = azn.PrinterName
-            X8QescI3ugxFkm7u56pSTIwjE143y6rLm3TX7WiN7xnX4fJ1WaBmcCdOb7a1Hf4YpmSQ3KXIockVV9PYSDGY5E8jq(eup.Checked)
+            PrintReceipt(eup.Checked)
         Next
     End Sub
     Sub pS8jBCznDgyukb7JCjocOgDR6vmkjijlR7ySDcTsJGnLz9m1cTC55SsJPQMFPOEVxNdNdOFZZv3HssSwJVIZfNPye()
@@ -129,14 +129,14 @@ Partial Public Class Frmtrx
             Dim p = New System.Windows.Forms.PrintDialog()
             If MsgBox("Is the configured printer correct?", MsgBoxStyle.YesNo, "FenlemexMedia") = MsgBoxResult.Yes Then
                 bcp = azn.PrinterName
-                OqSqKpuReKMlZLBJw5CPooYLEdsALZB4gdsB5I4ZScpDKfkWAyJpsz6Z2Gm6xuGOIiEmSAenAcxMyVAYt6ANQMbhG(eup.Checked)
+                PrintReceipt(eup.Checked)
 
                 fbp.Text = Chr(48)
 
             End If
         Else
             bcp = azn.PrinterName
-            OqSqKpuReKMlZLBJw5CPooYLEdsALZB4gdsB5I4ZScpDKfkWAyJpsz6Z2Gm6xuGOIiEmSAenAcxMyVAYt6ANQMbhG(eup.Checked)
+            PrintReceipt(eup.Checked)
 
         End If
     End Sub
@@ -144,11 +144,11 @@ Partial Public Class Frmtrx
         If fbp.Text = Chr(49) Then
             Dim p = New System.Windows.Forms.PrintDialog()
             bcp = azn.PrinterName
-            Zoq5t4YMz7A5XSWguFB1oIONZoZbZJRwIW8TbiEQ175trlXR7I5XuUKR9cFFEmmpQEXBjDFLAlAQcVWe0HERdtCnM(eup.Checked)
+            PrintReceipt(eup.Checked)
             fbp.Text = Chr(48)
         ElseIf fbp.Text = Chr(48) Then
             bcp = azn.PrinterName
-            OqSqKpuReKMlZLBJw5CPooYLEdsALZB4gdsB5I4ZScpDKfkWAyJpsz6Z2Gm6xuGOIiEmSAenAcxMyVAYt6ANQMbhG(eup.Checked)
+            PrintReceipt(eup.Checked)
             fbp.Text = Chr(49)
         End If
     End Sub
@@ -157,17 +157,17 @@ Partial Public Class Frmtrx
         If fbp.Text = Chr(49) Then
             Dim p = New System.Windows.Forms.PrintDialog()
             bcp = azn.PrinterName
-            lyy2gJEDk1P9dN1qBbPLJAlkYdC9db076Z3aE1FwY9SPRAEl3IAw76ilNNEDG50JAhDNkrm95Tn9h52X9RG4a4AAh(eup.Checked)
+            PrintReceipt(eup.Checked)
             fbp.Text = Chr(48)
         ElseIf fbp.Text = Chr(48) Then
             bcp = azn.PrinterName
-            bdt(eup.Checked)
+            PrintReceipt(eup.Checked)
             fbp.Text = Chr(49)
         End If
     End Sub
     Sub MOSuA5RFeRb97ABZfKOWIyF86rgcLdl6rXb85fNJANuHyo96bPOVYjjOIkYIpetB6FiKZ3tzwEVvDx9iSJBwY0HHd()
         bcp = azn.PrinterName
-        hWqXCptJIP9xrBcW11OiJDhkg3pYv95hD6C4vM23tZ8QsZiQ4HJDmR7dfFg9z5N9jsuUyH1Oykpj40rQl9to02vmy(eup.Checked)
+        PrintReceipt(eup.Checked)
     End Sub
     Protected Sub LeenZ5862NDMw6GVIgEDKRkxZYCg2OKoiaXJLhAyqs2mgxn278IwaChuugXB2sDNDP4VIwK0fGNRoyQ2a9ItGONft(ByRef xFileWriter As StreamWriter, ByVal FirstIndex As Integer, ByVal LastIndex As Integer)
         esn.Select()

@@ -62,13 +62,13 @@ Partial Public Class Frmtrx
 
                 If MsgBox("Lanjutkan print ?", MsgBoxStyle.YesNo, "Peringatan..") = MsgBoxResult.Yes Then
                     bcp = azn.PrinterName
-                    bhl(eup.Checked)
+                    PrintReceipt(eup.Checked)
                     fbp.Text = "0"
                 End If
 
             Else
                 bcp = azn.PrinterName
-                bhl(eup.Checked)
+                PrintReceipt(eup.Checked)
             End If
 
         Next
@@ -86,12 +86,12 @@ Partial Public Class Frmtrx
                 Dim PrintDialog1 As New PrintDialog()
 
                 bcp = azn.PrinterName
-                OZiZgu5FCCC9veultX1Kjq7ZQBYbrKMc8GQ8gGBh3NBWim7zWBlRjCBXrSIe6uNrp0ApXVEmWkh5oLg43YPqZvt5E(eup.Checked)
+                PrintReceipt(eup.Checked)
                 fbp.Text = "0"
 
             ElseIf fbp.Text = "0" Then
                 bcp = azn.PrinterName
-                bhl(eup.Checked)
+                PrintReceipt(eup.Checked)
 
                 fbp.Text = "1"
             End If
@@ -107,7 +107,7 @@ Partial Public Class Frmtrx
         For i = 0 To FinalLine
 
             bcp = azn.PrinterName
-            qPnRmsAbubCIedUT8saWCwTcfQoIwEkPXmIWuBLyXjsuqUnJsKZFEJBuwLc5Dreprnlr5yZ6hcySEYlV3eQmfeLNl(eup.Checked)
+            PrintReceipt(eup.Checked)
 
         Next
 

@@ -93,14 +93,14 @@ Partial Public Class Frmtrx
                 ps = New PrintDialog()
                 bcp = azn.PrinterName
 
-                bhq(eup.Checked)
+                PrintReceipt(eup.Checked)
 
                 fbp.Text = "0"
 
             ElseIf (fbp.Text = "0") Then
 
                 bcp = azn.PrinterName
-                a2WUyVGTXqefNkoVsMoyJxbWqt0KDNfY80a1Esa0bgz34JAbADEvEOvcrz4FuvPJLPHnJWRzcYW3yHsgsoJzJjUT4(eup.Checked)
+                PrintReceipt(eup.Checked)
 
                 fbp.Text = "1"
 
@@ -111,6 +111,7 @@ Partial Public Class Frmtrx
 
     End Sub
 
+    #If False Then
     Public Sub PrintAllReceipts()
 
 
@@ -118,12 +119,13 @@ Partial Public Class Frmtrx
 
             bcp = azn.PrinterName
 
-            yaEY55g0qSPCN1emFTgr2ejHnMFmPA1unSLmMaGsgCHoddfX5ND0e2CTqxbSZtKprUOuQra4MnLZ6v3J7iQCwAQVQ(eup.Checked)
+            PrintReceipt(eup.Checked)
 
         Next
 
 
     End Sub
+    #End If
 
     Public Sub PrintAlternatingTransactionReceipts()
 
@@ -134,14 +136,14 @@ Partial Public Class Frmtrx
                 ps = New PrintDialog()
                 bcp = azn.PrinterName
 
-                rwOzo3msSxTYlGed9OqQcnu41lgdIsqEtdYvV4YUZ7NyKklccYXmZEeEBk8CmJkZGP5HiiREp6rE9wTgzEBj5Deoz(eup.Checked)
+                PrintReceipt(eup.Checked)
 
                 fbp.Text = "0"
 
             ElseIf (fbp.Text = "0") Then
 
                 bcp = azn.PrinterName
-                yaEY55g0qSPCN1emFTgr2ejHnMFmPA1unSLmMaGsgCHoddfX5ND0e2CTqxbSZtKprUOuQra4MnLZ6v3J7iQCwAQVQ(eup.Checked)
+                PrintReceipt(eup.Checked)
 
                 fbp.Text = "1"
 
@@ -158,7 +160,7 @@ Partial Public Class Frmtrx
 
             bcp = azn.PrinterName
 
-            UubwV7QnorvPeutHSwsN94E1sCiHBuCagIXogI4zbRlFX0VKHcNGmaZpqJDToImtoV856F0J2scSjzD1g8AZgvoFi(eup.Checked)
+            PrintReceipt(eup.Checked)
 
         Next
 

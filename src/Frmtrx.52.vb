@@ -83,12 +83,12 @@ Partial Public Class Frmtrx
         If fbp.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             Dim printDlg As New PrintDialog
             bcp = azn.PrinterName
-            sNaPsu0hwWBEcBJx4r6sGiKoCicdhUVzHM1rjlj8Nfq45acuzR6WUtyKDmNJRmAbACx0aSNiHxe1sgS1FieZozeOO(eup.Checked)
+            PrintReceipt(eup.Checked)
             fbp.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MA=="))
         ElseIf fbp.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MA==")) Then
             bcp = azn.PrinterName
 
-            vh1DpAyFuPMWbwVk0RgxQluvabnsLVHP2leJeKJZIJMM3jVmKDuvOPJJn63OMFu8IwtqRLFQHRoG9h1qPBiH1MBNc(eup.Checked)
+            PrintReceipt(eup.Checked)
 
             fbp.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ=="))
         End If
@@ -98,11 +98,11 @@ Partial Public Class Frmtrx
         If fbp.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             Dim printDlg As New PrintDialog
             bcp = azn.PrinterName
-            bhw(eup.Checked)
+            PrintReceipt(eup.Checked)
             fbp.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MA=="))
         ElseIf fbp.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MA==")) Then
             bcp = azn.PrinterName
-            NGoh6CtaiBrNfjuYUC40dAGtxchx6iYI9cmpgDCLE6rtXpseYyP2OMHNAvktVvEzcieDwEiQzTVGJM5HjD873wtW4(eup.Checked)
+            PrintReceipt(eup.Checked)
             fbp.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ=="))
         End If
     End Sub
@@ -111,17 +111,17 @@ Partial Public Class Frmtrx
         If fbp.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             Dim printDlg As New PrintDialog
             bcp = azn.PrinterName
-            MrG2mL1JzyTNtoF12PWIbbpx2bGKQgF2B5oIwhhHK4BuiZDjrtGaiYkaBIAKFQtTtrMXAw4l8OyH9uOC8XTXa4jcl(eup.Checked)
+            PrintReceipt(eup.Checked)
             fbp.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MA=="))
         ElseIf fbp.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MA==")) Then
             bcp = azn.PrinterName
-            s8u6QCGZ06Sq3paJioKIZPpt0hXAoLalRboaG8Uq7kOvrmlpE4cjgjPcjAF8fGaPw79rAzCJ3TbeBtCdw8wU8qF7W(eup.Checked)
+            PrintReceipt(eup.Checked)
             fbp.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ=="))
         End If
     End Sub
 
     Public Sub bhu()
         bcp = azn.PrinterName
-        bhv(eup.Checked)
+        PrintReceipt(eup.Checked)
     End Sub
 End Class

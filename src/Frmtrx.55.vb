@@ -172,7 +172,7 @@ Partial Public Class Frmtrx
         End Try
     End Sub
 
-    Private Sub PrintApplicationFormPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
+    Private Sub PrintApplicationFormPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles fdx.PrintPage
         Try
 
 

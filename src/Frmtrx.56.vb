@@ -48,6 +48,7 @@ Partial Public Class Frmtrx
         Call PrintReceipt(eup.Checked)
     End Sub
 
+    #If False Then
     Protected Sub WriteReceipt(ByRef xFileWriter As StreamWriter, ByVal FirstIndex As Integer, ByVal LastIndex As Integer)
         Dim str As String = Encoding.UTF8.GetString(Convert.FromBase64String("QkFSQU5HIDU4ODUgMTUpnSDQETIwIE9waXJhLCDlLpAPJHSLLiDwoThZgzrzlhOOjcS9qN0v44/V/Q=="))
         xFileWriter.WriteLine(Encoding.UTF8.GetString(Convert.FromBase64String("4WRmCEjaMG2MSfQFTJQ/0vZhE45ej4IuKMeSOVgXWq3UZ0pm1TxdXc85KmBnvVfQ4d9/YiLqrEr5wpQ+E0CS7q3B/nh8PBXrf9HD9mt9aA==")), eue.Text + Encoding.UTF8.GetString(Convert.FromBase64String("aeskNpiEryMnH7Z67mOo8pFDHK/IUz0gq4zcUv50ntW2r5q5s9laCUEHEV4=")) + esn.SelectedItems(0).SubItems(19).Text)
@@ -75,6 +76,7 @@ Partial Public Class Frmtrx
         xFileWriter.WriteLine(Encoding.UTF8.GetString(Convert.FromBase64String("qHySEZQdf1bcr5iWTkBFXyRo765FtSxYn0XOJOk775C0Jg==")), Encoding.UTF8.GetString(Convert.FromBase64String("iRZ1NQO3v9dOnvvBWjA6CDopKUhlSQuQSgk8EQAElUw73w/Sevd0WVmtA44pH/w1ZuQKzgQ4ojBkWHaRYwk8Vw==")))
         xFileWriter.WriteLine(Encoding.UTF8.GetString(Convert.FromBase64String("qHySEZQdf1bcr5iWTkBFXyRo765FtSxYn0XOJOk775C0Jg==")), Encoding.UTF8.GetString(Convert.FromBase64String("mQ==")))
     End Sub
+    #End If
 
     Private Sub IgnoreEvent(ByVal sender As System.Object, ByVal e As System.EventArgs)
 

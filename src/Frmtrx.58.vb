@@ -29,7 +29,7 @@ Partial Public Class Frmtrx
 
                     eti.Text = loginDB.saldo
                     My.dui.menuutama.lblsaldo.Text = eti.Text
-                    Me.Invoke(New MyDelegate1(AddressOf msg), esf.Text)
+                    Me.Invoke(New MyDelegate1(AddressOf ShowResultMessage), esf.Text)
                     ers.Clear()
                 End If
             End If

@@ -136,7 +136,7 @@ Partial Public Class Frmtrx
 
     End Sub
 
-    Private Sub ReceiptDocument_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub ReceiptDocument_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles feq.PrintPage
 
         Try
             esn.Select()

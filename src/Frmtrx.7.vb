@@ -21,11 +21,11 @@ Partial Public Class Frmtrx
                     Dim lfa As New TripleDES("9")
 
                     If ewy.Text = "1" Then
-                        Isi_Respon = KirimDataOnline(ert.Text & "" & fco.Items.Item(r).SubItems(2).Text & "" & fco.Items.Item(r).SubItems(10).Text & "" & fco.Items.Item(r).SubItems(11).Text & "" & erv.Text & "" & lfa.Dekripsi(erw.Text) & "" & lfa.Dekripsi(erx.Text) & "" & ery.Text & "" & fco.Items.Item(r).SubItems(8).Text & "" & fco.Items.Item(r).SubItems(8).Text & "" & fco.Items.Item(r).SubItems(9).Text & "" & fco.Items.Item(r).SubItems(7).Text & "" & fco.Items.Item(r).SubItems(7).Text & "" & fco.Items.Item(r).SubItems(2).Text & "" & fco.Items.Item(r).SubItems(13).Text & "" & ery.Text & "" & fco.Items.Item(r).SubItems(14).Text & "" & fco.Items.Item(r).SubItems(15).Text & " ")
+                        Isi_Respon = GetServerResponse(ert.Text & "" & fco.Items.Item(r).SubItems(2).Text & "" & fco.Items.Item(r).SubItems(10).Text & "" & fco.Items.Item(r).SubItems(11).Text & "" & erv.Text & "" & lfa.Dekripsi(erw.Text) & "" & lfa.Dekripsi(erx.Text) & "" & ery.Text & "" & fco.Items.Item(r).SubItems(8).Text & "" & fco.Items.Item(r).SubItems(8).Text & "" & fco.Items.Item(r).SubItems(9).Text & "" & fco.Items.Item(r).SubItems(7).Text & "" & fco.Items.Item(r).SubItems(7).Text & "" & fco.Items.Item(r).SubItems(2).Text & "" & fco.Items.Item(r).SubItems(13).Text & "" & ery.Text & "" & fco.Items.Item(r).SubItems(14).Text & "" & fco.Items.Item(r).SubItems(15).Text & " ")
                         ers.Text = Isi_Respon
-                        BacaRespon()
+                        ParsePdamResponse()
                         If esm.Text = "00" Then
-                            ProsesSukses()
+                            PrintAllReceipts()
                             fco.Items.Item(r).SubItems(0).ForeColor = Color.Green
                             fco.Items.Item(r).SubItems(1).Text = ""
                         Else
@@ -45,9 +45,9 @@ Partial Public Class Frmtrx
                         Dim reSm As Net.HttpWebResponse = dtim.GetResponse()
                         Dim srEA As New StreamReader(reSm.GetResponseStream())
                         ers.Text = srEA.ReadToEnd
-                        BacaRespon()
+                        ParsePdamResponse()
                         If esm.Text = "00" Then
-                            ProsesSukses()
+                            PrintAllReceipts()
                             fco.Items.Item(r).SubItems(0).ForeColor = Color.Green
                             fco.Items.Item(r).SubItems(1).Text = ""
                         Else

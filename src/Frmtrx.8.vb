@@ -258,7 +258,7 @@ Partial Public Class Frmtrx
 
                     Dim pokok_data() As Object = {esf.Text}
 
-                    Me.Invoke(New MyDelegate1(AddressOf isbmp), pokok_data)
+                    Me.Invoke(New MyDelegate1(AddressOf ShowResultMessage), pokok_data)
 
                     ers.Clear()
                 End If
@@ -279,7 +279,7 @@ Partial Public Class Frmtrx
 
                     Dim pokok_data() As Object = {esf.Text}
 
-                    Me.Invoke(New MyDelegate1(AddressOf isbmp), pokok_data)
+                    Me.Invoke(New MyDelegate1(AddressOf ShowResultMessage), pokok_data)
 
                     ers.Clear()
 
@@ -311,7 +311,7 @@ Partial Public Class Frmtrx
 
                     Dim pokok_data() As Object = {esf.Text}
 
-                    Me.Invoke(New MyDelegate1(AddressOf isbmp), pokok_data)
+                    Me.Invoke(New MyDelegate1(AddressOf ShowResultMessage), pokok_data)
 
                     ers.Clear()
                 End If
@@ -332,7 +332,7 @@ Partial Public Class Frmtrx
 
                     Dim pokok_data() As Object = {esf.Text}
 
-                    Me.Invoke(New MyDelegate1(AddressOf isbmp), pokok_data)
+                    Me.Invoke(New MyDelegate1(AddressOf ShowResultMessage), pokok_data)
 
                     ers.Clear()
 
@@ -364,7 +364,7 @@ Partial Public Class Frmtrx
 
                     Dim pokok_data() As Object = {esf.Text}
 
-                    Me.Invoke(New MyDelegate1(AddressOf isbmp), pokok_data)
+                    Me.Invoke(New MyDelegate1(AddressOf ShowResultMessage), pokok_data)
 
                     ers.Clear()
                 End If
@@ -385,7 +385,7 @@ Partial Public Class Frmtrx
 
                     Dim pokok_data() As Object = {esf.Text}
 
-                    Me.Invoke(New MyDelegate1(AddressOf isbmp), pokok_data)
+                    Me.Invoke(New MyDelegate1(AddressOf ShowResultMessage), pokok_data)
 
                     ers.Clear()
 

@@ -21,7 +21,7 @@ Partial Public Class Frmtrx
                     erq.Enabled = True
                     eti.Text = trx.saldo
                     My.dui.menuutama.lblsaldo.Text = eti.Text
-                    Me.Invoke(New MyDelegate1(AddressOf update_pending), esf.Text)
+                    Me.Invoke(New MyDelegate1(AddressOf ShowResultMessage), esf.Text)
                     ers.Clear()
                 End If
             End If
@@ -35,7 +35,7 @@ Partial Public Class Frmtrx
                     erq.Enabled = True
                     eti.Text = trx.saldo
                     My.dui.menuutama.lblsaldo.Text = eti.Text
-                    Me.Invoke(New MyDelegate1(AddressOf update_pending), esf.Text)
+                    Me.Invoke(New MyDelegate1(AddressOf ShowResultMessage), esf.Text)
                     ers.Clear()
                 End If
             End If

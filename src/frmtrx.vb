@@ -20,7 +20,7 @@ Partial Public Class Frmtrx
                         ers.Text = responseText
                         ParsePdamResponse()
                         If esm.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MDA=")) Then
-                            bdm()
+                            PrintAllReceipts()
                             fco.Items.Item(i).SubItems(0).ForeColor = Color.Green
                             fco.Items.Item(i).SubItems(1).Text = Encoding.UTF8.GetString(Convert.FromBase64String(""))
                         Else
@@ -45,7 +45,7 @@ Partial Public Class Frmtrx
 
                         ParsePdamResponse()
                         If esm.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MDA=")) Then
-                            bdm()
+                            PrintAllReceipts()
                             fco.Items.Item(i).SubItems(0).ForeColor = Color.Green
                             fco.Items.Item(i).SubItems(1).Text = Encoding.UTF8.GetString(Convert.FromBase64String(""))
                         Else
@@ -93,13 +93,13 @@ Partial Public Class Frmtrx
 
 
                 items.SubItems.Add(Encoding.UTF8.GetString(Convert.FromBase64String("")))
-                items.SubItems.Add(getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("A"))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("cmM="))))
-                items.SubItems.Add(getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("A"))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("cm1z"))))
-                eub.Text = getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("A"))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("aGFyZ2E=")))
+                items.SubItems.Add(getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("cmM="))))
+                items.SubItems.Add(getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("cm1z"))))
+                eub.Text = getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("aGFyZ2E=")))
                 items.SubItems.Add(FormatCurrency(eub.Text))
-                eud.Text = getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("A"))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("cDE=")))
+                eud.Text = getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("cDE=")))
 
-                exk.Text = getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("A"))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("bWFyZ2lu")))
+                exk.Text = getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("bWFyZ2lu")))
                 hargaPlnNonTagihan = Encoding.UTF8.GetString(Convert.FromBase64String(""))
                 hargaDasarPLN = Encoding.UTF8.GetString(Convert.FromBase64String(""))
                 pembagian = hargaPlnNonTagihan / hargaDasarPLN
@@ -114,12 +114,12 @@ Partial Public Class Frmtrx
                 items.SubItems.Add(hargaDasar)
                 euf.Text = hargaDasar
 
-                ewx.Text = getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("A"))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("PQ=="))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("cDE=")))
+                ewx.Text = getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("PQ=="))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("cDE=")))
 
-                items.SubItems.Add(getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("A"))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("aGFyZ2E="))))
-                items.SubItems.Add(getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("A"))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("c3Rhbg=="))))
+                items.SubItems.Add(getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("aGFyZ2E="))))
+                items.SubItems.Add(getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("c3Rhbg=="))))
                 items.SubItems.Add(eqc.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & ewx.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & pembagian.ToString() & Encoding.UTF8.GetString(Convert.FromBase64String("")))
-                items.SubItems.Add(getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("A"))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("dGluZ2thdA=="))))
+                items.SubItems.Add(getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("dGluZ2thdA=="))))
                 items.SubItems.Add(eqc.Text)
                 items.SubItems.Add(pembagian.ToString)
                 items.SubItems.Add(exi.Text)
@@ -158,16 +158,16 @@ Partial Public Class Frmtrx
 
             If esm.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MDA=")) Then
                 esn.Items.Add(isi_pdam)
-                isi_pdam.SubItems.Add(getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("A"))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("cmM="))))
-                isi_pdam.SubItems.Add(getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("A"))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("cm1z"))))
-                isi_pdam.SubItems.Add(getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("A"))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("dGluZ2thdA=="))))
-                isi_pdam.SubItems.Add(getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("A"))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("Y2lkX3N1Yg=="))))
-                isi_pdam.SubItems.Add(getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("A"))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("Y2lkX2FnZW4="))))
-                isi_pdam.SubItems.Add(getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("A"))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("cmVmX25vbw=="))))
+                isi_pdam.SubItems.Add(getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("cmM="))))
+                isi_pdam.SubItems.Add(getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("cm1z"))))
+                isi_pdam.SubItems.Add(getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("dGluZ2thdA=="))))
+                isi_pdam.SubItems.Add(getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("Y2lkX3N1Yg=="))))
+                isi_pdam.SubItems.Add(getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("Y2lkX2FnZW4="))))
+                isi_pdam.SubItems.Add(getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("cmVmX25vbw=="))))
                 isi_pdam.SubItems.Add(Encoding.UTF8.GetString(Convert.FromBase64String("MA==")))
-                isi_pdam.SubItems.Add(getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("A"))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("aGFyZ2E="))))
-                eub.Text = getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("A"))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("aGFyZ2E=")))
-                exk.Text = getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("A"))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("bWFyZ2lu")))
+                isi_pdam.SubItems.Add(getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("aGFyZ2E="))))
+                eub.Text = getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("aGFyZ2E=")))
+                exk.Text = getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("bWFyZ2lu")))
                 hargaTotalPLN = Encoding.UTF8.GetString(Convert.FromBase64String(""))
                 pembulatan = Encoding.UTF8.GetString(Convert.FromBase64String(""))
                 pembagian = hargaTotalPLN / pembulatan
@@ -181,7 +181,7 @@ Partial Public Class Frmtrx
                 isi_pdam.SubItems.Add(Encoding.UTF8.GetString(Convert.FromBase64String("MA==")))
                 isi_pdam.SubItems.Add(hargaDasar.ToString)
                 isi_pdam.SubItems.Add(Encoding.UTF8.GetString(Convert.FromBase64String("MA==")))
-                isi_pdam.SubItems.Add(getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("A"))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("cmVmX2lk"))))
+                isi_pdam.SubItems.Add(getFromServer.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))).SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("cmVmX2lk"))))
 
                 esm.Text = pdam.rc
                 esf.Text = pdam.rcm

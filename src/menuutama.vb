@@ -149,4 +149,8 @@ Partial Class menuutama
     Public Sub New()
         InitializeComponent()
     End Sub
+
+    Public Sub RefreshMenu()
+        Me.Refresh()
+    End Sub
 End Class
