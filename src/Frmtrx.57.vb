@@ -8,7 +8,7 @@ Imports System
 Partial Public Class Frmtrx
     Inherits System.Windows.Forms.Form
 
-    Private Sub ShowCategoryProducts(sender As Object, e As EventArgs)
+    Private Sub ShowCategoryProducts(sender As Object, e As EventArgs) Handles eqe.SelectedIndexChanged
 
         If eqe.Text = Encoding.UTF8.GetString(Convert.FromBase64String("")) Then
             eqc.Items.Clear()

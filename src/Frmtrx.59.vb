@@ -11,7 +11,7 @@ Imports agsXMPP.Collections
 Partial Public Class Frmtrx
     Inherits System.Windows.Forms.Form
 
-    Private Sub bil(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub bil(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles eqb.KeyPress
         If e.KeyChar = ChrW(Keys.Enter) Then
             If eqb.Text = "" Or eqc.Text = "" Or eqe.Text = "" Then
                 MsgBox("", vbCritical + vbOKOnly, "")

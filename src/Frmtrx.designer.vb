@@ -2691,7 +2691,6 @@ Partial Public Class Frmtrx
         '
         Me.imgListView.ImageStream = CType(resources.GetObject("imgListView.ImageStream"), System.Windows.Forms.ImageListStreamer)
         Me.imgListView.TransparentColor = System.Drawing.Color.Transparent
-        Me.imgListView.Images.SetKeyName(0, "")
         '
         'gfhjfgyh
         '

@@ -153,4 +153,26 @@ Partial Class menuutama
     Public Sub RefreshMenu()
         Me.Refresh()
     End Sub
+
+    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
+        Dim f As New Frmtrx
+        f.MdiParent = Me
+        f.ert.Text = txtnamaserver.Text
+        f.erv.Text = lbluserid.Text
+        f.erw.Text = txttoken.Text
+        f.erx.Text = txtpassword.Text
+        f.ery.Text = txttls.Text
+        btntrx.Visible = False
+        btnlaporan.Visible = False
+        btnprinter.Visible = False
+        btngantipassword.Visible = False
+        btnkolektif.Visible = False
+        btnkeluaraplikasi.Visible = False
+        panelinfo.Visible = False
+        utility.Enabled = False
+        ToolStripMenuItem2.Enabled = False
+        Button12.Visible = False
+        Button13.Visible = False
+        f.Show()
+    End Sub
 End Class
