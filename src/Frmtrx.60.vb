@@ -42,7 +42,7 @@ Partial Public Class Frmtrx
             Exit Sub
         End If
         ers.Text = e.Result
-        bde()
+        ShowPlnInquiryResult()
     End Sub
 
     Private Sub fbo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fbo.Click

@@ -162,6 +162,7 @@ Partial Class menuutama
         f.erw.Text = txttoken.Text
         f.erx.Text = txtpassword.Text
         f.ery.Text = txttls.Text
+        f.ewy.Text = txtsw.Text
         btntrx.Visible = False
         btnlaporan.Visible = False
         btnprinter.Visible = False
