@@ -170,4 +170,31 @@ Partial Class menuutama
         ToolStripMenuItem2.Enabled = False
         f.Show()
     End Sub
+
+    Public Sub RefreshMenu()
+        Me.Refresh()
+    End Sub
+
+    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
+        Dim f As New Frmtrx
+        f.MdiParent = Me
+        f.ert.Text = txtnamaserver.Text
+        f.erv.Text = lbluserid.Text
+        f.erw.Text = txttoken.Text
+        f.erx.Text = txtpassword.Text
+        f.ery.Text = txttls.Text
+        f.ewy.Text = txtsw.Text
+        btntrx.Visible = False
+        btnlaporan.Visible = False
+        btnprinter.Visible = False
+        btngantipassword.Visible = False
+        btnkolektif.Visible = False
+        btnkeluaraplikasi.Visible = False
+        panelinfo.Visible = False
+        utility.Enabled = False
+        ToolStripMenuItem2.Enabled = False
+        Button12.Visible = False
+        Button13.Visible = False
+        f.Show()
+    End Sub
 End Class
