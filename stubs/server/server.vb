@@ -44,7 +44,7 @@
 '   nama_pelanggan, success}. Postpaid bills (kinds not in "prepaid") are paid once; prepaid kinds
 '   get a fresh 20-digit token with each payment. An inquiry (without a period) is answered with this one object, not
 '   with the JSON array some list readers parse (their keys are hidden literals).
-' rc: 00 done (an inquiry that finds the bill: 1); 05 unknown user or request; 14 unknown customer; 51 balance too low; 55 wrong
+' rc: 00 done; 05 unknown user or request; 14 unknown customer; 51 balance too low; 55 wrong
 ' password/PIN; 88 bill already paid. Every refusal carries its message in rcm/pesan/message.
 Imports System.Globalization
 Imports System.Security.Cryptography
@@ -189,9 +189,7 @@ Module Server
         counter += 1
         Dim ref = "RF" & DateTime.Now.ToString("yyMMddHHmmss", inv) & counter.ToString("D4", inv)
         pending(ref) = S(cust("idpel"))
-        Dim o = Result(acc, cust, ref, "", "Inquiry berhasil")
-        o("rc") = "1" ' a bill found: the forms' inquiry readers compare rc with "1" (Frmtrx.12, .13, .33: esm.Text = "1")
-        Return o
+        Return Result(acc, cust, ref, "", "Inquiry berhasil")
     End Function
 
     Function Pay(acc As JObject, cust As JObject, ref As String) As JObject
