@@ -149,4 +149,52 @@ Partial Class menuutama
     Public Sub New()
         InitializeComponent()
     End Sub
+
+    Private Sub TopUPToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TopUPToolStripMenuItem.Click
+        Dim f As New Form1
+        f.MdiParent = Me
+        f.txtnamaserver.Text = txtnamaserver.Text
+        f.ecd.Text = lbluserid.Text
+        f.dyr.Text = lbluserid.Text
+        f.txtKodeLoket.Text = lbluserid.Text
+        f.dyx.Text = txtpassword.Text
+        f.txttokensecu.Text = txttoken.Text
+        btntrx.Visible = False
+        btngantipassword.Visible = False
+        btnkeluaraplikasi.Visible = False
+        btnkolektif.Visible = False
+        btnlaporan.Visible = False
+        btnprinter.Visible = False
+        panelinfo.Visible = False
+        utility.Enabled = False
+        ToolStripMenuItem2.Enabled = False
+        f.Show()
+    End Sub
+
+    Public Sub RefreshMenu()
+        Me.Refresh()
+    End Sub
+
+    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
+        Dim f As New Frmtrx
+        f.MdiParent = Me
+        f.ert.Text = txtnamaserver.Text
+        f.erv.Text = lbluserid.Text
+        f.erw.Text = txttoken.Text
+        f.erx.Text = txtpassword.Text
+        f.ery.Text = txttls.Text
+        f.ewy.Text = txtsw.Text
+        btntrx.Visible = False
+        btnlaporan.Visible = False
+        btnprinter.Visible = False
+        btngantipassword.Visible = False
+        btnkolektif.Visible = False
+        btnkeluaraplikasi.Visible = False
+        panelinfo.Visible = False
+        utility.Enabled = False
+        ToolStripMenuItem2.Enabled = False
+        Button12.Visible = False
+        Button13.Visible = False
+        f.Show()
+    End Sub
 End Class
