@@ -9,7 +9,7 @@ Partial Public Class Frmtrx1
 
         Dim lst As New ListViewItem
         If fhk.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MQ==")) Then
-            fsl.Text = dks.admin
+            txtta.Text = dks.admin
             menuutama.lblsaldo.Text = dks.saldo
             menuutama.tooltglserver2.Text = dks.tanggalserver
             lst.Text = frn.Items.Count + 1
@@ -37,7 +37,7 @@ Partial Public Class Frmtrx1
             ' data 9 Jumlah bayar
             Dim blnj As Double = j.SelectToken(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
             Dim bulj As Double
-            bulj = fsl.Text * blnj
+            bulj = txtta.Text * blnj
             Dim ltrj As Double = fiz.Text
             Dim hslj As Double
             hslj = bulj + ltrj
@@ -74,7 +74,7 @@ Partial Public Class Frmtrx1
 
         Dim lst As New ListViewItem
         If fhk.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MQ==")) Then
-            fsl.Text = dka.admin
+            txtta.Text = dka.admin
             menuutama.lblsaldo.Text = dka.saldo
             menuutama.tooltglserver2.Text = dka.tanggalserver
             lst.Text = frn.Items.Count + 1
@@ -102,7 +102,7 @@ Partial Public Class Frmtrx1
             ' data 9 Jumlah bayar
             Dim blnj As Double = j.SelectToken(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
             Dim bulj As Double
-            bulj = fsl.Text * blnj
+            bulj = txtta.Text * blnj
             Dim ltrj As Double = fiz.Text
             Dim hslj As Double
             hslj = bulj + ltrj

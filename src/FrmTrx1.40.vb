@@ -9,6 +9,7 @@ Imports Newtonsoft.Json
 Partial Public Class Frmtrx1
     Inherits System.Windows.Forms.Form
 
+#If False Then
     Sub cdo()
         Try
             For x As Integer = 0 To frn.Items.Count - 1
@@ -85,6 +86,7 @@ Partial Public Class Frmtrx1
         End Try
 
     End Sub
+#End If
 
     Public Sub MSUZ3C3ui5GltWg4VioLXjtYbuejFVn7mJi69le2roY8ToWgc9CuOWU3Yvn9YjoXi9zkdKuaDVT9UUEm7xH5StSZp()
 

@@ -30,9 +30,9 @@ Partial Public Class Frmtrx1
         End Using
     End Sub
 
-    Private Sub Frmtrx1_Load(sender As Object, e As EventArgs)
+    Private Sub Frmtrx1_Load(sender As Object, e As EventArgs) Handles Me.Load
         fgd.Text = My.dui.menuutama.tooltglserver2.Text
-        fri.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MA=="))
+        Label3.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MA=="))
         fmb.UseSystemPasswordChar = True
         CheckForIllegalCrossThreadCalls = False
         If My.dui.menuutama.txtsw.Text = Encoding.UTF8.GetString(Convert.FromBase64String("5bCP5bGA")) Then

@@ -21,9 +21,9 @@ Partial Public Class Frmtrx1
 
                         fgq.Text = data
 
-                        ParsePaymentResult()
+                        ShowPaymentResult()
                         If fhk.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MDA=")) Then
-                            caz()
+                            CetakStruk()
                             frn.Items.Item(d).SubItems(0).ForeColor = Color.Green
                             frn.Items.Item(d).SubItems(1).Text = Encoding.UTF8.GetString(Convert.FromBase64String(""))
                         Else
@@ -47,9 +47,9 @@ Partial Public Class Frmtrx1
 
                         fgq.Text = reader.ReadToEnd
 
-                        ParsePaymentResult()
+                        ShowPaymentResult()
                         If fhk.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MDA=")) Then
-                            caz()
+                            CetakStruk()
                             frn.Items.Item(d).SubItems(0).ForeColor = Color.Green
                             frn.Items.Item(d).SubItems(1).Text = Encoding.UTF8.GetString(Convert.FromBase64String(""))
                         Else
@@ -81,9 +81,9 @@ Partial Public Class Frmtrx1
 
                         fgq.Text = data
 
-                        ParsePaymentResultAlt()
+                        ShowPaymentResult2()
                         If fhk.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MDA=")) Then
-                            caz()
+                            CetakStruk()
                             frn.Items.Item(d).SubItems(0).ForeColor = Color.Green
                             frn.Items.Item(d).SubItems(1).Text = Encoding.UTF8.GetString(Convert.FromBase64String(""))
                         Else
@@ -107,9 +107,9 @@ Partial Public Class Frmtrx1
 
                         fgq.Text = reader.ReadToEnd
 
-                        ParsePaymentResultAlt()
+                        ShowPaymentResult2()
                         If fhk.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MDA=")) Then
-                            caz()
+                            CetakStruk()
                             frn.Items.Item(d).SubItems(0).ForeColor = Color.Green
                             frn.Items.Item(d).SubItems(1).Text = Encoding.UTF8.GetString(Convert.FromBase64String(""))
                         Else

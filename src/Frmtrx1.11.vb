@@ -300,7 +300,7 @@ Partial Public Class Frmtrx1
                     fgo.Enabled = True
                     fig.Text = helloJson.saldo
                     My.dui.menuutama.lblsaldo.Text = fig.Text
-                    Invoke(New MyDelegate1(AddressOf AdnyLbsk2CPNoVlw84Us58woxqaf87sYuH1XxYn1A7VpVEQZkcCXc0m1hzAVAMMuKqThuXyJhtsxNH3taLvv54m3U), fhd.Text)
+                    Invoke(New MyDelegate1(AddressOf ShowResultMessage), fhd.Text)
                     fgq.Clear()
                 End If
             End If
@@ -325,7 +325,7 @@ Partial Public Class Frmtrx1
                     fgo.Enabled = True
                     fig.Text = helloJson.saldo
                     My.dui.menuutama.lblsaldo.Text = fig.Text
-                    Invoke(New MyDelegate1(AddressOf AdnyLbsk2CPNoVlw84Us58woxqaf87sYuH1XxYn1A7VpVEQZkcCXc0m1hzAVAMMuKqThuXyJhtsxNH3taLvv54m3U), fhd.Text)
+                    Invoke(New MyDelegate1(AddressOf ShowResultMessage), fhd.Text)
                     fgq.Clear()
                 End If
             End If
@@ -382,8 +382,8 @@ Partial Public Class Frmtrx1
                 fhk.Text = helloJson.rc
                 fhd.Text = helloJson.rcm
 
-                fse.Text = jsonObject.SelectToken("")
-                Select Case fse.Text
+                TextBox3.Text = jsonObject.SelectToken("")
+                Select Case TextBox3.Text
                     Case ""
                         fsd.Text = ""
                     Case ""

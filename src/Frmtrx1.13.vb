@@ -62,6 +62,7 @@ Partial Public Class Frmtrx1
       End Try
    End Sub
 
+#If False Then
    Public Sub cbi()
       If Me.fhl.Items(0).SubItems.Item(1).Text = Encoding.UTF8.GetString(Convert.FromBase64String("MDA=")) Then
 
@@ -225,6 +226,7 @@ Partial Public Class Frmtrx1
       cac = bwz.PrinterName
       HeSnUpeC0H64i2L3UuH1KGxPUMg1WwmxjnFpcEuAn0Lmk9ejhlqQkwNBhD2IINf3V9kuXWrQAHejuL4l8xkbG5Mna(Me.fjn.Checked)
    End Sub
+#End If
 
    Protected Sub OyzpvFhdEMtehUU1Ity728A157ehIBsqDj6d4Y7kc5UiCnjsL3zjcBTfy8UY1z5DUCaxngxjVNuwNRYhnl6eCJOC0(ByRef xFileWriter As System.IO.StreamWriter, FirstIndex As Integer, LastIndex As Integer)
 

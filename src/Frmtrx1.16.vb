@@ -18,7 +18,7 @@ Partial Public Class Frmtrx1
             Dim bagi As Double = Nothing
             Dim bagihasil As Double = Nothing
             If fhk.Text = "1" Then
-                fsc.Text = dataJson.admin
+                TextBox5.Text = dataJson.admin
                 My.DUI.menuutama.lblsaldo.Text = dataJson.saldo
                 My.DUI.menuutama.tooltglserver2.Text = dataJson.tanggalserver
                 lvi.Text = frn.Items.Count + 1
@@ -33,7 +33,7 @@ Partial Public Class Frmtrx1
                 Dim chargesup1 As Double = ""  'harga support
                 Dim salessup1 As Double = "" ' nominal sup
                 Dim convpsp As Double = chargesup1 / salessup1
-                harga = fsc.Text * convpsp ' hitung harga (admin * harga supp / nominalnya supp)
+                harga = TextBox5.Text * convpsp ' hitung harga (admin * harga supp / nominalnya supp)
                 uang = fiz.Text
                 hasil = harga + uang
                 lvi.SubItems.Add(FormatCurrency(harga)) 'harga / biaya admin
@@ -42,11 +42,11 @@ Partial Public Class Frmtrx1
                 lvi.SubItems.Add(harga) 'harga / biaya admin (tanpa FormatCurrency)
                 lvi.SubItems.Add(hasil) 'total harga (tanpa FormatCurrency)
                 fjd.Text = hasil
-                frb.Text = reader.SelectToken("Result").SelectToken("Trxid").SelectToken("1").SelectToken("").SelectToken("") ' status pembayaran
+                TextBox57.Text = reader.SelectToken("Result").SelectToken("Trxid").SelectToken("1").SelectToken("").SelectToken("") ' status pembayaran
                 flv.Text = reader.SelectToken("Result").SelectToken("Trxid").SelectToken("1").SelectToken("") ' waktu pembayaran
                 lvi.SubItems.Add(reader.SelectToken("Result").SelectToken("Trxid").SelectToken("")) 'sisa saldo ke berapa (setelah transaksi telah gagal)
                 lvi.SubItems.Add(reader.SelectToken("Result").SelectToken("Trxid").SelectToken("")) 'idmember untuk giro =emailkita|idmember
-                lvi.SubItems.Add(ffa.Text & "|" & frb.Text & "|" & flv.Text) '"3HF2012210000011|SUCCESS|2021-12-21 00:00:12"
+                lvi.SubItems.Add(ffa.Text & "|" & TextBox57.Text & "|" & flv.Text) '"3HF2012210000011|SUCCESS|2021-12-21 00:00:12"
 
                 lvi.SubItems.Add(reader.SelectToken("Result").SelectToken("Trxid").SelectToken("")) 'jam pembayaran
                 lvi.SubItems.Add(ffa.Text) 'refid transaksi gue
@@ -102,7 +102,7 @@ Partial Public Class Frmtrx1
                 lvi.SubItems.Add(harga) 'harga / biaya admin (tanpa FormatCurrency)
                 lvi.SubItems.Add(hasil) 'total harga (tanpa FormatCurrency)
                 fjd.Text = hasil
-                frb.Text = reader.SelectToken("Result.Trxid") ' status pembayaran
+                TextBox57.Text = reader.SelectToken("Result.Trxid") ' status pembayaran
                 flv.Text = reader.SelectToken("Result.Trxid") ' waktu pembayaran
                 lvi.SubItems.Add(reader.SelectToken("Result.Trxid")) 'sisa saldo ke berapa (setelah transaksi telah gagal)
                 lvi.SubItems.Add(reader.SelectToken("Result.Trxid")) 'idmember untuk giro =emailkita|idmember
@@ -162,11 +162,11 @@ Partial Public Class Frmtrx1
                 lvi.SubItems.Add(harga)
                 lvi.SubItems.Add(hasil) 'total harga (tanpa FormatCurrency)
                 fjd.Text = hasil
-                frb.Text = reader.SelectToken("Result.Trxid") ' status pembayaran
+                TextBox57.Text = reader.SelectToken("Result.Trxid") ' status pembayaran
                 flv.Text = reader.SelectToken("Result.Trxid") ' waktu pembayaran
                 lvi.SubItems.Add(reader.SelectToken("Result.Trxid")) 'sisa saldo ke berapa (setelah transaksi telah gagal)
                 lvi.SubItems.Add(reader.SelectToken("Result.Trxid")) 'idmember untuk giro =emailkita|idmember
-                lvi.SubItems.Add(ffa.Text & "|" & frb.Text & "|" & flv.Text) '"3HF2012210000011|SUCCESS|2021-12-21 00:00:12"
+                lvi.SubItems.Add(ffa.Text & "|" & TextBox57.Text & "|" & flv.Text) '"3HF2012210000011|SUCCESS|2021-12-21 00:00:12"
 
                 lvi.SubItems.Add(reader.SelectToken("Result.Trxid")) 'jam pembayaran
                 lvi.SubItems.Add(ffa.Text) 'refid transaksi gue
@@ -197,7 +197,7 @@ Partial Public Class Frmtrx1
                     fgo.Enabled = True
                     fig.Text = dataJson.saldo
                     My.DUI.menuutama.lblsaldo.Text = fig.Text
-                    Me.Invoke(New MyDelegate1(AddressOf TambahMemberListkan), fhd.Text)
+                    Me.Invoke(New MyDelegate1(AddressOf ShowResultMessage), fhd.Text)
                     fgq.Clear()
 
                 End If
@@ -211,7 +211,7 @@ Partial Public Class Frmtrx1
                     fgo.Enabled = True
                     fig.Text = dataJson.saldo
                     My.DUI.menuutama.lblsaldo.Text = fig.Text
-                    Me.Invoke(New MyDelegate1(AddressOf TambahMemberListkan), fhd.Text)
+                    Me.Invoke(New MyDelegate1(AddressOf ShowResultMessage), fhd.Text)
                     fgq.Clear()
 
                 End If
@@ -232,7 +232,7 @@ Partial Public Class Frmtrx1
                     fgo.Enabled = True
                     fig.Text = dataJson.saldo
                     My.DUI.menuutama.lblsaldo.Text = fig.Text
-                    Me.Invoke(New MyDelegate1(AddressOf TambahMemberListkan), fhd.Text)
+                    Me.Invoke(New MyDelegate1(AddressOf ShowResultMessage), fhd.Text)
                     fgq.Clear()
 
                 End If
@@ -246,7 +246,7 @@ Partial Public Class Frmtrx1
                     fgo.Enabled = True
                     fig.Text = dataJson.saldo
                     My.DUI.menuutama.lblsaldo.Text = fig.Text
-                    Me.Invoke(New MyDelegate1(AddressOf TambahMemberListkan), fhd.Text)
+                    Me.Invoke(New MyDelegate1(AddressOf ShowResultMessage), fhd.Text)
                     fgq.Clear()
 
                 End If
@@ -267,7 +267,7 @@ Partial Public Class Frmtrx1
                     fgo.Enabled = True
                     fig.Text = dataJson.saldo
                     My.DUI.menuutama.lblsaldo.Text = fig.Text
-                    Me.Invoke(New MyDelegate1(AddressOf TambahMemberListkan), fhd.Text)
+                    Me.Invoke(New MyDelegate1(AddressOf ShowResultMessage), fhd.Text)
                     fgq.Clear()
 
                 End If
@@ -281,7 +281,7 @@ Partial Public Class Frmtrx1
                     fgo.Enabled = True
                     fig.Text = dataJson.saldo
                     My.DUI.menuutama.lblsaldo.Text = fig.Text
-                    Me.Invoke(New MyDelegate1(AddressOf TambahMemberListkan), fhd.Text)
+                    Me.Invoke(New MyDelegate1(AddressOf ShowResultMessage), fhd.Text)
                     fgq.Clear()
 
                 End If

@@ -227,6 +227,7 @@ Partial Public Class Frmtrx1
         End Try
     End Sub
 
+#If False Then
     Sub Metode_Mdr_TOKEN_PLN()
         If fhl.Items(0).SubItems(1).Text = ("00") Then
             If MDR_print.Text = ("") Then
@@ -349,4 +350,5 @@ Partial Public Class Frmtrx1
 
         End If
     End Sub
+#End If
 End Class

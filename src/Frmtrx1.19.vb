@@ -9,6 +9,7 @@ Imports System.Security.Cryptography
 
 Partial Public Class Frmtrx1
     Inherits System.Windows.Forms.Form
+#If False Then
     Public Sub J3lOOQlcqQXDBhDn5KGy5HC2jyitB5dTKtQv9BFlwwhNiU6pLT0rmhBC0S4P8saUdEtI0HN3EVB8ZpkZ1tihFm62r()
         If fqo.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
             Dim printDlg As New PrintDialog
@@ -39,6 +40,7 @@ Partial Public Class Frmtrx1
         cac = bwz.PrinterName
         xrNSf4lZxIpqtbSnw4KXuYOaV8ymdegIwFj9ZbIoFnnf0X0M8zmydeQ9ccxH5ymT1guosiXUWVSHb9KyHmOerh5Rp(fjn.Checked)
     End Sub
+#End If
 
     Protected Sub cce(ByRef xFileWriter As StreamWriter, ByVal FirstIndex As Integer, ByVal LastIndex As Integer)
         ' Copy a chunk of data into the main print text.

@@ -119,16 +119,18 @@ Partial Public Class Frmtrx1
                 CetakLangsungPdam()
                 fhk.Text = "00"
             ElseIf fik.Text = "Custom" Then
-                JSC7K3uDbznBci4oXy7ihnGbcsPOpEOPtn1RsJ68YaxSNi6eGHIxkNaVL1vSNfN7l8IoRMvN2zUGqoXtWbIivQ5gN()
+                PratinjauStrukKedua()
                 fhk.Text = "00"
             ElseIf fik.Text = "wincetak" Then
-                GG1ONViXZ6fahWtLv5ls44WDBvb75c4C1bKG4zOdcj1RhSfOO6AlknjbjXMRjKrnCcIGLnhvQHQkDFVjQXTybiSer()
+                CetakLangsungKedua()
                 fhk.Text = "00"
             ElseIf fik.Text = "B10" Then
-                JSC7K3uDbznBci4oXy7ihnGbcsPOpEOPtn1RsJ68YaxSNi6eGHIxkNaVL1vSNfN7l8IoRMvN2zUGqoXtWbIivQ5gN()
+                PratinjauStrukKedua()
                 fhk.Text = "00"
+#If False Then
             ElseIf fik.Text = "NonPrinter" Then
                 cal()
+#End If
             End If
         End If
     End Sub

@@ -5,6 +5,7 @@ Imports Newtonsoft.Json
 Partial Public Class Frmtrx1
     Inherits System.Windows.Forms.Form
 
+#If False Then
     Sub cek_data_prabayar_pulsa_internet()
         Try
 
@@ -59,6 +60,7 @@ Partial Public Class Frmtrx1
             MsgBox("Maaf Terjadi Gangguan,Transaksi Anda Tidak Bisa Diproses,Harap Cek Menu Transaksi", MsgBoxStyle.Exclamation, "Informasi ! Error")
         End Try
     End Sub
+#End If
 
     Sub proses_prepaid_pulsa_internet()
         Dim admin As Double

@@ -69,7 +69,7 @@ Partial Public Class Frmtrx1
                     My.dui.menuutama.lblsaldo.Text = fig.Text
                     Dim lokasiData(0) As Object
                     lokasiData(0) = Me.fhd.Text
-                    Me.Invoke(New MyDelegate1(AddressOf AdnyLbsk2CPNoVlw84Us58woxqaf87sYuH1XxYn1A7VpVEQZkcCXc0m1hzAVAMMuKqThuXyJhtsxNH3taLvv54m3U), lokasiData)
+                    Me.Invoke(New MyDelegate1(AddressOf ShowResultMessage), lokasiData)
                     Me.fgq.Clear()
                 End If
             End If
@@ -84,7 +84,7 @@ Partial Public Class Frmtrx1
                     My.dui.menuutama.lblsaldo.Text = fig.Text
                     Dim lokasiData(0) As Object
                     lokasiData(0) = Me.fhd.Text
-                    Me.Invoke(New MyDelegate1(AddressOf AdnyLbsk2CPNoVlw84Us58woxqaf87sYuH1XxYn1A7VpVEQZkcCXc0m1hzAVAMMuKqThuXyJhtsxNH3taLvv54m3U), lokasiData)
+                    Me.Invoke(New MyDelegate1(AddressOf ShowResultMessage), lokasiData)
                     Me.fgq.Clear()
                 End If
             End If
@@ -105,7 +105,7 @@ Partial Public Class Frmtrx1
                     My.dui.menuutama.lblsaldo.Text = fig.Text
                     Dim lokasiData(0) As Object
                     lokasiData(0) = Me.fhd.Text
-                    Me.Invoke(New MyDelegate1(AddressOf AdnyLbsk2CPNoVlw84Us58woxqaf87sYuH1XxYn1A7VpVEQZkcCXc0m1hzAVAMMuKqThuXyJhtsxNH3taLvv54m3U), lokasiData)
+                    Me.Invoke(New MyDelegate1(AddressOf ShowResultMessage), lokasiData)
                     Me.fgq.Clear()
                 End If
             End If
@@ -120,16 +120,17 @@ Partial Public Class Frmtrx1
                     My.dui.menuutama.lblsaldo.Text = fig.Text
                     Dim lokasiData(0) As Object
                     lokasiData(0) = Me.fhd.Text
-                    Me.Invoke(New MyDelegate1(AddressOf AdnyLbsk2CPNoVlw84Us58woxqaf87sYuH1XxYn1A7VpVEQZkcCXc0m1hzAVAMMuKqThuXyJhtsxNH3taLvv54m3U), lokasiData)
+                    Me.Invoke(New MyDelegate1(AddressOf ShowResultMessage), lokasiData)
                     Me.fgq.Clear()
                 End If
             End If
         Catch ex As Exception
         End Try
     End Sub
+#If False Then
     Sub Cxn98GYRSG9SRXZ4QkDSmSnMBJ89WDu2V2gi5D4dHDjM2WrggsLP0vUjKa7Z7puOMGwohhzNQZKj9bkfRst4rfCZI()
         Try
-            If (Me.fjs.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))) Or (Me.fjs.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))) Or (Me.fjs.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))) Then
+            If (Me.btnSearch.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))) Or (Me.btnSearch.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))) Or (Me.btnSearch.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))) Then
                 Dim v2urltestaa As String
                 Dim v2salttestaa As New TripleDES(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("OQ==")))
                 If (Me.flw.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MQ=="))) Then
@@ -165,9 +166,11 @@ Partial Public Class Frmtrx1
             MsgBox(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), MsgBoxStyle.Exclamation, System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
         End Try
     End Sub
+#End If
+#If False Then
     Sub w7v5FGSJ4AWZDzztxzBlbK9qsHfw0X6E7gkJDiLSsaFaXPNsuaufAe6myEcx1VjH3SsWPppPoisBFy2cunCp3rDtJ()
         Try
-            If (Me.fjs.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))) Then
+            If (Me.btnSearch.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))) Then
                 Dim v2urltestaa As String
                 Dim v2salttestaa As New TripleDES(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("OQ==")))
                 If (Me.flw.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MQ=="))) Then
@@ -203,13 +206,14 @@ Partial Public Class Frmtrx1
             MsgBox(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), MsgBoxStyle.Exclamation, System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
         End Try
     End Sub
+#End If
     Sub yKyFNr6qxHFXqdElerSl5hzczDeTuebPyNQeqKaqVKHqXPDJxDoAkHeRLWFKNNwT5qYdWZu3Q10UaIOkA4Vqpb4r8()
         Try
             Dim counter As Integer = 0
             Dim array As JArray = JArray.Parse(Me.fgq.Text)
             For Each obj In array
                 counter += 1
-                Dim item As ListViewItem = Me.fkt.Items.Add(counter.ToString)
+                Dim item As ListViewItem = Me.ListView8.Items.Add(counter.ToString)
                 item.SubItems.Add(obj.SelectToken(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))))
                 item.SubItems.Add(obj.SelectToken(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))))
                 item.SubItems.Add(obj.SelectToken(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))))
@@ -236,6 +240,7 @@ Partial Public Class Frmtrx1
         Catch ex As Exception
         End Try
     End Sub
+#If False Then
     Sub z34FZdINnU6qZn8JUjShTgCHUKjrG4uV7FWv0YqoRGmoiuahng4rLKPS1WkPtRHS0KTU0cjvs4ZMtOZ09CEZzCKXp()
         Try
             If (Me.ffa.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))) Then
@@ -276,5 +281,6 @@ Partial Public Class Frmtrx1
             MsgBox(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), MsgBoxStyle.Exclamation, System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
         End Try
     End Sub
+#End If
 #End Region
 End Class

@@ -17,7 +17,7 @@ Partial Public Class Frmtrx1
                     fgo.Enabled = True
                     fig.Text = json_saldo.saldo
                     menuutama.lblsaldo.Text = fig.Text
-                    Me.Invoke(New MyDelegate1(AddressOf pulsaIndosat), fhd.Text)
+                    Me.Invoke(New MyDelegate1(AddressOf ShowResultMessage), fhd.Text)
                     fgq.Clear()
                 End If
             End If
@@ -30,7 +30,7 @@ Partial Public Class Frmtrx1
                     fgo.Enabled = True
                     fig.Text = json_saldo.saldo
                     menuutama.lblsaldo.Text = fig.Text
-                    Me.Invoke(New MyDelegate1(AddressOf pulsaIndosat), fhd.Text)
+                    Me.Invoke(New MyDelegate1(AddressOf ShowResultMessage), fhd.Text)
                     fgq.Clear()
                 End If
             End If

@@ -6,6 +6,7 @@ Partial Public Class Frmtrx1
     Inherits System.Windows.Forms.Form
 
 #Region "Proses"
+#If False Then
     Sub carilist()
         Try
 
@@ -63,6 +64,7 @@ Partial Public Class Frmtrx1
         End Try
 
     End Sub
+#End If
 
     Sub prosestatus()
 

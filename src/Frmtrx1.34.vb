@@ -161,7 +161,7 @@ Partial Public Class Frmtrx1
             'menampilkan jumlah baris pada listview
             item.SubItems.Add(Encoding.UTF8.GetString(Convert.FromBase64String("")))
             item.SubItems.Add(Apr_JSON.idpel) 'msisdn
-            fsf.Text = Apr_JSON.idpel 'nomor meter/tujuan
+            TextBox11.Text = Apr_JSON.idpel 'nomor meter/tujuan
             item.SubItems.Add(CStr(obj.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("")))))  'nominal listrik
             fiz.Text = Apr_JSON.nominal 'harga biaya admin PLN
             fmi.Text = CStr(obj.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("")))) 'harga-nominal-token-listrik / rupiah

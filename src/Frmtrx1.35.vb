@@ -35,7 +35,7 @@ Partial Public Class Frmtrx1
             frn.Items.Add(listitem)
             listitem.SubItems.Add(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
             listitem.SubItems.Add(jsondata.idpel)
-            fsf.Text = jsondata.idpel
+            TextBox11.Text = jsondata.idpel
             listitem.SubItems.Add(json_obj.SelectToken(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))))
             fiz.Text = jsondata.nominal
             fmi.Text = json_obj.SelectToken(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
@@ -65,13 +65,13 @@ Partial Public Class Frmtrx1
             flv.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
             Select Case fly.Text
                 Case System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-                    fqq.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+                    TextBox56.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
                 Case System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-                    fqq.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+                    TextBox56.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
                 Case System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-                    fqq.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+                    TextBox56.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
                 Case System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-                    fqq.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+                    TextBox56.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
             End Select
             listitem.SubItems.Add(json_obj.SelectToken(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))))
             listitem.SubItems.Add(json_obj.SelectToken(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))))
@@ -136,9 +136,9 @@ Partial Public Class Frmtrx1
             flv.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
             Select Case fly.Text
                 Case System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-                    fqq.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+                    TextBox56.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
                 Case System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-                    fqq.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+                    TextBox56.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
             End Select
             listitem.SubItems.Add(json_obj.SelectToken(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))))
             listitem.SubItems.Add(json_obj.SelectToken(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))))
@@ -204,11 +204,11 @@ Partial Public Class Frmtrx1
             flv.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
             Select Case fly.Text
                 Case System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-                    fqq.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+                    TextBox56.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
             End Select
             listitem.SubItems.Add(json_obj.SelectToken(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))))
             listitem.SubItems.Add(json_obj.SelectToken(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))))
-            listitem.SubItems.Add(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) & fqq.Text & System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) & fmx.Text & System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("IA==")))
+            listitem.SubItems.Add(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) & TextBox56.Text & System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) & fmx.Text & System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("IA==")))
             listitem.SubItems.Add(ffa.Text)
             listitem.SubItems.Add(fly.Text)
             listitem.SubItems.Add(total_hpp_price_round_admin.ToString)

@@ -35,7 +35,7 @@ Partial Public Class Frmtrx1
                 Me.fiz.Text = result.nominal            'Harga
 
 
-                Me.fnj.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MA=="))                         'Admin Bank
+                Me.TextBox24.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MA=="))                         'Admin Bank
                 Me.fnl.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MA=="))
                 Me.fmi.Text = result.nominaladmin        'Curr 
 
@@ -47,7 +47,7 @@ Partial Public Class Frmtrx1
                 bul = curr / cpa1
                 fed = CDbl(Me.fnh.Text) * bul    'Fe Distri
                 fem = harga                      'Fe Mitra
-                feju = CDbl(Me.fnj.Text)         'Fe ju
+                feju = CDbl(Me.TextBox24.Text)         'Fe ju
                 fmi = CDbl(Me.fnl.Text)      'Fe mi
 
                 l.SubItems.Add(CStr(fed + fem + feju + fmi))   'Total Harga
@@ -164,7 +164,7 @@ Partial Public Class Frmtrx1
                 Me.fiz.Text = result.nominal            'Harga
 
 
-                Me.fnj.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MA=="))                         'Admin Bank
+                Me.TextBox24.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MA=="))                         'Admin Bank
                 Me.fnl.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MA=="))
                 Me.fmi.Text = result.nominaladmin        'Curr 
 
@@ -176,7 +176,7 @@ Partial Public Class Frmtrx1
                 bul = CDbl(result.jumlahbulan)
                 fed = CDbl(Me.fnh.Text) * bul    'Fe Distri
                 fem = harga                      'Fe Mitra
-                feju = CDbl(Me.fnj.Text)         'Fe ju
+                feju = CDbl(Me.TextBox24.Text)         'Fe ju
                 fmi = CDbl(Me.fnl.Text)      'Fe mi
 
                 l.SubItems.Add(CStr(fed + fem + feju + fmi))   'Total Harga
@@ -210,7 +210,7 @@ Partial Public Class Frmtrx1
 
             Me.fhk.Text = result.rc
             Me.fhd.Text = result.rcm
-            Me.frl.Text = result.produk
+            Me.TextBox26.Text = result.produk
 
             If Me.fhk.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MDA=")) Then
                 Me.fhl.Items.Add(l)
@@ -218,7 +218,7 @@ Partial Public Class Frmtrx1
                 l.SubItems.Add(obj.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))))
                 l.SubItems.Add(obj.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))))
                 l.SubItems.Add(obj.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))))
-                l.SubItems.Add(Me.frl.Text)
+                l.SubItems.Add(Me.TextBox26.Text)
                 l.SubItems.Add(obj.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))))
 
                 l.SubItems.Add(obj.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))))
@@ -228,7 +228,7 @@ Partial Public Class Frmtrx1
                 Me.fiz.Text = obj.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("")))            'Harga
 
 
-                Me.fnj.Text = obj.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("")))                        'Admin Bank
+                Me.TextBox24.Text = obj.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("")))                        'Admin Bank
                 Me.fnl.Text = obj.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("")))
                 Me.fmi.Text = obj.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("")))        'Curr 
 
@@ -240,7 +240,7 @@ Partial Public Class Frmtrx1
                 bul = curr / cpa1
                 fed = CDbl(Me.fnh.Text) * bul    'Fe Distri
                 fem = harga                      'Fe Mitra
-                feju = CDbl(Me.fnj.Text)         'Fe ju
+                feju = CDbl(Me.TextBox24.Text)         'Fe ju
                 fmi = CDbl(Me.fnl.Text)      'Fe mi
 
                 l.SubItems.Add(CStr(fed + fem + feju + fmi))   'Total Harga
@@ -277,7 +277,7 @@ Partial Public Class Frmtrx1
 
             Me.fhk.Text = result.rc
             Me.fhd.Text = result.rcm
-            Me.frl.Text = result.produk
+            Me.TextBox26.Text = result.produk
 
             If Me.fhk.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MDA=")) Then
                 Me.fhl.Items.Add(l)
@@ -285,7 +285,7 @@ Partial Public Class Frmtrx1
                 l.SubItems.Add(obj.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))))
                 l.SubItems.Add(obj.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))))
                 l.SubItems.Add(obj.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))))
-                l.SubItems.Add(Me.frl.Text)
+                l.SubItems.Add(Me.TextBox26.Text)
                 l.SubItems.Add(obj.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))))
 
                 l.SubItems.Add(obj.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))))
@@ -295,7 +295,7 @@ Partial Public Class Frmtrx1
                 Me.fiz.Text = obj.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("")))            'Harga
 
 
-                Me.fnj.Text = obj.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("")))                        'Admin Bank
+                Me.TextBox24.Text = obj.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("")))                        'Admin Bank
                 Me.fnl.Text = obj.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("")))
                 Me.fmi.Text = obj.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("")))        'Curr 
 

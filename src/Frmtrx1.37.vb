@@ -35,7 +35,7 @@ Partial Public Class Frmtrx1
 
                 fiz.Text = dr.nominal
                 fmi.Text = fnh.Text
-                frj.Text = CType(json.SelectToken(""), String)
+                TextBox58.Text = CType(json.SelectToken(""), String)
                 Dim tambah, admin, x, y, z As Double
                 tambah = CDbl(fmi.Text)
                 x = CDbl(json.SelectToken(""))

@@ -12,9 +12,10 @@ Imports Newtonsoft.Json.Linq
 Partial Public Class Frmtrx1
     Inherits System.Windows.Forms.Form
 
+#If False Then
     Sub prosesisiadnylgsg()
         Try
-            If fjs.Text = Encoding.UTF8.GetString(Convert.FromBase64String("qmQ=")) Then
+            If btnSearch.Text = Encoding.UTF8.GetString(Convert.FromBase64String("qmQ=")) Then
                 Dim stringjson As String
                 Dim sekuritide As New TripleDES(Encoding.UTF8.GetString(Convert.FromBase64String("OQ==")))
                 If flw.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
@@ -39,6 +40,7 @@ Partial Public Class Frmtrx1
         End Try
 
     End Sub
+#End If
 
 
     Sub parsingsinitahapdghsuksesisiadny()
@@ -47,7 +49,7 @@ Partial Public Class Frmtrx1
             Dim dataval = JArray.Parse(fgq.Text)
             For Each obj In dataval
                 iqcolllist = iqcolllist + 1
-                Dim dgrid = fkt.Items.Add(iqcolllist.ToString)
+                Dim dgrid = ListView8.Items.Add(iqcolllist.ToString)
                 dgrid.SubItems.Add(CType(obj.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("Y29kZQ=="))), String))
                 dgrid.SubItems.Add(CType(obj.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("dHlwZQ=="))), String))
                 dgrid.SubItems.Add(CType(obj.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("c3ViX3R5cGUxDQ=="))), String))
@@ -88,7 +90,7 @@ Partial Public Class Frmtrx1
                 If fhk.Text <> Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                     fqd.Visible = False : fpp.Visible = False : fqe.Visible = False : fgo.Enabled = True
                     fig.Text = resulsaldo.saldo : menuutama.lblsaldo.Text = fig.Text
-                    Invoke(New MyDelegate1(AddressOf [Await]), fhd.Text)
+                    Invoke(New MyDelegate1(AddressOf ShowResultMessage), fhd.Text)
                     fgq.Clear()
                 End If
 
@@ -108,7 +110,7 @@ Partial Public Class Frmtrx1
                 If fhk.Text <> Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                     fqd.Visible = False : fpp.Visible = False : fqe.Visible = False : fgo.Enabled = True
                     fig.Text = resulsaldo.saldo : menuutama.lblsaldo.Text = fig.Text
-                    Invoke(New MyDelegate1(AddressOf [Await]), fhd.Text)
+                    Invoke(New MyDelegate1(AddressOf ShowResultMessage), fhd.Text)
                     fgq.Clear()
                 End If
 
@@ -127,7 +129,7 @@ Partial Public Class Frmtrx1
                 If fhk.Text <> Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                     fqd.Visible = False : fpp.Visible = False : fqe.Visible = False : fgo.Enabled = True
                     fig.Text = resulsaldo.saldo : menuutama.lblsaldo.Text = fig.Text
-                    Invoke(New MyDelegate1(AddressOf [Await]), fhd.Text)
+                    Invoke(New MyDelegate1(AddressOf ShowResultMessage), fhd.Text)
                     fgq.Clear()
                 End If
 
@@ -146,7 +148,7 @@ Partial Public Class Frmtrx1
                 If fhk.Text <> Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                     fqd.Visible = False : fpp.Visible = False : fqe.Visible = False : fgo.Enabled = True
                     fig.Text = resulsaldo.saldo : menuutama.lblsaldo.Text = fig.Text
-                    Invoke(New MyDelegate1(AddressOf [Await]), fhd.Text)
+                    Invoke(New MyDelegate1(AddressOf ShowResultMessage), fhd.Text)
                     fgq.Clear()
                 End If
 
@@ -165,7 +167,7 @@ Partial Public Class Frmtrx1
                 If fhk.Text <> Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                     fqd.Visible = False : fpp.Visible = False : fqe.Visible = False : fgo.Enabled = True
                     fig.Text = resulsaldo.saldo : menuutama.lblsaldo.Text = fig.Text
-                    Invoke(New MyDelegate1(AddressOf [Await]), fhd.Text)
+                    Invoke(New MyDelegate1(AddressOf ShowResultMessage), fhd.Text)
                     fgq.Clear()
                 End If
 
@@ -184,7 +186,7 @@ Partial Public Class Frmtrx1
                 If fhk.Text <> Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                     fqd.Visible = False : fpp.Visible = False : fqe.Visible = False : fgo.Enabled = True
                     fig.Text = resulsaldo.saldo : menuutama.lblsaldo.Text = fig.Text
-                    Invoke(New MyDelegate1(AddressOf [Await]), fhd.Text)
+                    Invoke(New MyDelegate1(AddressOf ShowResultMessage), fhd.Text)
                     fgq.Clear()
                 End If
 
@@ -203,7 +205,7 @@ Partial Public Class Frmtrx1
                 If fhk.Text <> Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                     fqd.Visible = False : fpp.Visible = False : fqe.Visible = False : fgo.Enabled = True
                     fig.Text = resulsaldo.saldo : menuutama.lblsaldo.Text = fig.Text
-                    Invoke(New MyDelegate1(AddressOf [Await]), fhd.Text)
+                    Invoke(New MyDelegate1(AddressOf ShowResultMessage), fhd.Text)
                     fgq.Clear()
                 End If
 
@@ -222,7 +224,7 @@ Partial Public Class Frmtrx1
                 If fhk.Text <> Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                     fqd.Visible = False : fpp.Visible = False : fqe.Visible = False : fgo.Enabled = True
                     fig.Text = resulsaldo.saldo : menuutama.lblsaldo.Text = fig.Text
-                    Invoke(New MyDelegate1(AddressOf [Await]), fhd.Text)
+                    Invoke(New MyDelegate1(AddressOf ShowResultMessage), fhd.Text)
                     fgq.Clear()
                 End If
 

@@ -107,6 +107,7 @@ Partial Public Class Frmtrx1
         End Try
     End Sub
 
+#If False Then
     Public Sub cdq()
         If fhl.Items(0).SubItems(1).Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MDA=")) Then
 
@@ -260,5 +261,6 @@ Partial Public Class Frmtrx1
         cdy(fjn.Checked)
 
     End Sub
+#End If
 
 End Class

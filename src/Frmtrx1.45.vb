@@ -21,8 +21,8 @@ Partial Public Class Frmtrx1
             frn.Items.Add(fm)
             fm.SubItems.Add(0)
             fm.SubItems.Add(selectedItems.idpel)
-            fru.Text = selectedItems.idpel
-            frt.Text = selectedItems.nama
+            TextBox62.Text = selectedItems.idpel
+            TextBox61.Text = selectedItems.nama
 
             fm.SubItems.Add(selectedItems.nama)
             fiz.Text = selectedItems.nominal
@@ -65,8 +65,8 @@ Partial Public Class Frmtrx1
             frn.Items.Add(fm)
             fm.SubItems.Add(0)
             fm.SubItems.Add(selectedItems.idpel)
-            fru.Text = selectedItems.idpel
-            frt.Text = selectedItems.nama
+            TextBox62.Text = selectedItems.idpel
+            TextBox61.Text = selectedItems.nama
 
             fm.SubItems.Add(selectedItems.nama)
             fiz.Text = selectedItems.nominal
@@ -108,9 +108,9 @@ Partial Public Class Frmtrx1
             fm.Text = frn.Items.Count + 1
             frn.Items.Add(fm)
             fm.SubItems.Add(0)
-            fm.SubItems.Add(frx.Text)
-            fru.Text = selectedItems.idpel
-            frt.Text = selectedItems.nama
+            fm.SubItems.Add(TextBox63.Text)
+            TextBox62.Text = selectedItems.idpel
+            TextBox61.Text = selectedItems.nama
 
             fm.SubItems.Add(selectedItems.nama)
             fiz.Text = selectedItems.nominal
@@ -148,8 +148,8 @@ Partial Public Class Frmtrx1
             frn.Items.Add(fm)
             fm.SubItems.Add(0)
             fm.SubItems.Add(selectedItems.idpel)
-            fru.Text = selectedItems.idpel
-            frt.Text = selectedItems.nama
+            TextBox62.Text = selectedItems.idpel
+            TextBox61.Text = selectedItems.nama
 
             fm.SubItems.Add(selectedItems.nama)
             fiz.Text = selectedItems.nominal

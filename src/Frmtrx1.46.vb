@@ -124,7 +124,7 @@ Partial Public Class Frmtrx1
             LItem.Text = fqf.Items.Count + 1
             fqf.Items.Add(LItem)
             LItem.SubItems.Add("")
-            LItem.SubItems.Add(frx.Text)
+            LItem.SubItems.Add(TextBox63.Text)
             LItem.SubItems.Add(mydeserializedObject.nama)
             fiz.Text = CStr(jo.SelectToken(""))
             LItem.SubItems.Add("-")
@@ -176,7 +176,7 @@ Partial Public Class Frmtrx1
                     fgo.Enabled = True
                     fig.Text = mydeserializedObject.saldo
                     menuutama.lblsaldo.Text = fig.Text
-                    Invoke(New MyDelegate1(AddressOf UpdateDelegate1), fhd.Text)
+                    Invoke(New MyDelegate1(AddressOf ShowResultMessage), fhd.Text)
                     fgq.Clear()
                     If (fhb.Text <> "") Then
                         fgq.Clear()
@@ -200,7 +200,7 @@ Partial Public Class Frmtrx1
                     fgo.Enabled = True
                     fig.Text = mydeserializedObject.saldo
                     menuutama.lblsaldo.Text = fig.Text
-                    Invoke(New MyDelegate1(AddressOf UpdateDelegate1), fhd.Text)
+                    Invoke(New MyDelegate1(AddressOf ShowResultMessage), fhd.Text)
                     fgq.Clear()
                     If (fhb.Text <> "") Then
                         fgq.Clear()

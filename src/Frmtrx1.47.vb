@@ -26,9 +26,9 @@ Partial Public Class Frmtrx1
                     .Items.Add(ynaa)
                     ynaa.SubItems.Add(js.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))))
                     ynaa.SubItems.Add(js.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))))
-                    fru.Text = js.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("")))
-                    frt.Text = js.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("")))
-                    ynaa.SubItems.Add(fru.Text)
+                    TextBox62.Text = js.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("")))
+                    TextBox61.Text = js.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("")))
+                    ynaa.SubItems.Add(TextBox62.Text)
                     ynaa.SubItems.Add(js.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))))
                     ynaa.SubItems.Add(js.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))))
                     ynaa.SubItems.Add(js.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))))
@@ -147,6 +147,7 @@ Partial Public Class Frmtrx1
         Catch ex As Exception
         End Try
     End Sub
+#If False Then
     Sub ProcessMenuResult2()
         If fhl.Items.Item(0).SubItems(1).Text = Encoding.UTF8.GetString(Convert.FromBase64String("MDA=")) Then
             If fik.Text = Encoding.UTF8.GetString(Convert.FromBase64String("TWFpbg==")) Then
@@ -169,13 +170,14 @@ Partial Public Class Frmtrx1
             End If
         End If
     End Sub
+#End If
     Sub SendTrxRequest()
         Try
-            If fjs.Text = Encoding.UTF8.GetString(Convert.FromBase64String("")) Then
+            If btnSearch.Text = Encoding.UTF8.GetString(Convert.FromBase64String("")) Then
                 Dim hasil As String
                 Dim tdesku As New TripleDES(Encoding.UTF8.GetString(Convert.FromBase64String("OQ==")))
                 If flw.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
-                    hasil = GetResponseString(fgr.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & fgb.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & fgd.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & fgt.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & fgu.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & tdesku.dub(fgv.Text) & Encoding.UTF8.GetString(Convert.FromBase64String("")) & fgt.Text & Encoding.UTF8.GetString(Convert.FromBase64String("IA==")))
+                    hasil = FetchUrl(fgr.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & fgb.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & fgd.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & fgt.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & fgu.Text & Encoding.UTF8.GetString(Convert.FromBase64String("")) & tdesku.dub(fgv.Text) & Encoding.UTF8.GetString(Convert.FromBase64String("")) & fgt.Text & Encoding.UTF8.GetString(Convert.FromBase64String("IA==")))
                     fgq.Text = hasil
                 ElseIf flw.Text = Encoding.UTF8.GetString(Convert.FromBase64String("Mg==")) Then
                     'try new scheme basicauth added
@@ -193,6 +195,7 @@ Partial Public Class Frmtrx1
             MsgBox(Encoding.UTF8.GetString(Convert.FromBase64String("")), MsgBoxStyle.Exclamation, Encoding.UTF8.GetString(Convert.FromBase64String("")))
         End Try
     End Sub
+#If False Then
     Sub ProcessMenuResult()
         If fhl.Items.Item(0).SubItems(1).Text = Encoding.UTF8.GetString(Convert.FromBase64String("MDA=")) Then
             If fik.Text = Encoding.UTF8.GetString(Convert.FromBase64String("TWFpbg==")) Then
@@ -237,13 +240,14 @@ Partial Public Class Frmtrx1
             End If
         End If
     End Sub
+#End If
     Sub FillHistoryList()
         Try
             Dim nomor As Integer = 0
             Dim ggx As JArray = JArray.Parse(fgq.Text)
             For Each fdf As JToken In ggx
                 nomor += 1
-                Dim fksmts As ListViewItem = fkt.Items.Add(nomor.ToString)
+                Dim fksmts As ListViewItem = ListView8.Items.Add(nomor.ToString)
                 fksmts.SubItems.Add(fdf.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))))
                 fksmts.SubItems.Add(fdf.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))))
                 fksmts.SubItems.Add(fdf.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))))

@@ -33,8 +33,8 @@ Partial Public Class Frmtrx1
             fqf.Items.Add(itm)
             itm.SubItems.Add(Encoding.UTF8.GetString(Convert.FromBase64String("")))
             itm.SubItems.Add(token.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))))
-            frk.Text = token.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("")))
-            itm.SubItems.Add(frk.Text)
+            TextBox59.Text = token.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("")))
+            itm.SubItems.Add(TextBox59.Text)
 
             fiz.Text = token.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("")))
             Dim fizx As Double = fiz.Text
@@ -53,56 +53,56 @@ Partial Public Class Frmtrx1
 
             If fja.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MQ==")) Then
                 Dim arrValues() As String = fjb.Text.Split(","c)
-                fmn.Text = Left(arrValues(0), 4)
-                fmm.Text = Right(arrValues(0), 2)
+                fmn.Text = Strings.Left(arrValues(0), 4)
+                fmm.Text = Strings.Right(arrValues(0), 2)
                 Dim DateValue1 As Date = CDate(fmn.Text & Encoding.UTF8.GetString(Convert.FromBase64String("LQ==")) & fmm.Text)
                 fmu.Text = DateValue1.ToString(Encoding.UTF8.GetString(Convert.FromBase64String("")))
             ElseIf fja.Text = Encoding.UTF8.GetString(Convert.FromBase64String("Mg==")) Then
                 Dim arrValues() As String = fjb.Text.Split(","c)
-                fmn.Text = Left(arrValues(0), 4)
-                fmm.Text = Right(arrValues(0), 2)
+                fmn.Text = Strings.Left(arrValues(0), 4)
+                fmm.Text = Strings.Right(arrValues(0), 2)
 
-                fmo.Text = Left(arrValues(1), 4)
-                fmp.Text = Right(arrValues(1), 2)
+                fmo.Text = Strings.Left(arrValues(1), 4)
+                txtcheck.Text = Strings.Right(arrValues(1), 2)
 
                 Dim DateValue1 As Date = CDate(fmn.Text & Encoding.UTF8.GetString(Convert.FromBase64String("LQ==")) & fmm.Text)
-                Dim DateValue2 As Date = CDate(fmo.Text & Encoding.UTF8.GetString(Convert.FromBase64String("LQ==")) & fmp.Text)
+                Dim DateValue2 As Date = CDate(fmo.Text & Encoding.UTF8.GetString(Convert.FromBase64String("LQ==")) & txtcheck.Text)
 
                 fmu.Text = DateValue1.ToString(Encoding.UTF8.GetString(Convert.FromBase64String(""))) & Encoding.UTF8.GetString(Convert.FromBase64String("IA==")) & DateValue2.ToString(Encoding.UTF8.GetString(Convert.FromBase64String("")))
             ElseIf fja.Text = Encoding.UTF8.GetString(Convert.FromBase64String("Mw==")) Then
                 Dim arrValues() As String = fjb.Text.Split(","c)
-                fmn.Text = Left(arrValues(0), 4)
-                fmm.Text = Right(arrValues(0), 2)
+                fmn.Text = Strings.Left(arrValues(0), 4)
+                fmm.Text = Strings.Right(arrValues(0), 2)
 
-                fmo.Text = Left(arrValues(1), 4)
-                fmp.Text = Right(arrValues(1), 2)
+                fmo.Text = Strings.Left(arrValues(1), 4)
+                txtcheck.Text = Strings.Right(arrValues(1), 2)
 
-                fmq.Text = Left(arrValues(2), 4)
-                fmr.Text = Right(arrValues(2), 2)
+                txtmastercard.Text = Strings.Left(arrValues(2), 4)
+                TextBox32.Text = Strings.Right(arrValues(2), 2)
 
                 Dim DateValue1 As Date = CDate(fmn.Text & Encoding.UTF8.GetString(Convert.FromBase64String("LQ==")) & fmm.Text)
-                Dim DateValue2 As Date = CDate(fmo.Text & Encoding.UTF8.GetString(Convert.FromBase64String("LQ==")) & fmp.Text)
-                Dim DateValue3 As Date = CDate(fmq.Text & Encoding.UTF8.GetString(Convert.FromBase64String("LQ==")) & fmr.Text)
+                Dim DateValue2 As Date = CDate(fmo.Text & Encoding.UTF8.GetString(Convert.FromBase64String("LQ==")) & txtcheck.Text)
+                Dim DateValue3 As Date = CDate(txtmastercard.Text & Encoding.UTF8.GetString(Convert.FromBase64String("LQ==")) & TextBox32.Text)
 
                 fmu.Text = DateValue1.ToString(Encoding.UTF8.GetString(Convert.FromBase64String(""))) & Encoding.UTF8.GetString(Convert.FromBase64String("IA==")) & DateValue2.ToString(Encoding.UTF8.GetString(Convert.FromBase64String(""))) & Encoding.UTF8.GetString(Convert.FromBase64String("IA==")) & DateValue3.ToString(Encoding.UTF8.GetString(Convert.FromBase64String("")))
             ElseIf fja.Text = Encoding.UTF8.GetString(Convert.FromBase64String("NA==")) Then
                 Dim arrValues() As String = fjb.Text.Split(","c)
-                fmn.Text = Left(arrValues(0), 4)
-                fmm.Text = Right(arrValues(0), 2)
+                fmn.Text = Strings.Left(arrValues(0), 4)
+                fmm.Text = Strings.Right(arrValues(0), 2)
 
-                fmo.Text = Left(arrValues(1), 4)
-                fmp.Text = Right(arrValues(1), 2)
+                fmo.Text = Strings.Left(arrValues(1), 4)
+                txtcheck.Text = Strings.Right(arrValues(1), 2)
 
-                fmq.Text = Left(arrValues(2), 4)
-                fmr.Text = Right(arrValues(2), 2)
+                txtmastercard.Text = Strings.Left(arrValues(2), 4)
+                TextBox32.Text = Strings.Right(arrValues(2), 2)
 
-                fms.Text = Left(arrValues(3), 4)
-                fmt.Text = Right(arrValues(3), 2)
+                TextBox33.Text = Strings.Left(arrValues(3), 4)
+                TextBox34.Text = Strings.Right(arrValues(3), 2)
 
                 Dim DateValue1 As Date = CDate(fmn.Text & Encoding.UTF8.GetString(Convert.FromBase64String("LQ==")) & fmm.Text)
-                Dim DateValue2 As Date = CDate(fmo.Text & Encoding.UTF8.GetString(Convert.FromBase64String("LQ==")) & fmp.Text)
-                Dim DateValue3 As Date = CDate(fmq.Text & Encoding.UTF8.GetString(Convert.FromBase64String("LQ==")) & fmr.Text)
-                Dim DateValue4 As Date = CDate(fms.Text & Encoding.UTF8.GetString(Convert.FromBase64String("LQ==")) & fmt.Text)
+                Dim DateValue2 As Date = CDate(fmo.Text & Encoding.UTF8.GetString(Convert.FromBase64String("LQ==")) & txtcheck.Text)
+                Dim DateValue3 As Date = CDate(txtmastercard.Text & Encoding.UTF8.GetString(Convert.FromBase64String("LQ==")) & TextBox32.Text)
+                Dim DateValue4 As Date = CDate(TextBox33.Text & Encoding.UTF8.GetString(Convert.FromBase64String("LQ==")) & TextBox34.Text)
 
                 fmu.Text = DateValue1.ToString(Encoding.UTF8.GetString(Convert.FromBase64String(""))) & Encoding.UTF8.GetString(Convert.FromBase64String("IA==")) & DateValue2.ToString(Encoding.UTF8.GetString(Convert.FromBase64String(""))) & Encoding.UTF8.GetString(Convert.FromBase64String("IA==")) & DateValue3.ToString(Encoding.UTF8.GetString(Convert.FromBase64String(""))) & Encoding.UTF8.GetString(Convert.FromBase64String("IA==")) & DateValue4.ToString(Encoding.UTF8.GetString(Convert.FromBase64String("")))
             End If

@@ -70,7 +70,7 @@ Partial Public Class Frmtrx1
     Public Sub wzE9wPbIMCg8Wwe2OXnTnEeTrd3jB9JAxLQ1PwFsw3tiUwP3ZDIbcqusUlhSlsHdtgbLfNMSSuWUKwyvYATx08XGQ()
         Try
 
-            Dim frm As New frmpulsa
+            Dim TextBox60 As New frmpulsa
             Dim number As Integer = 0
             Dim aF As Newtonsoft.Json.Linq.JObject = Newtonsoft.Json.Linq.JObject.Parse(fgq.Text)
             Dim rows As JArray = CType(aF.SelectToken(""), JArray)
@@ -131,7 +131,7 @@ Partial Public Class Frmtrx1
     Public Sub YG4OmHEVQpeVDnMqqSi4ahYmlul8KMUS4uRHiD6mRyuHUaUMHGaQfcgghh3sV6LE4VqJ6EImlvMcnR2L990DbEdrO()
         Try
 
-            Dim frm As New frmpulsa
+            Dim TextBox60 As New frmpulsa
             Dim number As Integer = 0
             Dim aF As Newtonsoft.Json.Linq.JObject = Newtonsoft.Json.Linq.JObject.Parse(fgq.Text)
             Dim rows As JArray = CType(aF.SelectToken(""), JArray)

@@ -41,7 +41,7 @@ Partial Public Class Frmtrx1
                 fiz.Text = j.SelectToken("details").SelectToken("0").SelectToken("harga").SelectToken("Admin_Bank")
 
 
-                Dim abc As Double = fob.Text
+                Dim abc As Double = txtuternorecs.Text
                 Dim abd As Double = fiz.Text
                 uaa = abc + abd
 
@@ -107,7 +107,7 @@ Partial Public Class Frmtrx1
                 fiz.Text = j.SelectToken("admin_bank")
 
 
-                Dim abc As Double = fob.Text
+                Dim abc As Double = txtuternorecs.Text
                 Dim abd As Double = fiz.Text
                 uaa = abc + abd
 
@@ -171,7 +171,7 @@ Partial Public Class Frmtrx1
                 fiz.Text = j.SelectToken("")
 
 
-                Dim abc As Double = fob.Text
+                Dim abc As Double = txtuternorecs.Text
                 Dim abd As Double = fiz.Text
                 uaa = abc + abd
 
@@ -232,7 +232,7 @@ Partial Public Class Frmtrx1
                 fiz.Text = j.SelectToken("admin_bank")
 
 
-                Dim abc As Double = fob.Text
+                Dim abc As Double = txtuternorecs.Text
                 Dim abd As Double = fiz.Text
                 uaa = abc + abd
 
@@ -298,7 +298,7 @@ Partial Public Class Frmtrx1
                 fiz.Text = j.SelectToken("admin_bank")
 
 
-                Dim abc As Double = fob.Text
+                Dim abc As Double = txtuternorecs.Text
                 Dim abd As Double = fiz.Text
                 uaa = abc + abd
 
@@ -374,7 +374,7 @@ Partial Public Class Frmtrx1
             Dim squ = JsonConvert.DeserializeObject(Of JSON_resulsaldo)(fgq.Text)
 
             fhg.Text = squ.admin
-            fnm.Text = squ.sw
+            TextBox48.Text = squ.sw
             menuutama.lblsaldo.Text = squ.saldo
             menuutama.txtswtoken.Text = squ.sw
 

@@ -308,7 +308,7 @@ Partial Public Class Frmtrx1
 
                         My.dui.menuutama.lblsaldo.Text = fig.Text
 
-                        Invoke(New MyDelegate1(AddressOf ProsesHasilTrx), fhd.Text)
+                        Invoke(New MyDelegate1(AddressOf ShowResultMessage), fhd.Text)
 
 
                         fgq.Clear()
@@ -328,7 +328,7 @@ Partial Public Class Frmtrx1
                             My.dui.menuutama.lblsaldo.Text = fig.Text
 
 
-                            Invoke(New MyDelegate1(AddressOf ProsesHasilTrx), fhd.Text)
+                            Invoke(New MyDelegate1(AddressOf ShowResultMessage), fhd.Text)
 
 
                             fgq.Clear()
@@ -350,7 +350,7 @@ Partial Public Class Frmtrx1
                             My.dui.menuutama.lblsaldo.Text = fig.Text
 
 
-                            Invoke(New MyDelegate1(AddressOf ProsesHasilTrx), fhd.Text)
+                            Invoke(New MyDelegate1(AddressOf ShowResultMessage), fhd.Text)
 
 
                             fgq.Clear()
@@ -372,7 +372,7 @@ Partial Public Class Frmtrx1
                             My.dui.menuutama.lblsaldo.Text = fig.Text
 
 
-                            Invoke(New MyDelegate1(AddressOf ProsesHasilTrx), fhd.Text)
+                            Invoke(New MyDelegate1(AddressOf ShowResultMessage), fhd.Text)
 
 
                             fgq.Clear()
@@ -394,7 +394,7 @@ Partial Public Class Frmtrx1
                             My.dui.menuutama.lblsaldo.Text = fig.Text
 
 
-                            Invoke(New MyDelegate1(AddressOf ProsesHasilTrx), fhd.Text)
+                            Invoke(New MyDelegate1(AddressOf ShowResultMessage), fhd.Text)
 
 
                             fgq.Clear()

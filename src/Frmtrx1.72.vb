@@ -103,7 +103,7 @@ Partial Public Class Frmtrx1
                 e.Graphics.DrawString("Payment Method:", bzf, Brushes.Black, _
                        Left, Top)
                 Top += Lines * 2
-                e.Graphics.DrawString("Payment Amount: " + FormatCurrency(fob.Text), bzf, Brushes.Black, _
+                e.Graphics.DrawString("Payment Amount: " + FormatCurrency(txtuternorecs.Text), bzf, Brushes.Black, _
                      Left, Top)
                 Top += Lines * 2
                 e.Graphics.DrawString("Payment Status: " + FormatCurrency(fhl.SelectedItems.Item(0).SubItems(9).Text), New Font("Tahoma", 10, FontStyle.Bold), Brushes.Black, _
@@ -187,6 +187,7 @@ Partial Public Class Frmtrx1
         End Try
     End Sub
 
+#If False Then
     Public Sub zCfTgAjj78IfsNqb1VRD4yFBAzqf5uwHDhe8ptbB42eSzQpwSYVP1l8AxeShKDOccBcK8Rm8kP9CUmBkJtWG9hgSI()
 
         For i As Integer = 0 To fhl.Items.Count - 1
@@ -197,4 +198,5 @@ Partial Public Class Frmtrx1
 
         Next
     End Sub
+#End If
 End Class

@@ -74,10 +74,12 @@ Partial Public Class Frmtrx1
 
     End Sub
 #End Region
+#If False Then
     Public Sub GetSettings()
         cac = bwz.PrinterName
         Call PrinsermediaALL(fjn.Checked)
     End Sub
+#End If
 
     Private Sub fgg_Click(ByVal sender As Object, ByVal e As EventArgs) Handles fgg.Click
     End Sub

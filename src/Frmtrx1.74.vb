@@ -52,7 +52,7 @@ Partial Public Class Frmtrx1
             ffa.Text = Encoding.UTF8.GetString(Convert.FromBase64String("VG9rbyAvIFBBUlQgLyBDTFVC"))
             ffa.Enabled = True
 
-            If fry.Text = Encoding.UTF8.GetString(Convert.FromBase64String("QV9HT1BBWQ==")) Then
+            If TextBox64.Text = Encoding.UTF8.GetString(Convert.FromBase64String("QV9HT1BBWQ==")) Then
                 ffa.Items.Add(Encoding.UTF8.GetString(Convert.FromBase64String("VG9rbw==")))
                 ffa.Items.Add(Encoding.UTF8.GetString(Convert.FromBase64String("SFA=")))
                 ffm.Visible = True
@@ -76,7 +76,7 @@ Partial Public Class Frmtrx1
                 menuutama.RefreshMenu()
                 ffa.Focus()
 
-            ElseIf fry.Text = Encoding.UTF8.GetString(Convert.FromBase64String("QV9FQSQ=")) Then
+            ElseIf TextBox64.Text = Encoding.UTF8.GetString(Convert.FromBase64String("QV9FQSQ=")) Then
                 ffa.Items.Add(Encoding.UTF8.GetString(Convert.FromBase64String("U293aXE=")))
                 ffm.Visible = True
                 ffs.Visible = True
@@ -99,7 +99,7 @@ Partial Public Class Frmtrx1
                 menuutama.RefreshMenu()
                 ffa.Focus()
 
-            ElseIf fry.Text = Encoding.UTF8.GetString(Convert.FromBase64String("QV9HUEVB")) Then
+            ElseIf TextBox64.Text = Encoding.UTF8.GetString(Convert.FromBase64String("QV9HUEVB")) Then
                 ffa.Items.Add(Encoding.UTF8.GetString(Convert.FromBase64String("TGVwYXMgLSBQQVNDQSBCQVlBUg==")))
                 ffm.Visible = True
                 ffs.Visible = True

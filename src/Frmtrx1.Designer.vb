@@ -27,10 +27,10 @@ Partial Class Frmtrx1
         Me.fey = New System.Windows.Forms.Label
         Me.fez = New System.Windows.Forms.TextBox
         Me.ffa = New System.Windows.Forms.ComboBox
-        Me.ffb = New System.Windows.Forms.Label
+        Me.Label6 = New System.Windows.Forms.Label
         Me.ffc = New System.Windows.Forms.ComboBox
-        Me.ffd = New System.Windows.Forms.Label
-        Me.ffe = New System.Windows.Forms.TabControl
+        Me.Label5 = New System.Windows.Forms.Label
+        Me.TabControl1 = New System.Windows.Forms.TabControl
         Me.fff = New System.Windows.Forms.TabPage
         Me.fhb = New System.Windows.Forms.Label
         Me.Label39 = New System.Windows.Forms.Label
@@ -46,16 +46,16 @@ Partial Class Frmtrx1
         Me.fjc = New System.Windows.Forms.TextBox
         Me.cmdtopup = New System.Windows.Forms.Button
         Me.fjd = New System.Windows.Forms.TextBox
-        Me.fjj = New System.Windows.Forms.TextBox
+        Me.txtempname = New System.Windows.Forms.TextBox
         Me.fjl = New System.Windows.Forms.TextBox
         Me.fjm = New System.Windows.Forms.TextBox
-        Me.fqo = New System.Windows.Forms.Label
-        Me.fri = New System.Windows.Forms.Label
-        Me.fjs = New System.Windows.Forms.TextBox
+        Me.Label23 = New System.Windows.Forms.Label
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.btnSearch = New System.Windows.Forms.TextBox
         Me.flv = New System.Windows.Forms.TextBox
         Me.flw = New System.Windows.Forms.TextBox
         Me.fly = New System.Windows.Forms.TextBox
-        Me.fma = New System.Windows.Forms.TextBox
+        Me.txtdeposit = New System.Windows.Forms.TextBox
         Me.fmg = New System.Windows.Forms.TextBox
         Me.txtvan = New System.Windows.Forms.Button
         Me.fmh = New System.Windows.Forms.TextBox
@@ -63,14 +63,14 @@ Partial Class Frmtrx1
         Me.fmm = New System.Windows.Forms.TextBox
         Me.fmn = New System.Windows.Forms.TextBox
         Me.fmo = New System.Windows.Forms.TextBox
-        Me.fmp = New System.Windows.Forms.TextBox
+        Me.txtcheck = New System.Windows.Forms.TextBox
         Me.Button32 = New System.Windows.Forms.Button
-        Me.fmq = New System.Windows.Forms.TextBox
+        Me.txtmastercard = New System.Windows.Forms.TextBox
         Me.Label44 = New System.Windows.Forms.Label
-        Me.fsl = New System.Windows.Forms.Label
-        Me.fmr = New System.Windows.Forms.TextBox
-        Me.fms = New System.Windows.Forms.TextBox
-        Me.fmt = New System.Windows.Forms.TextBox
+        Me.txtta = New System.Windows.Forms.Label
+        Me.TextBox32 = New System.Windows.Forms.TextBox
+        Me.TextBox33 = New System.Windows.Forms.TextBox
+        Me.TextBox34 = New System.Windows.Forms.TextBox
         Me.fmu = New System.Windows.Forms.TextBox
         Me.fmw = New System.Windows.Forms.TextBox
         Me.fmx = New System.Windows.Forms.TextBox
@@ -84,17 +84,17 @@ Partial Class Frmtrx1
         Me.fng = New System.Windows.Forms.TextBox
         Me.fnh = New System.Windows.Forms.TextBox
         Me.fni = New System.Windows.Forms.TextBox
-        Me.fnm = New System.Windows.Forms.TextBox
+        Me.TextBox48 = New System.Windows.Forms.TextBox
         Me.fnr = New System.Windows.Forms.TextBox
         Me.fns = New System.Windows.Forms.TextBox
         Me.fnt = New System.Windows.Forms.TextBox
-        Me.fnu = New System.Windows.Forms.TextBox
+        Me.TextBox52 = New System.Windows.Forms.TextBox
         Me.ListView2 = New System.Windows.Forms.ListView
         Me.ColumnHeader21 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader22 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader23 = New System.Windows.Forms.ColumnHeader
-        Me.fnv = New System.Windows.Forms.TextBox
-        Me.fnw = New System.Windows.Forms.TextBox
+        Me.TextBox53 = New System.Windows.Forms.TextBox
+        Me.TextBox54 = New System.Windows.Forms.TextBox
         Me.fnx = New System.Windows.Forms.TextBox
         Me.foa = New System.Windows.Forms.TextBox
         Me.fhl = New System.Windows.Forms.ListView
@@ -121,7 +121,7 @@ Partial Class Frmtrx1
         Me.cmsitems = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
         Me.Label36 = New System.Windows.Forms.Label
-        Me.fob = New System.Windows.Forms.TextBox
+        Me.txtuternorecs = New System.Windows.Forms.TextBox
         Me.fjv = New System.Windows.Forms.ListView
         Me.ColumnHeader24 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader25 = New System.Windows.Forms.ColumnHeader
@@ -148,18 +148,18 @@ Partial Class Frmtrx1
         Me.ColumnHeader46 = New System.Windows.Forms.ColumnHeader
         Me.Label35 = New System.Windows.Forms.Label
         Me.txtpclose = New System.Windows.Forms.Button
-        Me.fqq = New System.Windows.Forms.TextBox
+        Me.TextBox56 = New System.Windows.Forms.TextBox
         Me.Label76 = New System.Windows.Forms.Label
         Me.Label34 = New System.Windows.Forms.Label
-        Me.frb = New System.Windows.Forms.TextBox
-        Me.frj = New System.Windows.Forms.TextBox
-        Me.frk = New System.Windows.Forms.TextBox
-        Me.frm = New System.Windows.Forms.TextBox
-        Me.frt = New System.Windows.Forms.TextBox
-        Me.fru = New System.Windows.Forms.TextBox
-        Me.frx = New System.Windows.Forms.TextBox
-        Me.fry = New System.Windows.Forms.TextBox
-        Me.frz = New System.Windows.Forms.TextBox
+        Me.TextBox57 = New System.Windows.Forms.TextBox
+        Me.TextBox58 = New System.Windows.Forms.TextBox
+        Me.TextBox59 = New System.Windows.Forms.TextBox
+        Me.TextBox60 = New System.Windows.Forms.TextBox
+        Me.TextBox61 = New System.Windows.Forms.TextBox
+        Me.TextBox62 = New System.Windows.Forms.TextBox
+        Me.TextBox63 = New System.Windows.Forms.TextBox
+        Me.TextBox64 = New System.Windows.Forms.TextBox
+        Me.TextBox65 = New System.Windows.Forms.TextBox
         Me.Button4 = New System.Windows.Forms.Button
         Me.chkSaveColumn = New System.Windows.Forms.Button
         Me.txttotalc = New System.Windows.Forms.Button
@@ -167,22 +167,22 @@ Partial Class Frmtrx1
         Me.txttotalv = New System.Windows.Forms.Button
         Me.txttotaltcashp = New System.Windows.Forms.Button
         Me.txttotalm = New System.Windows.Forms.Button
-        Me.ffg = New System.Windows.Forms.Label
-        Me.ffh = New System.Windows.Forms.TextBox
-        Me.ffi = New System.Windows.Forms.TextBox
-        Me.ffj = New System.Windows.Forms.Label
-        Me.ffk = New System.Windows.Forms.Button
-        Me.ffl = New System.Windows.Forms.Label
+        Me.txttotalchng = New System.Windows.Forms.Label
+        Me.txttotalpd = New System.Windows.Forms.TextBox
+        Me.txttotalg = New System.Windows.Forms.TextBox
+        Me.txttotald = New System.Windows.Forms.Label
+        Me.txttotalchk = New System.Windows.Forms.Button
+        Me.txttotalngtx = New System.Windows.Forms.Label
         Me.ffm = New System.Windows.Forms.Label
-        Me.ffn = New System.Windows.Forms.Button
-        Me.ffo = New System.Windows.Forms.Button
-        Me.ffp = New System.Windows.Forms.Button
+        Me.txttotalmastercharge = New System.Windows.Forms.Button
+        Me.txttotalamex = New System.Windows.Forms.Button
+        Me.txttotalucm = New System.Windows.Forms.Button
         Me.ffq = New System.Windows.Forms.Label
         Me.ffr = New System.Windows.Forms.Label
         Me.ffs = New System.Windows.Forms.Button
         Me.fft = New System.Windows.Forms.Button
-        Me.ffu = New System.Windows.Forms.Label
-        Me.ffv = New System.Windows.Forms.Label
+        Me.txtucamexn = New System.Windows.Forms.Label
+        Me.txtucashp = New System.Windows.Forms.Label
         Me.ffw = New System.Windows.Forms.TabPage
         Me.txtucheckp = New System.Windows.Forms.TextBox
         Me.Button5 = New System.Windows.Forms.TextBox
@@ -214,7 +214,7 @@ Partial Class Frmtrx1
         Me.ColumnHeader104 = New System.Windows.Forms.ColumnHeader
         Me.cmscheck = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
-        Me.fkt = New System.Windows.Forms.ListView
+        Me.ListView8 = New System.Windows.Forms.ListView
         Me.ColumnHeader105 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader106 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader107 = New System.Windows.Forms.ColumnHeader
@@ -243,10 +243,10 @@ Partial Class Frmtrx1
         Me.Label42 = New System.Windows.Forms.Label
         Me.ffx = New System.Windows.Forms.Button
         Me.ffy = New System.Windows.Forms.Button
-        Me.ffz = New System.Windows.Forms.Label
+        Me.Label41 = New System.Windows.Forms.Label
         Me.fga = New System.Windows.Forms.Button
         Me.fgb = New System.Windows.Forms.TextBox
-        Me.fgc = New System.Windows.Forms.Label
+        Me.Label77 = New System.Windows.Forms.Label
         Me.fgd = New System.Windows.Forms.DateTimePicker
         Me.TabPage3 = New System.Windows.Forms.TabPage
         Me.Button14 = New System.Windows.Forms.Button
@@ -285,7 +285,7 @@ Partial Class Frmtrx1
         Me.Label10 = New System.Windows.Forms.Label
         Me.TextBox67 = New System.Windows.Forms.TextBox
         Me.Label8 = New System.Windows.Forms.Label
-        Me.fge = New System.Windows.Forms.Panel
+        Me.panvwtrx = New System.Windows.Forms.Panel
         Me.Button35 = New System.Windows.Forms.Button
         Me.TextBox68 = New System.Windows.Forms.TextBox
         Me.TextBox69 = New System.Windows.Forms.TextBox
@@ -304,15 +304,15 @@ Partial Class Frmtrx1
         Me.BackgroundWorker2 = New System.ComponentModel.BackgroundWorker
         Me.BackgroundWorker3 = New System.ComponentModel.BackgroundWorker
         Me.Button31 = New System.Windows.Forms.Button
-        Me.fjn = New System.Windows.Forms.CheckBox
-        Me.fsc = New System.Windows.Forms.TextBox
+        Me.chkautomodepay = New System.Windows.Forms.CheckBox
+        Me.TextBox5 = New System.Windows.Forms.TextBox
         Me.fsd = New System.Windows.Forms.TextBox
-        Me.fse = New System.Windows.Forms.TextBox
+        Me.TextBox3 = New System.Windows.Forms.TextBox
         Me.BackgroundWorker4 = New System.ComponentModel.BackgroundWorker
         Me.flr = New System.Windows.Forms.Label
         Me.ComboBox7 = New System.Windows.Forms.ComboBox
         Me.fls = New System.Windows.Forms.TextBox
-        Me.fsf = New System.Windows.Forms.TextBox
+        Me.TextBox11 = New System.Windows.Forms.TextBox
         Me.flz = New System.Windows.Forms.TextBox
         Me.fmb = New System.Windows.Forms.TextBox
         Me.fmd = New System.Windows.Forms.TextBox
@@ -329,9 +329,9 @@ Partial Class Frmtrx1
         Me.fgx = New System.Windows.Forms.TextBox
         Me.fgz = New System.Windows.Forms.TextBox
         Me.fha = New System.Windows.Forms.TextBox
-        Me.fnj = New System.Windows.Forms.TextBox
+        Me.TextBox24 = New System.Windows.Forms.TextBox
         Me.fnl = New System.Windows.Forms.TextBox
-        Me.frl = New System.Windows.Forms.TextBox
+        Me.TextBox26 = New System.Windows.Forms.TextBox
         Me.TextBox27 = New System.Windows.Forms.TextBox
         Me.TextBox28 = New System.Windows.Forms.TextBox
         Me.TextBox29 = New System.Windows.Forms.TextBox
@@ -368,7 +368,7 @@ Partial Class Frmtrx1
         Me.ColumnHeader192 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader193 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader194 = New System.Windows.Forms.ColumnHeader
-        Me.frp = New System.Windows.Forms.Panel
+        Me.PanCbalan = New System.Windows.Forms.Panel
         Me.Button23 = New System.Windows.Forms.Button
         Me.Button22 = New System.Windows.Forms.Button
         Me.Button21 = New System.Windows.Forms.Button
@@ -417,21 +417,21 @@ Partial Class Frmtrx1
         Me.ftz = New System.Drawing.Printing.PrintDocument
         Me.fua = New System.Drawing.Printing.PrintDocument
         Me.fub = New System.Drawing.Printing.PrintDocument
-        Me.ffe.SuspendLayout()
+        Me.TabControl1.SuspendLayout()
         Me.fff.SuspendLayout()
         Me.cmsitems.SuspendLayout()
         Me.ffw.SuspendLayout()
         Me.cmscheck.SuspendLayout()
         Me.TabPage3.SuspendLayout()
-        Me.fge.SuspendLayout()
+        Me.panvwtrx.SuspendLayout()
         Me.fpp.SuspendLayout()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.fqe, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.frp.SuspendLayout()
+        Me.PanCbalan.SuspendLayout()
         CType(Me.ErrorProvider1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'fey
+        'Label7
         '
         Me.fey.AutoSize = True
         Me.fey.BackColor = System.Drawing.Color.Green
@@ -445,7 +445,7 @@ Partial Class Frmtrx1
         Me.fey.TabIndex = 414
         Me.fey.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         '
-        'fez
+        'txtfind
         '
         Me.fez.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.fez.Location = New System.Drawing.Point(168, 170)
@@ -455,7 +455,7 @@ Partial Class Frmtrx1
         Me.fez.Size = New System.Drawing.Size(304, 30)
         Me.fez.TabIndex = 413
         '
-        'ffa
+        'cbomode
         '
         Me.ffa.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
         Me.ffa.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
@@ -473,21 +473,21 @@ Partial Class Frmtrx1
         Me.ffa.Size = New System.Drawing.Size(303, 33)
         Me.ffa.TabIndex = 412
         '
-        'ffb
+        'Label6
         '
-        Me.ffb.AutoSize = True
-        Me.ffb.BackColor = System.Drawing.Color.Green
-        Me.ffb.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.ffb.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ffb.ForeColor = System.Drawing.Color.White
-        Me.ffb.Location = New System.Drawing.Point(17, 172)
-        Me.ffb.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.ffb.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ffb.Size = New System.Drawing.Size(139, 27)
-        Me.ffb.TabIndex = 411
-        Me.ffb.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.Label6.AutoSize = True
+        Me.Label6.BackColor = System.Drawing.Color.Green
+        Me.Label6.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Label6.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label6.ForeColor = System.Drawing.Color.White
+        Me.Label6.Location = New System.Drawing.Point(17, 172)
+        Me.Label6.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label6.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.Label6.Size = New System.Drawing.Size(139, 27)
+        Me.Label6.TabIndex = 411
+        Me.Label6.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         '
-        'ffc
+        'cbosearch
         '
         Me.ffc.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
         Me.ffc.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
@@ -504,33 +504,33 @@ Partial Class Frmtrx1
         Me.ffc.Size = New System.Drawing.Size(304, 33)
         Me.ffc.TabIndex = 410
         '
-        'ffd
+        'Label5
         '
-        Me.ffd.AutoSize = True
-        Me.ffd.BackColor = System.Drawing.Color.Green
-        Me.ffd.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.ffd.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ffd.ForeColor = System.Drawing.Color.White
-        Me.ffd.Location = New System.Drawing.Point(16, 90)
-        Me.ffd.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.ffd.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ffd.Size = New System.Drawing.Size(141, 27)
-        Me.ffd.TabIndex = 409
-        Me.ffd.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.Label5.AutoSize = True
+        Me.Label5.BackColor = System.Drawing.Color.Green
+        Me.Label5.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Label5.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label5.ForeColor = System.Drawing.Color.White
+        Me.Label5.Location = New System.Drawing.Point(16, 90)
+        Me.Label5.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label5.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.Label5.Size = New System.Drawing.Size(141, 27)
+        Me.Label5.TabIndex = 409
+        Me.Label5.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         '
-        'ffe
+        'TabControl1
         '
-        Me.ffe.Controls.Add(Me.fff)
-        Me.ffe.Controls.Add(Me.ffw)
-        Me.ffe.Controls.Add(Me.TabPage3)
-        Me.ffe.Location = New System.Drawing.Point(3, 265)
-        Me.ffe.Margin = New System.Windows.Forms.Padding(4)
-        Me.ffe.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ffe.SelectedIndex = 0
-        Me.ffe.Size = New System.Drawing.Size(1381, 448)
-        Me.ffe.TabIndex = 450
+        Me.TabControl1.Controls.Add(Me.fff)
+        Me.TabControl1.Controls.Add(Me.ffw)
+        Me.TabControl1.Controls.Add(Me.TabPage3)
+        Me.TabControl1.Location = New System.Drawing.Point(3, 265)
+        Me.TabControl1.Margin = New System.Windows.Forms.Padding(4)
+        Me.TabControl1.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TabControl1.SelectedIndex = 0
+        Me.TabControl1.Size = New System.Drawing.Size(1381, 448)
+        Me.TabControl1.TabIndex = 450
         '
-        'fff
+        'TabPage1
         '
         Me.fff.Controls.Add(Me.fhb)
         Me.fff.Controls.Add(Me.Label39)
@@ -546,16 +546,16 @@ Partial Class Frmtrx1
         Me.fff.Controls.Add(Me.fjc)
         Me.fff.Controls.Add(Me.cmdtopup)
         Me.fff.Controls.Add(Me.fjd)
-        Me.fff.Controls.Add(Me.fjj)
+        Me.fff.Controls.Add(Me.txtempname)
         Me.fff.Controls.Add(Me.fjl)
         Me.fff.Controls.Add(Me.fjm)
-        Me.fff.Controls.Add(Me.fqo)
-        Me.fff.Controls.Add(Me.fri)
-        Me.fff.Controls.Add(Me.fjs)
+        Me.fff.Controls.Add(Me.Label23)
+        Me.fff.Controls.Add(Me.Label3)
+        Me.fff.Controls.Add(Me.btnSearch)
         Me.fff.Controls.Add(Me.flv)
         Me.fff.Controls.Add(Me.flw)
         Me.fff.Controls.Add(Me.fly)
-        Me.fff.Controls.Add(Me.fma)
+        Me.fff.Controls.Add(Me.txtdeposit)
         Me.fff.Controls.Add(Me.fmg)
         Me.fff.Controls.Add(Me.txtvan)
         Me.fff.Controls.Add(Me.fmh)
@@ -563,14 +563,14 @@ Partial Class Frmtrx1
         Me.fff.Controls.Add(Me.fmm)
         Me.fff.Controls.Add(Me.fmn)
         Me.fff.Controls.Add(Me.fmo)
-        Me.fff.Controls.Add(Me.fmp)
+        Me.fff.Controls.Add(Me.txtcheck)
         Me.fff.Controls.Add(Me.Button32)
-        Me.fff.Controls.Add(Me.fmq)
+        Me.fff.Controls.Add(Me.txtmastercard)
         Me.fff.Controls.Add(Me.Label44)
-        Me.fff.Controls.Add(Me.fsl)
-        Me.fff.Controls.Add(Me.fmr)
-        Me.fff.Controls.Add(Me.fms)
-        Me.fff.Controls.Add(Me.fmt)
+        Me.fff.Controls.Add(Me.txtta)
+        Me.fff.Controls.Add(Me.TextBox32)
+        Me.fff.Controls.Add(Me.TextBox33)
+        Me.fff.Controls.Add(Me.TextBox34)
         Me.fff.Controls.Add(Me.fmu)
         Me.fff.Controls.Add(Me.fmw)
         Me.fff.Controls.Add(Me.fmx)
@@ -584,34 +584,34 @@ Partial Class Frmtrx1
         Me.fff.Controls.Add(Me.fng)
         Me.fff.Controls.Add(Me.fnh)
         Me.fff.Controls.Add(Me.fni)
-        Me.fff.Controls.Add(Me.fnm)
+        Me.fff.Controls.Add(Me.TextBox48)
         Me.fff.Controls.Add(Me.fnr)
         Me.fff.Controls.Add(Me.fns)
         Me.fff.Controls.Add(Me.fnt)
-        Me.fff.Controls.Add(Me.fnu)
+        Me.fff.Controls.Add(Me.TextBox52)
         Me.fff.Controls.Add(Me.ListView2)
-        Me.fff.Controls.Add(Me.fnv)
-        Me.fff.Controls.Add(Me.fnw)
+        Me.fff.Controls.Add(Me.TextBox53)
+        Me.fff.Controls.Add(Me.TextBox54)
         Me.fff.Controls.Add(Me.fnx)
         Me.fff.Controls.Add(Me.foa)
         Me.fff.Controls.Add(Me.fhl)
         Me.fff.Controls.Add(Me.Label36)
-        Me.fff.Controls.Add(Me.fob)
+        Me.fff.Controls.Add(Me.txtuternorecs)
         Me.fff.Controls.Add(Me.fjv)
         Me.fff.Controls.Add(Me.Label35)
         Me.fff.Controls.Add(Me.txtpclose)
-        Me.fff.Controls.Add(Me.fqq)
+        Me.fff.Controls.Add(Me.TextBox56)
         Me.fff.Controls.Add(Me.Label76)
         Me.fff.Controls.Add(Me.Label34)
-        Me.fff.Controls.Add(Me.frb)
-        Me.fff.Controls.Add(Me.frj)
-        Me.fff.Controls.Add(Me.frk)
-        Me.fff.Controls.Add(Me.frm)
-        Me.fff.Controls.Add(Me.frt)
-        Me.fff.Controls.Add(Me.fru)
-        Me.fff.Controls.Add(Me.frx)
-        Me.fff.Controls.Add(Me.fry)
-        Me.fff.Controls.Add(Me.frz)
+        Me.fff.Controls.Add(Me.TextBox57)
+        Me.fff.Controls.Add(Me.TextBox58)
+        Me.fff.Controls.Add(Me.TextBox59)
+        Me.fff.Controls.Add(Me.TextBox60)
+        Me.fff.Controls.Add(Me.TextBox61)
+        Me.fff.Controls.Add(Me.TextBox62)
+        Me.fff.Controls.Add(Me.TextBox63)
+        Me.fff.Controls.Add(Me.TextBox64)
+        Me.fff.Controls.Add(Me.TextBox65)
         Me.fff.Controls.Add(Me.Button4)
         Me.fff.Controls.Add(Me.chkSaveColumn)
         Me.fff.Controls.Add(Me.txttotalc)
@@ -619,22 +619,22 @@ Partial Class Frmtrx1
         Me.fff.Controls.Add(Me.txttotalv)
         Me.fff.Controls.Add(Me.txttotaltcashp)
         Me.fff.Controls.Add(Me.txttotalm)
-        Me.fff.Controls.Add(Me.ffg)
-        Me.fff.Controls.Add(Me.ffh)
-        Me.fff.Controls.Add(Me.ffi)
-        Me.fff.Controls.Add(Me.ffj)
-        Me.fff.Controls.Add(Me.ffk)
-        Me.fff.Controls.Add(Me.ffl)
+        Me.fff.Controls.Add(Me.txttotalchng)
+        Me.fff.Controls.Add(Me.txttotalpd)
+        Me.fff.Controls.Add(Me.txttotalg)
+        Me.fff.Controls.Add(Me.txttotald)
+        Me.fff.Controls.Add(Me.txttotalchk)
+        Me.fff.Controls.Add(Me.txttotalngtx)
         Me.fff.Controls.Add(Me.ffm)
-        Me.fff.Controls.Add(Me.ffn)
-        Me.fff.Controls.Add(Me.ffo)
-        Me.fff.Controls.Add(Me.ffp)
+        Me.fff.Controls.Add(Me.txttotalmastercharge)
+        Me.fff.Controls.Add(Me.txttotalamex)
+        Me.fff.Controls.Add(Me.txttotalucm)
         Me.fff.Controls.Add(Me.ffq)
         Me.fff.Controls.Add(Me.ffr)
         Me.fff.Controls.Add(Me.ffs)
         Me.fff.Controls.Add(Me.fft)
-        Me.fff.Controls.Add(Me.ffu)
-        Me.fff.Controls.Add(Me.ffv)
+        Me.fff.Controls.Add(Me.txtucamexn)
+        Me.fff.Controls.Add(Me.txtucashp)
         Me.fff.Location = New System.Drawing.Point(4, 25)
         Me.fff.Margin = New System.Windows.Forms.Padding(4)
         Me.fff.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
@@ -644,7 +644,7 @@ Partial Class Frmtrx1
         Me.fff.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fff.UseVisualStyleBackColor = True
         '
-        'fhb
+        'Label40
         '
         Me.fhb.AutoSize = True
         Me.fhb.Location = New System.Drawing.Point(146, 390)
@@ -674,7 +674,7 @@ Partial Class Frmtrx1
         Me.Label38.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.Label38.Visible = False
         '
-        'fhd
+        'txtcashrec
         '
         Me.fhd.Location = New System.Drawing.Point(728, 260)
         Me.fhd.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
@@ -683,7 +683,7 @@ Partial Class Frmtrx1
         Me.fhd.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fhd.Visible = False
         '
-        'fhg
+        'txtpos
         '
         Me.fhg.Location = New System.Drawing.Point(345, 46)
         Me.fhg.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
@@ -692,7 +692,7 @@ Partial Class Frmtrx1
         Me.fhg.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fhg.Visible = False
         '
-        'fhk
+        'txtcheckrec
         '
         Me.fhk.Location = New System.Drawing.Point(185, 78)
         Me.fhk.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
@@ -701,7 +701,7 @@ Partial Class Frmtrx1
         Me.fhk.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fhk.Visible = False
         '
-        'fig
+        'txtamex
         '
         Me.fig.Location = New System.Drawing.Point(345, 203)
         Me.fig.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
@@ -710,7 +710,7 @@ Partial Class Frmtrx1
         Me.fig.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fig.Visible = False
         '
-        'fik
+        'txtmasterrec
         '
         Me.fik.Location = New System.Drawing.Point(373, 88)
         Me.fik.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
@@ -718,7 +718,7 @@ Partial Class Frmtrx1
         Me.fik.TabIndex = 529
         Me.fik.Visible = False
         '
-        'fiz
+        'txtnotvisarec
         '
         Me.fiz.Location = New System.Drawing.Point(322, 106)
         Me.fiz.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
@@ -726,7 +726,7 @@ Partial Class Frmtrx1
         Me.fiz.TabIndex = 528
         Me.fiz.Visible = False
         '
-        'fja
+        'txtvisarec
         '
         Me.fja.Location = New System.Drawing.Point(173, 162)
         Me.fja.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
@@ -735,7 +735,7 @@ Partial Class Frmtrx1
         Me.fja.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fja.Visible = False
         '
-        'fjb
+        'txtvanrec
         '
         Me.fjb.Location = New System.Drawing.Point(195, 106)
         Me.fjb.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
@@ -744,7 +744,7 @@ Partial Class Frmtrx1
         Me.fjb.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fjb.Visible = False
         '
-        'fjc
+        'txtchangerec
         '
         Me.fjc.Location = New System.Drawing.Point(173, 134)
         Me.fjc.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
@@ -765,7 +765,7 @@ Partial Class Frmtrx1
         Me.cmdtopup.UseVisualStyleBackColor = False
         Me.cmdtopup.Visible = False
         '
-        'fjd
+        'txttotalntx
         '
         Me.fjd.Location = New System.Drawing.Point(1133, 398)
         Me.fjd.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
@@ -775,16 +775,16 @@ Partial Class Frmtrx1
         Me.fjd.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fjd.Visible = False
         '
-        'fjj
+        'txtempname
         '
-        Me.fjj.Location = New System.Drawing.Point(989, 78)
-        Me.fjj.Margin = New System.Windows.Forms.Padding(4)
-        Me.fjj.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fjj.Size = New System.Drawing.Size(132, 22)
-        Me.fjj.TabIndex = 523
-        Me.fjj.Visible = False
+        Me.txtempname.Location = New System.Drawing.Point(989, 78)
+        Me.txtempname.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtempname.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txtempname.Size = New System.Drawing.Size(132, 22)
+        Me.txtempname.TabIndex = 523
+        Me.txtempname.Visible = False
         '
-        'fjl
+        'txtgratuity
         '
         Me.fjl.Location = New System.Drawing.Point(1193, 81)
         Me.fjl.Margin = New System.Windows.Forms.Padding(4)
@@ -794,7 +794,7 @@ Partial Class Frmtrx1
         Me.fjl.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fjl.Visible = False
         '
-        'fjm
+        'txtdepositrec
         '
         Me.fjm.Location = New System.Drawing.Point(1123, 46)
         Me.fjm.Margin = New System.Windows.Forms.Padding(4)
@@ -804,39 +804,39 @@ Partial Class Frmtrx1
         Me.fjm.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fjm.Visible = False
         '
-        'fqo
+        'Label23
         '
-        Me.fqo.AutoSize = True
-        Me.fqo.Location = New System.Drawing.Point(639, 201)
-        Me.fqo.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.fqo.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fqo.Size = New System.Drawing.Size(16, 17)
-        Me.fqo.TabIndex = 520
-        Me.fqo.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
-        Me.fqo.Visible = False
+        Me.Label23.AutoSize = True
+        Me.Label23.Location = New System.Drawing.Point(639, 201)
+        Me.Label23.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label23.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.Label23.Size = New System.Drawing.Size(16, 17)
+        Me.Label23.TabIndex = 520
+        Me.Label23.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
+        Me.Label23.Visible = False
         '
-        'fri
+        'Label3
         '
-        Me.fri.AutoSize = True
-        Me.fri.Location = New System.Drawing.Point(504, 206)
-        Me.fri.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.fri.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fri.Size = New System.Drawing.Size(16, 17)
-        Me.fri.TabIndex = 519
-        Me.fri.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
-        Me.fri.Visible = False
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New System.Drawing.Point(504, 206)
+        Me.Label3.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label3.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.Label3.Size = New System.Drawing.Size(16, 17)
+        Me.Label3.TabIndex = 519
+        Me.Label3.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
+        Me.Label3.Visible = False
         '
-        'fjs
+        'btnSearch
         '
-        Me.fjs.Location = New System.Drawing.Point(1123, 68)
-        Me.fjs.Margin = New System.Windows.Forms.Padding(4)
-        Me.fjs.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fjs.Size = New System.Drawing.Size(132, 22)
-        Me.fjs.TabIndex = 518
-        Me.fjs.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fjs.Visible = False
+        Me.btnSearch.Location = New System.Drawing.Point(1123, 68)
+        Me.btnSearch.Margin = New System.Windows.Forms.Padding(4)
+        Me.btnSearch.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.btnSearch.Size = New System.Drawing.Size(132, 22)
+        Me.btnSearch.TabIndex = 518
+        Me.btnSearch.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.btnSearch.Visible = False
         '
-        'flv
+        'txtcashpvis
         '
         Me.flv.Location = New System.Drawing.Point(1015, 302)
         Me.flv.Margin = New System.Windows.Forms.Padding(4)
@@ -846,7 +846,7 @@ Partial Class Frmtrx1
         Me.flv.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.flv.Visible = False
         '
-        'flw
+        'txtcashpmast
         '
         Me.flw.Location = New System.Drawing.Point(185, 199)
         Me.flw.Margin = New System.Windows.Forms.Padding(4)
@@ -857,7 +857,7 @@ Partial Class Frmtrx1
         Me.flw.Visible = False
         Me.flw.WordWrap = False
         '
-        'fly
+        'txtcashpamex
         '
         Me.fly.Location = New System.Drawing.Point(13, 190)
         Me.fly.Margin = New System.Windows.Forms.Padding(4)
@@ -867,17 +867,17 @@ Partial Class Frmtrx1
         Me.fly.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fly.Visible = False
         '
-        'fma
+        'txtdeposit
         '
-        Me.fma.Location = New System.Drawing.Point(17, 158)
-        Me.fma.Margin = New System.Windows.Forms.Padding(4)
-        Me.fma.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fma.Size = New System.Drawing.Size(132, 22)
-        Me.fma.TabIndex = 514
-        Me.fma.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fma.Visible = False
+        Me.txtdeposit.Location = New System.Drawing.Point(17, 158)
+        Me.txtdeposit.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtdeposit.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txtdeposit.Size = New System.Drawing.Size(132, 22)
+        Me.txtdeposit.TabIndex = 514
+        Me.txtdeposit.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txtdeposit.Visible = False
         '
-        'fmg
+        'txtchange
         '
         Me.fmg.Location = New System.Drawing.Point(173, 49)
         Me.fmg.Margin = New System.Windows.Forms.Padding(4)
@@ -897,7 +897,7 @@ Partial Class Frmtrx1
         Me.txtvan.UseVisualStyleBackColor = True
         Me.txtvan.Visible = False
         '
-        'fmh
+        'txtcshp
         '
         Me.fmh.Location = New System.Drawing.Point(1123, 271)
         Me.fmh.Margin = New System.Windows.Forms.Padding(4)
@@ -907,7 +907,7 @@ Partial Class Frmtrx1
         Me.fmh.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fmh.Visible = False
         '
-        'fmi
+        'txtcash
         '
         Me.fmi.Location = New System.Drawing.Point(989, 271)
         Me.fmi.Margin = New System.Windows.Forms.Padding(4)
@@ -917,7 +917,7 @@ Partial Class Frmtrx1
         Me.fmi.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fmi.Visible = False
         '
-        'fmm
+        'txtviscard
         '
         Me.fmm.Location = New System.Drawing.Point(1055, 241)
         Me.fmm.Margin = New System.Windows.Forms.Padding(4)
@@ -927,7 +927,7 @@ Partial Class Frmtrx1
         Me.fmm.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fmm.Visible = False
         '
-        'fmn
+        'txtother
         '
         Me.fmn.Location = New System.Drawing.Point(921, 241)
         Me.fmn.Margin = New System.Windows.Forms.Padding(4)
@@ -937,7 +937,7 @@ Partial Class Frmtrx1
         Me.fmn.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fmn.Visible = False
         '
-        'fmo
+        'txtothers
         '
         Me.fmo.Location = New System.Drawing.Point(1055, 206)
         Me.fmo.Margin = New System.Windows.Forms.Padding(4)
@@ -947,15 +947,15 @@ Partial Class Frmtrx1
         Me.fmo.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fmo.Visible = False
         '
-        'fmp
+        'txtcheck
         '
-        Me.fmp.Location = New System.Drawing.Point(921, 206)
-        Me.fmp.Margin = New System.Windows.Forms.Padding(4)
-        Me.fmp.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fmp.Size = New System.Drawing.Size(132, 22)
-        Me.fmp.TabIndex = 506
-        Me.fmp.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fmp.Visible = False
+        Me.txtcheck.Location = New System.Drawing.Point(921, 206)
+        Me.txtcheck.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtcheck.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txtcheck.Size = New System.Drawing.Size(132, 22)
+        Me.txtcheck.TabIndex = 506
+        Me.txtcheck.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txtcheck.Visible = False
         '
         'Button32
         '
@@ -968,15 +968,15 @@ Partial Class Frmtrx1
         Me.Button32.UseVisualStyleBackColor = True
         Me.Button32.Visible = False
         '
-        'fmq
+        'txtmastercard
         '
-        Me.fmq.Location = New System.Drawing.Point(32, 65)
-        Me.fmq.Margin = New System.Windows.Forms.Padding(4)
-        Me.fmq.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fmq.Size = New System.Drawing.Size(132, 22)
-        Me.fmq.TabIndex = 503
-        Me.fmq.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fmq.Visible = False
+        Me.txtmastercard.Location = New System.Drawing.Point(32, 65)
+        Me.txtmastercard.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtmastercard.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txtmastercard.Size = New System.Drawing.Size(132, 22)
+        Me.txtmastercard.TabIndex = 503
+        Me.txtmastercard.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txtmastercard.Visible = False
         '
         'Label44
         '
@@ -989,47 +989,47 @@ Partial Class Frmtrx1
         Me.Label44.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MQ=="))
         Me.Label44.Visible = False
         '
-        'fsl
+        'txtta
         '
-        Me.fsl.AutoSize = True
-        Me.fsl.Location = New System.Drawing.Point(888, 363)
-        Me.fsl.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.fsl.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fsl.Size = New System.Drawing.Size(16, 17)
-        Me.fsl.TabIndex = 500
-        Me.fsl.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
-        Me.fsl.Visible = False
+        Me.txtta.AutoSize = True
+        Me.txtta.Location = New System.Drawing.Point(888, 363)
+        Me.txtta.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.txtta.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txtta.Size = New System.Drawing.Size(16, 17)
+        Me.txtta.TabIndex = 500
+        Me.txtta.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
+        Me.txtta.Visible = False
         '
-        'fmr
+        'TextBox32
         '
-        Me.fmr.Location = New System.Drawing.Point(101, 325)
-        Me.fmr.Margin = New System.Windows.Forms.Padding(4)
-        Me.fmr.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fmr.Size = New System.Drawing.Size(87, 22)
-        Me.fmr.TabIndex = 494
-        Me.fmr.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fmr.Visible = False
+        Me.TextBox32.Location = New System.Drawing.Point(101, 325)
+        Me.TextBox32.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox32.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox32.Size = New System.Drawing.Size(87, 22)
+        Me.TextBox32.TabIndex = 494
+        Me.TextBox32.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox32.Visible = False
         '
-        'fms
+        'TextBox33
         '
-        Me.fms.Location = New System.Drawing.Point(1196, 129)
-        Me.fms.Margin = New System.Windows.Forms.Padding(4)
-        Me.fms.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fms.Size = New System.Drawing.Size(132, 22)
-        Me.fms.TabIndex = 493
-        Me.fms.Visible = False
+        Me.TextBox33.Location = New System.Drawing.Point(1196, 129)
+        Me.TextBox33.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox33.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox33.Size = New System.Drawing.Size(132, 22)
+        Me.TextBox33.TabIndex = 493
+        Me.TextBox33.Visible = False
         '
-        'fmt
+        'TextBox34
         '
-        Me.fmt.Location = New System.Drawing.Point(1149, 198)
-        Me.fmt.Margin = New System.Windows.Forms.Padding(4)
-        Me.fmt.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fmt.Size = New System.Drawing.Size(132, 22)
-        Me.fmt.TabIndex = 492
-        Me.fmt.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fmt.Visible = False
+        Me.TextBox34.Location = New System.Drawing.Point(1149, 198)
+        Me.TextBox34.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox34.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox34.Size = New System.Drawing.Size(132, 22)
+        Me.TextBox34.TabIndex = 492
+        Me.TextBox34.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox34.Visible = False
         '
-        'fmu
+        'TextBox35
         '
         Me.fmu.Location = New System.Drawing.Point(921, 174)
         Me.fmu.Margin = New System.Windows.Forms.Padding(4)
@@ -1039,7 +1039,7 @@ Partial Class Frmtrx1
         Me.fmu.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fmu.Visible = False
         '
-        'fmw
+        'TextBox36
         '
         Me.fmw.Location = New System.Drawing.Point(921, 143)
         Me.fmw.Margin = New System.Windows.Forms.Padding(4)
@@ -1049,7 +1049,7 @@ Partial Class Frmtrx1
         Me.fmw.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fmw.Visible = False
         '
-        'fmx
+        'TextBox37
         '
         Me.fmx.Location = New System.Drawing.Point(921, 106)
         Me.fmx.Margin = New System.Windows.Forms.Padding(4)
@@ -1059,7 +1059,7 @@ Partial Class Frmtrx1
         Me.fmx.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fmx.Visible = False
         '
-        'fmz
+        'TextBox38
         '
         Me.fmz.Location = New System.Drawing.Point(1072, 178)
         Me.fmz.Margin = New System.Windows.Forms.Padding(4)
@@ -1069,7 +1069,7 @@ Partial Class Frmtrx1
         Me.fmz.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fmz.Visible = False
         '
-        'fna
+        'TextBox39
         '
         Me.fna.Location = New System.Drawing.Point(1072, 143)
         Me.fna.Margin = New System.Windows.Forms.Padding(4)
@@ -1079,7 +1079,7 @@ Partial Class Frmtrx1
         Me.fna.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fna.Visible = False
         '
-        'fnb
+        'TextBox40
         '
         Me.fnb.Location = New System.Drawing.Point(1072, 106)
         Me.fnb.Margin = New System.Windows.Forms.Padding(4)
@@ -1099,7 +1099,7 @@ Partial Class Frmtrx1
         Me.TextBox41.TabIndex = 485
         Me.TextBox41.Visible = False
         '
-        'fnc
+        'TextBox42
         '
         Me.fnc.Location = New System.Drawing.Point(147, 302)
         Me.fnc.Margin = New System.Windows.Forms.Padding(4)
@@ -1109,7 +1109,7 @@ Partial Class Frmtrx1
         Me.fnc.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fnc.Visible = False
         '
-        'fnd
+        'TextBox43
         '
         Me.fnd.Location = New System.Drawing.Point(32, 106)
         Me.fnd.Margin = New System.Windows.Forms.Padding(4)
@@ -1119,7 +1119,7 @@ Partial Class Frmtrx1
         Me.fnd.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fnd.Visible = False
         '
-        'fne
+        'TextBox44
         '
         Me.fne.Location = New System.Drawing.Point(995, 391)
         Me.fne.Margin = New System.Windows.Forms.Padding(4)
@@ -1129,7 +1129,7 @@ Partial Class Frmtrx1
         Me.fne.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fne.Visible = False
         '
-        'fng
+        'TextBox45
         '
         Me.fng.Location = New System.Drawing.Point(1223, 334)
         Me.fng.Margin = New System.Windows.Forms.Padding(4)
@@ -1139,7 +1139,7 @@ Partial Class Frmtrx1
         Me.fng.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fng.Visible = False
         '
-        'fnh
+        'TextBox46
         '
         Me.fnh.Location = New System.Drawing.Point(1216, 378)
         Me.fnh.Margin = New System.Windows.Forms.Padding(4)
@@ -1149,7 +1149,7 @@ Partial Class Frmtrx1
         Me.fnh.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fnh.Visible = False
         '
-        'fni
+        'TextBox47
         '
         Me.fni.Location = New System.Drawing.Point(1216, 350)
         Me.fni.Margin = New System.Windows.Forms.Padding(4)
@@ -1159,17 +1159,17 @@ Partial Class Frmtrx1
         Me.fni.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fni.Visible = False
         '
-        'fnm
+        'TextBox48
         '
-        Me.fnm.Location = New System.Drawing.Point(255, 254)
-        Me.fnm.Margin = New System.Windows.Forms.Padding(4)
-        Me.fnm.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fnm.Size = New System.Drawing.Size(87, 22)
-        Me.fnm.TabIndex = 477
-        Me.fnm.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fnm.Visible = False
+        Me.TextBox48.Location = New System.Drawing.Point(255, 254)
+        Me.TextBox48.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox48.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox48.Size = New System.Drawing.Size(87, 22)
+        Me.TextBox48.TabIndex = 477
+        Me.TextBox48.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox48.Visible = False
         '
-        'fnr
+        'TextBox49
         '
         Me.fnr.Location = New System.Drawing.Point(27, 363)
         Me.fnr.Margin = New System.Windows.Forms.Padding(4)
@@ -1179,7 +1179,7 @@ Partial Class Frmtrx1
         Me.fnr.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fnr.Visible = False
         '
-        'fns
+        'TextBox50
         '
         Me.fns.Location = New System.Drawing.Point(8, 378)
         Me.fns.Margin = New System.Windows.Forms.Padding(4)
@@ -1189,7 +1189,7 @@ Partial Class Frmtrx1
         Me.fns.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fns.Visible = False
         '
-        'fnt
+        'TextBox51
         '
         Me.fnt.Location = New System.Drawing.Point(199, 334)
         Me.fnt.Margin = New System.Windows.Forms.Padding(4)
@@ -1198,14 +1198,14 @@ Partial Class Frmtrx1
         Me.fnt.TabIndex = 474
         Me.fnt.Visible = False
         '
-        'fnu
+        'TextBox52
         '
-        Me.fnu.Location = New System.Drawing.Point(827, 383)
-        Me.fnu.Margin = New System.Windows.Forms.Padding(4)
-        Me.fnu.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fnu.Size = New System.Drawing.Size(132, 22)
-        Me.fnu.TabIndex = 473
-        Me.fnu.Visible = False
+        Me.TextBox52.Location = New System.Drawing.Point(827, 383)
+        Me.TextBox52.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox52.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox52.Size = New System.Drawing.Size(132, 22)
+        Me.TextBox52.TabIndex = 473
+        Me.TextBox52.Visible = False
         '
         'ListView2
         '
@@ -1241,27 +1241,27 @@ Partial Class Frmtrx1
         Me.ColumnHeader23.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.ColumnHeader23.Width = 200
         '
-        'fnv
+        'TextBox53
         '
-        Me.fnv.Location = New System.Drawing.Point(215, 378)
-        Me.fnv.Margin = New System.Windows.Forms.Padding(4)
-        Me.fnv.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fnv.Size = New System.Drawing.Size(132, 22)
-        Me.fnv.TabIndex = 472
-        Me.fnv.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fnv.Visible = False
+        Me.TextBox53.Location = New System.Drawing.Point(215, 378)
+        Me.TextBox53.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox53.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox53.Size = New System.Drawing.Size(132, 22)
+        Me.TextBox53.TabIndex = 472
+        Me.TextBox53.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox53.Visible = False
         '
-        'fnw
+        'TextBox54
         '
-        Me.fnw.Location = New System.Drawing.Point(396, 388)
-        Me.fnw.Margin = New System.Windows.Forms.Padding(4)
-        Me.fnw.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fnw.Size = New System.Drawing.Size(132, 22)
-        Me.fnw.TabIndex = 471
-        Me.fnw.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fnw.Visible = False
+        Me.TextBox54.Location = New System.Drawing.Point(396, 388)
+        Me.TextBox54.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox54.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox54.Size = New System.Drawing.Size(132, 22)
+        Me.TextBox54.TabIndex = 471
+        Me.TextBox54.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox54.Visible = False
         '
-        'fnx
+        'TextBox55
         '
         Me.fnx.Location = New System.Drawing.Point(685, 383)
         Me.fnx.Margin = New System.Windows.Forms.Padding(4)
@@ -1271,7 +1271,7 @@ Partial Class Frmtrx1
         Me.fnx.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fnx.Visible = False
         '
-        'foa
+        'txtcheckchange
         '
         Me.foa.Location = New System.Drawing.Point(703, 354)
         Me.foa.Margin = New System.Windows.Forms.Padding(4)
@@ -1281,7 +1281,7 @@ Partial Class Frmtrx1
         Me.foa.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.foa.Visible = False
         '
-        'fhl
+        'ListView1
         '
         Me.fhl.Activation = System.Windows.Forms.ItemActivation.OneClick
         Me.fhl.BackColor = System.Drawing.Color.White
@@ -1401,17 +1401,17 @@ Partial Class Frmtrx1
         Me.Label36.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
         Me.Label36.Visible = False
         '
-        'fob
+        'txtuternorecs
         '
-        Me.fob.Location = New System.Drawing.Point(715, 320)
-        Me.fob.Margin = New System.Windows.Forms.Padding(4)
-        Me.fob.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fob.Size = New System.Drawing.Size(132, 22)
-        Me.fob.TabIndex = 467
-        Me.fob.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fob.Visible = False
+        Me.txtuternorecs.Location = New System.Drawing.Point(715, 320)
+        Me.txtuternorecs.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtuternorecs.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txtuternorecs.Size = New System.Drawing.Size(132, 22)
+        Me.txtuternorecs.TabIndex = 467
+        Me.txtuternorecs.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txtuternorecs.Visible = False
         '
-        'fjv
+        'ListView4
         '
         Me.fjv.BackColor = System.Drawing.Color.White
         Me.fjv.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
@@ -1455,15 +1455,15 @@ Partial Class Frmtrx1
         Me.txtpclose.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.txtpclose.UseVisualStyleBackColor = True
         '
-        'fqq
+        'TextBox56
         '
-        Me.fqq.Location = New System.Drawing.Point(703, 288)
-        Me.fqq.Margin = New System.Windows.Forms.Padding(4)
-        Me.fqq.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fqq.Size = New System.Drawing.Size(132, 22)
-        Me.fqq.TabIndex = 463
-        Me.fqq.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fqq.Visible = False
+        Me.TextBox56.Location = New System.Drawing.Point(703, 288)
+        Me.TextBox56.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox56.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox56.Size = New System.Drawing.Size(132, 22)
+        Me.TextBox56.TabIndex = 463
+        Me.TextBox56.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox56.Visible = False
         '
         'Label76
         '
@@ -1487,95 +1487,95 @@ Partial Class Frmtrx1
         Me.Label34.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.Label34.Visible = False
         '
-        'frb
+        'TextBox57
         '
-        Me.frb.Location = New System.Drawing.Point(255, 304)
-        Me.frb.Margin = New System.Windows.Forms.Padding(4)
-        Me.frb.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.frb.Size = New System.Drawing.Size(132, 22)
-        Me.frb.TabIndex = 460
-        Me.frb.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.frb.Visible = False
+        Me.TextBox57.Location = New System.Drawing.Point(255, 304)
+        Me.TextBox57.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox57.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox57.Size = New System.Drawing.Size(132, 22)
+        Me.TextBox57.TabIndex = 460
+        Me.TextBox57.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox57.Visible = False
         '
-        'frj
+        'TextBox58
         '
-        Me.frj.Location = New System.Drawing.Point(248, 277)
-        Me.frj.Margin = New System.Windows.Forms.Padding(4)
-        Me.frj.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.frj.Size = New System.Drawing.Size(132, 22)
-        Me.frj.TabIndex = 459
-        Me.frj.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.frj.Visible = False
+        Me.TextBox58.Location = New System.Drawing.Point(248, 277)
+        Me.TextBox58.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox58.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox58.Size = New System.Drawing.Size(132, 22)
+        Me.TextBox58.TabIndex = 459
+        Me.TextBox58.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox58.Visible = False
         '
-        'frk
+        'TextBox59
         '
-        Me.frk.Location = New System.Drawing.Point(552, 324)
-        Me.frk.Margin = New System.Windows.Forms.Padding(4)
-        Me.frk.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.frk.Size = New System.Drawing.Size(132, 22)
-        Me.frk.TabIndex = 458
-        Me.frk.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.frk.Visible = False
+        Me.TextBox59.Location = New System.Drawing.Point(552, 324)
+        Me.TextBox59.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox59.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox59.Size = New System.Drawing.Size(132, 22)
+        Me.TextBox59.TabIndex = 458
+        Me.TextBox59.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox59.Visible = False
         '
-        'frm
+        'TextBox60
         '
-        Me.frm.Location = New System.Drawing.Point(552, 292)
-        Me.frm.Margin = New System.Windows.Forms.Padding(4)
-        Me.frm.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.frm.Size = New System.Drawing.Size(132, 22)
-        Me.frm.TabIndex = 457
-        Me.frm.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.frm.Visible = False
+        Me.TextBox60.Location = New System.Drawing.Point(552, 292)
+        Me.TextBox60.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox60.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox60.Size = New System.Drawing.Size(132, 22)
+        Me.TextBox60.TabIndex = 457
+        Me.TextBox60.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox60.Visible = False
         '
-        'frt
+        'TextBox61
         '
-        Me.frt.Location = New System.Drawing.Point(552, 260)
-        Me.frt.Margin = New System.Windows.Forms.Padding(4)
-        Me.frt.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.frt.Size = New System.Drawing.Size(132, 22)
-        Me.frt.TabIndex = 456
-        Me.frt.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.frt.Visible = False
+        Me.TextBox61.Location = New System.Drawing.Point(552, 260)
+        Me.TextBox61.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox61.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox61.Size = New System.Drawing.Size(132, 22)
+        Me.TextBox61.TabIndex = 456
+        Me.TextBox61.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox61.Visible = False
         '
-        'fru
+        'TextBox62
         '
-        Me.fru.Location = New System.Drawing.Point(396, 354)
-        Me.fru.Margin = New System.Windows.Forms.Padding(4)
-        Me.fru.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fru.Size = New System.Drawing.Size(132, 22)
-        Me.fru.TabIndex = 455
-        Me.fru.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fru.Visible = False
+        Me.TextBox62.Location = New System.Drawing.Point(396, 354)
+        Me.TextBox62.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox62.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox62.Size = New System.Drawing.Size(132, 22)
+        Me.TextBox62.TabIndex = 455
+        Me.TextBox62.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox62.Visible = False
         '
-        'frx
+        'TextBox63
         '
-        Me.frx.Location = New System.Drawing.Point(396, 324)
-        Me.frx.Margin = New System.Windows.Forms.Padding(4)
-        Me.frx.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.frx.Size = New System.Drawing.Size(132, 22)
-        Me.frx.TabIndex = 454
-        Me.frx.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.frx.Visible = False
+        Me.TextBox63.Location = New System.Drawing.Point(396, 324)
+        Me.TextBox63.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox63.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox63.Size = New System.Drawing.Size(132, 22)
+        Me.TextBox63.TabIndex = 454
+        Me.TextBox63.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox63.Visible = False
         '
-        'fry
+        'TextBox64
         '
-        Me.fry.Location = New System.Drawing.Point(396, 292)
-        Me.fry.Margin = New System.Windows.Forms.Padding(4)
-        Me.fry.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fry.Size = New System.Drawing.Size(132, 22)
-        Me.fry.TabIndex = 453
-        Me.fry.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fry.Visible = False
+        Me.TextBox64.Location = New System.Drawing.Point(396, 292)
+        Me.TextBox64.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox64.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox64.Size = New System.Drawing.Size(132, 22)
+        Me.TextBox64.TabIndex = 453
+        Me.TextBox64.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox64.Visible = False
         '
-        'frz
+        'TextBox65
         '
-        Me.frz.Location = New System.Drawing.Point(396, 260)
-        Me.frz.Margin = New System.Windows.Forms.Padding(4)
-        Me.frz.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.frz.Size = New System.Drawing.Size(132, 22)
-        Me.frz.TabIndex = 452
-        Me.frz.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.frz.Visible = False
+        Me.TextBox65.Location = New System.Drawing.Point(396, 260)
+        Me.TextBox65.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox65.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox65.Size = New System.Drawing.Size(132, 22)
+        Me.TextBox65.TabIndex = 452
+        Me.TextBox65.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox65.Visible = False
         '
         'Button4
         '
@@ -1654,75 +1654,75 @@ Partial Class Frmtrx1
         Me.txttotalm.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("Tm8="))
         Me.txttotalm.UseVisualStyleBackColor = True
         '
-        'ffg
+        'txttotalchng
         '
-        Me.ffg.AutoSize = True
-        Me.ffg.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 24.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ffg.Location = New System.Drawing.Point(205, 266)
-        Me.ffg.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.ffg.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ffg.Size = New System.Drawing.Size(43, 46)
-        Me.ffg.TabIndex = 444
-        Me.ffg.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
-        Me.ffg.Visible = False
+        Me.txttotalchng.AutoSize = True
+        Me.txttotalchng.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 24.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txttotalchng.Location = New System.Drawing.Point(205, 266)
+        Me.txttotalchng.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.txttotalchng.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txttotalchng.Size = New System.Drawing.Size(43, 46)
+        Me.txttotalchng.TabIndex = 444
+        Me.txttotalchng.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
+        Me.txttotalchng.Visible = False
         '
-        'ffh
+        'txttotalpd
         '
-        Me.ffh.BackColor = System.Drawing.Color.PaleGreen
-        Me.ffh.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ffh.ForeColor = System.Drawing.Color.Red
-        Me.ffh.Location = New System.Drawing.Point(984, 300)
-        Me.ffh.Margin = New System.Windows.Forms.Padding(4)
-        Me.ffh.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ffh.ReadOnly = True
-        Me.ffh.Size = New System.Drawing.Size(323, 30)
-        Me.ffh.TabIndex = 223
+        Me.txttotalpd.BackColor = System.Drawing.Color.PaleGreen
+        Me.txttotalpd.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txttotalpd.ForeColor = System.Drawing.Color.Red
+        Me.txttotalpd.Location = New System.Drawing.Point(984, 300)
+        Me.txttotalpd.Margin = New System.Windows.Forms.Padding(4)
+        Me.txttotalpd.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txttotalpd.ReadOnly = True
+        Me.txttotalpd.Size = New System.Drawing.Size(323, 30)
+        Me.txttotalpd.TabIndex = 223
         '
-        'ffi
+        'txttotalg
         '
-        Me.ffi.BackColor = System.Drawing.Color.PaleGreen
-        Me.ffi.Enabled = False
-        Me.ffi.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ffi.ForeColor = System.Drawing.Color.Red
-        Me.ffi.Location = New System.Drawing.Point(985, 263)
-        Me.ffi.Margin = New System.Windows.Forms.Padding(4)
-        Me.ffi.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ffi.Size = New System.Drawing.Size(321, 30)
-        Me.ffi.TabIndex = 222
+        Me.txttotalg.BackColor = System.Drawing.Color.PaleGreen
+        Me.txttotalg.Enabled = False
+        Me.txttotalg.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txttotalg.ForeColor = System.Drawing.Color.Red
+        Me.txttotalg.Location = New System.Drawing.Point(985, 263)
+        Me.txttotalg.Margin = New System.Windows.Forms.Padding(4)
+        Me.txttotalg.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txttotalg.Size = New System.Drawing.Size(321, 30)
+        Me.txttotalg.TabIndex = 222
         '
-        'ffj
+        'txttotald
         '
-        Me.ffj.AutoSize = True
-        Me.ffj.Location = New System.Drawing.Point(4, 444)
-        Me.ffj.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.ffj.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ffj.Size = New System.Drawing.Size(368, 17)
-        Me.ffj.TabIndex = 238
-        Me.ffj.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ffj.Visible = False
+        Me.txttotald.AutoSize = True
+        Me.txttotald.Location = New System.Drawing.Point(4, 444)
+        Me.txttotald.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.txttotald.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txttotald.Size = New System.Drawing.Size(368, 17)
+        Me.txttotald.TabIndex = 238
+        Me.txttotald.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txttotald.Visible = False
         '
-        'ffk
+        'txttotalchk
         '
-        Me.ffk.Location = New System.Drawing.Point(1443, 415)
-        Me.ffk.Margin = New System.Windows.Forms.Padding(4)
-        Me.ffk.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ffk.Size = New System.Drawing.Size(117, 59)
-        Me.ffk.TabIndex = 232
-        Me.ffk.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ffk.UseVisualStyleBackColor = True
-        Me.ffk.Visible = False
+        Me.txttotalchk.Location = New System.Drawing.Point(1443, 415)
+        Me.txttotalchk.Margin = New System.Windows.Forms.Padding(4)
+        Me.txttotalchk.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txttotalchk.Size = New System.Drawing.Size(117, 59)
+        Me.txttotalchk.TabIndex = 232
+        Me.txttotalchk.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txttotalchk.UseVisualStyleBackColor = True
+        Me.txttotalchk.Visible = False
         '
-        'ffl
+        'txttotalngtx
         '
-        Me.ffl.AutoSize = True
-        Me.ffl.Location = New System.Drawing.Point(-1, 363)
-        Me.ffl.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.ffl.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ffl.Size = New System.Drawing.Size(472, 17)
-        Me.ffl.TabIndex = 228
-        Me.ffl.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txttotalngtx.AutoSize = True
+        Me.txttotalngtx.Location = New System.Drawing.Point(-1, 363)
+        Me.txttotalngtx.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.txttotalngtx.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txttotalngtx.Size = New System.Drawing.Size(472, 17)
+        Me.txttotalngtx.TabIndex = 228
+        Me.txttotalngtx.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         '
-        'ffm
+        'txttotalucv
         '
         Me.ffm.AutoSize = True
         Me.ffm.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -1733,40 +1733,40 @@ Partial Class Frmtrx1
         Me.ffm.TabIndex = 227
         Me.ffm.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         '
-        'ffn
+        'txttotalmastercharge
         '
-        Me.ffn.Location = New System.Drawing.Point(1156, 570)
-        Me.ffn.Margin = New System.Windows.Forms.Padding(4)
-        Me.ffn.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ffn.Size = New System.Drawing.Size(100, 28)
-        Me.ffn.TabIndex = 431
-        Me.ffn.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ffn.UseVisualStyleBackColor = True
-        Me.ffn.Visible = False
+        Me.txttotalmastercharge.Location = New System.Drawing.Point(1156, 570)
+        Me.txttotalmastercharge.Margin = New System.Windows.Forms.Padding(4)
+        Me.txttotalmastercharge.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txttotalmastercharge.Size = New System.Drawing.Size(100, 28)
+        Me.txttotalmastercharge.TabIndex = 431
+        Me.txttotalmastercharge.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txttotalmastercharge.UseVisualStyleBackColor = True
+        Me.txttotalmastercharge.Visible = False
         '
-        'ffo
+        'txttotalamex
         '
-        Me.ffo.Location = New System.Drawing.Point(748, 512)
-        Me.ffo.Margin = New System.Windows.Forms.Padding(4)
-        Me.ffo.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ffo.Size = New System.Drawing.Size(100, 28)
-        Me.ffo.TabIndex = 226
-        Me.ffo.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ffo.UseVisualStyleBackColor = True
-        Me.ffo.Visible = False
+        Me.txttotalamex.Location = New System.Drawing.Point(748, 512)
+        Me.txttotalamex.Margin = New System.Windows.Forms.Padding(4)
+        Me.txttotalamex.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txttotalamex.Size = New System.Drawing.Size(100, 28)
+        Me.txttotalamex.TabIndex = 226
+        Me.txttotalamex.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txttotalamex.UseVisualStyleBackColor = True
+        Me.txttotalamex.Visible = False
         '
-        'ffp
+        'txttotalucm
         '
-        Me.ffp.Location = New System.Drawing.Point(1156, 606)
-        Me.ffp.Margin = New System.Windows.Forms.Padding(4)
-        Me.ffp.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ffp.Size = New System.Drawing.Size(100, 28)
-        Me.ffp.TabIndex = 430
-        Me.ffp.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ffp.UseVisualStyleBackColor = True
-        Me.ffp.Visible = False
+        Me.txttotalucm.Location = New System.Drawing.Point(1156, 606)
+        Me.txttotalucm.Margin = New System.Windows.Forms.Padding(4)
+        Me.txttotalucm.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txttotalucm.Size = New System.Drawing.Size(100, 28)
+        Me.txttotalucm.TabIndex = 430
+        Me.txttotalucm.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txttotalucm.UseVisualStyleBackColor = True
+        Me.txttotalucm.Visible = False
         '
-        'ffq
+        'txttotalucam
         '
         Me.ffq.AutoSize = True
         Me.ffq.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -1777,7 +1777,7 @@ Partial Class Frmtrx1
         Me.ffq.TabIndex = 225
         Me.ffq.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         '
-        'ffr
+        'txtucashn
         '
         Me.ffr.AutoSize = True
         Me.ffr.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -1788,7 +1788,7 @@ Partial Class Frmtrx1
         Me.ffr.TabIndex = 224
         Me.ffr.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         '
-        'ffs
+        'txtucheckn
         '
         Me.ffs.BackColor = System.Drawing.Color.DarkOrange
         Me.ffs.Enabled = False
@@ -1802,7 +1802,7 @@ Partial Class Frmtrx1
         Me.ffs.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.ffs.UseVisualStyleBackColor = False
         '
-        'fft
+        'txtucardn
         '
         Me.fft.BackColor = System.Drawing.Color.LightCoral
         Me.fft.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -1814,28 +1814,28 @@ Partial Class Frmtrx1
         Me.fft.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fft.UseVisualStyleBackColor = False
         '
-        'ffu
+        'txtucamexn
         '
-        Me.ffu.AutoSize = True
-        Me.ffu.Location = New System.Drawing.Point(28, 428)
-        Me.ffu.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.ffu.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ffu.Size = New System.Drawing.Size(18, 17)
-        Me.ffu.TabIndex = 214
-        Me.ffu.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("LS0="))
+        Me.txtucamexn.AutoSize = True
+        Me.txtucamexn.Location = New System.Drawing.Point(28, 428)
+        Me.txtucamexn.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.txtucamexn.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txtucamexn.Size = New System.Drawing.Size(18, 17)
+        Me.txtucamexn.TabIndex = 214
+        Me.txtucamexn.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("LS0="))
         '
-        'ffv
+        'txtucashp
         '
-        Me.ffv.AutoSize = True
-        Me.ffv.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 24.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ffv.Location = New System.Drawing.Point(13, 304)
-        Me.ffv.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.ffv.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ffv.Size = New System.Drawing.Size(43, 46)
-        Me.ffv.TabIndex = 211
-        Me.ffv.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
+        Me.txtucashp.AutoSize = True
+        Me.txtucashp.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 24.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtucashp.Location = New System.Drawing.Point(13, 304)
+        Me.txtucashp.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.txtucashp.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.txtucashp.Size = New System.Drawing.Size(43, 46)
+        Me.txtucashp.TabIndex = 211
+        Me.txtucashp.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
         '
-        'ffw
+        'TabPage2
         '
         Me.ffw.BackColor = System.Drawing.Color.Silver
         Me.ffw.Controls.Add(Me.txtucheckp)
@@ -1843,16 +1843,16 @@ Partial Class Frmtrx1
         Me.ffw.Controls.Add(Me.txtsplitdt)
         Me.ffw.Controls.Add(Me.Button33)
         Me.ffw.Controls.Add(Me.ListView7)
-        Me.ffw.Controls.Add(Me.fkt)
+        Me.ffw.Controls.Add(Me.ListView8)
         Me.ffw.Controls.Add(Me.ComboBox9)
         Me.ffw.Controls.Add(Me.Label43)
         Me.ffw.Controls.Add(Me.Label42)
         Me.ffw.Controls.Add(Me.ffx)
         Me.ffw.Controls.Add(Me.ffy)
-        Me.ffw.Controls.Add(Me.ffz)
+        Me.ffw.Controls.Add(Me.Label41)
         Me.ffw.Controls.Add(Me.fga)
         Me.ffw.Controls.Add(Me.fgb)
-        Me.ffw.Controls.Add(Me.fgc)
+        Me.ffw.Controls.Add(Me.Label77)
         Me.ffw.Controls.Add(Me.fgd)
         Me.ffw.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ffw.Location = New System.Drawing.Point(4, 25)
@@ -2044,23 +2044,23 @@ Partial Class Frmtrx1
         Me.ToolStripMenuItem1.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.ToolStripMenuItem1.Visible = False
         '
-        'fkt
+        'ListView8
         '
-        Me.fkt.BackColor = System.Drawing.Color.White
-        Me.fkt.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.fkt.CheckBoxes = True
-        Me.fkt.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader105, Me.ColumnHeader106, Me.ColumnHeader107, Me.ColumnHeader108, Me.ColumnHeader109, Me.ColumnHeader110, Me.ColumnHeader111, Me.ColumnHeader112, Me.ColumnHeader113, Me.ColumnHeader114, Me.ColumnHeader115, Me.ColumnHeader116, Me.ColumnHeader117, Me.ColumnHeader118, Me.ColumnHeader119, Me.ColumnHeader120, Me.ColumnHeader121, Me.ColumnHeader122, Me.ColumnHeader123, Me.ColumnHeader124, Me.ColumnHeader125, Me.ColumnHeader126, Me.ColumnHeader127})
-        Me.fkt.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.fkt.ForeColor = System.Drawing.Color.Black
-        Me.fkt.FullRowSelect = True
-        Me.fkt.HideSelection = False
-        Me.fkt.Location = New System.Drawing.Point(8, 130)
-        Me.fkt.Margin = New System.Windows.Forms.Padding(4)
-        Me.fkt.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fkt.Size = New System.Drawing.Size(947, 144)
-        Me.fkt.TabIndex = 468
-        Me.fkt.UseCompatibleStateImageBehavior = False
-        Me.fkt.View = System.Windows.Forms.View.Details
+        Me.ListView8.BackColor = System.Drawing.Color.White
+        Me.ListView8.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.ListView8.CheckBoxes = True
+        Me.ListView8.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader105, Me.ColumnHeader106, Me.ColumnHeader107, Me.ColumnHeader108, Me.ColumnHeader109, Me.ColumnHeader110, Me.ColumnHeader111, Me.ColumnHeader112, Me.ColumnHeader113, Me.ColumnHeader114, Me.ColumnHeader115, Me.ColumnHeader116, Me.ColumnHeader117, Me.ColumnHeader118, Me.ColumnHeader119, Me.ColumnHeader120, Me.ColumnHeader121, Me.ColumnHeader122, Me.ColumnHeader123, Me.ColumnHeader124, Me.ColumnHeader125, Me.ColumnHeader126, Me.ColumnHeader127})
+        Me.ListView8.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ListView8.ForeColor = System.Drawing.Color.Black
+        Me.ListView8.FullRowSelect = True
+        Me.ListView8.HideSelection = False
+        Me.ListView8.Location = New System.Drawing.Point(8, 130)
+        Me.ListView8.Margin = New System.Windows.Forms.Padding(4)
+        Me.ListView8.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.ListView8.Size = New System.Drawing.Size(947, 144)
+        Me.ListView8.TabIndex = 468
+        Me.ListView8.UseCompatibleStateImageBehavior = False
+        Me.ListView8.View = System.Windows.Forms.View.Details
         '
         'ColumnHeader105
         '
@@ -2212,7 +2212,7 @@ Partial Class Frmtrx1
         Me.Label42.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.Label42.Visible = False
         '
-        'ffx
+        'Button10
         '
         Me.ffx.BackColor = System.Drawing.Color.Red
         Me.ffx.ForeColor = System.Drawing.Color.White
@@ -2224,7 +2224,7 @@ Partial Class Frmtrx1
         Me.ffx.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.ffx.UseVisualStyleBackColor = False
         '
-        'ffy
+        'txtdseq
         '
         Me.ffy.BackColor = System.Drawing.Color.Red
         Me.ffy.ForeColor = System.Drawing.Color.White
@@ -2236,18 +2236,18 @@ Partial Class Frmtrx1
         Me.ffy.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.ffy.UseVisualStyleBackColor = False
         '
-        'ffz
+        'Label41
         '
-        Me.ffz.AutoSize = True
-        Me.ffz.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ffz.Location = New System.Drawing.Point(-1, 62)
-        Me.ffz.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.ffz.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ffz.Size = New System.Drawing.Size(175, 20)
-        Me.ffz.TabIndex = 355
-        Me.ffz.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.Label41.AutoSize = True
+        Me.Label41.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label41.Location = New System.Drawing.Point(-1, 62)
+        Me.Label41.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label41.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.Label41.Size = New System.Drawing.Size(175, 20)
+        Me.Label41.TabIndex = 355
+        Me.Label41.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         '
-        'fga
+        'Button34
         '
         Me.fga.BackColor = System.Drawing.Color.Red
         Me.fga.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -2260,7 +2260,7 @@ Partial Class Frmtrx1
         Me.fga.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fga.UseVisualStyleBackColor = False
         '
-        'fgb
+        'TextBox66
         '
         Me.fgb.BackColor = System.Drawing.Color.White
         Me.fgb.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -2272,20 +2272,20 @@ Partial Class Frmtrx1
         Me.fgb.Size = New System.Drawing.Size(289, 26)
         Me.fgb.TabIndex = 352
         '
-        'fgc
+        'Label77
         '
-        Me.fgc.AutoSize = True
-        Me.fgc.BackColor = System.Drawing.Color.Transparent
-        Me.fgc.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.fgc.ForeColor = System.Drawing.Color.Black
-        Me.fgc.Location = New System.Drawing.Point(4, 97)
-        Me.fgc.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.fgc.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fgc.Size = New System.Drawing.Size(165, 20)
-        Me.fgc.TabIndex = 351
-        Me.fgc.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.Label77.AutoSize = True
+        Me.Label77.BackColor = System.Drawing.Color.Transparent
+        Me.Label77.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label77.ForeColor = System.Drawing.Color.Black
+        Me.Label77.Location = New System.Drawing.Point(4, 97)
+        Me.Label77.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label77.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.Label77.Size = New System.Drawing.Size(165, 20)
+        Me.Label77.TabIndex = 351
+        Me.Label77.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         '
-        'fgd
+        'dtpdt
         '
         Me.fgd.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.fgd.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
@@ -2384,7 +2384,7 @@ Partial Class Frmtrx1
         Me.txtpayingno.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.txtpayingno.Visible = False
         '
-        'fgo
+        'txtpayingno2
         '
         Me.fgo.BackColor = System.Drawing.Color.Red
         Me.fgo.Enabled = False
@@ -2397,7 +2397,7 @@ Partial Class Frmtrx1
         Me.fgo.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fgo.UseVisualStyleBackColor = False
         '
-        'fgp
+        'txtpayingid
         '
         Me.fgp.BackColor = System.Drawing.Color.Red
         Me.fgp.ForeColor = System.Drawing.Color.White
@@ -2410,7 +2410,7 @@ Partial Class Frmtrx1
         Me.fgp.UseVisualStyleBackColor = False
         Me.fgp.Visible = False
         '
-        'frn
+        'ListView9
         '
         Me.frn.BackColor = System.Drawing.Color.White
         Me.frn.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
@@ -2591,24 +2591,24 @@ Partial Class Frmtrx1
         Me.Label8.TabIndex = 470
         Me.Label8.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         '
-        'fge
+        'panvwtrx
         '
-        Me.fge.BackColor = System.Drawing.Color.Black
-        Me.fge.Controls.Add(Me.Button35)
-        Me.fge.Controls.Add(Me.TextBox68)
-        Me.fge.Controls.Add(Me.TextBox69)
-        Me.fge.Controls.Add(Me.TextBox70)
-        Me.fge.Controls.Add(Me.TextBox71)
-        Me.fge.Controls.Add(Me.TextBox72)
-        Me.fge.Controls.Add(Me.TextBox73)
-        Me.fge.Controls.Add(Me.fgf)
-        Me.fge.Controls.Add(Me.fgg)
-        Me.fge.Controls.Add(Me.fgh)
-        Me.fge.Location = New System.Drawing.Point(3, 217)
-        Me.fge.Margin = New System.Windows.Forms.Padding(4)
-        Me.fge.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fge.Size = New System.Drawing.Size(1461, 49)
-        Me.fge.TabIndex = 451
+        Me.panvwtrx.BackColor = System.Drawing.Color.Black
+        Me.panvwtrx.Controls.Add(Me.Button35)
+        Me.panvwtrx.Controls.Add(Me.TextBox68)
+        Me.panvwtrx.Controls.Add(Me.TextBox69)
+        Me.panvwtrx.Controls.Add(Me.TextBox70)
+        Me.panvwtrx.Controls.Add(Me.TextBox71)
+        Me.panvwtrx.Controls.Add(Me.TextBox72)
+        Me.panvwtrx.Controls.Add(Me.TextBox73)
+        Me.panvwtrx.Controls.Add(Me.fgf)
+        Me.panvwtrx.Controls.Add(Me.fgg)
+        Me.panvwtrx.Controls.Add(Me.fgh)
+        Me.panvwtrx.Location = New System.Drawing.Point(3, 217)
+        Me.panvwtrx.Margin = New System.Windows.Forms.Padding(4)
+        Me.panvwtrx.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.panvwtrx.Size = New System.Drawing.Size(1461, 49)
+        Me.panvwtrx.TabIndex = 451
         '
         'Button35
         '
@@ -2677,7 +2677,7 @@ Partial Class Frmtrx1
         Me.TextBox73.TabIndex = 469
         Me.TextBox73.Visible = False
         '
-        'fgf
+        'Button36
         '
         Me.fgf.BackColor = System.Drawing.Color.Khaki
         Me.fgf.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -2690,7 +2690,7 @@ Partial Class Frmtrx1
         Me.fgf.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fgf.UseVisualStyleBackColor = False
         '
-        'fgg
+        'Label78
         '
         Me.fgg.AutoSize = True
         Me.fgg.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -2702,7 +2702,7 @@ Partial Class Frmtrx1
         Me.fgg.TabIndex = 0
         Me.fgg.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         '
-        'fgh
+        'Label79
         '
         Me.fgh.AutoSize = True
         Me.fgh.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -2738,7 +2738,7 @@ Partial Class Frmtrx1
         Me.cmdshow.UseVisualStyleBackColor = False
         Me.cmdshow.Visible = False
         '
-        'fgq
+        'Cmdpaymode
         '
         Me.fgq.Location = New System.Drawing.Point(880, 96)
         Me.fgq.Margin = New System.Windows.Forms.Padding(4)
@@ -2748,7 +2748,7 @@ Partial Class Frmtrx1
         Me.fgq.TabIndex = 453
         Me.fgq.Visible = False
         '
-        'fgy
+        'BackgroundWorker1
         '
         Me.fgy.WorkerReportsProgress = True
         Me.fgy.WorkerSupportsCancellation = True
@@ -2780,29 +2780,29 @@ Partial Class Frmtrx1
         Me.Button31.UseVisualStyleBackColor = True
         Me.Button31.Visible = False
         '
-        'fjn
+        'chkautomodepay
         '
-        Me.fjn.AutoSize = True
-        Me.fjn.Location = New System.Drawing.Point(323, 30)
-        Me.fjn.Margin = New System.Windows.Forms.Padding(4)
-        Me.fjn.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fjn.Size = New System.Drawing.Size(100, 21)
-        Me.fjn.TabIndex = 463
-        Me.fjn.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fjn.UseVisualStyleBackColor = True
-        Me.fjn.Visible = False
+        Me.chkautomodepay.AutoSize = True
+        Me.chkautomodepay.Location = New System.Drawing.Point(323, 30)
+        Me.chkautomodepay.Margin = New System.Windows.Forms.Padding(4)
+        Me.chkautomodepay.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.chkautomodepay.Size = New System.Drawing.Size(100, 21)
+        Me.chkautomodepay.TabIndex = 463
+        Me.chkautomodepay.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.chkautomodepay.UseVisualStyleBackColor = True
+        Me.chkautomodepay.Visible = False
         '
-        'fsc
+        'TextBox5
         '
-        Me.fsc.Location = New System.Drawing.Point(1231, -1)
-        Me.fsc.Margin = New System.Windows.Forms.Padding(4)
-        Me.fsc.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fsc.Size = New System.Drawing.Size(132, 22)
-        Me.fsc.TabIndex = 464
-        Me.fsc.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fsc.Visible = False
+        Me.TextBox5.Location = New System.Drawing.Point(1231, -1)
+        Me.TextBox5.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox5.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox5.Size = New System.Drawing.Size(132, 22)
+        Me.TextBox5.TabIndex = 464
+        Me.TextBox5.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox5.Visible = False
         '
-        'fsd
+        'TextBox7
         '
         Me.fsd.Location = New System.Drawing.Point(1231, 30)
         Me.fsd.Margin = New System.Windows.Forms.Padding(4)
@@ -2812,22 +2812,22 @@ Partial Class Frmtrx1
         Me.fsd.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fsd.Visible = False
         '
-        'fse
+        'TextBox3
         '
-        Me.fse.Location = New System.Drawing.Point(1231, 62)
-        Me.fse.Margin = New System.Windows.Forms.Padding(4)
-        Me.fse.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fse.Size = New System.Drawing.Size(132, 22)
-        Me.fse.TabIndex = 466
-        Me.fse.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fse.Visible = False
+        Me.TextBox3.Location = New System.Drawing.Point(1231, 62)
+        Me.TextBox3.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox3.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox3.Size = New System.Drawing.Size(132, 22)
+        Me.TextBox3.TabIndex = 466
+        Me.TextBox3.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox3.Visible = False
         '
         'BackgroundWorker4
         '
         Me.BackgroundWorker4.WorkerReportsProgress = True
         Me.BackgroundWorker4.WorkerSupportsCancellation = True
         '
-        'flr
+        'Label47
         '
         Me.flr.AutoSize = True
         Me.flr.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
@@ -2858,7 +2858,7 @@ Partial Class Frmtrx1
         Me.ComboBox7.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MQ=="))
         Me.ComboBox7.Visible = False
         '
-        'fls
+        'Passwd
         '
         Me.fls.Location = New System.Drawing.Point(573, 185)
         Me.fls.Margin = New System.Windows.Forms.Padding(4)
@@ -2868,16 +2868,16 @@ Partial Class Frmtrx1
         Me.fls.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fls.Visible = False
         '
-        'fsf
+        'TextBox11
         '
-        Me.fsf.Location = New System.Drawing.Point(508, 59)
-        Me.fsf.Margin = New System.Windows.Forms.Padding(4)
-        Me.fsf.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fsf.Size = New System.Drawing.Size(157, 22)
-        Me.fsf.TabIndex = 470
-        Me.fsf.Visible = False
+        Me.TextBox11.Location = New System.Drawing.Point(508, 59)
+        Me.TextBox11.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox11.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox11.Size = New System.Drawing.Size(157, 22)
+        Me.TextBox11.TabIndex = 470
+        Me.TextBox11.Visible = False
         '
-        'flz
+        'TextBox13
         '
         Me.flz.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.flz.Location = New System.Drawing.Point(479, 169)
@@ -2889,7 +2889,7 @@ Partial Class Frmtrx1
         Me.flz.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MA=="))
         Me.flz.Visible = False
         '
-        'fmb
+        'TextBox14
         '
         Me.fmb.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.fmb.Location = New System.Drawing.Point(481, 201)
@@ -2901,7 +2901,7 @@ Partial Class Frmtrx1
         Me.fmb.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fmb.Visible = False
         '
-        'fmd
+        'TextBox2
         '
         Me.fmd.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.fmd.Location = New System.Drawing.Point(537, 94)
@@ -2912,7 +2912,7 @@ Partial Class Frmtrx1
         Me.fmd.TabIndex = 473
         Me.fmd.Visible = False
         '
-        'fmc
+        'Label72
         '
         Me.fmc.AutoSize = True
         Me.fmc.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
@@ -2962,7 +2962,7 @@ Partial Class Frmtrx1
         Me.Button18.Visible = False
         Me.Button18.WordWrap = False
         '
-        'fgr
+        'TextBox15
         '
         Me.fgr.Location = New System.Drawing.Point(880, 177)
         Me.fgr.Margin = New System.Windows.Forms.Padding(4)
@@ -2982,7 +2982,7 @@ Partial Class Frmtrx1
         Me.TextBox16.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MDA="))
         Me.TextBox16.Visible = False
         '
-        'fgt
+        'TextBox17
         '
         Me.fgt.Location = New System.Drawing.Point(111, 27)
         Me.fgt.Margin = New System.Windows.Forms.Padding(4)
@@ -2992,7 +2992,7 @@ Partial Class Frmtrx1
         Me.fgt.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fgt.Visible = False
         '
-        'fgu
+        'TextBox18
         '
         Me.fgu.Location = New System.Drawing.Point(16, 26)
         Me.fgu.Margin = New System.Windows.Forms.Padding(4)
@@ -3002,7 +3002,7 @@ Partial Class Frmtrx1
         Me.fgu.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fgu.Visible = False
         '
-        'fgv
+        'TextBox19
         '
         Me.fgv.Location = New System.Drawing.Point(13, -1)
         Me.fgv.Margin = New System.Windows.Forms.Padding(4)
@@ -3012,7 +3012,7 @@ Partial Class Frmtrx1
         Me.fgv.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fgv.Visible = False
         '
-        'fgw
+        'TextBox20
         '
         Me.fgw.Location = New System.Drawing.Point(252, 32)
         Me.fgw.Margin = New System.Windows.Forms.Padding(4)
@@ -3022,7 +3022,7 @@ Partial Class Frmtrx1
         Me.fgw.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fgw.Visible = False
         '
-        'fgx
+        'TextBox21
         '
         Me.fgx.Location = New System.Drawing.Point(252, 5)
         Me.fgx.Margin = New System.Windows.Forms.Padding(4)
@@ -3032,7 +3032,7 @@ Partial Class Frmtrx1
         Me.fgx.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MDA="))
         Me.fgx.Visible = False
         '
-        'fgz
+        'TextBox22
         '
         Me.fgz.Location = New System.Drawing.Point(491, 26)
         Me.fgz.Margin = New System.Windows.Forms.Padding(4)
@@ -3042,7 +3042,7 @@ Partial Class Frmtrx1
         Me.fgz.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fgz.Visible = False
         '
-        'fha
+        'TextBox23
         '
         Me.fha.Location = New System.Drawing.Point(491, -1)
         Me.fha.Margin = New System.Windows.Forms.Padding(4)
@@ -3052,16 +3052,16 @@ Partial Class Frmtrx1
         Me.fha.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MDA="))
         Me.fha.Visible = False
         '
-        'fnj
+        'TextBox24
         '
-        Me.fnj.Location = New System.Drawing.Point(155, 57)
-        Me.fnj.Margin = New System.Windows.Forms.Padding(4)
-        Me.fnj.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.fnj.Size = New System.Drawing.Size(243, 22)
-        Me.fnj.TabIndex = 477
-        Me.fnj.Visible = False
+        Me.TextBox24.Location = New System.Drawing.Point(155, 57)
+        Me.TextBox24.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox24.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox24.Size = New System.Drawing.Size(243, 22)
+        Me.TextBox24.TabIndex = 477
+        Me.TextBox24.Visible = False
         '
-        'fnl
+        'TextBox25
         '
         Me.fnl.Location = New System.Drawing.Point(13, 57)
         Me.fnl.Margin = New System.Windows.Forms.Padding(4)
@@ -3071,15 +3071,15 @@ Partial Class Frmtrx1
         Me.fnl.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fnl.Visible = False
         '
-        'frl
+        'TextBox26
         '
-        Me.frl.Location = New System.Drawing.Point(735, 5)
-        Me.frl.Margin = New System.Windows.Forms.Padding(4)
-        Me.frl.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.frl.Size = New System.Drawing.Size(185, 22)
-        Me.frl.TabIndex = 486
-        Me.frl.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.frl.Visible = False
+        Me.TextBox26.Location = New System.Drawing.Point(735, 5)
+        Me.TextBox26.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox26.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox26.Size = New System.Drawing.Size(185, 22)
+        Me.TextBox26.TabIndex = 486
+        Me.TextBox26.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.TextBox26.Visible = False
         '
         'TextBox27
         '
@@ -3161,7 +3161,7 @@ Partial Class Frmtrx1
         Me.TextBox76.TabIndex = 494
         Me.TextBox76.Visible = False
         '
-        'fnz
+        'cmbcheckupdate
         '
         Me.fnz.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.fnz.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -3174,7 +3174,7 @@ Partial Class Frmtrx1
         Me.fnz.TabIndex = 495
         Me.fnz.Visible = False
         '
-        'fny
+        'Label48
         '
         Me.fny.AutoSize = True
         Me.fny.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -3201,7 +3201,7 @@ Partial Class Frmtrx1
         Me.BackgroundWorker5.WorkerReportsProgress = True
         Me.BackgroundWorker5.WorkerSupportsCancellation = True
         '
-        'fpp
+        'Panel2
         '
         Me.fpp.BackColor = System.Drawing.Color.GreenYellow
         Me.fpp.BackgroundImage = CType(resources.GetObject(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))), System.Drawing.Image)
@@ -3337,7 +3337,7 @@ Partial Class Frmtrx1
         Me.ProgressBar1.TabIndex = 175
         Me.ProgressBar1.Visible = False
         '
-        'fqd
+        'Label55
         '
         Me.fqd.AutoSize = True
         Me.fqd.BackColor = System.Drawing.Color.Black
@@ -3350,7 +3350,7 @@ Partial Class Frmtrx1
         Me.fqd.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fqd.Visible = False
         '
-        'fqe
+        'PictureBox2
         '
         Me.fqe.BackgroundImage = CType(resources.GetObject(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))), System.Drawing.Image)
         Me.fqe.Location = New System.Drawing.Point(5, 7)
@@ -3361,7 +3361,7 @@ Partial Class Frmtrx1
         Me.fqe.TabStop = False
         Me.fqe.Visible = False
         '
-        'fqf
+        'ListView13
         '
         Me.fqf.BackColor = System.Drawing.Color.White
         Me.fqf.CheckBoxes = True
@@ -3407,19 +3407,19 @@ Partial Class Frmtrx1
         '
         Me.ColumnHeader194.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         '
-        'frp
+        'PanCbalan
         '
-        Me.frp.BackColor = System.Drawing.Color.Lime
-        Me.frp.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.frp.Controls.Add(Me.Button15)
-        Me.frp.Controls.Add(Me.Button23)
-        Me.frp.Controls.Add(Me.Button22)
-        Me.frp.Controls.Add(Me.Button21)
-        Me.frp.Location = New System.Drawing.Point(995, 215)
-        Me.frp.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
-        Me.frp.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.frp.Size = New System.Drawing.Size(31, 49)
-        Me.frp.TabIndex = 500
+        Me.PanCbalan.BackColor = System.Drawing.Color.Lime
+        Me.PanCbalan.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.PanCbalan.Controls.Add(Me.Button15)
+        Me.PanCbalan.Controls.Add(Me.Button23)
+        Me.PanCbalan.Controls.Add(Me.Button22)
+        Me.PanCbalan.Controls.Add(Me.Button21)
+        Me.PanCbalan.Location = New System.Drawing.Point(995, 215)
+        Me.PanCbalan.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
+        Me.PanCbalan.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
+        Me.PanCbalan.Size = New System.Drawing.Size(31, 49)
+        Me.PanCbalan.TabIndex = 500
         '
         'Button23
         '
@@ -3512,7 +3512,7 @@ Partial Class Frmtrx1
         Me.Button28.UseVisualStyleBackColor = True
         Me.Button28.Visible = False
         '
-        'fsq
+        'Label56
         '
         Me.fsq.AutoSize = True
         Me.fsq.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
@@ -3526,7 +3526,7 @@ Partial Class Frmtrx1
         Me.fsq.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.fsq.Visible = False
         '
-        'fsp
+        'ComboBox10
         '
         Me.fsp.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.fsp.Font = New System.Drawing.Font(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -3555,7 +3555,7 @@ Partial Class Frmtrx1
         Me.Controls.Add(Me.TextBox12)
         Me.Controls.Add(Me.Button26)
         Me.Controls.Add(Me.Button20)
-        Me.Controls.Add(Me.frp)
+        Me.Controls.Add(Me.PanCbalan)
         Me.Controls.Add(Me.fpp)
         Me.Controls.Add(Me.fqf)
         Me.Controls.Add(Me.txragno)
@@ -3569,9 +3569,9 @@ Partial Class Frmtrx1
         Me.Controls.Add(Me.TextBox29)
         Me.Controls.Add(Me.TextBox28)
         Me.Controls.Add(Me.TextBox27)
-        Me.Controls.Add(Me.frl)
+        Me.Controls.Add(Me.TextBox26)
         Me.Controls.Add(Me.fnl)
-        Me.Controls.Add(Me.fnj)
+        Me.Controls.Add(Me.TextBox24)
         Me.Controls.Add(Me.fgz)
         Me.Controls.Add(Me.fha)
         Me.Controls.Add(Me.fgw)
@@ -3588,31 +3588,31 @@ Partial Class Frmtrx1
         Me.Controls.Add(Me.fmd)
         Me.Controls.Add(Me.fmb)
         Me.Controls.Add(Me.flz)
-        Me.Controls.Add(Me.fsf)
+        Me.Controls.Add(Me.TextBox11)
         Me.Controls.Add(Me.fls)
         Me.Controls.Add(Me.flr)
         Me.Controls.Add(Me.ComboBox7)
-        Me.Controls.Add(Me.fse)
+        Me.Controls.Add(Me.TextBox3)
         Me.Controls.Add(Me.fsd)
-        Me.Controls.Add(Me.fsc)
-        Me.Controls.Add(Me.fjn)
+        Me.Controls.Add(Me.TextBox5)
+        Me.Controls.Add(Me.chkautomodepay)
         Me.Controls.Add(Me.Button31)
         Me.Controls.Add(Me.fgq)
         Me.Controls.Add(Me.cmdshow)
-        Me.Controls.Add(Me.fge)
-        Me.Controls.Add(Me.ffe)
+        Me.Controls.Add(Me.panvwtrx)
+        Me.Controls.Add(Me.TabControl1)
         Me.Controls.Add(Me.fey)
         Me.Controls.Add(Me.fez)
         Me.Controls.Add(Me.ffa)
-        Me.Controls.Add(Me.ffb)
+        Me.Controls.Add(Me.Label6)
         Me.Controls.Add(Me.ffc)
-        Me.Controls.Add(Me.ffd)
+        Me.Controls.Add(Me.Label5)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Margin = New System.Windows.Forms.Padding(4)
         Me.Name = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(""))
-        Me.ffe.ResumeLayout(False)
+        Me.TabControl1.ResumeLayout(False)
         Me.fff.ResumeLayout(False)
         Me.fff.PerformLayout()
         Me.cmsitems.ResumeLayout(False)
@@ -3621,19 +3621,22 @@ Partial Class Frmtrx1
         Me.cmscheck.ResumeLayout(False)
         Me.TabPage3.ResumeLayout(False)
         Me.TabPage3.PerformLayout()
-        Me.fge.ResumeLayout(False)
-        Me.fge.PerformLayout()
+        Me.panvwtrx.ResumeLayout(False)
+        Me.panvwtrx.PerformLayout()
         Me.fpp.ResumeLayout(False)
         Me.fpp.PerformLayout()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.fqe, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.frp.ResumeLayout(False)
+        Me.PanCbalan.ResumeLayout(False)
         CType(Me.ErrorProvider1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
 
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
     Friend WithEvents Label39 As System.Windows.Forms.Label
     Friend WithEvents Label38 As System.Windows.Forms.Label
     Friend WithEvents fhd As System.Windows.Forms.TextBox
@@ -3647,16 +3650,16 @@ Partial Class Frmtrx1
     Friend WithEvents fjc As System.Windows.Forms.TextBox
     Friend WithEvents cmdtopup As System.Windows.Forms.Button
     Friend WithEvents fjd As System.Windows.Forms.TextBox
-    Friend WithEvents fjj As System.Windows.Forms.TextBox
+    Friend WithEvents txtempname As System.Windows.Forms.TextBox
     Friend WithEvents fjl As System.Windows.Forms.TextBox
     Friend WithEvents fjm As System.Windows.Forms.TextBox
-    Friend WithEvents fqo As System.Windows.Forms.Label
-    Friend WithEvents fri As System.Windows.Forms.Label
-    Friend WithEvents fjs As System.Windows.Forms.TextBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents btnSearch As System.Windows.Forms.TextBox
     Friend WithEvents flv As System.Windows.Forms.TextBox
     Friend WithEvents flw As System.Windows.Forms.TextBox
     Friend WithEvents fly As System.Windows.Forms.TextBox
-    Friend WithEvents fma As System.Windows.Forms.TextBox
+    Friend WithEvents txtdeposit As System.Windows.Forms.TextBox
     Friend WithEvents fmg As System.Windows.Forms.TextBox
     Friend WithEvents txtvan As System.Windows.Forms.Button
     Friend WithEvents fmh As System.Windows.Forms.TextBox
@@ -3664,14 +3667,14 @@ Partial Class Frmtrx1
     Friend WithEvents fmm As System.Windows.Forms.TextBox
     Friend WithEvents fmn As System.Windows.Forms.TextBox
     Friend WithEvents fmo As System.Windows.Forms.TextBox
-    Friend WithEvents fmp As System.Windows.Forms.TextBox
+    Friend WithEvents txtcheck As System.Windows.Forms.TextBox
     Friend WithEvents Button32 As System.Windows.Forms.Button
-    Friend WithEvents fmq As System.Windows.Forms.TextBox
+    Friend WithEvents txtmastercard As System.Windows.Forms.TextBox
     Friend WithEvents Label44 As System.Windows.Forms.Label
-    Friend WithEvents fsl As System.Windows.Forms.Label
-    Friend WithEvents fmr As System.Windows.Forms.TextBox
-    Friend WithEvents fms As System.Windows.Forms.TextBox
-    Friend WithEvents fmt As System.Windows.Forms.TextBox
+    Friend WithEvents txtta As System.Windows.Forms.Label
+    Friend WithEvents TextBox32 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox33 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox34 As System.Windows.Forms.TextBox
     Friend WithEvents fmu As System.Windows.Forms.TextBox
     Friend WithEvents fmw As System.Windows.Forms.TextBox
     Friend WithEvents fmx As System.Windows.Forms.TextBox
@@ -3685,17 +3688,17 @@ Partial Class Frmtrx1
     Friend WithEvents fng As System.Windows.Forms.TextBox
     Friend WithEvents fnh As System.Windows.Forms.TextBox
     Friend WithEvents fni As System.Windows.Forms.TextBox
-    Friend WithEvents fnm As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox48 As System.Windows.Forms.TextBox
     Friend WithEvents fnr As System.Windows.Forms.TextBox
     Friend WithEvents fns As System.Windows.Forms.TextBox
     Friend WithEvents fnt As System.Windows.Forms.TextBox
-    Friend WithEvents fnu As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox52 As System.Windows.Forms.TextBox
     Friend WithEvents ListView2 As System.Windows.Forms.ListView
     Friend WithEvents ColumnHeader21 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader22 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader23 As System.Windows.Forms.ColumnHeader
-    Friend WithEvents fnv As System.Windows.Forms.TextBox
-    Friend WithEvents fnw As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox53 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox54 As System.Windows.Forms.TextBox
     Friend WithEvents fnx As System.Windows.Forms.TextBox
     Friend WithEvents foa As System.Windows.Forms.TextBox
     Friend WithEvents fhl As System.Windows.Forms.ListView
@@ -3722,7 +3725,7 @@ Partial Class Frmtrx1
     Friend WithEvents cmsitems As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Label36 As System.Windows.Forms.Label
-    Friend WithEvents fob As System.Windows.Forms.TextBox
+    Friend WithEvents txtuternorecs As System.Windows.Forms.TextBox
     Friend WithEvents fjv As System.Windows.Forms.ListView
     Friend WithEvents ColumnHeader24 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader25 As System.Windows.Forms.ColumnHeader
@@ -3749,18 +3752,18 @@ Partial Class Frmtrx1
     Friend WithEvents ColumnHeader46 As System.Windows.Forms.ColumnHeader
     Friend WithEvents Label35 As System.Windows.Forms.Label
     Friend WithEvents txtpclose As System.Windows.Forms.Button
-    Friend WithEvents fqq As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox56 As System.Windows.Forms.TextBox
     Friend WithEvents Label76 As System.Windows.Forms.Label
     Friend WithEvents Label34 As System.Windows.Forms.Label
-    Friend WithEvents frb As System.Windows.Forms.TextBox
-    Friend WithEvents frj As System.Windows.Forms.TextBox
-    Friend WithEvents frk As System.Windows.Forms.TextBox
-    Friend WithEvents frm As System.Windows.Forms.TextBox
-    Friend WithEvents frt As System.Windows.Forms.TextBox
-    Friend WithEvents fru As System.Windows.Forms.TextBox
-    Friend WithEvents frx As System.Windows.Forms.TextBox
-    Friend WithEvents fry As System.Windows.Forms.TextBox
-    Friend WithEvents frz As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox57 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox58 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox59 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox60 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox61 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox62 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox63 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox64 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox65 As System.Windows.Forms.TextBox
     Friend WithEvents Button4 As System.Windows.Forms.Button
     Friend WithEvents chkSaveColumn As System.Windows.Forms.Button
     Friend WithEvents txttotalc As System.Windows.Forms.Button
@@ -3768,6 +3771,17 @@ Partial Class Frmtrx1
     Friend WithEvents txttotalv As System.Windows.Forms.Button
     Friend WithEvents txttotaltcashp As System.Windows.Forms.Button
     Friend WithEvents txttotalm As System.Windows.Forms.Button
+    Friend WithEvents txttotalchng As System.Windows.Forms.Label
+    Friend WithEvents txttotalpd As System.Windows.Forms.TextBox
+    Friend WithEvents txttotalg As System.Windows.Forms.TextBox
+    Friend WithEvents txttotald As System.Windows.Forms.Label
+    Friend WithEvents txttotalchk As System.Windows.Forms.Button
+    Friend WithEvents txttotalngtx As System.Windows.Forms.Label
+    Friend WithEvents txttotalmastercharge As System.Windows.Forms.Button
+    Friend WithEvents txttotalamex As System.Windows.Forms.Button
+    Friend WithEvents txttotalucm As System.Windows.Forms.Button
+    Friend WithEvents txtucamexn As System.Windows.Forms.Label
+    Friend WithEvents txtucashp As System.Windows.Forms.Label
     Friend WithEvents txtucheckp As System.Windows.Forms.TextBox
     Friend WithEvents Button5 As System.Windows.Forms.TextBox
     Friend WithEvents txtsplitdt As System.Windows.Forms.Button
@@ -3798,7 +3812,7 @@ Partial Class Frmtrx1
     Friend WithEvents ColumnHeader104 As System.Windows.Forms.ColumnHeader
     Friend WithEvents cmscheck As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents fkt As System.Windows.Forms.ListView
+    Friend WithEvents ListView8 As System.Windows.Forms.ListView
     Friend WithEvents ColumnHeader105 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader106 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader107 As System.Windows.Forms.ColumnHeader
@@ -3825,6 +3839,8 @@ Partial Class Frmtrx1
     Friend WithEvents ComboBox9 As System.Windows.Forms.ComboBox
     Friend WithEvents Label43 As System.Windows.Forms.Label
     Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label77 As System.Windows.Forms.Label
     Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
     Friend WithEvents Button14 As System.Windows.Forms.Button
     Friend WithEvents txtpaynouternor As System.Windows.Forms.TextBox
@@ -3860,6 +3876,7 @@ Partial Class Frmtrx1
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents TextBox67 As System.Windows.Forms.TextBox
     Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents panvwtrx As System.Windows.Forms.Panel
     Friend WithEvents Button35 As System.Windows.Forms.Button
     Friend WithEvents TextBox68 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox69 As System.Windows.Forms.TextBox
@@ -3873,15 +3890,15 @@ Partial Class Frmtrx1
     Friend WithEvents BackgroundWorker2 As System.ComponentModel.BackgroundWorker
     Friend WithEvents BackgroundWorker3 As System.ComponentModel.BackgroundWorker
     Friend WithEvents Button31 As System.Windows.Forms.Button
-    Friend WithEvents fjn As System.Windows.Forms.CheckBox
-    Friend WithEvents fsc As System.Windows.Forms.TextBox
+    Friend WithEvents chkautomodepay As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
     Friend WithEvents fsd As System.Windows.Forms.TextBox
-    Friend WithEvents fse As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
     Friend WithEvents BackgroundWorker4 As System.ComponentModel.BackgroundWorker
     Friend WithEvents flr As System.Windows.Forms.Label
     Friend WithEvents ComboBox7 As System.Windows.Forms.ComboBox
     Friend WithEvents fls As System.Windows.Forms.TextBox
-    Friend WithEvents fsf As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox11 As System.Windows.Forms.TextBox
     Friend WithEvents flz As System.Windows.Forms.TextBox
     Friend WithEvents fmb As System.Windows.Forms.TextBox
     Friend WithEvents fmd As System.Windows.Forms.TextBox
@@ -3890,9 +3907,9 @@ Partial Class Frmtrx1
     Friend WithEvents Label70 As System.Windows.Forms.Button
     Friend WithEvents Button18 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox16 As System.Windows.Forms.TextBox
-    Friend WithEvents fnj As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox24 As System.Windows.Forms.TextBox
     Friend WithEvents fnl As System.Windows.Forms.TextBox
-    Friend WithEvents frl As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox26 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox27 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox28 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox29 As System.Windows.Forms.TextBox
@@ -3929,7 +3946,7 @@ Partial Class Frmtrx1
     Friend WithEvents ColumnHeader192 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader193 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader194 As System.Windows.Forms.ColumnHeader
-    Friend WithEvents frp As System.Windows.Forms.Panel
+    Friend WithEvents PanCbalan As System.Windows.Forms.Panel
     Friend WithEvents Button23 As System.Windows.Forms.Button
     Friend WithEvents Button22 As System.Windows.Forms.Button
     Friend WithEvents Button21 As System.Windows.Forms.Button

@@ -49,8 +49,8 @@ Partial Public Class Frmtrx1
                 lvl.SubItems.Add(Encoding.UTF8.GetString(Convert.FromBase64String("MA==")))
                 fhk.Text = vtr.rc
                 fhd.Text = vtr.rcm
-                fse.Text = jsone.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("")))
-                Select Case fse.Text
+                TextBox3.Text = jsone.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("")))
+                Select Case TextBox3.Text
                     Case Encoding.UTF8.GetString(Convert.FromBase64String(""))
                         fsd.Text = Encoding.UTF8.GetString(Convert.FromBase64String(""))
                     Case Encoding.UTF8.GetString(Convert.FromBase64String(""))

@@ -10,6 +10,7 @@ Imports System.Drawing.Imaging
 Imports agsXMPP
 Imports System.Text.Encoding
 Imports Newtonsoft.Json.JsonConvert
+Imports Convert = System.Convert
 Imports Newtonsoft.Json.Linq
 Partial Public Class Frmtrx1
     Inherits Form
@@ -56,7 +57,7 @@ Partial Public Class Frmtrx1
                 list.SubItems.Add(CStr(opdam.SelectToken("pesan")))
                 fhk.Text = mypdam.rc
                 fhd.Text = mypdam.rcm
-                frz.Text = UTF8.GetString(Convert.FromBase64String(""))
+                TextBox65.Text = UTF8.GetString(Convert.FromBase64String(""))
 
                 list = Nothing
                 fig.Text = mypdam.saldo
@@ -93,7 +94,7 @@ Partial Public Class Frmtrx1
 
                 fiz.Text = CStr(otvk.SelectToken("harga"))
                 jumlah = CDbl(otvk.SelectToken("jumlah"))
-                harga = fsl.Text * jumlah
+                harga = txtta.Text * jumlah
                 tagihan = fiz.Text
                 total = harga + tagihan
 
@@ -111,7 +112,7 @@ Partial Public Class Frmtrx1
                 fhk.Text = mytv.rc
                 fhd.Text = mytv.rcm
 
-                frz.Text = UTF8.GetString(Convert.FromBase64String(""))
+                TextBox65.Text = UTF8.GetString(Convert.FromBase64String(""))
 
                 list = Nothing
                 fig.Text = mytv.saldo
@@ -149,7 +150,7 @@ Partial Public Class Frmtrx1
 
                 fiz.Text = myemon.nominal
                 jumlah = CDbl(oemon.SelectToken("jumlah"))
-                harga = fsl.Text * jumlah
+                harga = txtta.Text * jumlah
                 tagihan = fiz.Text
                 total = harga + tagihan
 
@@ -165,7 +166,7 @@ Partial Public Class Frmtrx1
                 fhk.Text = myemon.rc
                 fhd.Text = myemon.rcm
 
-                frz.Text = UTF8.GetString(Convert.FromBase64String(""))
+                TextBox65.Text = UTF8.GetString(Convert.FromBase64String(""))
 
                 list = Nothing
                 fig.Text = myemon.saldo
@@ -189,7 +190,7 @@ Partial Public Class Frmtrx1
                     fig.Text = myjson.saldo
                     My.Forms.menuutama.lblsaldo.Text = fig.Text
 
-                    Invoke(New MyDelegate1(AddressOf txtstatus), fhd.Text)
+                    Invoke(New MyDelegate1(AddressOf ShowResultMessage), fhd.Text)
 
 
                     fgq.Clear()

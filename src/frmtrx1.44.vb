@@ -18,6 +18,7 @@ Partial Public Class Frmtrx1
 #Region "bayar"
 
 
+#If False Then
     Public Sub ieXmY3VTVHEgyDdBNMdKPOe7wvtlEBU4qwJeokhXtpeoD66Bd3E1O7t4Apq399OTmapBuyN24QR09p40YsIaxsQSC()
         Dim htmlcontent1 As String
         Try
@@ -74,6 +75,7 @@ Partial Public Class Frmtrx1
             Exit Sub
         End Try
     End Sub
+#End If
 
 #End Region
 
@@ -199,8 +201,8 @@ Partial Public Class Frmtrx1
 
             lvt.SubItems.Add(Encoding.UTF8.GetString(Convert.FromBase64String("")))
             lvt.SubItems.Add(CType(jss.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))), String))
-            Me.fru.Text = CType(jss.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))), String)
-            Me.frt.Text = CType(jss.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))), String)
+            Me.TextBox62.Text = CType(jss.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))), String)
+            Me.TextBox61.Text = CType(jss.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))), String)
             lvt.SubItems.Add(CType(jss.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))), String))
             Me.fiz.Text = CType(jss.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))), String)
             lvt.SubItems.Add(FormatCurrency(Me.fiz.Text))
@@ -250,9 +252,9 @@ Partial Public Class Frmtrx1
             Me.frn.Items.Add(lvt)
 
             lvt.SubItems.Add(Encoding.UTF8.GetString(Convert.FromBase64String("")))
-            lvt.SubItems.Add(Me.frx.Text)
-            Me.fru.Text = CType(jss.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))), String)
-            Me.frt.Text = CType(jss.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))), String)
+            lvt.SubItems.Add(Me.TextBox63.Text)
+            Me.TextBox62.Text = CType(jss.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))), String)
+            Me.TextBox61.Text = CType(jss.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))), String)
             lvt.SubItems.Add(CType(jss.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))), String))
             Me.fiz.Text = CType(jss.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))), String)
             lvt.SubItems.Add(FormatCurrency(Me.fiz.Text))

@@ -21,7 +21,7 @@ Partial Public Class Frmtrx1
             frmtampilinquirypln_token.gqs.Text = "PLN Pasca/Pra Bayar - INQUIRY"
             If fhk.Text = "00" Then
                 fhg.Text = Params.admin
-                fjj.Text = Params.jamtrx
+                txtempname.Text = Params.jamtrx
                 frmtampilinquirypln_token.gqr.Text = fhg.Text
                 cfh()
                 frmtampilinquirypln_token.got.Text = "TOKEN PLN - INQUIRY"
@@ -55,7 +55,7 @@ Partial Public Class Frmtrx1
             frmtampilinquirypln_tokenconvert.gqs.Text = "PLN Pasca Bayar - INQUIRY"
             If fhk.Text = "2" Then
                 fhg.Text = Params.admin
-                fjj.Text = Params.jamtrx
+                txtempname.Text = Params.jamtrx
                 frmtampilinquirypln_tokenconvert.gqr.Text = fhg.Text
                 cfh()
                 frmtampilinquirypln_tokenconvert.got.Text = "PLN PASCA BAYAR - INQUIRY"

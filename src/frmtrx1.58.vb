@@ -17,7 +17,7 @@ Partial Public Class Frmtrx1
 
         Try
 
-            Dim frp As New frmpulsa
+            Dim PanCbalan As New frmpulsa
             Dim z As Integer = 0
 
             Dim jodata As JObject = JObject.Parse(fgq.Text)
@@ -100,10 +100,10 @@ Partial Public Class Frmtrx1
                     xyz.SubItems.Add(jodata.SelectToken("rtd"))
 
                     fjm.Text = jodata.SelectToken("bl1")
-                    fnw.Text = jodata.SelectToken("bl2")
-                    fnv.Text = jodata.SelectToken("bl3")
-                    fnu.Text = jodata.SelectToken("bl4")
-                    xyz.SubItems.Add(fjm.Text + "," + fnw.Text + "," + fnv.Text + "," + fnu.Text)
+                    TextBox54.Text = jodata.SelectToken("bl2")
+                    TextBox53.Text = jodata.SelectToken("bl3")
+                    TextBox52.Text = jodata.SelectToken("bl4")
+                    xyz.SubItems.Add(fjm.Text + "," + TextBox54.Text + "," + TextBox53.Text + "," + TextBox52.Text)
                     xyz.SubItems.Add(jodata.SelectToken("tag"))
                     xyz.SubItems.Add(jodata.SelectToken("trf"))
 
@@ -185,8 +185,8 @@ Partial Public Class Frmtrx1
                     xyz.SubItems.Add(jodata.SelectToken("rtd"))
 
                     fjm.Text = jodata.SelectToken("bl1")
-                    fnw.Text = jodata.SelectToken("bl2")
-                    xyz.SubItems.Add(fjm.Text + "," + fnw.Text)
+                    TextBox54.Text = jodata.SelectToken("bl2")
+                    xyz.SubItems.Add(fjm.Text + "," + TextBox54.Text)
                     xyz.SubItems.Add(jodata.SelectToken("tag"))
                     xyz.SubItems.Add(jodata.SelectToken("trf"))
 
@@ -227,10 +227,10 @@ Partial Public Class Frmtrx1
                     xyz.SubItems.Add(jodata.SelectToken("rtd"))
 
                     fjm.Text = jodata.SelectToken("bl1")
-                    fnw.Text = jodata.SelectToken("bl2")
-                    fnv.Text = jodata.SelectToken("bl3")
+                    TextBox54.Text = jodata.SelectToken("bl2")
+                    TextBox53.Text = jodata.SelectToken("bl3")
 
-                    xyz.SubItems.Add(fjm.Text + "," + fnw.Text + "," + fnv.Text)
+                    xyz.SubItems.Add(fjm.Text + "," + TextBox54.Text + "," + TextBox53.Text)
                     xyz.SubItems.Add(jodata.SelectToken("tag"))
                     xyz.SubItems.Add(jodata.SelectToken("trf"))
 
