@@ -197,4 +197,28 @@ Partial Class menuutama
         Button13.Visible = False
         f.Show()
     End Sub
+
+    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
+        Dim f As New Frmtrx1
+        f.MdiParent = Me
+        f.fgr.Text = txtnamaserver.Text
+        f.fgt.Text = lbluserid.Text
+        f.fgu.Text = txttoken.Text
+        f.fgv.Text = txtpassword.Text
+        f.fgw.Text = txttls.Text
+        f.fgx.Text = txtsw.Text
+        f.flw.Text = txtsw.Text
+        btntrx.Visible = False
+        btnlaporan.Visible = False
+        btnprinter.Visible = False
+        btngantipassword.Visible = False
+        btnkolektif.Visible = False
+        btnkeluaraplikasi.Visible = False
+        panelinfo.Visible = False
+        utility.Enabled = False
+        ToolStripMenuItem2.Enabled = False
+        Button12.Visible = False
+        Button13.Visible = False
+        f.Show()
+    End Sub
 End Class
