@@ -81,7 +81,7 @@ Partial Public Class Frmtrx1
 
                         fgq.Text = data
 
-                        ShowPaymentResult2()
+                        proses_prepaid_pdam()
                         If fhk.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MDA=")) Then
                             CetakStruk()
                             frn.Items.Item(d).SubItems(0).ForeColor = Color.Green
@@ -107,7 +107,7 @@ Partial Public Class Frmtrx1
 
                         fgq.Text = reader.ReadToEnd
 
-                        ShowPaymentResult2()
+                        proses_prepaid_pdam()
                         If fhk.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MDA=")) Then
                             CetakStruk()
                             frn.Items.Item(d).SubItems(0).ForeColor = Color.Green

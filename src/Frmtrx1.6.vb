@@ -4,7 +4,7 @@ Imports System.Data.SqlClient
 
 Partial Public Class Frmtrx1
     Dim bwz As PrinterSettings
-    Dim bzf As Font
+    Dim bzf As New Font("Arial", 9)
     Dim cac As String
 
 #If False Then

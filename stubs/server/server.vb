@@ -28,7 +28,8 @@
 '               bill + admin fee in the URL (the forms' pay loops send them); otherwise inquiry.
 '   A payment needs the password/PIN: pin=/pass=, the Basic auth password, or (run together) the
 '   password plain or sealed in the URL. {base}inquiry?user=U&idpel=C and {base}pay?user=U&pin=P&idpel=C
-'   are the same requests with names.
+'   are the same requests with names, except that the named inquiry answers a found bill with rc, rcx
+'   and rc1 "1" (Frmtrx1's inquiry readers test for "1"; its payment readers, like the others, for "00").
 '   Run together, the user id and its password (plain, sealed with a data key or with the empty key)
 '   and nothing else are a sign-in check (Form1 makes one before each request): answer {rc, rcm, pesan,
 '   aktive "ON", namareseller, saldo, admin, sw, tanggal2, jam}; the user's next request within a minute
@@ -156,6 +157,12 @@ Module Server
         Dim isPay = word = "pay" OrElse word = "bayar" OrElse p.ContainsKey("trx") OrElse p.ContainsKey("harga") OrElse ref IsNot Nothing OrElse
             rest.Contains(S(cust("tagihan"))) OrElse rest.Contains(Total(cust).ToString(inv))
         If Not isPay AndAlso Regex.IsMatch(rest, "(?<!\d)20\d\d(0[1-9]|1[0-2])(?!\d)") Then Return Bills(acc, cust)
+        If Not isPay AndAlso word = "inquiry" Then
+            ' The named inquiry (Frmtrx1's worker): its readers take rc "1" for a found bill.
+            Dim found = Inquiry(acc, cust)
+            If S(found("rc")) = "00" Then found("rc") = "1" : found("rcx") = "1" : found("rc1") = "1"
+            Return found.ToString(Formatting.None)
+        End If
         If Not isPay Then Return Inquiry(acc, cust).ToString(Formatting.None)
 
         Dim pinOk = If(given <> "", SecretKey(acc, given) IsNot Nothing, SecretIn(acc, text) IsNot Nothing OrElse justChecked)
