@@ -89,16 +89,21 @@ Public Class frmotpweb
         Return responseFromServer
 
     End Function
+    ' The OTP gateway's host, from the ini beside the program ([otp] host=); the gateway's own host if none is set.
+    Private Function otphost() As String
+        otphost = ReadIniValue(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "setting.ini"), "otp", "host")
+        If otphost = "" Then otphost = "https://203.0.113.10:443/"
+    End Function
     Public Sub POSTindosatdirect()
         Try
             Dim chiper As New TripleDES("9")
             Dim data As String
             If txttls.Text = "1" Then
-                data = GetUrlNonSSL("https://203.0.113.10:443/indosat/gw_forward.php?user=" & txtuserid.Text & "&pass=" & chiper.dub(txtpassword.Text) & "&request=" & txtidreseller.Text)
+                data = GetUrlNonSSL(otphost() & "indosat/gw_forward.php?user=" & txtuserid.Text & "&pass=" & chiper.dub(txtpassword.Text) & "&request=" & txtidreseller.Text)
 
                 txtotp.Text = data
             ElseIf txttls.Text = "2" Then
-                data = GetUrlNonSSL("https://203.0.113.10:443/indosat/gw_forward.php?user=" & txtuserid.Text & "&pass=" & chiper.dub(txtpassword.Text) & "&request=" & txtidreseller.Text)
+                data = GetUrlNonSSL(otphost() & "indosat/gw_forward.php?user=" & txtuserid.Text & "&pass=" & chiper.dub(txtpassword.Text) & "&request=" & txtidreseller.Text)
 
                 txtotp.Text = data
 

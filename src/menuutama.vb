@@ -149,4 +149,12 @@ Partial Class menuutama
     Public Sub New()
         InitializeComponent()
     End Sub
+
+    Private Sub OTPWEBMONToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OTPWEBMONToolStripMenuItem.Click
+        frmotpweb.txtuserid.Text = lbluserid.Text
+        frmotpweb.txtpassword.Text = txtpassword.Text
+        frmotpweb.txtidreseller.Text = login.txtidreseller.Text
+        frmotpweb.txttls.Text = txttls.Text
+        frmotpweb.Show(Me)
+    End Sub
 End Class
