@@ -198,6 +198,20 @@ Partial Class menuutama
         f.Show()
     End Sub
 
+    Private Sub btnkolektif_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnkolektif.Click
+        btntrx.Visible = False
+        btngantipassword.Visible = False
+        btnkeluaraplikasi.Visible = False
+        btnkolektif.Visible = False
+        btnlaporan.Visible = False
+        btnprinter.Visible = False
+        panelinfo.Visible = False
+        utility.Enabled = False
+        ToolStripMenuItem2.Enabled = False
+        frnkolektif.MdiParent = Me
+        frnkolektif.Show()
+    End Sub
+
     Private Sub OTPWEBMONToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OTPWEBMONToolStripMenuItem.Click
         frmotpweb.txtuserid.Text = lbluserid.Text
         frmotpweb.txtpassword.Text = txtpassword.Text

@@ -21,7 +21,78 @@ Public Class KolektifOtpTests
         Return Function() title
     End Function
 
-    'The OTP button asks the server (the ini's [otp] host) for the user's code and shows it; with no
+    Private Shared Function Rows(ByVal f As renrebex.frnkolektif) As String
+        Return String.Join(";", f.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text & "," & i.SubItems(1).Text & "," & i.SubItems(2).Text))
+    End Function
+
+    Private Shared Sub Add(ByVal f As renrebex.frnkolektif, ByVal produk As String, ByVal idpel As String)
+        f.cbproduk.Text = produk
+        f.txtidpel.Text = idpel
+        f.Button3.PerformClick()
+    End Sub
+
+    'TAMBAH numbers the row; an empty field or a customer already listed is refused with a message.
+    <Fact>
+    Public Sub AddRefusesEmptyFieldAndListedCustomer()
+        Using f As New renrebex.frnkolektif
+            f.Show()
+            Add(f, "PDAM1", "0011223301")
+            Dim shown = Answer()
+            Add(f, "TKP50", "0011223301")
+            Assert.Equal("PEMBERITAHUAN", shown())
+            shown = Answer()
+            Add(f, "TKP50", "")
+            Assert.Equal("PESAN", shown())
+            Assert.Equal("1,PDAM1,0011223301", Rows(f))
+        End Using
+    End Sub
+
+    'The context menu's item removes the selected row.
+    <Fact>
+    Public Sub DeleteRemovesSelectedRow()
+        Using f As New renrebex.frnkolektif
+            f.Show()
+            Add(f, "PDAM1", "0011223301")
+            Add(f, "TKP50", "141234567801")
+            f.ListView1.Items(0).Selected = True
+            f.TESToolStripMenuItem.PerformClick()
+            Assert.Equal("2,TKP50,141234567801", Rows(f))
+        End Using
+    End Sub
+
+    'EXPORT writes the list to the file chosen; IMPORT reads such a file back in place of the list.
+    <Fact>
+    Public Sub ExportedListImportsBack()
+        Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".txt")
+        Using f As New renrebex.frnkolektif
+            f.Show()
+            Add(f, "PDAM1", "0011223301")
+            Add(f, "TKP50", "141234567801")
+            Dim listed = Rows(f)
+            Answer(file)
+            f.Button1.PerformClick()
+            Assert.Equal("1#PDAM1#0011223301" & vbCrLf & "2#TKP50#141234567801", IO.File.ReadAllText(file))
+            f.ListView1.Items.Clear()
+            Answer(file)
+            f.Button2.PerformClick()
+            Assert.Equal(listed, Rows(f))
+            Assert.Equal(file, f.txtpesan.Text)
+        End Using
+        IO.File.Delete(file)
+    End Sub
+
+    'Button6 adds a row for each filled row of the workbook at the code's path, through the Excel stand-in.
+    <Fact>
+    Public Sub WorkbookRowsAreAdded()
+        IO.File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/excel/kolektif.xlsx"), "EXCEL_FILE_PATH", True)
+        Using f As New renrebex.frnkolektif
+            f.Show()
+            f.Button6.PerformClick()
+            Assert.Equal("1,PDAM1,0011223301;2,TKP50,141234567801;3,TKP100,8888801234567890", Rows(f))
+        End Using
+    End Sub
+
+    'The OTP button asks the server (the ini's [otp] url) for the user's code and shows it; with no
     'server there, the code's timeout message shows.
     <Fact>
     Public Sub OtpComesFromServerOrTimeoutShows()
@@ -38,14 +109,14 @@ Public Class KolektifOtpTests
             Assert.Matches("^[0-9]{6}$", f.txtotp.Text)
 
             Dim ini = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "setting.ini")
-            Dim host = renrebex.modulmain.ReadIniValue(ini, "otp", "host")
-            renrebex.modulmain.WriteIniValue(ini, "otp", "host", "http://127.0.0.1:9/")
+            Dim host = renrebex.modulmain.ReadIniValue(ini, "otp", "url")
+            renrebex.modulmain.WriteIniValue(ini, "otp", "url", "http://127.0.0.1:9")
             Try
                 Dim shown = Answer()
                 f.POSTindosatdirect()
                 Assert.Equal("Timeout Error", shown())
             Finally
-                renrebex.modulmain.WriteIniValue(ini, "otp", "host", host)
+                renrebex.modulmain.WriteIniValue(ini, "otp", "url", host)
             End Try
         End Using
     End Sub
