@@ -11,9 +11,9 @@ Partial Public Class Frmtrx
 
     Function GetServerResponse(ByVal url As String) As String
         Dim request As HttpWebRequest = WebRequest.Create(url)
-        Dim respon As HttpWebResponse = request.GetResponse()
-        Dim reader As New StreamReader(respon.GetResponseStream)
-        Return reader.ReadToEnd
+        Using respon As HttpWebResponse = request.GetResponse()
+            Return New StreamReader(respon.GetResponseStream).ReadToEnd
+        End Using
     End Function
 
     Public Sub PrintReceipt(ByVal preview As Boolean)
@@ -50,7 +50,7 @@ Partial Public Class Frmtrx
     End Sub
 
     Private Sub fbs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fbs.Click
-        bdd()
+        bgq()
     End Sub
 
     Private Sub fcb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fcb.Click
@@ -65,8 +65,9 @@ Partial Public Class Frmtrx
     End Sub
 
     Private Sub fca_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fca.Click
-        If fco.SelectedItems.Count > 0 Then
-            Clipboard.SetText(String.Join(vbTab, fco.SelectedItems(0).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text)))
+        Dim lv As ListView = fbz.SourceControl
+        If lv.SelectedItems.Count > 0 Then
+            Clipboard.SetText(String.Join(vbTab, lv.SelectedItems(0).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text)))
         End If
     End Sub
 
