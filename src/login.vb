@@ -6,6 +6,7 @@ Imports System.Net.Mail
 Imports System.Security.Cryptography.X509Certificates
 Imports System.Net.Security
 Imports Newtonsoft.Json
+Imports Newtonsoft.Json.Linq
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class login
@@ -166,6 +167,65 @@ Partial Public Class login
         Finally
             MyBase.Dispose(disposing)
         End Try
+    End Sub
+
+    Private Sub login_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim ini As String = System.IO.Path.Combine(My.Application.Info.DirectoryPath, "setting.ini")
+        txtnamaserver.Text = ReadIniValue(ini, "server", "url")
+        txtuser.Text = ReadIniValue(ini, "user", "id")
+        txtpassword.Text = ReadIniValue(ini, "user", "password")
+        tangaglkolot.Text = Format(Now, "dd/MM/yyyy")
+        status.Text = ""
+        Panelloading.Visible = True
+        Dim chiper As New TripleDES("9")
+        BackgroundWorker1.RunWorkerAsync(txtnamaserver.Text & "login?user=" & txtuser.Text & "&pass=" & chiper.dub(txtpassword.Text))
+    End Sub
+
+    Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
+        Dim request As System.Net.HttpWebRequest = DirectCast(System.Net.WebRequest.Create(CStr(e.Argument)), System.Net.HttpWebRequest)
+        Using response As System.Net.HttpWebResponse = DirectCast(request.GetResponse(), System.Net.HttpWebResponse)
+            Dim reader As New System.IO.StreamReader(response.GetResponseStream())
+            e.Result = JObject.Parse(reader.ReadToEnd())
+        End Using
+    End Sub
+
+    Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        Panelloading.Visible = False
+        If e.Error IsNot Nothing Then
+            status.Text = e.Error.Message
+            Exit Sub
+        End If
+        Dim jawab As JObject = e.Result
+        txtrc.Text = jawab.SelectToken("rc")
+        txtpesan.Text = jawab.SelectToken("message")
+        If txtrc.Text <> "00" Then
+            status.Text = txtpesan.Text
+            Exit Sub
+        End If
+        txtnamareseller.Text = jawab.SelectToken("nama")
+        txtidreseller.Text = jawab.SelectToken("idreseller")
+        txtsaldo.Text = jawab.SelectToken("saldo")
+        txttglserver1.Text = jawab.SelectToken("tanggal")
+        txttglserver2.Text = jawab.SelectToken("tanggalserver")
+        txtjamserver.Text = jawab.SelectToken("jam")
+        txtruningtex.Text = jawab.SelectToken("runningtext")
+        txttoken.Text = jawab.SelectToken("token")
+        txtadmin.Text = jawab.SelectToken("admin")
+        txttls.Text = jawab.SelectToken("tls")
+        txtsw.Text = jawab.SelectToken("sw")
+        txtswtrf.Text = jawab.SelectToken("swtrf")
+        txtswbpjs.Text = jawab.SelectToken("swbpjs")
+        txtswtelkom.Text = jawab.SelectToken("swtelkom")
+        txtswnona.Text = jawab.SelectToken("swnona")
+        tztswtoken.Text = jawab.SelectToken("swtoken")
+        txtpilihadmin.Text = jawab.SelectToken("pilihadmin")
+        status.Text = txtpesan.Text
+        menuutama.Show()
+        Me.Hide()
+    End Sub
+
+    Private Sub cbshowpassword_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbshowpassword.CheckedChanged
+        txtpassword.UseSystemPasswordChar = Not cbshowpassword.Checked
     End Sub
 
 End Class

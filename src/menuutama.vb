@@ -149,4 +149,87 @@ Partial Class menuutama
     Public Sub New()
         InitializeComponent()
     End Sub
+
+    Private Sub menuutama_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        txtnamaserver.Text = login.txtnamaserver.Text
+        lbluserid.Text = login.txtuser.Text
+        txtpassword.Text = login.txtpassword.Text
+        txttoken.Text = login.txttoken.Text
+        txtadmin.Text = login.txtadmin.Text
+        txttls.Text = login.txttls.Text
+        txtsw.Text = login.txtsw.Text
+        txtswtrf.Text = login.txtswtrf.Text
+        txtswbpjs.Text = login.txtswbpjs.Text
+        txtswtelkom.Text = login.txtswtelkom.Text
+        txtsw_nona.Text = login.txtswnona.Text
+        txtswtoken.Text = login.tztswtoken.Text
+        txtpilihadmin.Text = login.txtpilihadmin.Text
+        lblrc.Text = login.txtrc.Text
+        lblsaldo.Text = login.txtsaldo.Text
+        tooltglserver.Text = login.txttglserver1.Text
+        tooltglserver2.Text = login.txttglserver2.Text
+        labelruningtext.Text = login.txtruningtex.Text
+        If txtsw.Text = "colllang3" Then
+            Me.BackColor = Color.DarkGoldenrod
+        End If
+        If txtsw.Text = "emeraldlang3" Then
+            Me.BackColor = Color.DarkGreen
+        End If
+        tangaglkolot.Text = Format(Now, "dd/MM/yyyy HH:mm:ss")
+        Label2.Text = login.txtnamareseller.Text
+        Label6.Text = login.txtuser.Text
+        Label4.Text = login.txtidreseller.Text
+        status.Text = login.txtpesan.Text
+        panelinfo.Visible = True
+        labelruningtext.Visible = True
+    End Sub
+
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        tangaglkolot.Text = Format(Now, "dd/MM/yyyy HH:mm:ss")
+        labelruningtext.Text = Mid(labelruningtext.Text, 2) & Mid(labelruningtext.Text, 1, 1)
+    End Sub
+
+    Private Sub labelruningtext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles labelruningtext.Click
+        MsgBox(login.txtruningtex.Text, MsgBoxStyle.Information)
+    End Sub
+
+    Private Sub btntrx_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btntrx.Click
+        btntrx.Visible = False
+        btnlaporan.Visible = False
+        btnprinter.Visible = False
+        btngantipassword.Visible = False
+        btnkolektif.Visible = False
+        btnkeluaraplikasi.Visible = False
+        panelinfo.Visible = False
+        Button12.Visible = True
+        Button13.Visible = True
+    End Sub
+
+    Private Sub btnprinter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprinter.Click, SetingPrinterToolStripMenuItem.Click
+        Dim pilih As New PrintDialog()
+        If pilih.ShowDialog() = DialogResult.OK Then
+            Tooljenisprinter.Text = pilih.PrinterSettings.PrinterName
+        End If
+    End Sub
+
+    Private Sub btngantipassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btngantipassword.Click, GantiPasswordToolStripMenuItem.Click
+        Dim baru As String = InputBox("Password baru", "Ganti Password")
+        If baru = "" Then Exit Sub
+        Dim chiper As New TripleDES("9")
+        Dim jawab As JObject = JObject.Parse(New System.Net.WebClient().DownloadString(txtnamaserver.Text & "password?user=" & lbluserid.Text & "&old=" & chiper.dub(txtpassword.Text) & "&new=" & chiper.dub(baru)))
+        If jawab.SelectToken("rc") = "00" Then
+            txtpassword.Text = baru
+            WriteIniValue(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "setting.ini"), "user", "password", baru)
+        End If
+        status.Text = jawab.SelectToken("message")
+        MsgBox(status.Text, MsgBoxStyle.Information)
+    End Sub
+
+    Private Sub btnkeluaraplikasi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnkeluaraplikasi.Click, Button4.Click
+        Me.Close()
+    End Sub
+
+    Private Sub menuutama_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        login.Close()
+    End Sub
 End Class
