@@ -215,14 +215,37 @@ Partial Class menuutama
     Private Sub btngantipassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btngantipassword.Click, GantiPasswordToolStripMenuItem.Click
         Dim baru As String = InputBox("Password baru", "Ganti Password")
         If baru = "" Then Exit Sub
-        Dim chiper As New TripleDES("9")
-        Dim jawab As JObject = JObject.Parse(New System.Net.WebClient().DownloadString(txtnamaserver.Text & "password?user=" & lbluserid.Text & "&old=" & chiper.dub(txtpassword.Text) & "&new=" & chiper.dub(baru)))
-        If jawab.SelectToken("rc") = "00" Then
-            txtpassword.Text = baru
-            WriteIniValue(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "setting.ini"), "user", "password", baru)
-        End If
-        status.Text = jawab.SelectToken("message")
+        Try
+            Dim chiper As New TripleDES("9")
+            Dim jawab As JObject = JObject.Parse(New System.Net.WebClient().DownloadString(txtnamaserver.Text & "password?user=" & lbluserid.Text & "&old=" & chiper.dub(txtpassword.Text) & "&new=" & chiper.dub(baru)))
+            If jawab.SelectToken("rc") = "00" Then
+                txtpassword.Text = baru
+                WriteIniValue(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "setting.ini"), "user", "password", baru)
+            End If
+            status.Text = jawab.SelectToken("message")
+        Catch ex As Exception
+            status.Text = ex.Message
+        End Try
         MsgBox(status.Text, MsgBoxStyle.Information)
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Try
+            Dim chiper As New TripleDES("9")
+            Dim squ = JsonConvert.DeserializeObject(Of JSON_resulsaldo)(New System.Net.WebClient().DownloadString(txtnamaserver.Text & "saldo?user=" & lbluserid.Text & "&pass=" & chiper.dub(txtpassword.Text)))
+            lblrc.Text = squ.rc
+            If squ.rc = "00" Then
+                lblsaldo.Text = squ.saldo
+                tooltglserver2.Text = squ.tanggalserver
+            End If
+            status.Text = squ.rcm
+        Catch ex As Exception
+            status.Text = ex.Message
+        End Try
+    End Sub
+
+    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
+        GantiPasswordToolStripMenuItem.ShowDropDown()
     End Sub
 
     Private Sub btnkeluaraplikasi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnkeluaraplikasi.Click, Button4.Click
