@@ -199,4 +199,45 @@ Partial Public Class laporan
         End Try
     End Sub
 
+    Function Hash(ByVal url As String) As String
+        Dim hwq As HttpWebRequest = DirectCast(WebRequest.Create(url), HttpWebRequest)
+        Dim res2 As HttpWebResponse = DirectCast(hwq.GetResponse(), HttpWebResponse)
+        Dim sr As StreamReader = New StreamReader(res2.GetResponseStream())
+        Dim html As String = sr.ReadToEnd()
+        res2.Close()
+        Return html
+    End Function
+
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+        Laporanpasca()
+        tampil_laporan()
+    End Sub
+
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        Laporanprabayar()
+        tampil_laporan_prepaid()
+    End Sub
+
+    Private Sub cmdSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSend.Click
+        Laporanbilling()
+        tampil_laporan_bpjs()
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Statustrx()
+    End Sub
+
+    Private Sub btnclose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnclose.Click
+        menuutama.btntrx.Visible = True
+        menuutama.btngantipassword.Visible = True
+        menuutama.btnkeluaraplikasi.Visible = True
+        menuutama.btnkolektif.Visible = True
+        menuutama.btnlaporan.Visible = True
+        menuutama.btnprinter.Visible = True
+        menuutama.panelinfo.Visible = True
+        menuutama.utility.Enabled = True
+        menuutama.ToolStripMenuItem2.Enabled = True
+        Me.Close()
+    End Sub
+
 End Class

@@ -149,4 +149,23 @@ Partial Class menuutama
     Public Sub New()
         InitializeComponent()
     End Sub
+
+    Private Sub btnlaporan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnlaporan.Click
+        Dim f As New laporan
+        f.server.Text = txtnamaserver.Text
+        f.pin.Text = lbluserid.Text
+        f.pass.Text = txtpassword.Text
+        f.metode.Text = txttls.Text
+        btntrx.Visible = False
+        btngantipassword.Visible = False
+        btnkeluaraplikasi.Visible = False
+        btnkolektif.Visible = False
+        btnlaporan.Visible = False
+        btnprinter.Visible = False
+        panelinfo.Visible = False
+        utility.Enabled = False
+        ToolStripMenuItem2.Enabled = False
+        f.MdiParent = Me
+        f.Show()
+    End Sub
 End Class

@@ -23,7 +23,10 @@
 '   &idpel=..&nomor=..&harga=..), with or without a Basic auth header. The server takes
 '     user:     the Basic auth user, else user=/key=, else the longest account user id in the URL;
 '     customer: nomor=/idpel= if it names one, else the longest customer number (idpel) in the URL;
-'     report:   no customer, and the user's password sealed with "reportkey" in the URL (laporan);
+'     report:   no customer, and the user's password sealed with "reportkey" in the URL (laporan):
+'               the payments between the dd-MM-yyyy dates in the URL (all when none), each as its
+'               total alone, sealed: laporan's lists read every column with a hidden (empty) key,
+'               which selects the element itself;
 '     payment:  the path word pay/bayar, or trx=/harga=, or a ref an inquiry gave, or the bill or
 '               bill + admin fee in the URL (the forms' pay loops send them); otherwise inquiry.
 '   A payment needs the password/PIN: pin=/pass=, the Basic auth password, or (run together) the
@@ -132,7 +135,7 @@ Module Server
         If cust Is Nothing Then cust = Longest(data("customers"), "idpel", Function(id) text.Contains(id))
         If cust Is Nothing Then
             Dim reportKey = S(data("reportkey"))
-            If reportKey <> "" AndAlso text.Contains(Seal(reportKey, S(acc("password")))) Then Return Report(acc, reportKey, "")
+            If reportKey <> "" AndAlso text.Contains(Seal(reportKey, S(acc("password")))) Then Return Report(acc, reportKey, "", text)
             Return Fail("14", "Nomor pelanggan tidak dikenal", acc).ToString(Formatting.None)
         End If
 
@@ -204,9 +207,14 @@ Module Server
     End Function
 
     ' The user's payments (of one kind when kind= names it).
-    Function Report(acc As JObject, key As String, kind As String) As String
+    Function Report(acc As JObject, key As String, kind As String, Optional runTogether As String = Nothing) As String
         If key Is Nothing Then Return Fail("55", "Password salah").ToString(Formatting.None)
         Dim rows As New JArray(data("payments").Where(Function(x) S(x("user")) = S(acc("user")) AndAlso (kind = "" OrElse S(x("kind")) = kind)))
+        If runTogether IsNot Nothing Then
+            Dim day = Function(d As String) DateTime.ParseExact(d, "dd-MM-yyyy", inv)
+            Dim days = Regex.Matches(runTogether, "\d{2}-\d{2}-\d{4}").Cast(Of Match)().Select(Function(m) day(m.Value)).ToList()
+            rows = New JArray(rows.Where(Function(x) days.Count = 0 OrElse (day(S(x("tanggal"))) >= days.Min() AndAlso day(S(x("tanggal"))) <= days.Max())).Select(Function(x) x("total")))
+        End If
         Dim body = rows.ToString(Formatting.None)
         Return If(key = "", body, Seal(key, body))
     End Function
