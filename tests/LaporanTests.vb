@@ -2,7 +2,7 @@ Imports System.Net
 Imports Newtonsoft.Json.Linq
 
 'laporan opened from the menu as the menu opens it (fields from the signed-in menu), against the
-'stand-in server .ci/run starts; LOKET01 pays prepaid bills here, which can be paid again and again.
+'stand-in server .ci/run starts; LOKET04 pays prepaid bills here, which can be paid again and again.
 Public Class LaporanTests
 
     Private Shared ReadOnly Base As String = If(Environment.GetEnvironmentVariable("SERVER_URL"), "http://127.0.0.1:8123/")
@@ -14,13 +14,13 @@ Public Class LaporanTests
     End Function
 
     Private Shared Function OpenFromMenu() As renrebex.laporan
-        Dim sealedPass = Uri.EscapeDataString(New renrebex.TripleDES("9").dub("rahasia1"))
-        Dim signedIn = GetJson("login?user=LOKET01&pass=" & sealedPass)
+        Dim sealedPass = Uri.EscapeDataString(New renrebex.TripleDES("9").dub("rahasia4"))
+        Dim signedIn = GetJson("login?user=LOKET04&pass=" & sealedPass)
         Dim menu As New renrebex.menuutama
         menu.Show()
         menu.txtnamaserver.Text = Base
-        menu.lbluserid.Text = "LOKET01"
-        menu.txtpassword.Text = "rahasia1"
+        menu.lbluserid.Text = "LOKET04"
+        menu.txtpassword.Text = "rahasia4"
         menu.txttls.Text = CStr(signedIn("tls"))
         menu.btnlaporan.PerformClick()
         Return CType(menu.MdiChildren(0), renrebex.laporan)
@@ -31,9 +31,9 @@ Public Class LaporanTests
         Dim f = OpenFromMenu()
         f.Button5.PerformClick()
         Dim before = f.prepaid.Items.Count
-        Dim sealedPin = Uri.EscapeDataString(New renrebex.TripleDES("9").dub("rahasia1"))
-        Assert.Equal("00", CStr(GetJson("pay?user=LOKET01&pin=" & sealedPin & "&idpel=531234567802")("rc")))
-        Assert.Equal("00", CStr(GetJson("pay?user=LOKET01&pin=" & sealedPin & "&idpel=081234567890")("rc")))
+        Dim sealedPin = Uri.EscapeDataString(New renrebex.TripleDES("9").dub("rahasia4"))
+        Assert.Equal("00", CStr(GetJson("pay?user=LOKET04&pin=" & sealedPin & "&idpel=531234567802")("rc")))
+        Assert.Equal("00", CStr(GetJson("pay?user=LOKET04&pin=" & sealedPin & "&idpel=081234567890")("rc")))
         f.Button5.PerformClick()
         Assert.Equal(before + 2, f.prepaid.Items.Count)
         Assert.Equal(FormatCurrency(50000 + 2500), f.prepaid.Items(before).SubItems(4).Text)
