@@ -153,19 +153,75 @@ Partial Public Class laporan
         Me.lvlaporan.GridLines = True
         Me.lvlaporan.Location = New System.Drawing.Point(12, 76)
         Me.lvlaporan.Name = "lvlaporan"
-        Me.lvlaporan.Size = New System.Drawing.Size(1128, 160)
+        Me.lvlaporan.Size = New System.Drawing.Size(1128, 110)
         Me.lvlaporan.TabIndex = 8
         Me.lvlaporan.UseCompatibleStateImageBehavior = False
         Me.lvlaporan.View = System.Windows.Forms.View.Details
         '
         'ColumnHeader20
         '
+        Me.ColumnHeader20.Text = "No"
         Me.ColumnHeader20.Width = 40
+        '
+        'ColumnHeader31
+        '
+        Me.ColumnHeader31.Text = ""
+        '
+        'ColumnHeader33
+        '
+        Me.ColumnHeader33.Text = ""
+        '
+        'ColumnHeader34
+        '
+        Me.ColumnHeader34.Text = ""
+        '
+        'ColumnHeader21
+        '
+        Me.ColumnHeader21.Text = ""
+        '
+        'ColumnHeader35
+        '
+        Me.ColumnHeader35.Text = ""
+        '
+        'ColumnHeader18
+        '
+        Me.ColumnHeader18.Text = ""
+        '
+        'ColumnHeader19
+        '
+        Me.ColumnHeader19.Text = "Harga"
+        Me.ColumnHeader19.Width = 90
+        '
+        'ColumnHeader16
+        '
+        Me.ColumnHeader16.Text = "Komisi"
+        Me.ColumnHeader16.Width = 90
+        '
+        'ColumnHeader17
+        '
+        Me.ColumnHeader17.Text = ""
+        '
+        'ColumnHeader3
+        '
+        Me.ColumnHeader3.Text = "Harga"
+        Me.ColumnHeader3.Width = 90
+        '
+        'ColumnHeader46
+        '
+        Me.ColumnHeader46.Text = ""
+        '
+        'ColumnHeader29
+        '
+        Me.ColumnHeader29.Text = ""
+        '
+        'ColumnHeader30
+        '
+        Me.ColumnHeader30.Text = ""
         '
         'Label3
         '
         Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(12, 251)
+        Me.Label3.Location = New System.Drawing.Point(12, 201)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(100, 13)
         Me.Label3.TabIndex = 9
@@ -175,14 +231,14 @@ Partial Public Class laporan
         '
         Me.idt3.CustomFormat = "dd-MM-yyyy"
         Me.idt3.Format = System.Windows.Forms.DateTimePickerFormat.Custom
-        Me.idt3.Location = New System.Drawing.Point(130, 247)
+        Me.idt3.Location = New System.Drawing.Point(130, 197)
         Me.idt3.Name = "idt3"
         Me.idt3.Size = New System.Drawing.Size(110, 20)
         Me.idt3.TabIndex = 10
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(260, 245)
+        Me.Button5.Location = New System.Drawing.Point(260, 195)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(110, 25)
         Me.Button5.TabIndex = 11
@@ -194,25 +250,49 @@ Partial Public Class laporan
         Me.prepaid.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader22, Me.ColumnHeader23, Me.ColumnHeader24, Me.ColumnHeader25, Me.ColumnHeader26, Me.ColumnHeader27, Me.ColumnHeader28})
         Me.prepaid.FullRowSelect = True
         Me.prepaid.GridLines = True
-        Me.prepaid.Location = New System.Drawing.Point(12, 276)
+        Me.prepaid.Location = New System.Drawing.Point(12, 226)
         Me.prepaid.Name = "prepaid"
-        Me.prepaid.Size = New System.Drawing.Size(1128, 160)
+        Me.prepaid.Size = New System.Drawing.Size(1128, 110)
         Me.prepaid.TabIndex = 12
         Me.prepaid.UseCompatibleStateImageBehavior = False
         Me.prepaid.View = System.Windows.Forms.View.Details
         '
         'ColumnHeader22
         '
+        Me.ColumnHeader22.Text = "No"
         Me.ColumnHeader22.Width = 40
+        '
+        'ColumnHeader23
+        '
+        Me.ColumnHeader23.Text = ""
+        '
+        'ColumnHeader24
+        '
+        Me.ColumnHeader24.Text = ""
+        '
+        'ColumnHeader25
+        '
+        Me.ColumnHeader25.Text = ""
+        '
+        'ColumnHeader26
+        '
+        Me.ColumnHeader26.Text = "Harga"
+        Me.ColumnHeader26.Width = 90
         '
         'ColumnHeader27
         '
+        Me.ColumnHeader27.Text = "Komisi"
         Me.ColumnHeader27.Width = 200
+        '
+        'ColumnHeader28
+        '
+        Me.ColumnHeader28.Text = "Harga"
+        Me.ColumnHeader28.Width = 90
         '
         'Label7
         '
         Me.Label7.AutoSize = True
-        Me.Label7.Location = New System.Drawing.Point(12, 451)
+        Me.Label7.Location = New System.Drawing.Point(12, 351)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(70, 13)
         Me.Label7.TabIndex = 13
@@ -222,14 +302,14 @@ Partial Public Class laporan
         '
         Me.idt4.CustomFormat = "dd-MM-yyyy"
         Me.idt4.Format = System.Windows.Forms.DateTimePickerFormat.Custom
-        Me.idt4.Location = New System.Drawing.Point(130, 447)
+        Me.idt4.Location = New System.Drawing.Point(130, 347)
         Me.idt4.Name = "idt4"
         Me.idt4.Size = New System.Drawing.Size(110, 20)
         Me.idt4.TabIndex = 14
         '
         'cmdSend
         '
-        Me.cmdSend.Location = New System.Drawing.Point(260, 445)
+        Me.cmdSend.Location = New System.Drawing.Point(260, 345)
         Me.cmdSend.Name = "cmdSend"
         Me.cmdSend.Size = New System.Drawing.Size(110, 25)
         Me.cmdSend.TabIndex = 15
@@ -241,20 +321,48 @@ Partial Public Class laporan
         Me.bpjs.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader45, Me.ColumnHeader47, Me.ColumnHeader48, Me.ColumnHeader49, Me.ColumnHeader50, Me.ColumnHeader51, Me.ColumnHeader52})
         Me.bpjs.FullRowSelect = True
         Me.bpjs.GridLines = True
-        Me.bpjs.Location = New System.Drawing.Point(12, 476)
+        Me.bpjs.Location = New System.Drawing.Point(12, 376)
         Me.bpjs.Name = "bpjs"
-        Me.bpjs.Size = New System.Drawing.Size(1128, 160)
+        Me.bpjs.Size = New System.Drawing.Size(1128, 110)
         Me.bpjs.TabIndex = 16
         Me.bpjs.UseCompatibleStateImageBehavior = False
         Me.bpjs.View = System.Windows.Forms.View.Details
         '
         'ColumnHeader45
         '
+        Me.ColumnHeader45.Text = "No"
         Me.ColumnHeader45.Width = 40
+        '
+        'ColumnHeader47
+        '
+        Me.ColumnHeader47.Text = ""
+        '
+        'ColumnHeader48
+        '
+        Me.ColumnHeader48.Text = ""
+        '
+        'ColumnHeader49
+        '
+        Me.ColumnHeader49.Text = ""
+        Me.ColumnHeader49.Width = 90
+        '
+        'ColumnHeader50
+        '
+        Me.ColumnHeader50.Text = "Harga"
+        Me.ColumnHeader50.Width = 90
+        '
+        'ColumnHeader51
+        '
+        Me.ColumnHeader51.Text = "Komisi"
+        Me.ColumnHeader51.Width = 90
+        '
+        'ColumnHeader52
+        '
+        Me.ColumnHeader52.Text = "Harga"
         '
         'server
         '
-        Me.server.Location = New System.Drawing.Point(12, 650)
+        Me.server.Location = New System.Drawing.Point(12, 500)
         Me.server.Name = "server"
         Me.server.Size = New System.Drawing.Size(20, 20)
         Me.server.TabIndex = 17
@@ -262,7 +370,7 @@ Partial Public Class laporan
         '
         'pin
         '
-        Me.pin.Location = New System.Drawing.Point(12, 650)
+        Me.pin.Location = New System.Drawing.Point(12, 500)
         Me.pin.Name = "pin"
         Me.pin.Size = New System.Drawing.Size(20, 20)
         Me.pin.TabIndex = 18
@@ -270,7 +378,7 @@ Partial Public Class laporan
         '
         'pass
         '
-        Me.pass.Location = New System.Drawing.Point(12, 650)
+        Me.pass.Location = New System.Drawing.Point(12, 500)
         Me.pass.Name = "pass"
         Me.pass.Size = New System.Drawing.Size(20, 20)
         Me.pass.TabIndex = 19
@@ -278,7 +386,7 @@ Partial Public Class laporan
         '
         'metode
         '
-        Me.metode.Location = New System.Drawing.Point(12, 650)
+        Me.metode.Location = New System.Drawing.Point(12, 500)
         Me.metode.Name = "metode"
         Me.metode.Size = New System.Drawing.Size(20, 20)
         Me.metode.TabIndex = 20
@@ -286,7 +394,7 @@ Partial Public Class laporan
         '
         'auth
         '
-        Me.auth.Location = New System.Drawing.Point(12, 650)
+        Me.auth.Location = New System.Drawing.Point(12, 500)
         Me.auth.Name = "auth"
         Me.auth.Size = New System.Drawing.Size(20, 20)
         Me.auth.TabIndex = 21
@@ -294,7 +402,7 @@ Partial Public Class laporan
         '
         'kodeparam
         '
-        Me.kodeparam.Location = New System.Drawing.Point(12, 650)
+        Me.kodeparam.Location = New System.Drawing.Point(12, 500)
         Me.kodeparam.Name = "kodeparam"
         Me.kodeparam.Size = New System.Drawing.Size(20, 20)
         Me.kodeparam.TabIndex = 22
@@ -302,7 +410,7 @@ Partial Public Class laporan
         '
         'harga
         '
-        Me.harga.Location = New System.Drawing.Point(12, 650)
+        Me.harga.Location = New System.Drawing.Point(12, 500)
         Me.harga.Name = "harga"
         Me.harga.Size = New System.Drawing.Size(20, 20)
         Me.harga.TabIndex = 23
@@ -310,7 +418,7 @@ Partial Public Class laporan
         '
         'komisi
         '
-        Me.komisi.Location = New System.Drawing.Point(12, 650)
+        Me.komisi.Location = New System.Drawing.Point(12, 500)
         Me.komisi.Name = "komisi"
         Me.komisi.Size = New System.Drawing.Size(20, 20)
         Me.komisi.TabIndex = 24
@@ -318,7 +426,7 @@ Partial Public Class laporan
         '
         'lputrx
         '
-        Me.lputrx.Location = New System.Drawing.Point(12, 650)
+        Me.lputrx.Location = New System.Drawing.Point(12, 500)
         Me.lputrx.Name = "lputrx"
         Me.lputrx.Size = New System.Drawing.Size(20, 20)
         Me.lputrx.TabIndex = 25
@@ -326,7 +434,7 @@ Partial Public Class laporan
         '
         'noacc
         '
-        Me.noacc.Location = New System.Drawing.Point(12, 650)
+        Me.noacc.Location = New System.Drawing.Point(12, 500)
         Me.noacc.Name = "noacc"
         Me.noacc.Size = New System.Drawing.Size(20, 20)
         Me.noacc.TabIndex = 26
@@ -336,7 +444,7 @@ Partial Public Class laporan
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1152, 648)
+        Me.ClientSize = New System.Drawing.Size(1152, 496)
         Me.Controls.Add(Me.noacc)
         Me.Controls.Add(Me.lputrx)
         Me.Controls.Add(Me.komisi)
@@ -365,8 +473,10 @@ Partial Public Class laporan
         Me.Controls.Add(Me.idt2)
         Me.Controls.Add(Me.Label12)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.Location = New System.Drawing.Point(0, 96)
         Me.MaximizeBox = False
         Me.Name = "laporan"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "LAPORAN"
         Me.ResumeLayout(False)
         Me.PerformLayout()
