@@ -220,6 +220,28 @@ Partial Public Class login
         tztswtoken.Text = jawab.SelectToken("swtoken")
         txtpilihadmin.Text = jawab.SelectToken("pilihadmin")
         status.Text = txtpesan.Text
+        menuutama.txtnamaserver.Text = txtnamaserver.Text
+        menuutama.lbluserid.Text = txtuser.Text
+        menuutama.txtpassword.Text = txtpassword.Text
+        menuutama.txttoken.Text = txttoken.Text
+        menuutama.txtadmin.Text = txtadmin.Text
+        menuutama.txttls.Text = txttls.Text
+        menuutama.txtsw.Text = txtsw.Text
+        menuutama.txtswtrf.Text = txtswtrf.Text
+        menuutama.txtswbpjs.Text = txtswbpjs.Text
+        menuutama.txtswtelkom.Text = txtswtelkom.Text
+        menuutama.txtsw_nona.Text = txtswnona.Text
+        menuutama.txtswtoken.Text = tztswtoken.Text
+        menuutama.txtpilihadmin.Text = txtpilihadmin.Text
+        menuutama.lblrc.Text = txtrc.Text
+        menuutama.lblsaldo.Text = txtsaldo.Text
+        menuutama.tooltglserver.Text = txttglserver1.Text
+        menuutama.tooltglserver2.Text = txttglserver2.Text
+        menuutama.labelruningtext.Text = txtruningtex.Text
+        menuutama.Label2.Text = txtnamareseller.Text
+        menuutama.Label6.Text = txtuser.Text
+        menuutama.Label4.Text = txtidreseller.Text
+        menuutama.status.Text = txtpesan.Text
         menuutama.Show()
         Me.Hide()
     End Sub

@@ -150,25 +150,74 @@ Partial Class menuutama
         InitializeComponent()
     End Sub
 
+    Private Sub TopUPToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TopUPToolStripMenuItem.Click
+        Dim f As New Form1
+        f.MdiParent = Me
+        f.txtnamaserver.Text = txtnamaserver.Text
+        f.ecd.Text = lbluserid.Text
+        f.dyr.Text = lbluserid.Text
+        f.txtKodeLoket.Text = lbluserid.Text
+        f.dyx.Text = txtpassword.Text
+        f.txttokensecu.Text = txttoken.Text
+        btntrx.Visible = False
+        btngantipassword.Visible = False
+        btnkeluaraplikasi.Visible = False
+        btnkolektif.Visible = False
+        btnlaporan.Visible = False
+        btnprinter.Visible = False
+        panelinfo.Visible = False
+        utility.Enabled = False
+        ToolStripMenuItem2.Enabled = False
+        f.Show()
+    End Sub
+
+    Public Sub RefreshMenu()
+        Me.Refresh()
+    End Sub
+
+    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
+        Dim f As New Frmtrx
+        f.MdiParent = Me
+        f.ert.Text = txtnamaserver.Text
+        f.erv.Text = lbluserid.Text
+        f.erw.Text = txttoken.Text
+        f.erx.Text = txtpassword.Text
+        f.ery.Text = txttls.Text
+        f.ewy.Text = txtsw.Text
+        btntrx.Visible = False
+        btnlaporan.Visible = False
+        btnprinter.Visible = False
+        btngantipassword.Visible = False
+        btnkolektif.Visible = False
+        btnkeluaraplikasi.Visible = False
+        panelinfo.Visible = False
+        utility.Enabled = False
+        ToolStripMenuItem2.Enabled = False
+        Button12.Visible = False
+        Button13.Visible = False
+        f.Show()
+    End Sub
+
+    Private Sub btnlaporan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnlaporan.Click
+        Dim f As New laporan
+        f.server.Text = txtnamaserver.Text
+        f.pin.Text = lbluserid.Text
+        f.pass.Text = txtpassword.Text
+        f.metode.Text = txttls.Text
+        btntrx.Visible = False
+        btngantipassword.Visible = False
+        btnkeluaraplikasi.Visible = False
+        btnkolektif.Visible = False
+        btnlaporan.Visible = False
+        btnprinter.Visible = False
+        panelinfo.Visible = False
+        utility.Enabled = False
+        ToolStripMenuItem2.Enabled = False
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
     Private Sub menuutama_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        txtnamaserver.Text = login.txtnamaserver.Text
-        lbluserid.Text = login.txtuser.Text
-        txtpassword.Text = login.txtpassword.Text
-        txttoken.Text = login.txttoken.Text
-        txtadmin.Text = login.txtadmin.Text
-        txttls.Text = login.txttls.Text
-        txtsw.Text = login.txtsw.Text
-        txtswtrf.Text = login.txtswtrf.Text
-        txtswbpjs.Text = login.txtswbpjs.Text
-        txtswtelkom.Text = login.txtswtelkom.Text
-        txtsw_nona.Text = login.txtswnona.Text
-        txtswtoken.Text = login.tztswtoken.Text
-        txtpilihadmin.Text = login.txtpilihadmin.Text
-        lblrc.Text = login.txtrc.Text
-        lblsaldo.Text = login.txtsaldo.Text
-        tooltglserver.Text = login.txttglserver1.Text
-        tooltglserver2.Text = login.txttglserver2.Text
-        labelruningtext.Text = login.txtruningtex.Text
         If txtsw.Text = "colllang3" Then
             Me.BackColor = Color.DarkGoldenrod
         End If
@@ -176,10 +225,6 @@ Partial Class menuutama
             Me.BackColor = Color.DarkGreen
         End If
         tangaglkolot.Text = Format(Now, "dd/MM/yyyy HH:mm:ss")
-        Label2.Text = login.txtnamareseller.Text
-        Label6.Text = login.txtuser.Text
-        Label4.Text = login.txtidreseller.Text
-        status.Text = login.txtpesan.Text
         panelinfo.Visible = True
         labelruningtext.Visible = True
     End Sub
