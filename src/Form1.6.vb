@@ -93,6 +93,14 @@ Partial Public Class Form1
                         eei.Enabled = True
                     End If
                 End If
+            ElseIf txtstatusplnprepost1.Text = "PREPAID" Then
+                InquiryPrepaid()
+                ShowInquiryResult()
+                LoadTransactions()
+                ShowTransactionList()
+            ElseIf txtstatusplnprepost1.Text = "POSTPAID" Then
+                InquiryPostpaid()
+                ShowInquiryResult()
             End If
         End If
     End Sub

@@ -26,4 +26,9 @@ Partial Public Class Form1
         PaySelectedTransaction()
     End Sub
 
+    Private Sub btnbelipul_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnbelipul.Click
+        inquiripulsapsypay()
+        deserialjsonpulsapsypayparsing()
+    End Sub
+
 End Class

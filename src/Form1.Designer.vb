@@ -48,6 +48,7 @@ Partial Public Class Form1
         Me.dye = New System.Windows.Forms.TextBox()
         Me.listview_datapln2 = New System.Windows.Forms.ListView()
         Me.btnBayar = New System.Windows.Forms.Button()
+        Me.btnbelipul = New System.Windows.Forms.Button()
         Me.txtstatusplnprepost1 = New System.Windows.Forms.TextBox()
         Me.txtHP = New System.Windows.Forms.TextBox()
         Me.txtKodeProduk = New System.Windows.Forms.TextBox()
@@ -424,6 +425,15 @@ Partial Public Class Form1
         Me.btnBayar.TabIndex = 23
         Me.btnBayar.Text = "Bayar"
         Me.btnBayar.UseVisualStyleBackColor = True
+        '
+        'btnbelipul
+        '
+        Me.btnbelipul.Location = New System.Drawing.Point(824, 204)
+        Me.btnbelipul.Name = "btnbelipul"
+        Me.btnbelipul.Size = New System.Drawing.Size(90, 25)
+        Me.btnbelipul.TabIndex = 23
+        Me.btnbelipul.Text = "Beli Pulsa"
+        Me.btnbelipul.UseVisualStyleBackColor = True
         '
         'txtstatusplnprepost1
         '
@@ -1429,6 +1439,7 @@ Partial Public Class Form1
         Me.Controls.Add(Me.txtKodeProduk)
         Me.Controls.Add(Me.txtHP)
         Me.Controls.Add(Me.txtstatusplnprepost1)
+        Me.Controls.Add(Me.btnbelipul)
         Me.Controls.Add(Me.btnBayar)
         Me.Controls.Add(Me.listview_datapln2)
         Me.Controls.Add(Me.dye)

@@ -185,6 +185,7 @@ Partial Public Class Form1
                     MsgBox("Pembayaran Mate Berhasil", MsgBoxStyle.Information)
                     ReadResponseStatus()
                     tacFG2AdOpd28iEAf2TT7NWJHpMEQC0tMDB99WvLz4mT3mlUbaGtqH3fO3xRQvWMZjP4g41T7IUD1DfUEs2fv6DF9() ' REPORT DEPOSIT
+                    PostDataInquiryvsiprepaid()
                     cetakotomatis() ' print ALL
                     WritePaymentLog() ' report pln
 

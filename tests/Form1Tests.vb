@@ -1,6 +1,9 @@
 Imports System.Windows.Forms
 Imports renrebex
 
+'Test classes run one after another: side by side, Form1's Proses worker never reported back (its form's test waited in vain).
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 'Form1's jobs as the menu opens it (TopUP item), against the stand-in server .ci/run starts.
 'Its data file's LOKET03 is kept for these tests.
 Public Class Form1Tests
@@ -24,13 +27,20 @@ Public Class Form1Tests
         Return Menu.MdiChildren.OfType(Of Form1)().Last()
     End Function
 
+    'Proses needs a category, product and customer; the PLN status picks the PLN routines.
+    Private Shared Sub ProsesPln(f As Form1, status As String, idpel As String)
+        f.dyl.SelectedItem = "PPOB"
+        f.dyi.SelectedItem = "TELKOMSEL"
+        f.dyh.Text = idpel
+        f.txtstatusplnprepost1.Text = status
+        f.txtHP.Text = idpel
+        f.dxz.PerformClick()
+    End Sub
+
     <Fact>
     Public Sub InquiryShowsTheBillAndAdminFee()
         Dim f = OpenForm1()
-        f.txtstatusplnprepost1.Text = "POSTPAID"
-        f.txtHP.Text = "531234567802"
-        f.InquiryPostpaid()
-        f.ShowInquiryResult()
+        ProsesPln(f, "POSTPAID", "531234567802")
         Dim row = f.listview_datapln2.Items(0)
         Assert.Equal("BUDI SANTOSO", row.SubItems(2).Text)
         Assert.Equal("50000", row.SubItems(4).Text)
@@ -40,13 +50,12 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub PayingTheListedBillLowersTheBalanceByBillAndFee()
+    Public Sub PayingTheListedBillLowersTheBalanceByBillAndFeeAndDrawsTheReceipt()
         Dim f = OpenForm1()
-        f.txtstatusplnprepost1.Text = "PREPAID"
+        f.txtNominal.Text = "50000"
         f.txtPeriode.Text = "202405"
-        f.txtHP.Text = "531234567802"
-        f.LoadTransactions()
-        f.ShowTransactionList()
+        ProsesPln(f, "PREPAID", "531234567802")
+        Assert.Contains("""token"":""""", f.dye.Text) 'the prepaid inquiry naming the nominal bought nothing
         Dim before = CDec(Menu.Label5.Text)
         f.listview_datapln2.Items(0).Checked = True
         f.listview_datapln2.Items(0).Selected = True
@@ -61,6 +70,12 @@ Public Class Form1Tests
         f.btnBayar.PerformClick()
         closer.Stop()
         Assert.Equal(before - 52500D, CDec(Menu.Label5.Text))
+        'The receipt page, drawn as the preview draws it (Mono needs an installed printer for this: .ci/run adds one).
+        Dim preview As New Drawing.Printing.PreviewPrintController()
+        f.doc.PrintController = preview
+        f.doc.Print()
+        Dim page As New Drawing.Bitmap(preview.GetPreviewPageInfo().Single().Image)
+        Assert.Contains(Enumerable.Range(0, 150), Function(y) Enumerable.Range(0, page.Width).Any(Function(x) page.GetPixel(x, y).R < 128))
         Menu.Close()
     End Sub
 
@@ -111,8 +126,7 @@ Public Class Form1Tests
         Dim f = OpenForm1()
         f.edh.Text = "081234567890"
         f.eau.Text = "10000"
-        f.inquiripulsapsypay()
-        f.deserialjsonpulsapsypayparsing()
+        f.btnbelipul.PerformClick()
         Assert.Equal("SUKSES", f.edk.Text)
         Assert.Equal("081234567890", f.ejl.Text)
         Assert.Matches("^\w{4}-\w{4}-\w{4}-\w{4}-\w{2,4}$", f.ejk.Text)

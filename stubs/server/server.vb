@@ -25,7 +25,8 @@
 '     customer: nomor=/idpel= if it names one, else the longest customer number (idpel) in the URL;
 '     report:   no customer, and the user's password sealed with "reportkey" in the URL (laporan);
 '     payment:  the path word pay/bayar, or trx=/harga=, or a ref an inquiry gave, or the bill or
-'               bill + admin fee in the URL (the forms' pay loops send them); otherwise inquiry.
+'               bill + admin fee in the URL (the forms' pay loops send them; not for a prepaid customer
+'               when the account's token comes without a PIN: Form1's prepaid inquiry); otherwise inquiry.
 '   A payment needs the password/PIN: pin=/pass=, the Basic auth password, or (run together) the
 '   password plain or sealed in the URL. {base}inquiry?user=U&idpel=C and {base}pay?user=U&pin=P&idpel=C
 '   are the same requests with names.
@@ -153,8 +154,10 @@ Module Server
         Dim idpel = S(cust("idpel"))
         Dim rest = Regex.Replace(text.Replace(idpel, " "), Regex.Escape(S(acc("user"))), " ", RegexOptions.IgnoreCase)
         Dim ref = pending.Keys.FirstOrDefault(Function(r) pending(r) = idpel AndAlso rest.Contains(r))
+        ' Form1's prepaid inquiry names the nominal it asks about with the session token and no PIN (its payment names the ref).
+        Dim asks = Prepaid(cust) AndAlso S(acc("token")) <> "" AndAlso text.Contains(S(acc("token"))) AndAlso given = "" AndAlso SecretIn(acc, text) Is Nothing
         Dim isPay = word = "pay" OrElse word = "bayar" OrElse p.ContainsKey("trx") OrElse p.ContainsKey("harga") OrElse ref IsNot Nothing OrElse
-            rest.Contains(S(cust("tagihan"))) OrElse rest.Contains(Total(cust).ToString(inv))
+            (Not asks AndAlso (rest.Contains(S(cust("tagihan"))) OrElse rest.Contains(Total(cust).ToString(inv))))
         If Not isPay AndAlso Regex.IsMatch(rest, "(?<!\d)20\d\d(0[1-9]|1[0-2])(?!\d)") Then Return Bills(acc, cust)
         If Not isPay Then Return Inquiry(acc, cust).ToString(Formatting.None)
 
@@ -224,7 +227,7 @@ Module Server
     ' ProductCode, CustNo, CustName, NominalValue (bill and admin fee)}; a refusal stays one object.
     Function Bills(acc As JObject, cust As JObject) As String
         Dim o = Inquiry(acc, cust)
-        If S(o("rc")) <> "00" Then Return o.ToString(Formatting.None)
+        If S(o("rc")) <> "1" Then Return o.ToString(Formatting.None)
         Return New JArray(New JObject From {{"TransactionId", o("ref")}, {"ProductCode", o("kodeproduk")}, {"CustNo", o("idpel")},
                                             {"CustName", o("nama")}, {"NominalValue", o("jumlah")}}).ToString(Formatting.None)
     End Function
