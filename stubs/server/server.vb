@@ -228,7 +228,7 @@ Module Server
     ' ProductCode, CustNo, CustName, NominalValue (bill and admin fee)}; a refusal stays one object.
     Function Bills(acc As JObject, cust As JObject) As String
         Dim o = Inquiry(acc, cust)
-        If S(o("rc")) <> "1" Then Return o.ToString(Formatting.None)
+        If S(o("rc")) <> "00" Then Return o.ToString(Formatting.None)
         Return New JArray(New JObject From {{"TransactionId", o("ref")}, {"ProductCode", o("kodeproduk")}, {"CustNo", o("idpel")},
                                             {"CustName", o("nama")}, {"NominalValue", o("jumlah")}}).ToString(Formatting.None)
     End Function
