@@ -197,4 +197,107 @@ Partial Class menuutama
         Button13.Visible = False
         f.Show()
     End Sub
+
+    Private Sub btnlaporan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnlaporan.Click
+        Dim f As New laporan
+        f.server.Text = txtnamaserver.Text
+        f.pin.Text = lbluserid.Text
+        f.pass.Text = txtpassword.Text
+        f.metode.Text = txttls.Text
+        btntrx.Visible = False
+        btngantipassword.Visible = False
+        btnkeluaraplikasi.Visible = False
+        btnkolektif.Visible = False
+        btnlaporan.Visible = False
+        btnprinter.Visible = False
+        panelinfo.Visible = False
+        utility.Enabled = False
+        ToolStripMenuItem2.Enabled = False
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub menuutama_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If txtsw.Text = "colllang3" Then
+            Me.BackColor = Color.DarkGoldenrod
+        End If
+        If txtsw.Text = "emeraldlang3" Then
+            Me.BackColor = Color.DarkGreen
+        End If
+        tangaglkolot.Text = Format(Now, "dd/MM/yyyy HH:mm:ss")
+        panelinfo.Visible = True
+        labelruningtext.Visible = True
+    End Sub
+
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        tangaglkolot.Text = Format(Now, "dd/MM/yyyy HH:mm:ss")
+        labelruningtext.Text = Mid(labelruningtext.Text, 2) & Mid(labelruningtext.Text, 1, 1)
+    End Sub
+
+    Private Sub labelruningtext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles labelruningtext.Click
+        MsgBox(login.txtruningtex.Text, MsgBoxStyle.Information)
+    End Sub
+
+    Private Sub btntrx_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btntrx.Click
+        btntrx.Visible = False
+        btnlaporan.Visible = False
+        btnprinter.Visible = False
+        btngantipassword.Visible = False
+        btnkolektif.Visible = False
+        btnkeluaraplikasi.Visible = False
+        panelinfo.Visible = False
+        Button12.Visible = True
+        Button13.Visible = True
+    End Sub
+
+    Private Sub btnprinter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprinter.Click, SetingPrinterToolStripMenuItem.Click
+        Dim pilih As New PrintDialog()
+        If pilih.ShowDialog() = DialogResult.OK Then
+            Tooljenisprinter.Text = pilih.PrinterSettings.PrinterName
+        End If
+    End Sub
+
+    Private Sub btngantipassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btngantipassword.Click
+        Dim baru As String = InputBox("Password baru", "Ganti Password")
+        If baru = "" Then Exit Sub
+        Try
+            Dim chiper As New TripleDES("9")
+            Dim jawab As JObject = JObject.Parse(New System.Net.WebClient().DownloadString(txtnamaserver.Text & "password?user=" & lbluserid.Text & "&old=" & chiper.dub(txtpassword.Text) & "&new=" & chiper.dub(baru)))
+            If jawab.SelectToken("rc") = "00" Then
+                txtpassword.Text = baru
+                WriteIniValue(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "setting.ini"), "user", "password", baru)
+            End If
+            status.Text = jawab.SelectToken("message")
+        Catch ex As Exception
+            status.Text = ex.Message
+        End Try
+        MsgBox(status.Text, MsgBoxStyle.Information)
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Try
+            Dim chiper As New TripleDES("9")
+            Dim squ = JsonConvert.DeserializeObject(Of JSON_resulsaldo)(New System.Net.WebClient().DownloadString(txtnamaserver.Text & "saldo?user=" & lbluserid.Text & "&pass=" & chiper.dub(txtpassword.Text)))
+            lblrc.Text = squ.rc
+            If squ.rc = "00" Then
+                lblsaldo.Text = squ.saldo
+                tooltglserver2.Text = squ.tanggalserver
+            End If
+            status.Text = squ.rcm
+        Catch ex As Exception
+            status.Text = ex.Message
+        End Try
+    End Sub
+
+    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
+        GantiPasswordToolStripMenuItem.ShowDropDown()
+    End Sub
+
+    Private Sub btnkeluaraplikasi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnkeluaraplikasi.Click, Button4.Click
+        Me.Close()
+    End Sub
+
+    Private Sub menuutama_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        login.Close()
+    End Sub
 End Class

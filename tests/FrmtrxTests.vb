@@ -3,7 +3,7 @@ Imports System.Drawing
 Imports renrebex
 
 'Frmtrx as the menu opens it (Pager, Button12), against the stand-in server .ci/run starts.
-'Its data file's LOKET04 is kept for these tests.
+'Its data file's LOKET05 is kept for these tests.
 Public Class FrmtrxTests
 
     Private Shared ReadOnly Base As String = If(Environment.GetEnvironmentVariable("SERVER_URL"), "http://127.0.0.1:8123/")
@@ -16,13 +16,13 @@ Public Class FrmtrxTests
 
     Private Shared Function Opened() As Frmtrx
         Menu.txtnamaserver.Text = Base
-        Menu.lbluserid.Text = "LOKET04"
-        Menu.txtpassword.Text = "rahasia4"
-        Menu.txttoken.Text = "TK-LOKET04"
+        Menu.lbluserid.Text = "LOKET05"
+        Menu.txtpassword.Text = "rahasia5"
+        Menu.txttoken.Text = "TK-LOKET05"
         Menu.txttls.Text = "2"
         Menu.txtsw.Text = "1"
         Menu.Show()
-        Menu.Button12.Visible = True 'the second row btntrx shows
+        Menu.btntrx.PerformClick()
         Menu.Button12.PerformClick()
         Return Menu.MdiChildren.OfType(Of Frmtrx)().Last()
     End Function
@@ -41,7 +41,7 @@ Public Class FrmtrxTests
     End Sub
 
     Private Shared Function ServerBalance() As Decimal
-        Dim answer = New Net.WebClient().DownloadString(Base & "saldo?user=LOKET04&pass=rahasia4")
+        Dim answer = New Net.WebClient().DownloadString(Base & "saldo?user=LOKET05&pass=rahasia5")
         Return CDec(System.Text.RegularExpressions.Regex.Match(answer, """saldo"":""(\d+)""").Groups(1).Value)
     End Function
 
