@@ -464,6 +464,7 @@ Partial Class menuutama
         '
         Me.Panel1.BackColor = System.Drawing.Color.White
         Me.Panel1.BackgroundImage = CType(resources.GetObject(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("QmFja2dyb3VuZEltYWdlMA=="))), System.Drawing.Image)
+        Me.Panel1.ContextMenuStrip = Me.ContextMenuStrip1
         Me.Panel1.Controls.Add(Me.txtsw)
         Me.Panel1.Controls.Add(Me.TextBox1)
         Me.Panel1.Controls.Add(Me.txtnamaserver)

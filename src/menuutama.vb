@@ -318,7 +318,7 @@ Partial Class menuutama
     Private Sub OTPWEBMONToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OTPWEBMONToolStripMenuItem.Click
         frmotpweb.txtuserid.Text = lbluserid.Text
         frmotpweb.txtpassword.Text = txtpassword.Text
-        frmotpweb.txtidreseller.Text = login.txtidreseller.Text
+        frmotpweb.txtidreseller.Text = Label4.Text
         frmotpweb.txttls.Text = txttls.Text
         frmotpweb.Show(Me)
     End Sub

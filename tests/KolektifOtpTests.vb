@@ -1,4 +1,23 @@
+'frnkolektif and frmotpweb as the menu opens them; the OTP against the stand-in server the ini names.
 Public Class KolektifOtpTests
+    Implements IDisposable
+
+    Private ReadOnly menu As renrebex.menuutama
+
+    Public Sub New()
+        renrebex.My.MyProject.Forms.menuutama = Nothing
+        menu = renrebex.My.MyProject.Forms.menuutama
+        menu.Show()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        renrebex.My.MyProject.Forms.menuutama = Nothing
+    End Sub
+
+    Private Function Opened() As renrebex.frnkolektif
+        menu.btnkolektif.PerformClick()
+        Return menu.MdiChildren.OfType(Of renrebex.frnkolektif)().Single()
+    End Function
 
     'Answers the next modal window the code opens, from a timer on the UI thread: keeps its title,
     'types the file name into a file dialog, presses its default button.
@@ -32,52 +51,51 @@ Public Class KolektifOtpTests
     End Sub
 
     'TAMBAH numbers the row; an empty field or a customer already listed is refused with a message.
+    'EXPORT TRX closes the list and shows the menu's buttons again.
     <Fact>
     Public Sub AddRefusesEmptyFieldAndListedCustomer()
-        Using f As New renrebex.frnkolektif
-            f.Show()
-            Add(f, "PDAM1", "0011223301")
-            Dim shown = Answer()
-            Add(f, "TKP50", "0011223301")
-            Assert.Equal("PEMBERITAHUAN", shown())
-            shown = Answer()
-            Add(f, "TKP50", "")
-            Assert.Equal("PESAN", shown())
-            Assert.Equal("1,PDAM1,0011223301", Rows(f))
-        End Using
+        Dim f = Opened()
+        Assert.False(menu.btnkolektif.Visible)
+        Add(f, "PDAM1", "0011223301")
+        Dim shown = Answer()
+        Add(f, "TKP50", "0011223301")
+        Assert.Equal("PEMBERITAHUAN", shown())
+        shown = Answer()
+        Add(f, "TKP50", "")
+        Assert.Equal("PESAN", shown())
+        Assert.Equal("1,PDAM1,0011223301", Rows(f))
+        f.Button4.PerformClick()
+        Assert.True(f.IsDisposed)
+        Assert.True(menu.btnkolektif.Visible)
     End Sub
 
     'The context menu's item removes the selected row.
     <Fact>
     Public Sub DeleteRemovesSelectedRow()
-        Using f As New renrebex.frnkolektif
-            f.Show()
-            Add(f, "PDAM1", "0011223301")
-            Add(f, "TKP50", "141234567801")
-            f.ListView1.Items(0).Selected = True
-            f.TESToolStripMenuItem.PerformClick()
-            Assert.Equal("2,TKP50,141234567801", Rows(f))
-        End Using
+        Dim f = Opened()
+        Add(f, "PDAM1", "0011223301")
+        Add(f, "TKP50", "141234567801")
+        f.ListView1.Items(0).Selected = True
+        f.TESToolStripMenuItem.PerformClick()
+        Assert.Equal("2,TKP50,141234567801", Rows(f))
     End Sub
 
     'EXPORT writes the list to the file chosen; IMPORT reads such a file back in place of the list.
     <Fact>
     Public Sub ExportedListImportsBack()
         Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".txt")
-        Using f As New renrebex.frnkolektif
-            f.Show()
-            Add(f, "PDAM1", "0011223301")
-            Add(f, "TKP50", "141234567801")
-            Dim listed = Rows(f)
-            Answer(file)
-            f.Button1.PerformClick()
-            Assert.Equal("1#PDAM1#0011223301" & vbCrLf & "2#TKP50#141234567801", IO.File.ReadAllText(file))
-            f.ListView1.Items.Clear()
-            Answer(file)
-            f.Button2.PerformClick()
-            Assert.Equal(listed, Rows(f))
-            Assert.Equal(file, f.txtpesan.Text)
-        End Using
+        Dim f = Opened()
+        Add(f, "PDAM1", "0011223301")
+        Add(f, "TKP50", "141234567801")
+        Dim listed = Rows(f)
+        Answer(file)
+        f.Button1.PerformClick()
+        Assert.Equal("1#PDAM1#0011223301" & vbCrLf & "2#TKP50#141234567801", IO.File.ReadAllText(file))
+        f.ListView1.Items.Clear()
+        Answer(file)
+        f.Button2.PerformClick()
+        Assert.Equal(listed, Rows(f))
+        Assert.Equal(file, f.txtpesan.Text)
         IO.File.Delete(file)
     End Sub
 
@@ -85,39 +103,37 @@ Public Class KolektifOtpTests
     <Fact>
     Public Sub WorkbookRowsAreAdded()
         IO.File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/excel/kolektif.xlsx"), "EXCEL_FILE_PATH", True)
-        Using f As New renrebex.frnkolektif
-            f.Show()
-            f.Button6.PerformClick()
-            Assert.Equal("1,PDAM1,0011223301;2,TKP50,141234567801;3,TKP100,8888801234567890", Rows(f))
-        End Using
+        Dim f = Opened()
+        f.Button6.PerformClick()
+        Assert.Equal("1,PDAM1,0011223301;2,TKP50,141234567801;3,TKP100,8888801234567890", Rows(f))
     End Sub
 
-    'The OTP button asks the server (the ini's [otp] url) for the user's code and shows it; with no
-    'server there, the code's timeout message shows.
+    'The menu's OTP item opens the form with the signed-in user; its button asks the server (the ini's
+    '[otp] url) for that user's code and shows it; with no server there, the code's timeout message shows.
     <Fact>
     Public Sub OtpComesFromServerOrTimeoutShows()
-        Using f As New renrebex.frmotpweb
-            f.Show()
-            f.txtuserid.Text = "LOKET01"
-            f.txtpassword.Text = "rahasia1"
-            f.txtidreseller.Text = "RS0001"
-            f.txttls.Text = "2"
-            f.Button1.PerformClick()
-            While f.BackgroundWorker3.IsBusy
-                Application.DoEvents()
-            End While
-            Assert.Matches("^[0-9]{6}$", f.txtotp.Text)
+        menu.lbluserid.Text = "LOKET01"
+        menu.txtpassword.Text = "rahasia1"
+        menu.Label4.Text = "RS0001"
+        menu.txttls.Text = "2"
+        menu.OTPWEBMONToolStripMenuItem.PerformClick()
+        Dim f = renrebex.My.MyProject.Forms.frmotpweb
+        f.Button1.PerformClick()
+        While f.BackgroundWorker3.IsBusy
+            Application.DoEvents()
+        End While
+        Assert.Matches("^[0-9]{6}$", f.txtotp.Text)
 
-            Dim ini = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "setting.ini")
-            Dim host = renrebex.modulmain.ReadIniValue(ini, "otp", "url")
-            renrebex.modulmain.WriteIniValue(ini, "otp", "url", "http://127.0.0.1:9")
-            Try
-                Dim shown = Answer()
-                f.POSTindosatdirect()
-                Assert.Equal("Timeout Error", shown())
-            Finally
-                renrebex.modulmain.WriteIniValue(ini, "otp", "url", host)
-            End Try
-        End Using
+        Dim ini = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "setting.ini")
+        Dim host = renrebex.modulmain.ReadIniValue(ini, "otp", "url")
+        renrebex.modulmain.WriteIniValue(ini, "otp", "url", "http://127.0.0.1:9")
+        Try
+            Dim shown = Answer()
+            f.POSTindosatdirect()
+            Assert.Equal("Timeout Error", shown())
+        Finally
+            renrebex.modulmain.WriteIniValue(ini, "otp", "url", host)
+            f.Close()
+        End Try
     End Sub
 End Class
