@@ -31,7 +31,7 @@ Partial Public Class Frmtrx1
     End Sub
 
     Private Sub Frmtrx1_Load(sender As Object, e As EventArgs) Handles Me.Load
-        fgd.Text = My.dui.menuutama.tooltglserver2.Text
+        fgd.Value = CDate(My.dui.menuutama.tooltglserver2.Text)
         Label3.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MA=="))
         fmb.UseSystemPasswordChar = True
         CheckForIllegalCrossThreadCalls = False

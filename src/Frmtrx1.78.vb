@@ -10,9 +10,9 @@ Partial Public Class Frmtrx1
 
     Function FetchUrl(ByVal url As String) As String
         Dim request As HttpWebRequest = WebRequest.Create(url)
-        Dim respon As HttpWebResponse = request.GetResponse()
-        Dim reader As New StreamReader(respon.GetResponseStream)
-        Return reader.ReadToEnd
+        Using respon As HttpWebResponse = request.GetResponse()
+            Return New StreamReader(respon.GetResponseStream).ReadToEnd
+        End Using
     End Function
 
     Private Sub ffa_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ffa.SelectedIndexChanged

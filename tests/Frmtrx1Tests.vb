@@ -13,15 +13,15 @@ Public Class Frmtrx1Tests
         End Get
     End Property
 
-    'Opened from the menu (btntrx shows Button13), a category and a mode chosen.
+    'Opened from the menu (btntrx shows Button13) as login leaves it, a category and a mode chosen.
     Private Shared Function Opened() As Frmtrx1
         Menu.txtnamaserver.Text = Base
-        Menu.lbluserid.Text = "LOKET01"
-        Menu.txtpassword.Text = "rahasia1"
+        Menu.lbluserid.Text = "LOKET06"
+        Menu.txtpassword.Text = "rahasia6"
         Menu.txtsw.Text = "1"
-        Menu.tooltglserver2.Text = Date.Today.ToShortDateString()
+        Menu.tooltglserver2.Text = Format(Now, "yyyy-MM-dd HH:mm:ss")
         Menu.Show()
-        Menu.Button13.Visible = True
+        Menu.btntrx.PerformClick()
         Menu.Button13.PerformClick()
         Dim f = Menu.MdiChildren.OfType(Of Frmtrx1)().Last()
         f.ffc.SelectedIndex = 0
@@ -55,7 +55,7 @@ Public Class Frmtrx1Tests
     Public Sub OpensWithItsSearchModeListsFilled()
         Dim f = Opened()
         Assert.True(f.ffc.Items.Count > 0 AndAlso f.ffa.Items.Count > 0)
-        Assert.Equal(Menu.tooltglserver2.Text, f.fgd.Text)
+        Assert.Equal(Date.Today, f.fgd.Value.Date)
         f.fgf.PerformClick()
         Assert.True(f.IsDisposed AndAlso Menu.btntrx.Visible AndAlso Menu.panelinfo.Visible)
         Menu.Close()
