@@ -1,4 +1,3 @@
-Imports System.Windows.Forms
 Imports renrebex
 
 'Test classes run one after another: side by side, Form1's Proses worker never reported back (its form's test waited in vain).

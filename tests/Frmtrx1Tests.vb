@@ -1,4 +1,3 @@
-Imports System.Windows.Forms
 Imports renrebex
 
 'Frmtrx1 (the second transaction form) as the menu opens it (Button13), against the stand-in server .ci/run starts.

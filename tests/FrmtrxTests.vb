@@ -1,5 +1,3 @@
-Imports System.Windows.Forms
-Imports System.Drawing
 Imports renrebex
 
 'Frmtrx as the menu opens it (Pager, Button12), against the stand-in server .ci/run starts.
@@ -61,6 +59,7 @@ Public Class FrmtrxTests
     <Fact>
     Public Sub PayingTheRowsLowersTheBalanceByWhatTheServerCharged()
         Dim f = Opened()
+        Assert.NotEmpty(f.eqe.Items)
         Dim before = ServerBalance()
         f.fco.Items.Add(Row("531234567802", 50000, 2500))
         f.fco.Items.Add(Row("9999999999", 1000, 2500))

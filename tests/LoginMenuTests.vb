@@ -1,4 +1,3 @@
-Imports System.Windows.Forms
 
 'Sign-in and the main menu against the stand-in server the ini names (.ci/run starts it).
 'The [user] keys of the ini beside the program are set for each test and put back after.
