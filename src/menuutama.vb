@@ -159,16 +159,21 @@ Partial Class menuutama
         f.txtKodeLoket.Text = lbluserid.Text
         f.dyx.Text = txtpassword.Text
         f.txttokensecu.Text = txttoken.Text
+        HideMenu()
+        f.Show()
+    End Sub
+
+    'What a child form's close routine shows again: the top row of buttons, panelinfo, utility and ToolStripMenuItem2.
+    Private Sub HideMenu()
         btntrx.Visible = False
-        btngantipassword.Visible = False
-        btnkeluaraplikasi.Visible = False
-        btnkolektif.Visible = False
         btnlaporan.Visible = False
         btnprinter.Visible = False
+        btngantipassword.Visible = False
+        btnkolektif.Visible = False
+        btnkeluaraplikasi.Visible = False
         panelinfo.Visible = False
         utility.Enabled = False
         ToolStripMenuItem2.Enabled = False
-        f.Show()
     End Sub
 
     Public Sub RefreshMenu()
@@ -184,15 +189,7 @@ Partial Class menuutama
         f.erx.Text = txtpassword.Text
         f.ery.Text = txttls.Text
         f.ewy.Text = txtsw.Text
-        btntrx.Visible = False
-        btnlaporan.Visible = False
-        btnprinter.Visible = False
-        btngantipassword.Visible = False
-        btnkolektif.Visible = False
-        btnkeluaraplikasi.Visible = False
-        panelinfo.Visible = False
-        utility.Enabled = False
-        ToolStripMenuItem2.Enabled = False
+        HideMenu()
         Button12.Visible = False
         Button13.Visible = False
         f.Show()
@@ -204,15 +201,7 @@ Partial Class menuutama
         f.pin.Text = lbluserid.Text
         f.pass.Text = txtpassword.Text
         f.metode.Text = txttls.Text
-        btntrx.Visible = False
-        btngantipassword.Visible = False
-        btnkeluaraplikasi.Visible = False
-        btnkolektif.Visible = False
-        btnlaporan.Visible = False
-        btnprinter.Visible = False
-        panelinfo.Visible = False
-        utility.Enabled = False
-        ToolStripMenuItem2.Enabled = False
+        HideMenu()
         f.MdiParent = Me
         f.Show()
     End Sub
@@ -302,15 +291,7 @@ Partial Class menuutama
     End Sub
 
     Private Sub btnkolektif_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnkolektif.Click
-        btntrx.Visible = False
-        btngantipassword.Visible = False
-        btnkeluaraplikasi.Visible = False
-        btnkolektif.Visible = False
-        btnlaporan.Visible = False
-        btnprinter.Visible = False
-        panelinfo.Visible = False
-        utility.Enabled = False
-        ToolStripMenuItem2.Enabled = False
+        HideMenu()
         frnkolektif.MdiParent = Me
         frnkolektif.Show()
     End Sub
@@ -333,15 +314,7 @@ Partial Class menuutama
         f.fgw.Text = txttls.Text
         f.fgx.Text = txtsw.Text
         f.flw.Text = txtsw.Text
-        btntrx.Visible = False
-        btnlaporan.Visible = False
-        btnprinter.Visible = False
-        btngantipassword.Visible = False
-        btnkolektif.Visible = False
-        btnkeluaraplikasi.Visible = False
-        panelinfo.Visible = False
-        utility.Enabled = False
-        ToolStripMenuItem2.Enabled = False
+        HideMenu()
         Button12.Visible = False
         Button13.Visible = False
         f.Show()
