@@ -134,7 +134,7 @@ Partial Public Class Frmtrx1
         ftv.Print()
     End Sub
 
-    Private Sub PrintReceiptPage(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles ftv.PrintPage, fua.PrintPage
+    Private Sub PrintReceiptPage(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles ftv.PrintPage, fua.PrintPage, ftw.PrintPage, fto.PrintPage, ftb.PrintPage, ftc.PrintPage
 
         Try
 

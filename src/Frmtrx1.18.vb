@@ -180,7 +180,7 @@ Partial Public Class Frmtrx1
     End Sub
 #End If
 
-    Private Sub pdChicken2_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ftu.PrintPage, fub.PrintPage
+    Private Sub pdChicken2_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ftu.PrintPage, fub.PrintPage, ftx.PrintPage, ftp.PrintPage, ftd.PrintPage
         Try
             fjv.Select()
             fjv.Items(0).Selected = True

@@ -68,7 +68,7 @@ Partial Public Class Frmtrx1
     End Sub
 
     Private Sub ffx_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ffx.Click
-        fgq.Text = FetchUrl(fgr.Text & "saldo?user=" & fgt.Text & "&pass=" & Uri.EscapeDataString(fgv.Text))
+        fgq.Text = FetchUrl(fgr.Text & "saldo?user=" & fgt.Text & "&pass=" & Uri.EscapeDataString(New TripleDES("9").dub(fgv.Text)))
         fhk.Text = Newtonsoft.Json.Linq.JObject.Parse(fgq.Text).SelectToken("rc")
         fhd.Text = Newtonsoft.Json.Linq.JObject.Parse(fgq.Text).SelectToken("rcm")
         perbaruiSaldo()

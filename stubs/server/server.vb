@@ -34,6 +34,8 @@
 '   password plain or sealed in the URL. {base}inquiry?user=U&idpel=C and {base}pay?user=U&pin=P&idpel=C
 '   are the same requests with names, except that the named inquiry answers a found bill with rc, rcx
 '   and rc1 "1" (Frmtrx1's inquiry readers test for "1"; its payment readers, like the others, for "00").
+'   Run together with no customer, a M/d/yyyy date and the sealed password (Frmtrx1's history request) is
+'   answered with the user's payments, plain, as laporan?user= is.
 '   Run together, the user id and its password (plain, sealed with a data key or with the empty key)
 '   and nothing else are a sign-in check (Form1 makes one before each request): answer {rc, rcm, pesan,
 '   aktive "ON", namareseller, saldo, admin, sw, tanggal2, jam}; the user's next request within a minute
@@ -152,6 +154,8 @@ Module Server
                 Return J(acc, "rc", "00", "rcx", "00", "rcm", "Login berhasil", "pesan", "Login berhasil", "aktive", "ON", "namareseller", S(acc("nama")),
                          "admin", S(acc("admin")), "sw", S(acc("sw")), "tanggal2", DateTime.Now.ToString("dd-MM-yyyy", inv), "jam", DateTime.Now.ToString("HH:mm:ss", inv)).ToString(Formatting.None)
             End If
+            ' Frmtrx1's history request: the picker's short date (M/d/yyyy) and the sealed password, run together.
+            If Regex.IsMatch(text, "(?<!\d)\d{1,2}/\d{1,2}/\d{4}(?!\d)") AndAlso SecretIn(acc, text) IsNot Nothing Then Return Report(acc, "", "")
             Return Fail("14", "Nomor pelanggan tidak dikenal", acc).ToString(Formatting.None)
         End If
 
