@@ -81,8 +81,11 @@ Public Class KolektifOtpTests
     End Sub
 
     'EXPORT writes the list to the file chosen; IMPORT reads such a file back in place of the list.
+    'Mono's file dialog opens in the folder it last used, else in the Desktop, and where that folder
+    'is gone it stops on a notice: the Desktop is pointed at the temp folder.
     <Fact>
     Public Sub ExportedListImportsBack()
+        Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", Path.GetTempPath())
         Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".txt")
         Dim f = Opened()
         Add(f, "PDAM1", "0011223301")
