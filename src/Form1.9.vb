@@ -10,12 +10,13 @@ Partial Public Class Form1
         End Using
     End Function
 
-    ' Reads the sign-in check's answer (dyw): its state into dyv, which the callers test, and the
-    ' balance into the menu's Label5, which they compare the price with.
+    ' Reads the sign-in check's answer (dyw), and a payment's: its state into dyv, which the callers
+    ' test, and the balance into the menu's Label5, which they compare the price with, and lblsaldo.
     Public Sub ReadResponseStatus()
         Dim hasil As JSON_result = JsonConvert.DeserializeObject(Of JSON_result)(dyw.Text)
         dyv.Text = hasil.AKTIVE
         My.Forms.menuutama.Label5.Text = hasil.SALDO
+        My.Forms.menuutama.lblsaldo.Text = FormatCurrency(hasil.SALDO)
     End Sub
 
     Private Sub WriteText2(ByVal msg1 As String)
@@ -29,6 +30,7 @@ Partial Public Class Form1
     Private Sub btnbelipul_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnbelipul.Click
         inquiripulsapsypay()
         deserialjsonpulsapsypayparsing()
+        ReadResponseStatus()
     End Sub
 
 End Class

@@ -1466,7 +1466,9 @@ Partial Public Class Form1
         Me.Controls.Add(Me.dyh)
         Me.Controls.Add(Me.dyi)
         Me.Controls.Add(Me.dyl)
+        Me.Location = New System.Drawing.Point(0, 96)
         Me.Name = "Form1"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "Form1"
         CType(Me.ekg, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.eku, System.ComponentModel.ISupportInitialize).EndInit()

@@ -246,7 +246,7 @@ Partial Class menuutama
         End If
     End Sub
 
-    Private Sub btngantipassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btngantipassword.Click
+    Private Sub btngantipassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btngantipassword.Click, GantiPasswordToolStripMenuItem.Click
         Dim baru As String = InputBox("Password baru", "Ganti Password")
         If baru = "" Then Exit Sub
         Try

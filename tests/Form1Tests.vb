@@ -69,6 +69,7 @@ Public Class Form1Tests
         f.btnBayar.PerformClick()
         closer.Stop()
         Assert.Equal(before - 52500D, CDec(Menu.Label5.Text))
+        Assert.Equal(FormatCurrency(before - 52500D), Menu.lblsaldo.Text)
         'The receipt page, drawn as the preview draws it (Mono needs an installed printer for this: .ci/run adds one).
         Dim preview As New Drawing.Printing.PreviewPrintController()
         f.doc.PrintController = preview
@@ -121,7 +122,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub PulsaPurchaseIsAnsweredWithItsReference()
+    Public Sub PulsaPurchaseIsAnsweredWithItsReferenceAndTheBalanceShown()
         Dim f = OpenForm1()
         f.edh.Text = "081234567890"
         f.eau.Text = "10000"
@@ -129,6 +130,8 @@ Public Class Form1Tests
         Assert.Equal("SUKSES", f.edk.Text)
         Assert.Equal("081234567890", f.ejl.Text)
         Assert.Matches("^\w{4}-\w{4}-\w{4}-\w{4}-\w{2,4}$", f.ejk.Text)
+        Dim server = Newtonsoft.Json.Linq.JObject.Parse(New Net.WebClient().DownloadString(Base & "saldo?user=LOKET03&pass=rahasia3"))
+        Assert.Equal(FormatCurrency(CStr(server("saldo"))), Menu.lblsaldo.Text)
         Menu.Close()
     End Sub
 
