@@ -81,12 +81,14 @@ Public Class KolektifOtpTests
     End Sub
 
     'EXPORT writes the list to the file chosen; IMPORT reads such a file back in place of the list.
-    'Mono's file dialog opens in the folder it last used, else in the Desktop, and where that folder
-    'is gone it stops on a notice: the Desktop is pointed at the temp folder.
+    'Mono's file dialog opens in the folder it last used, else in the Desktop; where that folder is gone
+    'it stops on a notice, and in a busy folder (the temp folder) it can hang making thumbnails. The
+    'Desktop is pointed at an empty folder of the test's own.
     <Fact>
     Public Sub ExportedListImportsBack()
-        Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", Path.GetTempPath())
-        Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".txt")
+        Dim folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())).FullName
+        Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", folder)
+        Dim file = Path.Combine(folder, "kolektif.txt")
         Dim f = Opened()
         Add(f, "PDAM1", "0011223301")
         Add(f, "TKP50", "141234567801")
@@ -99,7 +101,7 @@ Public Class KolektifOtpTests
         f.Button2.PerformClick()
         Assert.Equal(listed, Rows(f))
         Assert.Equal(file, f.txtpesan.Text)
-        IO.File.Delete(file)
+        Directory.Delete(folder, True)
     End Sub
 
     'Button6 adds a row for each filled row of the workbook at the code's path, through the Excel stand-in.
