@@ -18,7 +18,7 @@ Partial Public Class Form1
         Dim adminnominal As Integer
         Dim tagihandenganadmin As Integer
         Dim tagihanfix As Double
-        If ehr.Text >= ehs.Text Then
+        If Val(ehr.Text) >= Val(ehs.Text) Then
             For i As Integer = 0 To efa.Items.Count - 1
                 profit = eht.Text
                 tagihan = efa.Items(i).SubItems(6).Text

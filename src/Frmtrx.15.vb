@@ -152,7 +152,7 @@ Partial Public Class Frmtrx
                 e.Graphics.DrawString("", bbs, Brushes.Black, iMarginX + 100, iMarginY)
                 iMarginY += lineHeight * 1.0!
             End If
-            esn.Items.Remove(esn.SelectedItems.Item(0))
+            If Not CType(sender, System.Drawing.Printing.PrintDocument).PrintController.IsPreview Then esn.Items.Remove(esn.SelectedItems.Item(0))
 
         Catch ex As Exception
 
@@ -202,7 +202,7 @@ Partial Public Class Frmtrx
                 iMarginY += lineHeight * 1.0!
 
             End If
-            eux.Items.Remove(eux.SelectedItems.Item(0))
+            If Not CType(sender, System.Drawing.Printing.PrintDocument).PrintController.IsPreview Then eux.Items.Remove(eux.SelectedItems.Item(0))
         Catch ex As Exception
         End Try
     End Sub

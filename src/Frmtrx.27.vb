@@ -21,11 +21,11 @@ Partial Public Class Frmtrx
         frm.hag.Text = esc.Text
         frm.hae.Text = data.ref_id2
         frm.hcr.Text = data.namaproduk
-        adminFee = CDbl(data.admin)
-        nominal = CDbl(data.nominal)
-        total = adminFee + nominal
         frm.hac.Text = ""
         If esm.Text = "00" Then
+            adminFee = CDbl(data.admin)
+            nominal = CDbl(data.nominal)
+            total = adminFee + nominal
             fcn.Text = data.admin
             frm.had.Text = data.admin
             frm.hcv.Text = data.admin

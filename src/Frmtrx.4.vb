@@ -66,7 +66,7 @@ Partial Public Class Frmtrx
                 pr3 = exk.Text
                 pr4 = System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("MTAwMA=="))
                 Dim nomor As Double
-                nomor = nomor = result1.nama_trx
+                nomor = result1.nama_trx
 
                 pr2 = result1.admin * nomor
                 Dim pr6 As String = pr2 + eub.Text

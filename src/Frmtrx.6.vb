@@ -7,30 +7,30 @@ Partial Public Class Frmtrx
         eux.Items(0).Selected = True
 
         If eux.SelectedItems.Count > 0 Then
-            xFileWriter.Write(ChrW(9), eue.Text + ChrW(32) + eux.SelectedItems(0).SubItems(10).Text + ChrW(32) + eux.SelectedItems(0).SubItems(2).Text + ChrW(9) + eue.Text + ChrW(32) + eux.SelectedItems(0).SubItems(10).Text + ChrW(32) + eux.SelectedItems(0).SubItems(1).Text + ChrW(32) + eux.SelectedItems(0).SubItems(2).Text + ChrW(9))
-            xFileWriter.Write(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
-            xFileWriter.Write(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(4).Text)
-            xFileWriter.Write(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(4).Text)
-            xFileWriter.Write(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(19).Text + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("DQo=")))
-            xFileWriter.Write(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(19).Text)
-            xFileWriter.Write(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(8).Text)
-            xFileWriter.Write(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(11).Text + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("DQo=")))
-            xFileWriter.Write(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(8).Text)
-            xFileWriter.Write(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(5).Text)
-            xFileWriter.Write(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + FormatCurrency(eux.SelectedItems(0).SubItems(6).Text) + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("DQo=")))
-            xFileWriter.Write(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(5).Text)
-            xFileWriter.Write(ChrW(9), eux.SelectedItems(0).SubItems(19).Text + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
-            xFileWriter.Write(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + FormatCurrency(eux.SelectedItems(0).SubItems(13).Text))
-            xFileWriter.Write(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + FormatCurrency(eux.SelectedItems(0).SubItems(13).Text) + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
-            xFileWriter.Write(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + FormatCurrency(eux.SelectedItems(0).SubItems(16).Text) + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
-            xFileWriter.Write(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("DQo=")))
-            xFileWriter.Write(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + FormatCurrency(eux.SelectedItems(0).SubItems(16).Text))
-            xFileWriter.Write(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("DQo=")))
-            xFileWriter.Write(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
-            xFileWriter.Write(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
-            xFileWriter.Write(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("DQo=")))
-            xFileWriter.Write(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
-            xFileWriter.Write(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
+            xFileWriter.Write("{0}", eue.Text + ChrW(32) + eux.SelectedItems(0).SubItems(10).Text + ChrW(32) + eux.SelectedItems(0).SubItems(2).Text + ChrW(9) + eue.Text + ChrW(32) + eux.SelectedItems(0).SubItems(10).Text + ChrW(32) + eux.SelectedItems(0).SubItems(1).Text + ChrW(32) + eux.SelectedItems(0).SubItems(2).Text + ChrW(9))
+            xFileWriter.Write("{0}", System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
+            xFileWriter.Write("{0}", System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(4).Text)
+            xFileWriter.Write("{0}", System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(4).Text)
+            xFileWriter.Write("{0}", System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(19).Text + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("DQo=")))
+            xFileWriter.Write("{0}", System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(19).Text)
+            xFileWriter.Write("{0}", System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(8).Text)
+            xFileWriter.Write("{0}", System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(11).Text + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("DQo=")))
+            xFileWriter.Write("{0}", System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(8).Text)
+            xFileWriter.Write("{0}", System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(5).Text)
+            xFileWriter.Write("{0}", System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + FormatCurrency(eux.SelectedItems(0).SubItems(6).Text) + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("DQo=")))
+            xFileWriter.Write("{0}", System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(5).Text)
+            xFileWriter.Write("{0}", eux.SelectedItems(0).SubItems(19).Text + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
+            xFileWriter.Write("{0}", System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + FormatCurrency(eux.SelectedItems(0).SubItems(13).Text))
+            xFileWriter.Write("{0}", System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + FormatCurrency(eux.SelectedItems(0).SubItems(13).Text) + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
+            xFileWriter.Write("{0}", System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + FormatCurrency(eux.SelectedItems(0).SubItems(16).Text) + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
+            xFileWriter.Write("{0}", System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("DQo=")))
+            xFileWriter.Write("{0}", System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + FormatCurrency(eux.SelectedItems(0).SubItems(16).Text))
+            xFileWriter.Write("{0}", System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("DQo=")))
+            xFileWriter.Write("{0}", System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
+            xFileWriter.Write("{0}", System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
+            xFileWriter.Write("{0}", System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("DQo=")))
+            xFileWriter.Write("{0}", System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
+            xFileWriter.Write("{0}", System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
             xFileWriter.Write(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("DQo=")))
         End If
 
@@ -177,7 +177,7 @@ Partial Public Class Frmtrx
 
             End If
 
-            esn.Items.Remove(esn.SelectedItems(0))
+            If Not CType(sender, System.Drawing.Printing.PrintDocument).PrintController.IsPreview Then esn.Items.Remove(esn.SelectedItems(0))
 
         Catch excep As Exception
         End Try

@@ -186,7 +186,7 @@ Partial Public Class Frmtrx1
 
             End If
 
-            fhl.Items.Remove(fhl.SelectedItems(0))
+            If Not CType(sender, System.Drawing.Printing.PrintDocument).PrintController.IsPreview Then fhl.Items.Remove(fhl.SelectedItems(0))
 
         Catch ex As Exception
         End Try

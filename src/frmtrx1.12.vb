@@ -216,7 +216,7 @@ Partial Public Class Frmtrx1
                 row += jawal * 1
 
             End If
-            fhl.Items.Remove(fhl.SelectedItems.Item(0))
+            If Not CType(sender, System.Drawing.Printing.PrintDocument).PrintController.IsPreview Then fhl.Items.Remove(fhl.SelectedItems.Item(0))
         Catch ex As Exception
 
         End Try

@@ -101,7 +101,7 @@ Public Class Form1Tests
         Menu.Close()
     End Sub
 
-    'Below the profit threshold (ehr < ehs) the bill keeps its admin fee and gets no profit share.
+    'Below the profit threshold (ehr < ehs, compared as numbers) the bill keeps its admin fee and gets no profit share.
     <Fact>
     Public Sub RecomputeBelowThresholdKeepsTheAdminFee()
         Dim f = OpenForm1()
@@ -112,8 +112,8 @@ Public Class Form1Tests
         row.SubItems(6).Text = "100000"
         row.SubItems(9).Text = "2500"
         f.efa.Items.Add(row)
-        f.ehr.Text = "1"
-        f.ehs.Text = "5"
+        f.ehr.Text = "9"
+        f.ehs.Text = "10"
         f.eht.Text = "10"
         f.hitungtagihan()
         Assert.Equal("2500", row.SubItems(9).Text)

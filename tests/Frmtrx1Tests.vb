@@ -106,6 +106,7 @@ Public Class Frmtrx1Tests
         doc.Print()
         Dim page As New Drawing.Bitmap(preview.GetPreviewPageInfo().Single().Image)
         Assert.Contains(Enumerable.Range(0, 150), Function(y) Enumerable.Range(0, page.Width).Any(Function(x) page.GetPixel(x, y).R < 128))
+        Assert.Equal(1, f.fhl.Items.Count) 'the preview leaves the receipt in the list for printing
         Menu.Close()
     End Sub
 End Class
