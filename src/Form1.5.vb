@@ -63,6 +63,7 @@ Partial Public Class Form1
 
 
         Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation)
         End Try
     End Sub
     Private Sub PrintPaymentReceipt(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles doc2.PrintPage

@@ -263,9 +263,9 @@ Partial Public Class Form1
 
     Public Sub AddToTotal()
         Try
-            Dim e As Single = CSng(eau.Text)
-            Dim o As Single = CSng(ebi.Text)
-            Dim s As Single = e + o
+            Dim e As Double = CDbl(eau.Text)
+            Dim o As Double = CDbl(ebi.Text)
+            Dim s As Double = e + o
             eau.Text = CStr(s)
         Catch x As Exception
         End Try
@@ -273,9 +273,9 @@ Partial Public Class Form1
 
     Public Sub UpdateBalance()
         Try
-            Dim e As Single = CSng(eau.Text)
-            Dim o As Single = CSng(ebn.Text)
-            Dim s As Single = o - e
+            Dim e As Double = CDbl(eau.Text)
+            Dim o As Double = CDbl(ebn.Text)
+            Dim s As Double = o - e
             My.Forms.menuutama.Label5.Text = CStr(s)
             My.Forms.menuutama.lblsaldo.Text = FormatCurrency(s)
         Catch x As Exception
@@ -284,9 +284,9 @@ Partial Public Class Form1
 
     Public Sub UpdateBalanceByAmount()
         Try
-            Dim e As Single = CSng(efv.Text)
-            Dim o As Single = CSng(ebn.Text)
-            Dim s As Single = o - e
+            Dim e As Double = CDbl(efv.Text)
+            Dim o As Double = CDbl(ebn.Text)
+            Dim s As Double = o - e
             My.Forms.menuutama.Label5.Text = CStr(s)
             My.Forms.menuutama.lblsaldo.Text = FormatCurrency(s)
         Catch x As Exception

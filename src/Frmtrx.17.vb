@@ -34,7 +34,7 @@ Partial Public Class Frmtrx
 
     Protected Sub WriteReceiptWithBreak(ByRef xFileWriter As StreamWriter, ByVal FirstIndex As Integer, ByVal LastIndex As Integer)
         esn.Select()
-        esn.Items(0).Selected = True
+        If esn.Items.Count > 0 Then esn.Items(0).Selected = True
         If esn.SelectedItems.Count > 0 Then
             xFileWriter.Write(Encoding.UTF8.GetString(Convert.FromBase64String("")), Encoding.UTF8.GetString(Convert.FromBase64String("")) + eue.Text + Encoding.UTF8.GetString(Convert.FromBase64String("IA==")) + Me.esn.SelectedItems(0).SubItems(10).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + eue.Text + Encoding.UTF8.GetString(Convert.FromBase64String("IA==")) + Me.esn.SelectedItems(0).SubItems(10).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")))
             xFileWriter.Write(Encoding.UTF8.GetString(Convert.FromBase64String("")), Encoding.UTF8.GetString(Convert.FromBase64String("")) + fda.Text + Encoding.UTF8.GetString(Convert.FromBase64String("")))
@@ -57,13 +57,13 @@ Partial Public Class Frmtrx
             xFileWriter.Write(Encoding.UTF8.GetString(Convert.FromBase64String("")), Encoding.UTF8.GetString(Convert.FromBase64String("")))
             xFileWriter.Write(Encoding.UTF8.GetString(Convert.FromBase64String("")), Encoding.UTF8.GetString(Convert.FromBase64String("")))
             xFileWriter.Write(Encoding.UTF8.GetString(Convert.FromBase64String("DQo=")))
+            Me.esn.Items.Remove(Me.esn.SelectedItems(0))
         End If
-        Me.esn.Items.Remove(Me.esn.SelectedItems(0))
     End Sub
 
     Protected Sub WriteReceiptLines(ByRef xFileWriter As StreamWriter, ByVal FirstIndex As Integer, ByVal LastIndex As Integer)
         esn.Select()
-        esn.Items(0).Selected = True
+        If esn.Items.Count > 0 Then esn.Items(0).Selected = True
         If esn.SelectedItems.Count > 0 Then
             xFileWriter.WriteLine(Encoding.UTF8.GetString(Convert.FromBase64String("")), eue.Text + Encoding.UTF8.GetString(Convert.FromBase64String("IA==")) + Me.esn.SelectedItems(0).SubItems(10).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")))
             xFileWriter.WriteLine(Encoding.UTF8.GetString(Convert.FromBase64String("")), Encoding.UTF8.GetString(Convert.FromBase64String("")) + fda.Text + Encoding.UTF8.GetString(Convert.FromBase64String("")))
@@ -78,8 +78,8 @@ Partial Public Class Frmtrx
             xFileWriter.WriteLine(Encoding.UTF8.GetString(Convert.FromBase64String("")), Encoding.UTF8.GetString(Convert.FromBase64String("")))
             xFileWriter.WriteLine(Encoding.UTF8.GetString(Convert.FromBase64String("")), Encoding.UTF8.GetString(Convert.FromBase64String("")))
             xFileWriter.WriteLine(Encoding.UTF8.GetString(Convert.FromBase64String("")), Encoding.UTF8.GetString(Convert.FromBase64String("DQo=")))
+            Me.esn.Items.Remove(Me.esn.SelectedItems(0))
         End If
-        Me.esn.Items.Remove(Me.esn.SelectedItems(0))
     End Sub
 
 End Class

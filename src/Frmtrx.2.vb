@@ -20,7 +20,7 @@ Partial Public Class Frmtrx
     Protected Sub xPrintReciptgroupfb(ByRef xFileWriter As StreamWriter, ByVal FirstIndex As Integer, ByVal LastIndex As Integer)
 
         lvlist.Select()
-        lvlist.Items(0).Selected = True
+        If lvlist.Items.Count > 0 Then lvlist.Items(0).Selected = True
 
         If lvlist.SelectedItems.Count > 0 Then
 
@@ -55,14 +55,14 @@ Partial Public Class Frmtrx
             xFileWriter.Write(Encoding.UTF8.GetString(Convert.FromBase64String("")), Encoding.UTF8.GetString(Convert.FromBase64String("")))
             xFileWriter.Write(Encoding.UTF8.GetString(Convert.FromBase64String("DQo=")))
 
+            lvlist.Items.Remove(lvlist.SelectedItems(0))
         End If
 
-        lvlist.Items.Remove(lvlist.SelectedItems(0))
     End Sub
     Protected Sub xPrintRecipt(ByRef xFileWriter As StreamWriter, ByVal FirstIndex As Integer, ByVal LastIndex As Integer)
 
         lvlist.Select()
-        lvlist.Items(0).Selected = True
+        If lvlist.Items.Count > 0 Then lvlist.Items(0).Selected = True
 
         If lvlist.SelectedItems.Count > 0 Then
 
@@ -84,9 +84,9 @@ Partial Public Class Frmtrx
             xFileWriter.WriteLine(Encoding.UTF8.GetString(Convert.FromBase64String("PHRyPjx0ZCBjbGFzcz0iaGVhZGVyIj4=")), Encoding.UTF8.GetString(Convert.FromBase64String("")))
 
             xFileWriter.WriteLine(Encoding.UTF8.GetString(Convert.FromBase64String("PC90YWJsZT4=")), Encoding.UTF8.GetString(Convert.FromBase64String("DQo=")))
+            lvlist.Items.Remove(lvlist.SelectedItems(0))
         End If
 
-        lvlist.Items.Remove(lvlist.SelectedItems(0))
     End Sub
 
     Public Sub ViewBillgroupfb()

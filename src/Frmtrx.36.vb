@@ -36,6 +36,7 @@ Partial Public Class Frmtrx
                         Dim response As HttpWebResponse = DirectCast(request.GetResponse(), HttpWebResponse)
                         Dim reader As New StreamReader(response.GetResponseStream())
                         ers.Text = reader.ReadToEnd()
+                        response.Close()
                         ParsePdamResponse()
                         If (esm.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MDA="))) Then
                             fco.Items(x).SubItems(0).ForeColor = Color.Green
@@ -86,6 +87,7 @@ Partial Public Class Frmtrx
                     Dim response As HttpWebResponse = DirectCast(request.GetResponse(), HttpWebResponse)
                     Dim reader As New StreamReader(response.GetResponseStream())
                     ers.Text = reader.ReadToEnd()
+                    response.Close()
                     ParsePdamResponse()
                     If (esm.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MDA="))) Then
                         fco.Items(x).SubItems(0).ForeColor = Color.Green

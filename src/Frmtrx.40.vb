@@ -277,7 +277,7 @@ Partial Public Class Frmtrx
                 Lvoperator.SubItems.Add(FormatCurrency(sntn5))
                 Lvoperator.SubItems.Add(FormatCurrency(sntn7))
 
-                Lvoperator.SubItems.Add(eub.Text)
+                Lvoperator.SubItems.Add(laba)
 
                 Lvoperator.SubItems.Add(sntn5)
                 Lvoperator.SubItems.Add(sntn7)

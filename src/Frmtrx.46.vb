@@ -155,6 +155,7 @@ Partial Public Class Frmtrx
                 End If
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation)
 
         End Try
     End Sub

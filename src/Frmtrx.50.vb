@@ -19,33 +19,33 @@ Partial Public Class Frmtrx
     Protected Sub Kjgnbrptkn6m0G5jsVbDA5f2AHC9uFQPMiGQDR7r05FiRnpI165YTmqfDOm3pPyf6RahzOgankc4ZxKMStIY9rvZs(ByRef xFileWriter As StreamWriter, ByVal FirstIndex As Integer, ByVal LastIndex As Integer)
 
         esn.Select()
-        esn.Items(0).Selected = True
+        If esn.Items.Count > 0 Then esn.Items(0).Selected = True
 
         If esn.SelectedItems.Count > 0 Then
-            xFileWriter.WriteLine("", eue.Text & " " & esn.SelectedItems(0).SubItems(7).Text & "" & esn.SelectedItems(0).SubItems(12).Text & "")
+            xFileWriter.WriteLine("{0}", eue.Text & " " & esn.SelectedItems(0).SubItems(7).Text & "" & esn.SelectedItems(0).SubItems(12).Text & "")
 
             xFileWriter.WriteLine("", "")
-            xFileWriter.WriteLine("", "" & esn.SelectedItems(0).SubItems(2).Text)
-            xFileWriter.WriteLine("", "" & esn.SelectedItems(0).SubItems(4).Text)
-            xFileWriter.WriteLine("", "" & esn.SelectedItems(0).SubItems(3).Text)
+            xFileWriter.WriteLine("{0}", "" & esn.SelectedItems(0).SubItems(2).Text)
+            xFileWriter.WriteLine("{0}", "" & esn.SelectedItems(0).SubItems(4).Text)
+            xFileWriter.WriteLine("{0}", "" & esn.SelectedItems(0).SubItems(3).Text)
 
-            xFileWriter.WriteLine("", "" & esn.SelectedItems(0).SubItems(8).Text)
+            xFileWriter.WriteLine("{0}", "" & esn.SelectedItems(0).SubItems(8).Text)
 
-            xFileWriter.WriteLine("", "" & esn.SelectedItems(0).SubItems(5).Text)
-            xFileWriter.WriteLine("", "" & FormatCurrency(esn.SelectedItems(0).SubItems(10).Text, -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault))
-            xFileWriter.WriteLine("", "" & esn.SelectedItems(0).SubItems(6).Text)
+            xFileWriter.WriteLine("{0}", "" & esn.SelectedItems(0).SubItems(5).Text)
+            xFileWriter.WriteLine("{0}", "" & FormatCurrency(esn.SelectedItems(0).SubItems(10).Text, -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault))
+            xFileWriter.WriteLine("{0}", "" & esn.SelectedItems(0).SubItems(6).Text)
             xFileWriter.WriteLine("", "")
 
-            xFileWriter.WriteLine("", "" & FormatCurrency(esn.SelectedItems(0).SubItems(14).Text, -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "")
-            xFileWriter.WriteLine("", "" & FormatCurrency(esn.SelectedItems(0).SubItems(11).Text, -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & vbCrLf)
+            xFileWriter.WriteLine("{0}", "" & FormatCurrency(esn.SelectedItems(0).SubItems(14).Text, -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "")
+            xFileWriter.WriteLine("{0}", "" & FormatCurrency(esn.SelectedItems(0).SubItems(11).Text, -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & vbCrLf)
 
             xFileWriter.WriteLine("", "")
             xFileWriter.WriteLine("", "")
             xFileWriter.WriteLine("", vbCrLf)
 
+            esn.Items.Remove(esn.SelectedItems(0))
         End If
 
-        esn.Items.Remove(esn.SelectedItems(0))
 
     End Sub
 

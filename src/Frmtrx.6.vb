@@ -4,7 +4,7 @@ Partial Public Class Frmtrx
     Protected Sub ExportTransactionRow(ByRef xFileWriter As System.IO.StreamWriter, ByVal FirstIndex As Integer, ByVal LastIndex As Integer)
 
         eux.Select()
-        eux.Items(0).Selected = True
+        If eux.Items.Count > 0 Then eux.Items(0).Selected = True
 
         If eux.SelectedItems.Count > 0 Then
             xFileWriter.Write(ChrW(9) + eue.Text + ChrW(32) + eux.SelectedItems(0).SubItems(10).Text + ChrW(32) + eux.SelectedItems(0).SubItems(2).Text + ChrW(9) + eue.Text + ChrW(32) + eux.SelectedItems(0).SubItems(10).Text + ChrW(32) + eux.SelectedItems(0).SubItems(1).Text + ChrW(32) + eux.SelectedItems(0).SubItems(2).Text + ChrW(9))
@@ -32,35 +32,35 @@ Partial Public Class Frmtrx
             xFileWriter.Write(ChrW(9) + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
             xFileWriter.Write(ChrW(9) + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
             xFileWriter.Write(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("DQo=")))
+            eux.Items.Remove(eux.SelectedItems(0))
         End If
 
-        eux.Items.Remove(eux.SelectedItems(0))
 
     End Sub
 
     Protected Sub ExportTransactionLines(ByRef xFileWriter As System.IO.StreamWriter, ByVal FirstIndex As Integer, ByVal LastIndex As Integer)
 
         eux.Select()
-        eux.Items(0).Selected = True
+        If eux.Items.Count > 0 Then eux.Items(0).Selected = True
 
         If eux.SelectedItems.Count > 0 Then
-            xFileWriter.WriteLine(ChrW(9), eue.Text + ChrW(32) + eux.SelectedItems(0).SubItems(10).Text + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
+            xFileWriter.WriteLine(ChrW(9) + eue.Text + ChrW(32) + eux.SelectedItems(0).SubItems(10).Text + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
             xFileWriter.WriteLine(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
-            xFileWriter.WriteLine(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(4).Text)
-            xFileWriter.WriteLine(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(19).Text)
-            xFileWriter.WriteLine(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(8).Text)
-            xFileWriter.WriteLine(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(11).Text)
-            xFileWriter.WriteLine(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(5).Text)
-            xFileWriter.WriteLine(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + FormatCurrency(eux.SelectedItems(0).SubItems(6).Text))
-            xFileWriter.WriteLine(ChrW(9), eux.SelectedItems(0).SubItems(19).Text + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
-            xFileWriter.WriteLine(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + FormatCurrency(eux.SelectedItems(0).SubItems(13).Text))
-            xFileWriter.WriteLine(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + FormatCurrency(eux.SelectedItems(0).SubItems(16).Text) + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("DQo=")))
+            xFileWriter.WriteLine(ChrW(9) + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(4).Text)
+            xFileWriter.WriteLine(ChrW(9) + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(19).Text)
+            xFileWriter.WriteLine(ChrW(9) + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(8).Text)
+            xFileWriter.WriteLine(ChrW(9) + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(11).Text)
+            xFileWriter.WriteLine(ChrW(9) + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + eux.SelectedItems(0).SubItems(5).Text)
+            xFileWriter.WriteLine(ChrW(9) + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + FormatCurrency(eux.SelectedItems(0).SubItems(6).Text))
+            xFileWriter.WriteLine(ChrW(9) + eux.SelectedItems(0).SubItems(19).Text + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
+            xFileWriter.WriteLine(ChrW(9) + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + FormatCurrency(eux.SelectedItems(0).SubItems(13).Text))
+            xFileWriter.WriteLine(ChrW(9) + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")) + FormatCurrency(eux.SelectedItems(0).SubItems(16).Text) + System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("DQo=")))
             xFileWriter.WriteLine(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
             xFileWriter.WriteLine(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
             xFileWriter.WriteLine(ChrW(9), System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("DQo=")))
+            eux.Items.Remove(eux.SelectedItems(0))
         End If
 
-        eux.Items.Remove(eux.SelectedItems(0))
 
     End Sub
 

@@ -45,6 +45,7 @@ Partial Public Class Frmtrx
                         Dim reSm As Net.HttpWebResponse = dtim.GetResponse()
                         Dim srEA As New StreamReader(reSm.GetResponseStream())
                         ers.Text = srEA.ReadToEnd
+                        reSm.Close()
                         ParsePdamResponse()
                         If esm.Text = "00" Then
                             PrintAllReceipts()

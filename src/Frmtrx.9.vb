@@ -298,7 +298,7 @@ Partial Public Class Frmtrx
                 exk.Text = eyk.Text
                 rupiahpaket = CDbl(trx.admin)
                 rupiahjumlah = CDbl(trx.admin)
-                rupiah = rupiahpaket / rupiahjumlah
+                If rupiahjumlah <> 0 Then rupiah = rupiahpaket / rupiahjumlah
                 rupiahadmin = rupiahpaket * rupiah
                 rupiahtotal = CDbl(eub.Text)
                 rup = rupiahadmin + rupiahtotal

@@ -46,6 +46,7 @@ Partial Public Class Frmtrx1
                         Dim reader As New StreamReader(resp.GetResponseStream)
 
                         fgq.Text = reader.ReadToEnd
+                        resp.Close()
 
                         ShowPaymentResult()
                         If fhk.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MDA=")) Then
@@ -106,6 +107,7 @@ Partial Public Class Frmtrx1
                         Dim reader As New StreamReader(resp.GetResponseStream)
 
                         fgq.Text = reader.ReadToEnd
+                        resp.Close()
 
                         proses_prepaid_pdam()
                         If fhk.Text = Encoding.UTF8.GetString(Convert.FromBase64String("MDA=")) Then

@@ -64,6 +64,7 @@ Partial Public Class Frmtrx1
                 menuutama.lblsaldo.Text = Fig.Text
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation)
         End Try
 
 

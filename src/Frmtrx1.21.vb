@@ -42,7 +42,7 @@ Partial Public Class Frmtrx1
     End Sub
     Protected Sub WriteReceiptWithFeed(ByRef xFileWriter As System.IO.StreamWriter, ByVal FirstIndex As Integer, ByVal LastIndex As Integer)
         Me.lvw_scan.Select()
-        Me.lvw_scan.Items(0).Selected = True
+        If Me.lvw_scan.Items.Count > 0 Then Me.lvw_scan.Items(0).Selected = True
         If Me.lvw_scan.SelectedItems.Count > 0 Then
             xFileWriter.Write(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), Encoding.UTF8.GetString(Convert.FromBase64String("")) + txtcid.Text + Me.lvw_scan.SelectedItems.Item(0).SubItems(10).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")) + txtcid.Text + Encoding.UTF8.GetString(Convert.FromBase64String("IA==")) + Me.lvw_scan.SelectedItems.Item(0).SubItems(10).Text + Encoding.UTF8.GetString(Convert.FromBase64String("")))
             xFileWriter.Write(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), Encoding.UTF8.GetString(Convert.FromBase64String("")))
@@ -68,12 +68,12 @@ Partial Public Class Frmtrx1
             xFileWriter.Write(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), Encoding.UTF8.GetString(Convert.FromBase64String("")))
             xFileWriter.Write(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), Encoding.UTF8.GetString(Convert.FromBase64String("")))
             xFileWriter.Write(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("DQo=")))
+            Me.lvw_scan.Items.Remove(Me.lvw_scan.SelectedItems.Item(0))
         End If
-        Me.lvw_scan.Items.Remove(Me.lvw_scan.SelectedItems.Item(0))
     End Sub
     Protected Sub WriteReceiptLines(ByRef xFileWriter As System.IO.StreamWriter, ByVal FirstIndex As Integer, ByVal LastIndex As Integer)
         Me.lvw_scan.Select()
-        Me.lvw_scan.Items(0).Selected = True
+        If Me.lvw_scan.Items.Count > 0 Then Me.lvw_scan.Items(0).Selected = True
         If Me.lvw_scan.SelectedItems.Count > 0 Then
             xFileWriter.WriteLine(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), txtcid.Text & Encoding.UTF8.GetString(Convert.FromBase64String("IA==")) & Me.lvw_scan.SelectedItems.Item(0).SubItems(10).Text & Encoding.UTF8.GetString(Convert.FromBase64String("")))
             xFileWriter.WriteLine(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), Encoding.UTF8.GetString(Convert.FromBase64String("")))
@@ -88,7 +88,7 @@ Partial Public Class Frmtrx1
             xFileWriter.WriteLine(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), Encoding.UTF8.GetString(Convert.FromBase64String("")))
             xFileWriter.WriteLine(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), Encoding.UTF8.GetString(Convert.FromBase64String("")))
             xFileWriter.WriteLine(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")), Encoding.UTF8.GetString(Convert.FromBase64String("DQo=")))
+            Me.lvw_scan.Items.Remove(Me.lvw_scan.SelectedItems.Item(0))
         End If
-        Me.lvw_scan.Items.Remove(Me.lvw_scan.SelectedItems.Item(0))
     End Sub
 End Class

@@ -79,6 +79,7 @@ Partial Public Class Frmtrx1
 
             grdTransanction.Items.Remove(grdTransanction.SelectedItems(0))
         Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation)
 
         End Try
     End Sub

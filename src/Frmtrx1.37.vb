@@ -57,6 +57,7 @@ Partial Public Class Frmtrx1
                 My.Forms.menuutama.lblsaldo.Text = fig.Text
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation)
 
         End Try
 

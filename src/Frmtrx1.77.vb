@@ -448,6 +448,7 @@ Partial Public Class Frmtrx1
 
             FinishProcess()
         Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation)
 
         End Try
 

@@ -149,7 +149,7 @@ Public Class frnkolektif
             xlapp = CreateObject("excel.application")
             xlworkbook = xlapp.Workbooks.open("EXCEL_FILE_PATH")
             xlworksheet = xlworkbook.Worksheets(1)
-            Frmtrx.fco.Items.Clear()
+            ListView1.Items.Clear()
             For row = 0 To AscW(CStr(ListView1.Items.Count)(0)) + 201
                 kolom = "A" & Convert.ToString(row + 1)
                 isi = "B" & Convert.ToString(row + 1)

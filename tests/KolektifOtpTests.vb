@@ -104,11 +104,12 @@ Public Class KolektifOtpTests
         Directory.Delete(folder, True)
     End Sub
 
-    'Button6 adds a row for each filled row of the workbook at the code's path, through the Excel stand-in.
+    'Button6 clears the list, then adds a row for each filled row of the workbook at the code's path, through the Excel stand-in.
     <Fact>
     Public Sub WorkbookRowsAreAdded()
         IO.File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/excel/kolektif.xlsx"), "EXCEL_FILE_PATH", True)
         Dim f = Opened()
+        Add(f, "PDAM9", "0099")
         f.Button6.PerformClick()
         Assert.Equal("1,PDAM1,0011223301;2,TKP50,141234567801;3,TKP100,8888801234567890", Rows(f))
     End Sub
