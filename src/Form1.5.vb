@@ -116,12 +116,13 @@ Partial Public Class Form1
             y += lineHeight * 1
 
         Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation)
         End Try
     End Sub
 
     Private Sub PrintTransactionReceipt(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles doc.PrintPage
         Try
-            Dim resi As Double = CDbl(dzq.Text)
+            Dim resi As Double = Val(dzq.Text)
             Dim printFont As New Font("Arial", 9) ' Mengurangi ukuran font menjadi 9
             Dim lineHeight As Single = nw.GetHeight(e.Graphics)
             Dim x As Single = e.MarginBounds.Left

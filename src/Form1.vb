@@ -164,7 +164,7 @@ Partial Public Class Form1
             ReadResponseStatus()
 
             If dyv.Text = "ON" Then
-                If Val(Format(txtsaldomate1.Text, "#,##0")) > Val(Format(My.Forms.menuutama.Label5.Text, "#,##0")) Then
+                If Val(txtsaldomate1.Text) > Val(My.Forms.menuutama.Label5.Text) Then
                     ekg.Visible = False
                     ekt.Visible = False
                     dxz.Enabled = True

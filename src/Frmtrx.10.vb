@@ -55,6 +55,7 @@ Partial Public Class Frmtrx
                 menuutama.lblsaldo.Text = ttx.Text
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation)
 
         End Try
     End Sub

@@ -74,6 +74,7 @@ Partial Public Class Frmtrx
                 My.Forms.menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation)
         End Try
     End Sub
 

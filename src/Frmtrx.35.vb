@@ -79,6 +79,7 @@ Partial Public Class Frmtrx
 
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation)
         End Try
     End Sub
 

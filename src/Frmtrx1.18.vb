@@ -177,6 +177,7 @@ Partial Public Class Frmtrx1
             lstprevhis.Items.Remove(lstprevhis.SelectedItems(0))
 
         Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation)
         End Try
     End Sub
 #End If

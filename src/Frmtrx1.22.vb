@@ -220,6 +220,7 @@ Partial Public Class Frmtrx1
             My.dui.menuutama.lblsaldo.Text = fig.Text
         End If
         Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation)
         End Try
     End Sub
 End Class

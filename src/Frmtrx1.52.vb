@@ -162,7 +162,7 @@ Partial Public Class Frmtrx1
             total = hargaTotal + sisa
             lvi.SubItems.Add(FormatCurrency(hargaTotal))
             lvi.SubItems.Add(FormatCurrency(total))
-            lvi.SubItems.Add(fiz.Text)
+            lvi.SubItems.Add(sisa)
             lvi.SubItems.Add(hargaTotal)
             lvi.SubItems.Add(total)
             fjd.Text = total

@@ -59,7 +59,7 @@ Partial Public Class Frmtrx1
     Protected Sub cfr(ByRef xFileWriter As IO.StreamWriter, ByVal FirstIndex As Integer, ByVal LastIndex As Integer)
 
         fjv.Select()
-        fjv.Items(0).Selected = True 'first item
+        If fjv.Items.Count > 0 Then fjv.Items(0).Selected = True 'first item
 
         If fjv.SelectedItems.Count > 0 Then
             xFileWriter.WriteLine(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")),
@@ -107,15 +107,15 @@ Partial Public Class Frmtrx1
                 System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
             xFileWriter.Write(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("DQo=")))
 
+            fjv.Items.Remove(fjv.SelectedItems(0))
         End If
 
-        fjv.Items.Remove(fjv.SelectedItems(0))
     End Sub
 
     Protected Sub journal32(ByRef xFileWriter As IO.StreamWriter, ByVal FirstIndex As Integer, ByVal LastIndex As Integer)
 
         fjv.Select()
-        fjv.Items(0).Selected = True 'first item
+        If fjv.Items.Count > 0 Then fjv.Items(0).Selected = True 'first item
 
         If fjv.SelectedItems.Count > 0 Then
 
@@ -183,8 +183,8 @@ Partial Public Class Frmtrx1
             xFileWriter.Write(System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")),
                 System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String("")))
 
+            fjv.Items.Remove(fjv.SelectedItems(0))
         End If
 
-        fjv.Items.Remove(fjv.SelectedItems(0))
     End Sub
 End Class

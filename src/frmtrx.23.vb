@@ -57,6 +57,7 @@ Partial Public Class Frmtrx
                 menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation)
         End Try
     End Sub
 

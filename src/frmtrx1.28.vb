@@ -211,7 +211,7 @@ Partial Public Class Frmtrx1
 
             End If
 
-            lvhistory.Items.Remove(lvhistory.SelectedItems(0))
+            If Not CType(sender, System.Drawing.Printing.PrintDocument).PrintController.IsPreview Then lvhistory.Items.Remove(lvhistory.SelectedItems(0))
 
 
         Catch ex As Exception
@@ -278,7 +278,7 @@ Partial Public Class Frmtrx1
 
             End If
 
-            lvlastmsg.Items.Remove(lvlastmsg.SelectedItems(0))
+            If Not CType(sender, System.Drawing.Printing.PrintDocument).PrintController.IsPreview Then lvlastmsg.Items.Remove(lvlastmsg.SelectedItems(0))
 
         Catch ex As Exception
 

@@ -62,6 +62,7 @@ Partial Public Class Frmtrx1
             My.dui.menuutama.lblsaldo.Text = fig.Text
 
         Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation)
 
         End Try
 

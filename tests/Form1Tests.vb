@@ -76,6 +76,11 @@ Public Class Form1Tests
         f.doc.Print()
         Dim page As New Drawing.Bitmap(preview.GetPreviewPageInfo().Single().Image)
         Assert.Contains(Enumerable.Range(0, 150), Function(y) Enumerable.Range(0, page.Width).Any(Function(x) page.GetPixel(x, y).R < 128))
+        'A receipt number that is no number (empty: a bill without token) still gets its page drawn.
+        f.dzq.Text = ""
+        f.doc.Print()
+        page = New Drawing.Bitmap(preview.GetPreviewPageInfo().Single().Image)
+        Assert.Contains(Enumerable.Range(0, 150), Function(y) Enumerable.Range(0, page.Width).Any(Function(x) page.GetPixel(x, y).R < 128))
         Menu.Close()
     End Sub
 
