@@ -182,10 +182,14 @@ Partial Public Class Form1
                     ekg.Visible = False
                     ekt.Visible = False
                     dxz.Enabled = True
+                    PostDataInquiryvsiprepaid()
+                    If edk.Text <> "00" Then
+                        MsgBox(edm.Text, MsgBoxStyle.Critical)
+                        Return
+                    End If
                     MsgBox("Pembayaran Mate Berhasil", MsgBoxStyle.Information)
                     ReadResponseStatus()
                     tacFG2AdOpd28iEAf2TT7NWJHpMEQC0tMDB99WvLz4mT3mlUbaGtqH3fO3xRQvWMZjP4g41T7IUD1DfUEs2fv6DF9() ' REPORT DEPOSIT
-                    PostDataInquiryvsiprepaid()
                     cetakotomatis() ' print ALL
                     WritePaymentLog() ' report pln
 

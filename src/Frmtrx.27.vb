@@ -113,6 +113,7 @@ Partial Public Class Frmtrx
                 My.Forms.menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation)
         End Try
     End Sub
 
@@ -152,6 +153,7 @@ Partial Public Class Frmtrx
                 My.Forms.menuutama.lblsaldo.Text = eti.Text
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation)
         End Try
     End Sub
 

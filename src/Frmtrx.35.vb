@@ -117,6 +117,7 @@ Partial Public Class Frmtrx
                 My.Forms.menuutama.balanceLabel.Text = balanceTextBox.Text
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation)
         End Try
     End Sub
 

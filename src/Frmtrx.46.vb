@@ -92,7 +92,7 @@ Partial Public Class Frmtrx
                     item.SubItems.Add(jsonData.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))))
                     eud.Text = jsonData.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("")))
                     eyv.Text = jsonData.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String("")))
-                    item.SubItems.Add(eud.Text + Encoding.UTF8.GetString(Convert.FromBase64String("LA==")) + eyv.Text + Encoding.UTF8.GetString(Convert.FromBase64String("LA==")) + eyu.Text + Encoding.UTF8.GetString(Convert.FromBase64String("LA==")) + eyt.Text)
+                    item.SubItems.Add(eud.Text + Encoding.UTF8.GetString(Convert.FromBase64String("LA==")) + eyv.Text)
                     esc.Text = jsonData.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))) 'UNTUNG
                     item.SubItems.Add(esc.Text)
                     item.SubItems.Add(jsonData.SelectToken(Encoding.UTF8.GetString(Convert.FromBase64String(""))))

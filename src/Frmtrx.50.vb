@@ -119,28 +119,28 @@ Partial Public Class Frmtrx
 
     Protected Sub tgXxWL8AK6SlibAwyuyU59gbeKHfW2u75l4fhpz9J5eeYjlmOt0AuL8UAlTMDtdhclQxHVPJvYKAuBNuYU02CtcTM(ByRef xFileWriter As StreamWriter, ByVal FirstIndex As Integer, ByVal LastIndex As Integer)
         esn.Select()
-        esn.Items(0).Selected = True
+        If esn.Items.Count > 0 Then esn.Items(0).Selected = True
 
         If esn.SelectedItems.Count > 0 Then
-            xFileWriter.WriteLine("", "" & eue.Text & " " & esn.SelectedItems(0).SubItems(7).Text & "" & esn.SelectedItems(0).SubItems(12).Text & "")
+            xFileWriter.WriteLine("{0}", "" & eue.Text & " " & esn.SelectedItems(0).SubItems(7).Text & "" & esn.SelectedItems(0).SubItems(12).Text & "")
             xFileWriter.WriteLine("", "")
-            xFileWriter.Write("", "" & esn.SelectedItems(0).SubItems(2).Text)
-            xFileWriter.Write("", "" & exw.Text & vbCrLf)
-            xFileWriter.Write("", "" & esn.SelectedItems(0).SubItems(3).Text)
-            xFileWriter.Write("", "" & esn.SelectedItems(0).SubItems(8).Text & vbCrLf)
-            xFileWriter.Write("", "" & esn.SelectedItems(0).SubItems(5).Text)
-            xFileWriter.Write("", "" & FormatCurrency(esn.SelectedItems(0).SubItems(10).Text, -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & vbCrLf)
-            xFileWriter.Write("", "" & esn.SelectedItems(0).SubItems(6).Text & vbCrLf)
+            xFileWriter.Write("{0}", "" & esn.SelectedItems(0).SubItems(2).Text)
+            xFileWriter.Write("{0}", "" & exw.Text & vbCrLf)
+            xFileWriter.Write("{0}", "" & esn.SelectedItems(0).SubItems(3).Text)
+            xFileWriter.Write("{0}", "" & esn.SelectedItems(0).SubItems(8).Text & vbCrLf)
+            xFileWriter.Write("{0}", "" & esn.SelectedItems(0).SubItems(5).Text)
+            xFileWriter.Write("{0}", "" & FormatCurrency(esn.SelectedItems(0).SubItems(10).Text, -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & vbCrLf)
+            xFileWriter.Write("{0}", "" & esn.SelectedItems(0).SubItems(6).Text & vbCrLf)
             xFileWriter.Write("", "")
-            xFileWriter.Write("", "" & FormatCurrency(esn.SelectedItems(0).SubItems(14).Text, -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "")
-            xFileWriter.Write("", "" & FormatCurrency(esn.SelectedItems(0).SubItems(11).Text, -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "")
+            xFileWriter.Write("{0}", "" & FormatCurrency(esn.SelectedItems(0).SubItems(14).Text, -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "")
+            xFileWriter.Write("{0}", "" & FormatCurrency(esn.SelectedItems(0).SubItems(11).Text, -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "")
 
             xFileWriter.Write("", "")
             xFileWriter.Write("", "")
 
+            esn.Items.Remove(esn.SelectedItems(0))
         End If
 
-        esn.Items.Remove(esn.SelectedItems(0))
 
 
     End Sub
@@ -148,30 +148,30 @@ Partial Public Class Frmtrx
     Protected Sub Kfv5n5QswCd3ofteQF5A8Zy8Znj2KfiJwkwgUeHtuHxza0ae7oloGSdlgWGAmnhRU37DiNUcxcF01zyyMEvWttCdH(ByRef xFileWriter As StreamWriter, ByVal FirstIndex As Integer, ByVal LastIndex As Integer)
 
         esn.Select()
-        esn.Items(0).Selected = True
+        If esn.Items.Count > 0 Then esn.Items(0).Selected = True
 
         If esn.SelectedItems.Count > 0 Then
-            xFileWriter.WriteLine("", "" & eue.Text & " " & esn.SelectedItems(0).SubItems(7).Text & "" & esn.SelectedItems(0).SubItems(12).Text & "")
+            xFileWriter.WriteLine("{0}", "" & eue.Text & " " & esn.SelectedItems(0).SubItems(7).Text & "" & esn.SelectedItems(0).SubItems(12).Text & "")
 
             xFileWriter.WriteLine("", "")
-            xFileWriter.Write("", "" & esn.SelectedItems(0).SubItems(2).Text)
-            xFileWriter.Write("", "" & exw.Text & vbCrLf)
-            xFileWriter.Write("", "" & esn.SelectedItems(0).SubItems(3).Text)
-            xFileWriter.Write("", "" & esn.SelectedItems(0).SubItems(8).Text & vbCrLf)
-            xFileWriter.Write("", "" & esn.SelectedItems(0).SubItems(5).Text)
+            xFileWriter.Write("{0}", "" & esn.SelectedItems(0).SubItems(2).Text)
+            xFileWriter.Write("{0}", "" & exw.Text & vbCrLf)
+            xFileWriter.Write("{0}", "" & esn.SelectedItems(0).SubItems(3).Text)
+            xFileWriter.Write("{0}", "" & esn.SelectedItems(0).SubItems(8).Text & vbCrLf)
+            xFileWriter.Write("{0}", "" & esn.SelectedItems(0).SubItems(5).Text)
 
-            xFileWriter.Write("", "" & FormatCurrency(esn.SelectedItems(0).SubItems(10).Text, -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & vbCrLf)
-            xFileWriter.Write("", "" & esn.SelectedItems(0).SubItems(6).Text & vbCrLf)
+            xFileWriter.Write("{0}", "" & FormatCurrency(esn.SelectedItems(0).SubItems(10).Text, -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & vbCrLf)
+            xFileWriter.Write("{0}", "" & esn.SelectedItems(0).SubItems(6).Text & vbCrLf)
             xFileWriter.Write("", "")
-            xFileWriter.Write("", "" & FormatCurrency(esn.SelectedItems(0).SubItems(14).Text, -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "")
-            xFileWriter.Write("", "" & FormatCurrency(esn.SelectedItems(0).SubItems(11).Text, -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "")
+            xFileWriter.Write("{0}", "" & FormatCurrency(esn.SelectedItems(0).SubItems(14).Text, -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "")
+            xFileWriter.Write("{0}", "" & FormatCurrency(esn.SelectedItems(0).SubItems(11).Text, -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "")
 
             xFileWriter.Write("", "")
             xFileWriter.Write("", "")
             xFileWriter.Write(vbCrLf)
+            esn.Items.Remove(esn.SelectedItems(0))
         End If
 
-        esn.Items.Remove(esn.SelectedItems(0))
 
     End Sub
 
@@ -183,35 +183,35 @@ Partial Public Class Frmtrx
     Protected Sub Lzx7HGG0gfGt6vT4Ir3MMThYInhsVX00tw7NWEq5zAlTrEfIbslC90urR8ZTZNESOfAaYFHDBxNM7X6DH9R3cXr2B(ByRef xFileWriter As StreamWriter, ByVal FirstIndex As Integer, ByVal LastIndex As Integer)
 
         esn.Select()
-        esn.Items(0).Selected = True
+        If esn.Items.Count > 0 Then esn.Items(0).Selected = True
 
         If esn.SelectedItems.Count > 0 Then
 
-            xFileWriter.WriteLine("", eue.Text & " " & esn.SelectedItems(0).SubItems(7).Text & "" & esn.SelectedItems(0).SubItems(12).Text & "")
+            xFileWriter.WriteLine("{0}", eue.Text & " " & esn.SelectedItems(0).SubItems(7).Text & "" & esn.SelectedItems(0).SubItems(12).Text & "")
 
             xFileWriter.WriteLine("", "")
-            xFileWriter.WriteLine("", "" & esn.SelectedItems(0).SubItems(2).Text)
-            xFileWriter.WriteLine("", "" & esn.SelectedItems(0).SubItems(4).Text)
-            xFileWriter.WriteLine("", "" & esn.SelectedItems(0).SubItems(3).Text)
+            xFileWriter.WriteLine("{0}", "" & esn.SelectedItems(0).SubItems(2).Text)
+            xFileWriter.WriteLine("{0}", "" & esn.SelectedItems(0).SubItems(4).Text)
+            xFileWriter.WriteLine("{0}", "" & esn.SelectedItems(0).SubItems(3).Text)
 
-            xFileWriter.WriteLine("", "" & esn.SelectedItems(0).SubItems(8).Text)
+            xFileWriter.WriteLine("{0}", "" & esn.SelectedItems(0).SubItems(8).Text)
 
-            xFileWriter.WriteLine("", "" & esn.SelectedItems(0).SubItems(5).Text)
-            xFileWriter.WriteLine("", "" & FormatCurrency(esn.SelectedItems(0).SubItems(10).Text, -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault))
-            xFileWriter.WriteLine("", "" & esn.SelectedItems(0).SubItems(6).Text)
+            xFileWriter.WriteLine("{0}", "" & esn.SelectedItems(0).SubItems(5).Text)
+            xFileWriter.WriteLine("{0}", "" & FormatCurrency(esn.SelectedItems(0).SubItems(10).Text, -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault))
+            xFileWriter.WriteLine("{0}", "" & esn.SelectedItems(0).SubItems(6).Text)
             xFileWriter.WriteLine("", "")
 
-            xFileWriter.WriteLine("", "" & FormatCurrency(esn.SelectedItems(0).SubItems(14).Text, -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "")
-            xFileWriter.WriteLine("", "" & FormatCurrency(esn.SelectedItems(0).SubItems(11).Text, -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault))
+            xFileWriter.WriteLine("{0}", "" & FormatCurrency(esn.SelectedItems(0).SubItems(14).Text, -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "")
+            xFileWriter.WriteLine("{0}", "" & FormatCurrency(esn.SelectedItems(0).SubItems(11).Text, -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault))
 
             xFileWriter.WriteLine("", "")
             xFileWriter.WriteLine("", "")
             xFileWriter.WriteLine("", "")
             xFileWriter.WriteLine("", vbCrLf)
 
+            esn.Items.Remove(esn.SelectedItems(0))
         End If
 
-        esn.Items.Remove(esn.SelectedItems(0))
 
     End Sub
 

@@ -60,7 +60,7 @@ Partial Public Class Frmtrx1
 
 
         Catch exc As Exception
-
+            MsgBox(exc.Message, vbExclamation)
         End Try
     End Sub
 

@@ -226,6 +226,7 @@ Partial Public Class Frmtrx1
             fjv.Items.Remove(fjv.SelectedItems(0))
 
         Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation)
         End Try
     End Sub
 

@@ -90,7 +90,7 @@ Partial Public Class Frmtrx1
 
             kecilharga = fmi.Text
             besarharga = 1
-            pembagi = kecilharga / besarharga
+            pembagi = seriese.jumlah
             admin = fni.Text * pembagi
 
             nominal = fiz.Text
@@ -202,7 +202,7 @@ Partial Public Class Frmtrx1
                 Dim kecilharga, besarharga, pembagi As Double
                 kecilharga = fmi.Text
                 besarharga = 1
-                pembagi = kecilharga / besarharga
+                pembagi = seriese.jumlah
             admin = fni.Text * pembagi
             nominal = fiz.Text
             totaladmin = admin + nominal

@@ -101,6 +101,7 @@ Partial Public Class Frmtrx1
 
 
                     fgq.Text = XmlDoc1__OBJ
+                    fgq.Text = tctrantp.DecryptData(fgq.Text)
                     Return
                 End If
 

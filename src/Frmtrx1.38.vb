@@ -224,7 +224,7 @@ Partial Public Class Frmtrx1
 
                 printername = PrinterSettings.PrinterName
 
-                cetakmakeup(CheckBox1.Checked)
+                cetakkedaimakan(CheckBox1.Checked)
 
                 qty_foc.Text = "1"
             End If

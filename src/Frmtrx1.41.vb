@@ -199,7 +199,7 @@ Partial Public Class Frmtrx1
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, vbExclamation)
         End Try
     End Sub
 

@@ -147,6 +147,7 @@ Partial Public Class Frmtrx1
 
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation)
         End Try
     End Sub
 #If False Then

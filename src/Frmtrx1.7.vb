@@ -12,7 +12,7 @@ Partial Public Class Frmtrx1
 
     Protected Sub PrintReceiptLines(ByRef xFileWriter As System.IO.StreamWriter, ByVal FirstIndex As Integer, ByVal LastIndex As Integer)
         fhl.Select()
-        fhl.Items(0).Selected = True
+        If fhl.Items.Count > 0 Then fhl.Items(0).Selected = True
         If fhl.SelectedItems.Count > 0 Then
             xFileWriter.WriteLine("PRINT", "PRINT" & fjc.Text & " " & fhl.SelectedItems(0).SubItems(10).Text & "			")
             xFileWriter.WriteLine("PRINT", "PRINT" & fsd.Text & "			")
@@ -30,13 +30,13 @@ Partial Public Class Frmtrx1
             xFileWriter.Write("PRINT", vbCrLf)
             xFileWriter.Write("PRINT", "PRINT" & "")
             xFileWriter.Write("PRINT", "PRINT" & "")
+            fhl.Items.Remove(fhl.SelectedItems(0))
         End If
-        fhl.Items.Remove(fhl.SelectedItems(0))
     End Sub
 
     Protected Sub PrintReceiptLinesWithFeed(ByRef xFileWriter As System.IO.StreamWriter, ByVal FirstIndex As Integer, ByVal LastIndex As Integer)
         fhl.Select()
-        fhl.Items(0).Selected = True
+        If fhl.Items.Count > 0 Then fhl.Items(0).Selected = True
         If fhl.SelectedItems.Count > 0 Then
             xFileWriter.WriteLine("PRINT", "PRINT" & fjc.Text & " " & fhl.SelectedItems(0).SubItems(10).Text & "			")
             xFileWriter.WriteLine("PRINT", "PRINT" & fsd.Text & "			")
@@ -55,13 +55,13 @@ Partial Public Class Frmtrx1
             xFileWriter.Write("PRINT", "PRINT" & "")
             xFileWriter.Write("PRINT", "PRINT" & "")
             xFileWriter.Write(vbCrLf)
+            fhl.Items.Remove(fhl.SelectedItems(0))
         End If
-        fhl.Items.Remove(fhl.SelectedItems(0))
     End Sub
 
     Protected Sub cat(ByRef xFileWriter As System.IO.StreamWriter, ByVal FirstIndex As Integer, ByVal LastIndex As Integer)
         fhl.Select()
-        fhl.Items(0).Selected = True
+        If fhl.Items.Count > 0 Then fhl.Items(0).Selected = True
         If fhl.SelectedItems.Count > 0 Then
             xFileWriter.Write("PRINT", "PRINT" & fjc.Text & " " & fhl.SelectedItems(0).SubItems(10).Text & "			" & fjc.Text & " " & fhl.SelectedItems(0).SubItems(10).Text & "			")
             xFileWriter.Write("PRINT", fsd.Text & "			" & fsd.Text & "			")
@@ -88,8 +88,8 @@ Partial Public Class Frmtrx1
             xFileWriter.Write("PRINT", "PRINT" & "")
             xFileWriter.Write("PRINT", "PRINT" & "")
             xFileWriter.Write(vbCrLf)
+            fhl.Items.Remove(fhl.SelectedItems(0))
         End If
-        fhl.Items.Remove(fhl.SelectedItems(0))
     End Sub
 
 End Class

@@ -149,6 +149,8 @@ Partial Public Class Frmtrx
             Dim pembulatan As Double
             Dim hargaTotalPLN As Double
 
+            esm.Text = ""
+            esf.Text = ""
             Dim getFromServer As Newtonsoft.Json.Linq.JObject = Newtonsoft.Json.Linq.JObject.Parse(ers.Text)
             Dim pdam As JSON_pdam = Newtonsoft.Json.JsonConvert.DeserializeObject(Of JSON_pdam)(ers.Text)
             Dim isi_pdam As New ListViewItem

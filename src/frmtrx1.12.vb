@@ -112,7 +112,7 @@ Partial Public Class Frmtrx1
                 menuutama.lblsaldo.Text = fig.Text
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, vbExclamation)
         End Try
     End Sub
     Public Sub tsel6()

@@ -40,6 +40,7 @@ Partial Public Class Frmtrx1
                     Dim res As HttpWebResponse = DirectCast(req.GetResponse(), HttpWebResponse)
                     Dim tr As New StreamReader(res.GetResponseStream())
                     Dim readAllString As String = tr.ReadToEnd
+                    res.Close()
 
                     tbquy.Text = readAllString
 

@@ -177,7 +177,7 @@ Partial Public Class Frmtrx1
 
                     fjb.Text = jodata.SelectToken("ni")
                     fnt.Text = jodata.SelectToken("rp_tag")
-                    xyz.SubItems.Add(fjb.Text + "," + fnt.Text + "," + fns.Text + "," + fnr.Text)
+                    xyz.SubItems.Add(fjb.Text + "," + fnt.Text)
 
                     fha.Text = jodata.SelectToken("mon")
                     xyz.SubItems.Add(fha.Text)
@@ -257,7 +257,7 @@ Partial Public Class Frmtrx1
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, vbExclamation)
         End Try
 
     End Sub

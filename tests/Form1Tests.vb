@@ -16,11 +16,11 @@ Public Class Form1Tests
         End Get
     End Property
 
-    Private Shared Function OpenForm1() As Form1
+    Private Shared Function OpenForm1(Optional user As String = "LOKET03", Optional password As String = "rahasia3") As Form1
         Menu.txtnamaserver.Text = Base
-        Menu.lbluserid.Text = "LOKET03"
-        Menu.txtpassword.Text = "rahasia3"
-        Menu.txttoken.Text = "TK-LOKET03"
+        Menu.lbluserid.Text = user
+        Menu.txtpassword.Text = password
+        Menu.txttoken.Text = "TK-" & user
         Menu.Show()
         Menu.TopUPToolStripMenuItem.PerformClick()
         Return Menu.MdiChildren.OfType(Of Form1)().Last()
@@ -35,6 +35,19 @@ Public Class Form1Tests
         f.txtHP.Text = idpel
         f.dxz.PerformClick()
     End Sub
+
+    'Closes the windows a job opens (messages, previews) as a user would, noting each in seen.
+    Private Shared Function Answerer(f As Form, seen As List(Of Form)) As Timer
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               For Each o In Application.OpenForms.Cast(Of Form)().Where(Function(x) x IsNot Menu AndAlso x IsNot f).ToList()
+                                   seen.Add(o)
+                                   o.Close()
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
 
     <Fact>
     Public Sub InquiryShowsTheBillAndAdminFee()
@@ -59,13 +72,7 @@ Public Class Form1Tests
         f.listview_datapln2.Items(0).Checked = True
         f.listview_datapln2.Items(0).Selected = True
         'The payment shows its message and the receipt preview; close them as a user would.
-        Dim closer As New Timer With {.Interval = 300}
-        AddHandler closer.Tick, Sub()
-                                    For Each o In Application.OpenForms.Cast(Of Form)().Where(Function(x) x IsNot Menu AndAlso x IsNot f).ToList()
-                                        o.Close()
-                                    Next
-                                End Sub
-        closer.Start()
+        Dim closer = Answerer(f, New List(Of Form))
         f.btnBayar.PerformClick()
         closer.Stop()
         Assert.Equal(before - 52500D, CDec(Menu.Label5.Text))
@@ -81,6 +88,25 @@ Public Class Form1Tests
         f.doc.Print()
         page = New Drawing.Bitmap(preview.GetPreviewPageInfo().Single().Image)
         Assert.Contains(Enumerable.Range(0, 150), Function(y) Enumerable.Range(0, page.Width).Any(Function(x) page.GetPixel(x, y).R < 128))
+        Menu.Close()
+    End Sub
+
+    'A refused payment (LOKET02's balance is below bill and fee) shows the server's refusal, not success, and no receipt.
+    <Fact>
+    Public Sub RefusedPaymentIsNotReportedAsPaidNorPrinted()
+        Dim f = OpenForm1("LOKET02", "rahasia2")
+        f.txtNominal.Text = "50000"
+        f.txtPeriode.Text = "202405"
+        ProsesPln(f, "PREPAID", "531234567802")
+        f.listview_datapln2.Items(0).Checked = True
+        f.listview_datapln2.Items(0).Selected = True
+        Dim seen As New List(Of Form)
+        Dim closer = Answerer(f, seen)
+        f.btnBayar.PerformClick()
+        closer.Stop()
+        Assert.Equal("51", f.edk.Text)
+        Assert.NotEmpty(seen)
+        Assert.DoesNotContain(seen, Function(o) TypeOf o Is PrintPreviewDialog)
         Menu.Close()
     End Sub
 

@@ -93,6 +93,7 @@ Public Class Frmtrx1Tests
     Public Sub PayingLowersTheBalanceAndTheReceiptPrintsAPage()
         Dim f = Opened()
         Inquire(f, "081234567890")
+        Assert.Equal("1500", f.frn.Items(0).SubItems(8).Text) 'the admin fee times the reply's count (1), not times itself
         Dim before = CDec(Menu.lblsaldo.Text)
         f.fik.Text = "-" 'a print mode CetakStruk does not know: the receipt stays in fhl for the page below
         Dim c = Closer(f)

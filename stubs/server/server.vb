@@ -44,7 +44,8 @@
 '   (Form1.LoadTransactions): [{TransactionId (the ref), ProductCode, CustNo, CustName, NominalValue}].
 '   Inquiry/payment answer (the JSON_* classes' members): {rc, rcx, rc1, rcm, pesan, message, saldo,
 '   tanggalserver, sw, idpel, nama, namapel, namatv, alamat, produk, namaproduk, kodeproduk, nominal,
-'   denom, admin, adminca, nominaladmin, jumlah, totalnominal, bulan, periode, bulannya, bulantagihan,
+'   denom, admin, adminca, nominaladmin, jumlah (1, the count the readers
+'   multiply the admin fee by), totalnominal, bulan, periode, bulannya, bulantagihan,
 '   jumlahbulan, daya, tarifdaya, tarif, standawal, standakhir, stanmeter, pemakaian, ref, ref1, ref2,
 '   ref3, ref_id, ref_id2, refnumber, refnumber1, refca, refnum, trxid, jamtrx, tgl_trx, nama_trx,
 '   token, notoken, rptoken, info, reserve1, reserve6, status, ket, msn, idpel1, idpel2,
@@ -241,7 +242,7 @@ Module Server
         Dim o = Inquiry(acc, cust)
         If S(o("rc")) <> "00" Then Return o.ToString(Formatting.None)
         Return New JArray(New JObject From {{"TransactionId", o("ref")}, {"ProductCode", o("kodeproduk")}, {"CustNo", o("idpel")},
-                                            {"CustName", o("nama")}, {"NominalValue", o("jumlah")}}).ToString(Formatting.None)
+                                            {"CustName", o("nama")}, {"NominalValue", o("totalnominal")}}).ToString(Formatting.None)
     End Function
 
     ' A sign-in check: the URL holds the user id and its password (plain, or sealed with a data key or the
@@ -290,7 +291,7 @@ Module Server
                  "namapel", S(cust("nama")), "namatv", S(cust("nama")), "nama_pelanggan", S(cust("nama")), "alamat", S(cust("alamat")),
                  "produk", S(cust("produk")), "namaproduk", S(cust("produk")), "nama_trx", S(cust("produk")), "kodeproduk", S(cust("kind")),
                  "nominal", nominal, "denom", nominal, "rptoken", nominal, "admin", admin, "adminca", admin, "nominaladmin", admin,
-                 "jumlah", sum, "totalnominal", sum, "bulan", S(cust("bulan")), "periode", S(cust("bulan")),
+                 "jumlah", "1", "totalnominal", sum, "bulan", S(cust("bulan")), "periode", S(cust("bulan")),
                  "bulannya", S(cust("bulan")), "bulantagihan", S(cust("bulan")), "jumlahbulan", "1",
                  "daya", S(cust("daya")), "tarifdaya", S(cust("daya")), "tarif", S(cust("daya")),
                  "standawal", awal, "standakhir", akhir, "stanmeter", If(awal <> "", awal & "-" & akhir, ""), "pemakaian", pakai,
